@@ -1,0 +1,7 @@
+''' <summary>
+''' Pairs a numeric CodIncid with its DenIncid text.
+''' </summary>
+Structure TD_ESFGTS
+    Dim CodIncid As Short
+    Dim DenIncid As String
+End Structure

@@ -1,0 +1,7 @@
+''' <summary>
+''' Pairs a numeric CodTipo with its DenTipo text.
+''' </summary>
+Structure TD_ESIndAqs
+    Dim CodTipo As Short
+    Dim DenTipo As String
+End Structure

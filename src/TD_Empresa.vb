@@ -1,0 +1,8 @@
+''' <summary>
+''' Same Rub, Refer, Valor layout as TD_AuxBases.
+''' </summary>
+Structure TD_Empresa
+    Dim Rub As Short
+    Dim Refer As Double
+    Dim Valor As Double
+End Structure

@@ -1,0 +1,8 @@
+Structure TD_OpcoesREM
+
+    ''' <summary>
+    ''' The only option in this structure, a Short code.
+    ''' </summary>
+    Dim IdComposicaoMatricula As Short
+
+End Structure

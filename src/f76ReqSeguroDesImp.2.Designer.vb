@@ -1,0 +1,62 @@
+Partial Class f76ReqSeguroDesImp
+	Inherits VBLibrary.VB6Form
+#Region "Windows Form Designer generated code "
+	Public WithEvents CMDialog1_old As VBLibrary.VB6CommonDialog
+	Public WithEvents frRelatorio As VBLibrary.VB6Frame
+	Public WithEvents OpEstilo_004 As VBLibrary.VB6OptionButton
+	Public WithEvents OpEstilo_003 As VBLibrary.VB6OptionButton
+	Public WithEvents OpEstilo_000 As VBLibrary.VB6OptionButton
+	Public WithEvents OpEstilo_001 As VBLibrary.VB6OptionButton
+	Public WithEvents OpEstilo_002 As VBLibrary.VB6OptionButton
+	Public WithEvents Picture1 As VBLibrary.VB6PictureBox
+	Public WithEvents Label11 As VBLibrary.VB6Label
+	Public WithEvents Label12 As VBLibrary.VB6Label
+	Public WithEvents CRMATR1 As CRSelMat80.CRMATR
+	Public WithEvents PL1 As CRPLst80.PL
+	Public WithEvents cbFilial As VBLibrary.VB6ComboBox
+	Public WithEvents SSTab1 As VBLibrary.VB6SSTab
+	Public WithEvents SSTab1_TabPage0 As System.Windows.Forms.TabPage
+	Public WithEvents Frame9 As VBLibrary.VB6Frame
+	Public WithEvents chkGpsEsp As VBLibrary.VB6CheckBox
+	Public WithEvents txCodGRPS As VBLibrary.VB6TextBox
+	Public WithEvents cmdPLst_009 As VBLibrary.VB6CommandButton
+	Public WithEvents Label1 As VBLibrary.VB6Label
+	Public WithEvents lblGPS As VBLibrary.VB6Label
+	Public WithEvents Frame5 As VBLibrary.VB6Frame
+	Public WithEvents txIdProc As VBLibrary.VB6TextBox
+	Public WithEvents cmdPLst_001 As VBLibrary.VB6CommandButton
+	Public WithEvents Label10 As VBLibrary.VB6Label
+	Public WithEvents Frame3 As VBLibrary.VB6Frame
+	Public WithEvents opAprRem_001 As VBLibrary.VB6OptionButton
+	Public WithEvents opAprRem_000 As VBLibrary.VB6OptionButton
+	Public WithEvents Label5 As VBLibrary.VB6Label
+	Public WithEvents Frame1 As VBLibrary.VB6Frame
+	Public WithEvents txeDataInicio As VBLibrary.VB6MaskEdBox
+	Public WithEvents txeDataFinal As VBLibrary.VB6MaskEdBox
+	Public WithEvents Label3 As VBLibrary.VB6Label
+	Public WithEvents Label4 As VBLibrary.VB6Label
+	Public WithEvents SSTab1_TabPage1 As System.Windows.Forms.TabPage
+	Public WithEvents Label8 As VBLibrary.VB6Label
+	Public WithEvents ChkSelCmp_001 As VBLibrary.VB6CheckBox
+	Public WithEvents ChkSelCmp_002 As VBLibrary.VB6CheckBox
+	Public WithEvents ChkSelCmp_003 As VBLibrary.VB6CheckBox
+	Public WithEvents ChkSelCmp_000 As VBLibrary.VB6CheckBox
+	Public WithEvents ChkSelCmp_004 As VBLibrary.VB6CheckBox
+	Public WithEvents ChkSelCmp_005 As VBLibrary.VB6CheckBox
+	Public WithEvents SSTab1_TabPage2 As System.Windows.Forms.TabPage
+	Public WithEvents lblLotacao As VBLibrary.VB6Label
+	Public WithEvents Label2 As VBLibrary.VB6Label
+	Public WithEvents lblArea As VBLibrary.VB6Label
+	Public WithEvents optOpc_000 As VBLibrary.VB6OptionButton
+	Public WithEvents optOpc_001 As VBLibrary.VB6OptionButton
+	Public WithEvents optOpc_002 As VBLibrary.VB6OptionButton
+	Public WithEvents cmdPLst_000 As VBLibrary.VB6CommandButton
+	Public WithEvents txLotac As VBLibrary.VB6TextBox
+	Public WithEvents txQtdeMesUlt36 As VBLibrary.VB6TextBox
+	Public WithEvents txArea As VBLibrary.VB6TextBox
+	Public WithEvents cmdPLst_002 As VBLibrary.VB6CommandButton
+	Public WithEvents optOpc_003 As VBLibrary.VB6OptionButton
+	Public WithEvents CRTBAR1 As CRToolBar80.CRTBAR
+	Public WithEvents Label7 As VBLibrary.VB6Label
+#End Region 
+End Class

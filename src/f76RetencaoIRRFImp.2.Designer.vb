@@ -1,0 +1,76 @@
+Partial Class f76RetencaoIRRFImp
+    Inherits VBLibrary.VB6Form
+
+#Region "Windows Form Designer generated code "
+    Public WithEvents Picture1 As VBLibrary.VB6PictureBox
+    Public WithEvents Label17 As VBLibrary.VB6Label
+    Public WithEvents Label16 As VBLibrary.VB6Label
+    Public WithEvents SSTab1 As VBLibrary.VB6SSTab
+    Public WithEvents SSTab1_TabPage0 As System.Windows.Forms.TabPage
+    Public WithEvents chkQuebraLotac As VBLibrary.VB6CheckBox
+    Public WithEvents chkQuebraGPS As VBLibrary.VB6CheckBox
+    Public WithEvents Frame7 As VBLibrary.VB6Frame
+    Public WithEvents optAbrangencia_000 As VBLibrary.VB6OptionButton
+    Public WithEvents optAbrangencia_001 As VBLibrary.VB6OptionButton
+    Public WithEvents Frame6 As VBLibrary.VB6Frame
+    Public WithEvents txDenomGrupo As VBLibrary.VB6TextBox
+    Public WithEvents cmdPLst_004 As VBLibrary.VB6CommandButton
+    Public WithEvents opGrupo_001 As VBLibrary.VB6OptionButton
+    Public WithEvents opGrupo_000 As VBLibrary.VB6OptionButton
+    Public WithEvents Frame3 As VBLibrary.VB6Frame
+    Public WithEvents opEmissao_000 As VBLibrary.VB6OptionButton
+    Public WithEvents opEmissao_001 As VBLibrary.VB6OptionButton
+    Public WithEvents txNomeFilial As VBLibrary.VB6TextBox
+    Public WithEvents cmdPLst_000 As VBLibrary.VB6CommandButton
+    Public WithEvents Frame2 As VBLibrary.VB6Frame
+    Public WithEvents opTpRel_000 As VBLibrary.VB6OptionButton
+    Public WithEvents opTpRel_001 As VBLibrary.VB6OptionButton
+    Public WithEvents Label4 As VBLibrary.VB6Label
+    Public WithEvents Label2 As VBLibrary.VB6Label
+    Public WithEvents SSTab1_TabPage1 As System.Windows.Forms.TabPage
+    Public WithEvents SSTab2 As VBLibrary.VB6SSTab
+    Public WithEvents SSTab2_TabPage0 As System.Windows.Forms.TabPage
+    Public WithEvents Frame4 As VBLibrary.VB6Frame
+    Public WithEvents opEmissaoDARF_000 As VBLibrary.VB6OptionButton
+    Public WithEvents opEmissaoDARF_001 As VBLibrary.VB6OptionButton
+    Public WithEvents opEmissaoDARF_002 As VBLibrary.VB6OptionButton
+    Public WithEvents Frame9 As VBLibrary.VB6Frame
+    Public WithEvents txNomeGpsSelec As VBLibrary.VB6TextBox
+    Public WithEvents cmdPLst_005 As VBLibrary.VB6CommandButton
+    Public WithEvents txNomeFilialSelec As VBLibrary.VB6TextBox
+    Public WithEvents cmdPLst_001 As VBLibrary.VB6CommandButton
+    Public WithEvents Label18 As VBLibrary.VB6Label
+    Public WithEvents Label19 As VBLibrary.VB6Label
+    Public WithEvents Frame8 As VBLibrary.VB6Frame
+    Public WithEvents opTpCNPJ_000 As VBLibrary.VB6OptionButton
+    Public WithEvents opTpCNPJ_001 As VBLibrary.VB6OptionButton
+    Public WithEvents cmdPLst_003 As VBLibrary.VB6CommandButton
+    Public WithEvents txNomeFilialCentr As VBLibrary.VB6TextBox
+    Public WithEvents Label10 As VBLibrary.VB6Label
+    Public WithEvents Label8 As VBLibrary.VB6Label
+    Public WithEvents Label6 As VBLibrary.VB6Label
+    Public WithEvents SSTab2_TabPage1 As System.Windows.Forms.TabPage
+    Public WithEvents Label11 As VBLibrary.VB6Label
+    Public WithEvents Label9 As VBLibrary.VB6Label
+    Public WithEvents Label5 As VBLibrary.VB6Label
+    Public WithEvents Label26 As VBLibrary.VB6Label
+    Public WithEvents Label7 As VBLibrary.VB6Label
+    Public WithEvents Label13 As VBLibrary.VB6Label
+    Public WithEvents txeDtVencto As VBLibrary.VB6MaskEdBox
+    Public WithEvents txePerApuracao As VBLibrary.VB6MaskEdBox
+    Public WithEvents txValorMulta As VBLibrary.VB6TextBox
+    Public WithEvents txNroRefer As VBLibrary.VB6TextBox
+    Public WithEvents cmdPLst_002 As VBLibrary.VB6CommandButton
+    Public WithEvents txCdRetIR As VBLibrary.VB6TextBox
+    Public WithEvents txJurosEncargos As VBLibrary.VB6TextBox
+    Public WithEvents chkFiltraCodRetencao As VBLibrary.VB6CheckBox
+    Public WithEvents SSTab2_TabPage2 As System.Windows.Forms.TabPage
+    Public WithEvents Label14 As VBLibrary.VB6Label
+    Public WithEvents Label15 As VBLibrary.VB6Label
+    Public WithEvents lbCodRec As VBLibrary.VB6Label
+    Public WithEvents txTelef As VBLibrary.VB6TextBox
+    Public WithEvents txObservacao As VBLibrary.VB6TextBox
+    Public WithEvents Frame10 As VBLibrary.VB6Frame
+    Public WithEvents Frame11 As VBLibrary.VB6Frame
+#End Region
+End Class

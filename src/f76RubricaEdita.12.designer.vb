@@ -1,0 +1,67 @@
+Partial Class f76RubricaEdita
+    Inherits VBLibrary.VB6Form
+
+    Public WithEvents txESProcContrSind1 As VBLibrary.VB6TextBox
+    Public WithEvents txESProcContrSind9 As VBLibrary.VB6TextBox
+    Public WithEvents cmdPlst_036 As VBLibrary.VB6CommandButton
+    Public WithEvents txESProcContrSind8 As VBLibrary.VB6TextBox
+    Public WithEvents cmdPlst_035 As VBLibrary.VB6CommandButton
+    Public WithEvents txESProcContrSind7 As VBLibrary.VB6TextBox
+    Public WithEvents cmdPlst_034 As VBLibrary.VB6CommandButton
+    Public WithEvents txESProcContrSind6 As VBLibrary.VB6TextBox
+    Public WithEvents cmdPlst_033 As VBLibrary.VB6CommandButton
+    Public WithEvents txESProcContrSind5 As VBLibrary.VB6TextBox
+    Public WithEvents cmdPlst_032 As VBLibrary.VB6CommandButton
+    Public WithEvents txESProcContrSind4 As VBLibrary.VB6TextBox
+    Public WithEvents cmdPlst_031 As VBLibrary.VB6CommandButton
+    Public WithEvents txESProcContrSind3 As VBLibrary.VB6TextBox
+    Public WithEvents cmdPlst_030 As VBLibrary.VB6CommandButton
+    Public WithEvents txESProcContrSind2 As VBLibrary.VB6TextBox
+    Public WithEvents cmdPlst_029 As VBLibrary.VB6CommandButton
+    Public WithEvents cmdPlst_028 As VBLibrary.VB6CommandButton
+    Public WithEvents txESProcContrSind As VBLibrary.VB6TextBox
+    Public WithEvents cmdPlst_009 As VBLibrary.VB6CommandButton
+    Public WithEvents Label57 As VBLibrary.VB6Label
+    Public WithEvents Label56 As VBLibrary.VB6Label
+    Public WithEvents Label55 As VBLibrary.VB6Label
+    Public WithEvents Label54 As VBLibrary.VB6Label
+    Public WithEvents Label53 As VBLibrary.VB6Label
+    Public WithEvents Label52 As VBLibrary.VB6Label
+    Public WithEvents Label51 As VBLibrary.VB6Label
+    Public WithEvents Label50 As VBLibrary.VB6Label
+    Public WithEvents Label49 As VBLibrary.VB6Label
+    Public WithEvents Label32 As VBLibrary.VB6Label
+    Public WithEvents SSTab2_TabPage4 As System.Windows.Forms.TabPage
+    Public WithEvents Frame28 As VBLibrary.VB6Frame
+    Public WithEvents Frame36 As VBLibrary.VB6Frame
+    Public WithEvents opESProc7RPPSContr_000 As VBLibrary.VB6OptionButton
+    Public WithEvents opESProc7RPPSContr_001 As VBLibrary.VB6OptionButton
+    Public WithEvents opESProc7RPPSContr_002 As VBLibrary.VB6OptionButton
+    Public WithEvents Frame35 As VBLibrary.VB6Frame
+    Public WithEvents opESProc6RPPSContr_002 As VBLibrary.VB6OptionButton
+    Public WithEvents opESProc6RPPSContr_001 As VBLibrary.VB6OptionButton
+    Public WithEvents opESProc6RPPSContr_000 As VBLibrary.VB6OptionButton
+    Public WithEvents Frame34 As VBLibrary.VB6Frame
+    Public WithEvents opESProc5RPPSContr_000 As VBLibrary.VB6OptionButton
+    Public WithEvents opESProc5RPPSContr_001 As VBLibrary.VB6OptionButton
+    Public WithEvents opESProc5RPPSContr_002 As VBLibrary.VB6OptionButton
+    Public WithEvents Frame33 As VBLibrary.VB6Frame
+    Public WithEvents opESProc4RPPSContr_002 As VBLibrary.VB6OptionButton
+    Public WithEvents opESProc4RPPSContr_001 As VBLibrary.VB6OptionButton
+    Public WithEvents opESProc4RPPSContr_000 As VBLibrary.VB6OptionButton
+    Public WithEvents Frame32 As VBLibrary.VB6Frame
+    Public WithEvents opESProc3RPPSContr_000 As VBLibrary.VB6OptionButton
+    Public WithEvents opESProc3RPPSContr_001 As VBLibrary.VB6OptionButton
+    Public WithEvents opESProc3RPPSContr_002 As VBLibrary.VB6OptionButton
+    Public WithEvents Frame31 As VBLibrary.VB6Frame
+    Public WithEvents opESProc2RPPSContr_002 As VBLibrary.VB6OptionButton
+    Public WithEvents opESProc2RPPSContr_001 As VBLibrary.VB6OptionButton
+    Public WithEvents opESProc2RPPSContr_000 As VBLibrary.VB6OptionButton
+    Public WithEvents Frame30 As VBLibrary.VB6Frame
+    Public WithEvents opESProc1RPPSContr_000 As VBLibrary.VB6OptionButton
+    Public WithEvents opESProc1RPPSContr_001 As VBLibrary.VB6OptionButton
+    Public WithEvents opESProc1RPPSContr_002 As VBLibrary.VB6OptionButton
+    Public WithEvents txESProcRPPS7 As VBLibrary.VB6TextBox
+    Public WithEvents cmdPlst_059 As VBLibrary.VB6CommandButton
+
+End Class

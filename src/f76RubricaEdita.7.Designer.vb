@@ -1,0 +1,64 @@
+Partial Class f76RubricaEdita
+	Inherits VBLibrary.VB6Form
+	
+	Public WithEvents cmdPlst_005 As VBLibrary.VB6CommandButton
+    Public WithEvents cmdGrupoRubricas As VBLibrary.VB6CommandButton
+	Public WithEvents Picture1 As VBLibrary.VB6PictureBox
+	Public WithEvents Label18 As VBLibrary.VB6Label
+	Public WithEvents Label13 As VBLibrary.VB6Label
+	Public WithEvents cmdIncidencias As VBLibrary.VB6CommandButton
+	Public WithEvents cmdFolhas As VBLibrary.VB6CommandButton
+	Public WithEvents cmdBases As VBLibrary.VB6CommandButton
+	Public WithEvents PL1 As CRPLst80.PL
+    Public WithEvents SSTab1 As VBLibrary.VB6SSTab
+    Public WithEvents SSTab1_TabPage0 As System.Windows.Forms.TabPage
+    Public WithEvents Frame16 As VBLibrary.VB6Frame
+    Public WithEvents frDivCHDia As VBLibrary.VB6Frame
+    Public WithEvents chkDivCHDia As VBLibrary.VB6CheckBox
+    Public WithEvents txVincul As VBLibrary.VB6TextBox
+    Public WithEvents txCodReg As VBLibrary.VB6TextBox
+    Public WithEvents cbNatRub As VBLibrary.VB6ComboBox
+    Public WithEvents cbTpRub As VBLibrary.VB6ComboBox
+    Public WithEvents txTpRef As VBLibrary.VB6TextBox
+    Public WithEvents txNomeRed As VBLibrary.VB6TextBox
+    Public WithEvents cmdAjustePrior As VBLibrary.VB6CommandButton
+	Public WithEvents txPrior As VBLibrary.VB6TextBox
+	Public WithEvents cmdPlst_001 As VBLibrary.VB6CommandButton
+	Public WithEvents cmdPlst_002 As VBLibrary.VB6CommandButton
+	Public WithEvents cmdPlst_003 As VBLibrary.VB6CommandButton
+	Public WithEvents frESInformativa As VBLibrary.VB6Frame
+	Public WithEvents opESInformativa_000 As VBLibrary.VB6OptionButton
+	Public WithEvents opESInformativa_001 As VBLibrary.VB6OptionButton
+	Public WithEvents Label3 As VBLibrary.VB6Label
+	Public WithEvents Label5 As VBLibrary.VB6Label
+	Public WithEvents Label17 As VBLibrary.VB6Label
+	Public WithEvents Label12 As VBLibrary.VB6Label
+	Public WithEvents Label6 As VBLibrary.VB6Label
+	Public WithEvents Label4 As VBLibrary.VB6Label
+	Public WithEvents Shape2 As VBLibrary.VB6Shape
+	Public WithEvents Label14 As VBLibrary.VB6Label
+    Public WithEvents SSTab1_TabPage1 As System.Windows.Forms.TabPage
+    Public WithEvents frEnqRFx As VBLibrary.VB6Frame
+    Public WithEvents opVigRFx_002 As VBLibrary.VB6OptionButton
+    Public WithEvents opVigRFx_001 As VBLibrary.VB6OptionButton
+    Public WithEvents opVigRFx_000 As VBLibrary.VB6OptionButton
+    Public WithEvents chkHabil As VBLibrary.VB6CheckBox
+    Public WithEvents frRateio As VBLibrary.VB6Frame
+    Public WithEvents opRateio_007 As VBLibrary.VB6OptionButton
+    Public WithEvents opRateio_006 As VBLibrary.VB6OptionButton
+    Public WithEvents opRateio_005 As VBLibrary.VB6OptionButton
+    Public WithEvents opRateio_004 As VBLibrary.VB6OptionButton
+    Public WithEvents opRateio_003 As VBLibrary.VB6OptionButton
+    Public WithEvents opRateio_002 As VBLibrary.VB6OptionButton
+    Public WithEvents cmdPlst_004 As VBLibrary.VB6CommandButton
+    Public WithEvents txRubrBase As VBLibrary.VB6TextBox
+    Public WithEvents opRateio_001 As VBLibrary.VB6OptionButton
+    Public WithEvents opRateio_000 As VBLibrary.VB6OptionButton
+    Public WithEvents Label11 As VBLibrary.VB6Label
+    Public WithEvents chkAss_002 As VBLibrary.VB6CheckBox
+    Public WithEvents chkAss_001 As VBLibrary.VB6CheckBox
+    Public WithEvents chkAss_000 As VBLibrary.VB6CheckBox
+    Public WithEvents SSTab1_TabPage2 As System.Windows.Forms.TabPage
+    Public WithEvents txESObservacao As VBLibrary.VB6TextBox
+	
+End Class

@@ -1,0 +1,67 @@
+Partial Friend Class f76RubricaEditaESocial30
+	Inherits VBLibrary.VB6Form
+#Region "Windows Form Designer generated code "
+	Public WithEvents opCompEvento_000 As VBLibrary.VB6OptionButton
+	Public WithEvents SSTab1_TabPage5 As System.Windows.Forms.TabPage
+	Public WithEvents cbFilial As VBLibrary.VB6ComboBox
+	Public WithEvents Label34 As VBLibrary.VB6Label
+	Public WithEvents txDenom As VBLibrary.VB6TextBox
+	Public WithEvents txCodRub As VBLibrary.VB6TextBox
+	Public WithEvents CRTBAR1 As CRToolBar80.CRTBAR
+	Public WithEvents Label2 As VBLibrary.VB6Label
+	Public WithEvents Label1 As VBLibrary.VB6Label
+	Public WithEvents frAdmPublica As VBLibrary.VB6Frame
+	Public WithEvents Frame38 As VBLibrary.VB6Frame
+	Public WithEvents opTetoLantalia_002 As VBLibrary.VB6OptionButton
+	Public WithEvents opTetoLantalia_001 As VBLibrary.VB6OptionButton
+	Public WithEvents opTetoLantalia_000 As VBLibrary.VB6OptionButton
+	Public WithEvents VB6Label1 As VBLibrary.VB6Label
+	Public WithEvents cbESContrCPRP As VBLibrary.VB6ComboBox
+	Public WithEvents Label80 As VBLibrary.VB6Label
+	Public WithEvents SSTab2 As VBLibrary.VB6SSTab
+	Public WithEvents SSTab2_TabPage0 As System.Windows.Forms.TabPage
+	Public WithEvents SSTab3 As VBLibrary.VB6SSTab
+	Public WithEvents SSTab3_TabPage0 As System.Windows.Forms.TabPage
+	Public WithEvents Frame1 As VBLibrary.VB6Frame
+	Public WithEvents cmdPlst_007 As VBLibrary.VB6CommandButton
+	Public WithEvents frESProcINSSContr As VBLibrary.VB6Frame
+	Public WithEvents opESProcINSSContr_001 As VBLibrary.VB6OptionButton
+	Public WithEvents opESProcINSSContr_000 As VBLibrary.VB6OptionButton
+	Public WithEvents txESProcINSS As VBLibrary.VB6TextBox
+	Public WithEvents cmdPlst_037 As VBLibrary.VB6CommandButton
+	Public WithEvents Frame2 As VBLibrary.VB6Frame
+	Public WithEvents opESProc1INSSContr_000 As VBLibrary.VB6OptionButton
+	Public WithEvents opESProc1INSSContr_001 As VBLibrary.VB6OptionButton
+	Public WithEvents txESProcINSS1 As VBLibrary.VB6TextBox
+	Public WithEvents cmdPlst_038 As VBLibrary.VB6CommandButton
+	Public WithEvents Frame3 As VBLibrary.VB6Frame
+	Public WithEvents opESProc2INSSContr_001 As VBLibrary.VB6OptionButton
+	Public WithEvents opESProc2INSSContr_000 As VBLibrary.VB6OptionButton
+	Public WithEvents txESProcINSS2 As VBLibrary.VB6TextBox
+	Public WithEvents cmdPlst_039 As VBLibrary.VB6CommandButton
+	Public WithEvents Frame5 As VBLibrary.VB6Frame
+	Public WithEvents opESProc3INSSContr_000 As VBLibrary.VB6OptionButton
+	Public WithEvents opESProc3INSSContr_001 As VBLibrary.VB6OptionButton
+	Public WithEvents txESProcINSS3 As VBLibrary.VB6TextBox
+	Public WithEvents cmdPlst_040 As VBLibrary.VB6CommandButton
+	Public WithEvents Frame7 As VBLibrary.VB6Frame
+	Public WithEvents opESProc4INSSContr_000 As VBLibrary.VB6OptionButton
+	Public WithEvents opESProc4INSSContr_001 As VBLibrary.VB6OptionButton
+	Public WithEvents txESProcINSS4 As VBLibrary.VB6TextBox
+	Public WithEvents cmdPlst_041 As VBLibrary.VB6CommandButton
+	Public WithEvents Frame9 As VBLibrary.VB6Frame
+	Public WithEvents opESProc5INSSContr_000 As VBLibrary.VB6OptionButton
+	Public WithEvents opESProc5INSSContr_001 As VBLibrary.VB6OptionButton
+	Public WithEvents txESProcINSS5 As VBLibrary.VB6TextBox
+	Public WithEvents cmdPlst_042 As VBLibrary.VB6CommandButton
+	Public WithEvents Frame11 As VBLibrary.VB6Frame
+	Public WithEvents opESProc6INSSContr_000 As VBLibrary.VB6OptionButton
+	Public WithEvents opESProc6INSSContr_001 As VBLibrary.VB6OptionButton
+	Public WithEvents txESProcINSS6 As VBLibrary.VB6TextBox
+	Public WithEvents cmdPlst_043 As VBLibrary.VB6CommandButton
+	Public WithEvents Frame12 As VBLibrary.VB6Frame
+	Public WithEvents opESProc7INSSContr_000 As VBLibrary.VB6OptionButton
+	Public WithEvents opESProc7INSSContr_001 As VBLibrary.VB6OptionButton
+	Public WithEvents txESProcINSS7 As VBLibrary.VB6TextBox
+#End Region
+End Class

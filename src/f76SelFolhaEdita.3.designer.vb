@@ -1,0 +1,64 @@
+Partial Friend Class f76SelFolhaEdita
+	Inherits VBLibrary.VB6Form
+#Region "Windows Form Designer generated code "
+	Public WithEvents lblFolConsolidFolCompl As VBLibrary.VB6Label
+	Public WithEvents lblNomeSind As VBLibrary.VB6Label
+	Public WithEvents Label55 As VBLibrary.VB6Label
+	Public WithEvents SSTab2_TabPage1 As System.Windows.Forms.TabPage
+	Public WithEvents frComplRGPS As VBLibrary.VB6Frame
+	Public WithEvents SSTab3 As VBLibrary.VB6SSTab
+	Public WithEvents SSTab3_TabPage0 As System.Windows.Forms.TabPage
+	Public WithEvents frLantaliaSuc As VBLibrary.VB6Frame
+	Public WithEvents chkESremunSuc As VBLibrary.VB6CheckBox
+	Public WithEvents cbTpAcordoConv As VBLibrary.VB6ComboBox
+	Public WithEvents SSTab3_TabPage1 As System.Windows.Forms.TabPage
+	Public WithEvents Frame4 As VBLibrary.VB6Frame
+	Public WithEvents txeDtAcordo As VBLibrary.VB6MaskEdBox
+	Public WithEvents txeESDtEfAcConv As VBLibrary.VB6MaskEdBox
+	Public WithEvents txeEScompAcConv As VBLibrary.VB6MaskEdBox
+	Public WithEvents Label19 As VBLibrary.VB6Label
+	Public WithEvents Label17 As VBLibrary.VB6Label
+	Public WithEvents Label18 As VBLibrary.VB6Label
+	Public WithEvents SSTab3_TabPage2 As System.Windows.Forms.TabPage
+	Public WithEvents txDescrSitGeradora As VBLibrary.VB6TextBox
+	Public WithEvents SSTab2_TabPage2 As System.Windows.Forms.TabPage
+	Public WithEvents frComplRPPS As VBLibrary.VB6Frame
+	Public WithEvents txESNrLei As VBLibrary.VB6TextBox
+	Public WithEvents txeESDtLei As VBLibrary.VB6MaskEdBox
+	Public WithEvents txeESDtEfLei As VBLibrary.VB6MaskEdBox
+	Public WithEvents Label13 As VBLibrary.VB6Label
+	Public WithEvents Label12 As VBLibrary.VB6Label
+	Public WithEvents Label11 As VBLibrary.VB6Label
+	Public WithEvents SSTab4_TabPage2 As System.Windows.Forms.TabPage
+	Public WithEvents SSTab5 As VBLibrary.VB6SSTab
+	Public WithEvents SSTab5_TabPage0 As System.Windows.Forms.TabPage
+	Public WithEvents cmdPList_005 As VBLibrary.VB6CommandButton
+	Public WithEvents txCodSind1 As VBLibrary.VB6TextBox
+	Public WithEvents Frame7 As VBLibrary.VB6Frame
+	Public WithEvents cmdPList_002 As VBLibrary.VB6CommandButton
+	Public WithEvents txFolConsolidFolCompl1 As VBLibrary.VB6TextBox
+	Public WithEvents lblFolConsolidFolCompl1 As VBLibrary.VB6Label
+	Public WithEvents lblNomeSind1 As VBLibrary.VB6Label
+	Public WithEvents Label56 As VBLibrary.VB6Label
+	Public WithEvents SSTab5_TabPage1 As System.Windows.Forms.TabPage
+	Public WithEvents Frame11 As VBLibrary.VB6Frame
+	Public WithEvents SSTab7 As VBLibrary.VB6SSTab
+	Public WithEvents SSTab7_TabPage0 As System.Windows.Forms.TabPage
+	Public WithEvents Frame6 As VBLibrary.VB6Frame
+	Public WithEvents chkESremunSuc1 As VBLibrary.VB6CheckBox
+	Public WithEvents cbTpAcordoConv1 As VBLibrary.VB6ComboBox
+	Public WithEvents Frame12 As VBLibrary.VB6Frame
+	Public WithEvents Check2 As VBLibrary.VB6CheckBox
+	Public WithEvents SSTab7_TabPage1 As System.Windows.Forms.TabPage
+	Public WithEvents Frame28 As VBLibrary.VB6Frame
+	Public WithEvents txeDtAcordo1 As VBLibrary.VB6MaskEdBox
+	Public WithEvents txeESDtEfAcConv1 As VBLibrary.VB6MaskEdBox
+	Public WithEvents txeEScompAcConv1 As VBLibrary.VB6MaskEdBox
+	Public WithEvents Label48 As VBLibrary.VB6Label
+	Public WithEvents Label47 As VBLibrary.VB6Label
+	Public WithEvents Label46 As VBLibrary.VB6Label
+	Public WithEvents SSTab7_TabPage2 As System.Windows.Forms.TabPage
+	Public WithEvents txDescrSitGeradora1 As VBLibrary.VB6TextBox
+	Public WithEvents SSTab5_TabPage2 As System.Windows.Forms.TabPage
+#End Region
+End Class

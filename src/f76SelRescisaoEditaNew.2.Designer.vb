@@ -1,0 +1,57 @@
+Partial Class f76SelRescisaoEditaNew
+    Inherits VBLibrary.VB6Form
+
+    Public WithEvents Label22 As VBLibrary.VB6Label
+    Public WithEvents cmdPlist_008 As VBLibrary.VB6CommandButton
+    Public WithEvents Label23 As VBLibrary.VB6Label
+    Public WithEvents txESCausaESocial As VBLibrary.VB6TextBox
+    Public WithEvents Label24 As VBLibrary.VB6Label
+    Public WithEvents Label25 As VBLibrary.VB6Label
+    Public WithEvents SSTab1_TabPage1 As TabPage
+    Public WithEvents SSTab1_TabPage2 As TabPage
+    Public WithEvents SSTab1_TabPage3 As TabPage
+    Public WithEvents SSTab1_TabPage4 As TabPage
+    Public WithEvents SSTab1_TabPage5 As TabPage
+    Public WithEvents SSTab1_TabPage6 As TabPage
+    Public WithEvents chkAvisoPrevio As VBLibrary.VB6CheckBox
+    Public WithEvents frAvPrevio As VBLibrary.VB6Frame
+    Public WithEvents txDias As VBLibrary.VB6TextBox
+    Public WithEvents chkAvisoInd As VBLibrary.VB6CheckBox
+    Public WithEvents Label9 As VBLibrary.VB6Label
+    Public WithEvents cmdVerifica As VBLibrary.VB6CommandButton
+    Public WithEvents chkRscComplem As VBLibrary.VB6CheckBox
+    Public WithEvents frRecSefip As VBLibrary.VB6Frame
+    Public WithEvents chkIdRecMesAnt As VBLibrary.VB6CheckBox
+    Public WithEvents chkIdRefDissidio As VBLibrary.VB6CheckBox
+    Public WithEvents chkReposVaga As VBLibrary.VB6CheckBox
+    Public WithEvents txCodSaque As VBLibrary.VB6TextBox
+    Public WithEvents chkAvisoIndDesc As VBLibrary.VB6CheckBox
+    Public WithEvents txDtPagto As VBLibrary.VB6MaskEdBox
+    Public WithEvents txDtResc As VBLibrary.VB6MaskEdBox
+    Public WithEvents txDtFimAvi As VBLibrary.VB6MaskEdBox
+    Public WithEvents txDtIniAvi As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeDtHomologacao As VBLibrary.VB6MaskEdBox
+    Public WithEvents Label4 As VBLibrary.VB6Label
+    Public WithEvents Label3 As VBLibrary.VB6Label
+    Public WithEvents Label5 As VBLibrary.VB6Label
+    Public WithEvents Label7 As VBLibrary.VB6Label
+    Public WithEvents lblDiaSemIni As VBLibrary.VB6Label
+    Public WithEvents lblDiaSemFim As VBLibrary.VB6Label
+    Public WithEvents lblDiaSemRes As VBLibrary.VB6Label
+    Public WithEvents lblDiaSemPag As VBLibrary.VB6Label
+    Public WithEvents Label31 As VBLibrary.VB6Label
+    Public WithEvents Label32 As VBLibrary.VB6Label
+    Public WithEvents Label33 As VBLibrary.VB6Label
+    Public WithEvents Label34 As VBLibrary.VB6Label
+    Public WithEvents Label35 As VBLibrary.VB6Label
+    Public WithEvents Label36 As VBLibrary.VB6Label
+    Public WithEvents txeCompetFinal As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeCompetInicial As VBLibrary.VB6MaskEdBox
+    Public WithEvents chkPartFolEsp As VBLibrary.VB6CheckBox
+    Public WithEvents SSTab2 As VBLibrary.VB6SSTab
+    Public WithEvents SSTab2_TabPage0 As TabPage
+    Public WithEvents Frame1 As VBLibrary.VB6Frame
+    Public WithEvents chkJorSemAfastCumpr As VBLibrary.VB6CheckBox
+    Public WithEvents chkJorSabCumprSemAfast As VBLibrary.VB6CheckBox
+    Public WithEvents chkComprovNovoEmpr As VBLibrary.VB6CheckBox
+End Class

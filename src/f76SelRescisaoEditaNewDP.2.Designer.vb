@@ -1,0 +1,65 @@
+Partial Friend Class f76SelRescisaoEditaNewDP
+    Inherits VBLibrary.VB6Form
+#Region "Windows Form Designer generated code "
+    Public WithEvents frDados As VBLibrary.VB6FrameNoBorder
+    Public WithEvents txAvosNaoApurLP As VBLibrary.VB6TextBox
+    Public WithEvents txAvosApurLP As VBLibrary.VB6TextBox
+    Public WithEvents txAdmis As VBLibrary.VB6TextBox
+    Public WithEvents txIniAqs As VBLibrary.VB6TextBox
+    Public WithEvents txDiasFimCtr As VBLibrary.VB6TextBox
+    Public WithEvents txTServico As VBLibrary.VB6TextBox
+    Public WithEvents txAvosFV As VBLibrary.VB6TextBox
+    Public WithEvents txAvosFP As VBLibrary.VB6TextBox
+    Public WithEvents txAvos13 As VBLibrary.VB6TextBox
+    Public WithEvents txCompetResc As VBLibrary.VB6TextBox
+    Public WithEvents cmdIncProx As VBLibrary.VB6CommandButton
+    Public WithEvents txFaltasFV As VBLibrary.VB6TextBox
+    Public WithEvents txFaltasFP As VBLibrary.VB6TextBox
+    Public WithEvents PL1 As CRPLst80.PL
+    Public WithEvents Line2 As VBLibrary.VB6Line
+    Public WithEvents CRMATR1 As CRSelMat80.CRMATR
+    Public WithEvents Label61 As VBLibrary.VB6Label
+    Public WithEvents Label60 As VBLibrary.VB6Label
+    Public WithEvents Label16 As VBLibrary.VB6Label
+    Public WithEvents Label13 As VBLibrary.VB6Label
+    Public WithEvents Label12 As VBLibrary.VB6Label
+    Public WithEvents Label11 As VBLibrary.VB6Label
+    Public WithEvents Label10 As VBLibrary.VB6Label
+    Public WithEvents Label6 As VBLibrary.VB6Label
+    Public WithEvents Label8 As VBLibrary.VB6Label
+    Public WithEvents Label17 As VBLibrary.VB6Label
+    Public WithEvents Shape1 As VBLibrary.VB6Shape
+    Public WithEvents Label28 As VBLibrary.VB6Label
+    Public WithEvents Label29 As VBLibrary.VB6Label
+    Public WithEvents Label30 As VBLibrary.VB6Label
+    Public WithEvents frNovoSuperv As VBLibrary.VB6Frame
+    Public WithEvents CRMATR2 As CRSelMat80.CRMATR
+    Public WithEvents Label58 As VBLibrary.VB6Label
+    Public WithEvents Picture1 As VBLibrary.VB6PictureBox
+    Public WithEvents Label27 As VBLibrary.VB6Label
+    Public WithEvents Label1 As VBLibrary.VB6Label
+    Public WithEvents CRTBAR1 As CRToolBar80.CRTBAR
+    Public WithEvents SSTab1 As VBLibrary.VB6SSTab
+    Public WithEvents SSTab1_TabPage0 As System.Windows.Forms.TabPage
+    Public WithEvents txCausaCAGED As VBLibrary.VB6TextBox
+    Public WithEvents txCausaFGTS As VBLibrary.VB6TextBox
+    Public WithEvents txCausaRAIS As VBLibrary.VB6TextBox
+    Public WithEvents txCausaResc As VBLibrary.VB6TextBox
+    Public WithEvents txMotSaida As VBLibrary.VB6TextBox
+    Public WithEvents cmdPlist_001 As VBLibrary.VB6CommandButton
+    Public WithEvents cmdPlist_002 As VBLibrary.VB6CommandButton
+    Public WithEvents cmdPlist_003 As VBLibrary.VB6CommandButton
+    Public WithEvents cmdPlist_004 As VBLibrary.VB6CommandButton
+    Public WithEvents cmdPlist_005 As VBLibrary.VB6CommandButton
+    Public WithEvents txCausaHomologNet As VBLibrary.VB6TextBox
+    Public WithEvents cmdPlist_006 As VBLibrary.VB6CommandButton
+    Public WithEvents txTipoContrTRCT As VBLibrary.VB6TextBox
+    Public WithEvents cmdPlist_007 As VBLibrary.VB6CommandButton
+    Public WithEvents cmdPlist_008 As VBLibrary.VB6CommandButton
+    Public WithEvents txESCausaESocial As VBLibrary.VB6TextBox
+    Public WithEvents Label25 As VBLibrary.VB6Label
+    Public WithEvents Label24 As VBLibrary.VB6Label
+    Public WithEvents Label23 As VBLibrary.VB6Label
+    Public WithEvents Label22 As VBLibrary.VB6Label
+#End Region
+End Class

@@ -1,0 +1,50 @@
+Partial Class f77ExpFichaFinancNewFlex
+    Inherits VBLibrary.VB6Form
+
+    Public WithEvents cmdDesMO As VBLibrary.VB6CommandButton
+    Public WithEvents Frame7 As VBLibrary.VB6Frame
+    Public WithEvents txeDtPgFinal As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeDtPgInicial As VBLibrary.VB6MaskEdBox
+    Public WithEvents Label6 As VBLibrary.VB6Label
+    Public WithEvents Label9 As VBLibrary.VB6Label
+    Public WithEvents SSTab1_TabPage2 As System.Windows.Forms.TabPage
+    Public WithEvents cmdDesmFilTodos As VBLibrary.VB6CommandButton
+    Public WithEvents cmdSelFilTodos As VBLibrary.VB6CommandButton
+    Public WithEvents lstFilial As VBLibrary.VB6CheckedListBox
+    Public WithEvents Label15 As VBLibrary.VB6Label
+    Public WithEvents SSTab1_TabPage3 As System.Windows.Forms.TabPage
+    Public WithEvents cmdDesmCrgTodos As VBLibrary.VB6CommandButton
+    Public WithEvents cmdSelCrgTodos As VBLibrary.VB6CommandButton
+    Public WithEvents lstCargo As VBLibrary.VB6CheckedListBox
+    Public WithEvents LblCargos As VBLibrary.VB6Label
+    Public WithEvents SSTab1_TabPage4 As System.Windows.Forms.TabPage
+    Public WithEvents LblLotacao As VBLibrary.VB6Label
+    Public WithEvents lstLotac As VBLibrary.VB6CheckedListBox
+    Public WithEvents cmdSelLotacTodos As VBLibrary.VB6CommandButton
+    Public WithEvents cmdDesmLotacTodos As VBLibrary.VB6CommandButton
+    Public WithEvents SSTab1_TabPage5 As System.Windows.Forms.TabPage
+    Public WithEvents lstTpPess As VBLibrary.VB6CheckedListBox
+    Public WithEvents cmdDesmTpPess As VBLibrary.VB6CommandButton
+    Public WithEvents cmdSelTpPess As VBLibrary.VB6CommandButton
+    Public WithEvents SSTab1_TabPage6 As System.Windows.Forms.TabPage
+    Public WithEvents CmdDesTodos As VBLibrary.VB6CommandButton
+    Public WithEvents CmdSelTodos As VBLibrary.VB6CommandButton
+    Public WithEvents lstTpFolha As VBLibrary.VB6CheckedListBox
+    Public WithEvents SSTab1_TabPage7 As System.Windows.Forms.TabPage
+    Public WithEvents CRMATR1 As CRSelMat80.CRMATR
+    Public WithEvents Label11 As VBLibrary.VB6Label
+    Public WithEvents Label12 As VBLibrary.VB6Label
+    Public WithEvents SSTab1_TabPage8 As System.Windows.Forms.TabPage
+    Public WithEvents lstTime As VBLibrary.VB6CheckedListBox
+    Public WithEvents cmdSelTimeTodos As VBLibrary.VB6CommandButton
+    Public WithEvents cmdDesmTimeTodos As VBLibrary.VB6CommandButton
+    Public WithEvents SSTab1_TabPage9 As System.Windows.Forms.TabPage
+    Public WithEvents lstCodReceb As VBLibrary.VB6CheckedListBox
+    Public WithEvents cmdSelCodRecebTodos As VBLibrary.VB6CommandButton
+    Public WithEvents cmdDesmCodRecebTodos As VBLibrary.VB6CommandButton
+    Public WithEvents SSTab1_TabPage10 As System.Windows.Forms.TabPage
+    Public WithEvents fraCampos As VBLibrary.VB6Frame
+    Public WithEvents fraColunas As VBLibrary.VB6Frame
+    Public WithEvents CRTBAR1 As CRToolBar80.CRTBAR
+    Public WithEvents PL1 As CRPLst80.PL
+End Class

@@ -1,0 +1,63 @@
+Partial Class f77Grrf
+    Inherits VBLibrary.VB6Form
+#Region "Windows Form Designer generated code "
+    Public WithEvents Picture1 As VBLibrary.VB6PictureBox
+    Public WithEvents Label32 As VBLibrary.VB6Label
+    Public WithEvents Label31 As VBLibrary.VB6Label
+    Public WithEvents cmdGeraGrrf As VBLibrary.VB6CommandButton
+    Public WithEvents cmdBuscaFolhas As VBLibrary.VB6CommandButton
+    Public WithEvents SSTab1 As VBLibrary.VB6SSTab
+    Public WithEvents SSTab1_TabPage0 As System.Windows.Forms.TabPage
+    Public WithEvents grCot As VBLibrary.VB6MSFlexGrid
+    Public WithEvents Label2 As VBLibrary.VB6Label
+    Public WithEvents SSTab1_TabPage1 As System.Windows.Forms.TabPage
+    Public WithEvents ChkReprocessado As VBLibrary.VB6CheckBox
+    Public WithEvents chkGeraGer41 As VBLibrary.VB6CheckBox
+    Public WithEvents cbGrpFil As VBLibrary.VB6ComboBox
+    Public WithEvents Frame7 As VBLibrary.VB6Frame
+    Public WithEvents cmdPLst_001 As VBLibrary.VB6CommandButton
+    Public WithEvents txIdProc As VBLibrary.VB6TextBox
+    Public WithEvents Label6 As VBLibrary.VB6Label
+    Public WithEvents Label10 As VBLibrary.VB6Label
+    Public WithEvents Frame3 As VBLibrary.VB6Frame
+    Public WithEvents txeDataInicio As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeDataFinal As VBLibrary.VB6MaskEdBox
+    Public WithEvents Label3 As VBLibrary.VB6Label
+    Public WithEvents Label1 As VBLibrary.VB6Label
+    Public WithEvents Frame6 As VBLibrary.VB6Frame
+    Public WithEvents txDenomGrupo As VBLibrary.VB6TextBox
+    Public WithEvents cmdPLst_004 As VBLibrary.VB6CommandButton
+    Public WithEvents opGrupo_001 As VBLibrary.VB6OptionButton
+    Public WithEvents opGrupo_000 As VBLibrary.VB6OptionButton
+    Public WithEvents txeDtRec As VBLibrary.VB6MaskEdBox
+    Public WithEvents Label30 As VBLibrary.VB6Label
+    Public WithEvents Label5 As VBLibrary.VB6Label
+    Public WithEvents SSTab1_TabPage2 As System.Windows.Forms.TabPage
+    Public WithEvents Frame8 As VBLibrary.VB6Frame
+    Public WithEvents chkGlobal As VBLibrary.VB6CheckBox
+    Public WithEvents Frame1 As VBLibrary.VB6Frame
+    Public WithEvents opTpProc_000 As VBLibrary.VB6OptionButton
+    Public WithEvents opTpProc_001 As VBLibrary.VB6OptionButton
+    Public WithEvents txeDataDissidio As VBLibrary.VB6MaskEdBox
+    Public WithEvents Label7 As VBLibrary.VB6Label
+    Public WithEvents Label8 As VBLibrary.VB6Label
+    Public WithEvents Label16 As VBLibrary.VB6Label
+    Public WithEvents Label22 As VBLibrary.VB6Label
+    Public WithEvents SSTab1_TabPage3 As System.Windows.Forms.TabPage
+    Public WithEvents lstArea As VBLibrary.VB6CheckedListBox
+    Public WithEvents cmdSelTArea As VBLibrary.VB6CommandButton
+    Public WithEvents cmdDesmArea As VBLibrary.VB6CommandButton
+    Public WithEvents SSTab1_TabPage4 As System.Windows.Forms.TabPage
+    Public WithEvents lstColab As VBLibrary.VB6CheckedListBox
+    Public WithEvents cmdSelColTodos As VBLibrary.VB6CommandButton
+    Public WithEvents cmdDesColTodos As VBLibrary.VB6CommandButton
+    Public WithEvents Label34 As VBLibrary.VB6Label
+    Public WithEvents Label35 As VBLibrary.VB6Label
+    Public WithEvents Label36 As VBLibrary.VB6Label
+    Public WithEvents CMDialog1_old As VBLibrary.VB6CommonDialog
+    Public WithEvents PL1 As CRPLst80.PL
+    Public WithEvents txeCompet As VBLibrary.VB6MaskEdBox
+    Public WithEvents CRTBAR1 As CRToolBar80.CRTBAR
+    Public WithEvents Label4 As VBLibrary.VB6Label
+#End Region
+End Class
