@@ -8,7 +8,6 @@ Imports ADODB
 
 Partial Module B_FiltrosDemIndiv
 
-    Dim vFolha() As TFolha
     '|---------------------------------------|
     '| FUNÇÃO fMontaLinks                    |
     '| Monta o texto do From Sql com Joins   |

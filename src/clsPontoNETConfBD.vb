@@ -6,6 +6,9 @@ Imports System.Windows.Forms
 Partial Friend Class o76Rubricas
     Implements IDisposable
 #Region "client Variables"
+    ''' <summary>
+    ''' Value -1 makes MontaSetTfr stop with CR_ERRO_PARAMS_INSUFICIENTES before any SQL is built.
+    ''' </summary>
     Dim mvarTipoBanco As Short = -1
 
 #End Region

@@ -15,22 +15,18 @@ Partial Friend Class f76FeriasProgMassa
 #End Region
 
 	Private liFilial As Short '*fv* filial base do usuário
-	Private lsCodAgrupMat$
     Private iCondicao As Short
 	
 	
 	Private ArqMsg As Short 'Usado no mapeamento temporário
 	Private FlagErro As Boolean
 	Private lNroMatric As Integer
-	Private sNomeColab$
 	Private iAvosFV As Short
 	Private iAvosFP As Short
 	Private iAvos13 As Short
 	Private iTServico As Short
 	Private iDiasFimCtr As Short
-	Private sMens$
 	Private llCompetResc%
-	Private lsDtCompetResc$
 	Private DT As TD_ParamPessoa
 	Private ldInIAqs, ldFimAqs As Object
 	Private liNroPer As Short

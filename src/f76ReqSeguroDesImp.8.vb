@@ -4,6 +4,10 @@ Partial Class f76ReqSeguroDesImp
     '**********************************************************************************************
     'PROPRIEDADES PRIVADAS
     '**********************************************************************************************
+    ''' <summary>
+    ''' These fields live as long as the form instance, so their values carry over from one event
+    ''' handler to the next.
+    ''' </summary>
     Private oSegDes As oSeguroDesemp
     Private dseti As ADODB.Recordset
     Private lCodPessoa As Integer
@@ -14,6 +18,10 @@ Partial Class f76ReqSeguroDesImp
     Private Report1 As New CRRelMgr80.CRGerenciadorRelatorios
     Private components As System.ComponentModel.IContainer
 
+    ''' <summary>
+    ''' The control arrays stay Nothing until they are assigned, so indexing one before that throws
+    ''' a NullReferenceException.
+    ''' </summary>
     Public OpEstilo As VBLibrary.VB6ControlArray(Of VBLibrary.VB6OptionButton)
     Public optOpc As VBLibrary.VB6ControlArray(Of VBLibrary.VB6OptionButton)
     Public cmdPLst As VBLibrary.VB6ControlArray(Of VBLibrary.VB6CommandButton)

@@ -15,24 +15,11 @@ Partial Friend Class f76ReqSeguroDesImp
 #Region " HEADER "
 
 	''' <summary>
-	''' These fields live as long as the form instance, so their values carry over from one event
-	''' handler to the next.
-	''' </summary>
-	Dim oSegDes As oSeguroDesemp
-	Dim dseti As Recordset
-	Dim lCodPessoa As Integer
-	''' <summary>
-	''' Short holds branch numbers only up to 32767; a larger value overflows on assignment.
-	''' </summary>
-	Dim iNroFilial As Short
-	Dim cod_ativ As String
-	''' <summary>
 	''' Short limits this code to the range -32768 to 32767.
 	''' </summary>
 	Dim rubRemCaged As Short
 	
 	'VARIAVEIS UTLIZADAS NO SQL
-	Dim Sql As String
 	''' <summary>
 	''' In VB.NET this declares both SalarAp and SalarPe as Double; the As clause applies to every
 	''' name in the list.
@@ -43,28 +30,14 @@ Partial Friend Class f76ReqSeguroDesImp
 	
 	
 	'Variável utilizada para gerar o arquivo texto
-	Dim Arquivo As Short
 	
-	Dim CgcMask As String
-	Dim CgcFormat As String
 	
 	'CARACTERÍSTICAS DO RELATÓRIO.
-	Dim Report1 As CRRelMgr80.CRGerenciadorRelatorios
-	Private components As System.ComponentModel.IContainer
 #End Region
 
 #Region "Windows Form Designer generated code "
 	
 	
-	''' <summary>
-	''' The control arrays stay Nothing until they are assigned, so indexing one before that throws
-	''' a NullReferenceException.
-	''' </summary>
-	Public OpEstilo As VBLibrary.VB6ControlArray(Of VBLibrary.VB6OptionButton)
-	Public optOpc As VBLibrary.VB6ControlArray(Of VBLibrary.VB6OptionButton)
-	Public cmdPLst As VBLibrary.VB6ControlArray(Of VBLibrary.VB6CommandButton)
-	Public ChkSelCmp As VBLibrary.VB6ControlArray(Of VBLibrary.VB6CheckBox)
-	Public opAprRem As VBLibrary.VB6ControlArray(Of VBLibrary.VB6OptionButton)
 	Friend WithEvents CMDialog1_old As VBLibrary.VB6CommonDialog
 	Friend WithEvents frRelatorio As VBLibrary.VB6Frame
     Friend WithEvents OpEstilo_004 As VBLibrary.VB6OptionButton

@@ -2,8 +2,6 @@
 Partial Class f76ResumosGrupoRubricasImp3
     Inherits VBLibrary.VB6Form
 
-    Private oGrupam As o76Grupamento
-    Private lsDtCompet As String
     Private llCompetencia As Integer
     Dim vtCodFolha() As String
     Dim vtCompetencia() As Integer
@@ -12,35 +10,11 @@ Partial Class f76ResumosGrupoRubricasImp3
     Dim vtDtFimVigencia()
     Dim vtTpFol() As Short
     Dim vtCaracFolha() As Short
-    Dim sLotac As String
-    Dim wgCodGrupo As Short
-    Dim nroPrm As Short
-    Dim nroPrmCC As Short
 
-    Dim CgcFormat As String
-    Dim CgcMask As String
-    Dim CeiMask As String
-    Dim CeiFormat As String
 
-    Dim Report1 As CRRelMgr80.CRGerenciadorRelatorios
     'Usado para fazer o acumulo total de cada lotação
-    Dim sLotacAcm As String
-    Dim sCCustAcm As String
-    Dim sGPSAcm As String
 
 #Region "Objetos adicionados no DesignTime (Windows Form Designer)"
-    Private components As System.ComponentModel.IContainer
-    Public cmdPLst As VBLibrary.VB6ControlArray(Of VBLibrary.VB6CommandButton)
-    Public optOpc As VBLibrary.VB6ControlArray(Of VBLibrary.VB6OptionButton)
-    Public OptAb As VBLibrary.VB6ControlArray(Of VBLibrary.VB6OptionButton)
-    Public txDataPgto As VBLibrary.VB6ControlArray(Of VBLibrary.VB6MaskEdBox)
-    Public txeCompet As VBLibrary.VB6ControlArray(Of VBLibrary.VB6MaskEdBox)
-    Public opEstrCC As VBLibrary.VB6ControlArray(Of VBLibrary.VB6OptionButton)
-    Public opCriQbr As VBLibrary.VB6ControlArray(Of VBLibrary.VB6OptionButton)
-    Public opOrdem As VBLibrary.VB6ControlArray(Of VBLibrary.VB6OptionButton)
-    Public opRel As VBLibrary.VB6ControlArray(Of VBLibrary.VB6OptionButton)
-    Public opRes As VBLibrary.VB6ControlArray(Of VBLibrary.VB6OptionButton)
-    Public opEstrLot As VBLibrary.VB6ControlArray(Of VBLibrary.VB6OptionButton)
     Friend WithEvents cmdPLst_007 As VBLibrary.VB6CommandButton
     Friend WithEvents txtCodUnidade As VBLibrary.VB6TextBox
     Friend WithEvents CmdDesTodasFolhas As VBLibrary.VB6CommandButton

@@ -24,6 +24,10 @@ Partial Class f77DialogoCalculoSelEmp
 	Dim lfSetMatr As Short
 	Dim liNroFilial As Short
 	Dim liCadNorRed As Short
+	''' <summary>
+	''' These arrays are not declared WithEvents, so no handler can bind to them with a Handles
+	''' clause. The separate cmdPlist_NNN and optCalculo_NNN fields below are declared WithEvents.
+	''' </summary>
 	Public cmdPlist As VB6ControlArray(Of VB6CommandButton)
 	Public optCalculo As VB6ControlArray(Of VB6OptionButton)
 	

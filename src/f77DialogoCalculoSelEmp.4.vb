@@ -8,6 +8,10 @@ Imports System.Windows.Forms
 
 Partial Friend Class f77DialogoCalculoSelEmp
     Inherits VBLibrary.VB6Form
+    ''' <summary>
+    ''' These fields sit at form level, so an assigned instance stays reachable from every method of
+    ''' this class until it is replaced.
+    ''' </summary>
     Dim oPDRControle As New o77PDRControle
     Dim oPDRStatus As New o77PDRStatus
     Dim ERRO As TD_Erro

@@ -13,11 +13,6 @@ Imports ADODB
 	Dim dsetaux As Recordset
 	
 	
-	''' <summary>
-	''' Starts as Nothing. Concatenating with &amp; treats Nothing as an empty string, so appending
-	''' to it before the first assignment does not fail.
-	''' </summary>
-	Dim Sql As String
 	
 	''' <summary>
 	''' These arrays are Nothing until a ReDim sizes them. Calling UBound or reading an element
@@ -27,14 +22,9 @@ Imports ADODB
 	Dim vtCompet() As String
 	Dim SubGrupo() As Integer
 	Dim Compet() As Integer
-	Dim vtMes() As String
 	
 	Dim NroFilial As Short
-	Dim NomeFilial As String
-	Dim CodLotacao As String
-	Dim NomeLotacao As String
 	Dim Matricula As Integer
-	Dim NomeFunc As String
 	''' <summary>
 	''' The same rule applies: unsized until ReDim. These hold no values until filled.
 	''' </summary>
@@ -56,8 +46,6 @@ Imports ADODB
 	''' it inside a loop sees its counter changed on return.
 	''' </summary>
 	Dim i As Integer
-	Dim lCodPessoa As Integer
-	Dim EmpSel As String
 	
 	Dim iSelEmpresa As Short
 	''' <summary>

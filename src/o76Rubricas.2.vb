@@ -13,121 +13,16 @@ Imports VB6 = VBLibrary.VB6Methods
 Partial Class o76Rubricas
     '========== propriedades privadas
     '**dados do banco de dados
-    Private mvarCn As ADODB.Connection 'local copy
-    ''' <summary>
-    ''' Recordset filled by MontaSetRegra, MontaSetDescr, MontaSet, MontaSetESocial and
-    ''' MontaSetTabESocial. Each call replaces the previous result.
-    ''' </summary>
-    Private mvarDset As ADODB.Recordset 'local copy
-    ''' <summary>
-    ''' Second recordset, used only by MontaSetPrior and MontaSetTfr. Loading priorities or payroll
-    ''' types therefore leaves the main result in mvarDset in place.
-    ''' </summary>
-    Private mvarDaux As ADODB.Recordset 'local copy
-    ''' <summary>
-    ''' Value -1 makes MontaSetTfr stop with CR_ERRO_PARAMS_INSUFICIENTES before any SQL is built.
-    ''' </summary>
-    Private mvarTipoBanco As Short
 
     '===== variaveis privadas - dados da tabela
-    Dim mrubCodigoRubrica As Short
-    Dim mrubDenominacao As String
-    Dim mrubNomeReduzido As String
-    Dim mrubTipo As String
-    Dim mrubComposicao As String
-    Dim mrubTipoReferencia As String
-    Dim mrubReferMinima As Double
-    Dim mrubReferMaxima As Double
-    Dim mrubValorMinimo As Double
-    Dim mrubValorMaximo As Double
-    Dim mrubOrdemEmissao As Short
-    Dim mrubVinculacao As String
-    Dim mrubIndImpressao As Short
-    Dim mrubPrioridade As Short
-    Dim mrubCodigoRegra As String
-    Dim mrubValorUnitario As Double
-    Dim mrubGravaFicha As Short
-    Dim mrubParticipaRateio As Short
-    Dim mrubRateioRubrBase As Short
-    Dim mrubAutoComplem As Short
-    Dim mrubHabilitada As Short
-    Dim mrubEnqRubFixa As Short
 
     '** tfr
-    Dim mtfrCodFolha As String
-    Dim mtfrDenomRotina As String
-    ''' <summary>
-    ''' Upper bound of the code range in MontaSet's default branch. It is write-only and keeps its
-    ''' last value between calls, so set it again before each range query.
-    ''' </summary>
-    Dim mrubCodRubFinal As Short
 
     '** outros - genericos
-    Dim mvarModo As Short
-    ''' <summary>
-    ''' Written only on an empty result or an error. A successful call leaves whatever value an
-    ''' earlier call set.
-    ''' </summary>
-    Dim mvarRetorno As Short 'resultado da operacao
-    Dim mvarOpVisual As Short
-    ''' <summary>
-    ''' Read only by MontaSetDescr, where both branches currently build the same filter.
-    ''' </summary>
-    Dim mvarOptArgum As Short 'modo de argumentos
 
     '-- se tiver regra
-    Dim mvarNomeRegra As String
 
-    Dim mrubESNatRub As Integer
-    Dim mrubESINSS As Short
-    Dim mrubESIRRF As Short
-    Dim mrubESFGTS As Short
-    Dim mrubESContrSind As Short
-    Dim mrubESRepDSR As Short
-    Dim mrubESRep13S As Short
-    Dim mrubESRepFerias As Short
-    Dim mrubESRepResc As Short
-    Dim mrubESFator As Double
-    Dim mrubCodEmpLocal As String
-    Dim mrubNroFilLocal As Short
-    Dim mrubESTipoProcessoINSS As Short
-    Dim mrubESNroProcessoINSS As String
-    Dim mrubESExtDecProcessoINSS As Short
-    Dim mrubESTipoProcessoIRRF As Short
-    Dim mrubESNroProcessoIRRF As String
-    Dim mrubESTipoProcessoFGTS As Short
-    Dim mrubESNroProcessoFGTS As String
-    ''' <summary>
-    ''' Stored as Double, but the property reads and writes it as Short. Each read converts to
-    ''' Short.
-    ''' </summary>
-    Dim mrubESTipoProcessoSIND As Double
-    Dim mrubESNroProcessoSIND As String
-    Dim mrubESInformativa As Short
-    Dim mrubESObservacao As String
 
-    Dim mrubESTipoProcesso9FGTS As Short
-    Dim mrubESNroProcesso9FGTS As String
-    ''' <summary>
-    ''' Stored as Double, but exposed as Short, like mrubESTipoProcessoSIND.
-    ''' </summary>
-    Dim mrubESTipoProcesso9SIND As Double
-    Dim mrubESNroProcesso9SIND As String
-    Dim mrubESAlimFator As Short
-    ''' <summary>
-    ''' Stored as Short, but the ESVlUnit property takes and returns Double. Assigning 2.5 stores 2
-    ''' and assigning 3.5 stores 4, because the conversion rounds halves to even. A value outside
-    ''' the Short range raises an overflow.
-    ''' </summary>
-    Dim mrubESVlUnit As Short
-    Dim mrubESAlimVlUnit As Short
-    ''' <summary>
-    ''' Stored as Double, but exposed as Short by ESCompEvento.
-    ''' </summary>
-    Dim mrubESCompEvento As Double
-    Dim mrubESRefDivCHDia As Short
-    Private mrubCodEmpresa As String
-    Dim mvarExpProc As Boolean
 
 #Region "Property Let Get"
     Property ESTipoProcesso9FGTS() As Short

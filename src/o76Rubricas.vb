@@ -9,7 +9,15 @@ Partial Friend Class o76Rubricas
 	''' Because the class is IDisposable, callers are expected to dispose each instance when done.
 	''' </summary>
 	Private mvarCn As Connection
+    ''' <summary>
+    ''' Recordset filled by MontaSetRegra, MontaSetDescr, MontaSet, MontaSetESocial and
+    ''' MontaSetTabESocial. Each call replaces the previous result.
+    ''' </summary>
     Private mvarDset As Recordset
+    ''' <summary>
+    ''' Second recordset, used only by MontaSetPrior and MontaSetTfr. Loading priorities or payroll
+    ''' types therefore leaves the main result in mvarDset in place.
+    ''' </summary>
     Private mvarDaux As Recordset
 
 	''' <summary>
@@ -39,8 +47,15 @@ Partial Friend Class o76Rubricas
 	
     'variaveis para identificar o tipo de uso para a tela
 	Private mvarModo As Short
+	''' <summary>
+	''' Written only on an empty result or an error. A successful call leaves whatever value an
+	''' earlier call set.
+	''' </summary>
 	Private mvarRetorno As Short
 	Private mvarOpVisual As Short
+	''' <summary>
+	''' Read only by MontaSetDescr, where both branches currently build the same filter.
+	''' </summary>
 	Private mvarOptArgum As Short
 	
 	' ***** Atributos das Regras
@@ -139,9 +154,17 @@ Partial Friend Class o76Rubricas
 	Private mrubESExtDecProcesso9INSS As Short
 	Private mrubESTipoProcesso9IRRF As Short
 	Private mrubESTipoProcesso9FGTS As Short
+	''' <summary>
+	''' Stored as Double, but exposed as Short, like mrubESTipoProcessoSIND.
+	''' </summary>
 	Private mrubESTipoProcesso9SIND As Double
 	
 	Private mrubESAlimFator As Short
+	''' <summary>
+	''' Stored as Short, but the ESVlUnit property takes and returns Double. Assigning 2.5 stores 2
+	''' and assigning 3.5 stores 4, because the conversion rounds halves to even. A value outside
+	''' the Short range raises an overflow.
+	''' </summary>
 	Private mrubESVlUnit As Short
 	Private mrubESAlimVlUnit As Short
 	''' <summary>

@@ -1,0 +1,1 @@
+-- Lantalia schema (MariaDB 10.11)
