@@ -295,7 +295,7 @@ L1:
 
 		lfAlterou = True
 		' Row 0 is the header, so the grid row number equals the day of the month.
-		grCot.Row = Day(CRCalendar1.Data)
+		grCot.Row = DateAndTime.Day(CRCalendar1.Data)
 		grCot.Col = 1
 		grCot.ColAlignment(1) = VBLibrary.MSFlexGridLib.AlignmentSettings.flexAlignLeftBottom
 		' The weekend option is accepted only on a Saturday or Sunday. Otherwise the cell is
@@ -703,7 +703,7 @@ L2:
 				Do While .Retorno = 0
 					' The day of the stored date picks the grid row, so MontaSet must return only
 					' dates inside the displayed month.
-					liLinha = Day(CDate(.Data))
+					liLinha = DateAndTime.Day(CDate(.Data))
 					grCot.Row = liLinha
 					grCot.Col = 1
 					grCot.ColAlignment(1) = VBLibrary.MSFlexGridLib.AlignmentSettings.flexAlignLeftBottom

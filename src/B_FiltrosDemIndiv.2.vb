@@ -5,7 +5,7 @@ Imports VBLibrary
 
 Partial Module B_FiltrosDemIndiv
 	
-	Function fMontaFiltroNovo(ByRef pFrm As VB6Form, ByRef pFiltros() As TEstruturaFiltros, ByRef pIdxDad As Short, ByRef pFolha As Short) As String
+	Function fMontaFiltroNovo(ByRef pFrm As Object, ByRef pFiltros() As TEstruturaFiltros, ByRef pIdxDad As Short, ByRef pFolha As Short) As String
 		On Error GoTo L1
 		Dim indDad, indFld, j, k As Short
 		Dim pDad As Boolean

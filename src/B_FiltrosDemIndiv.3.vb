@@ -9,7 +9,7 @@ Partial Module B_FiltrosDemIndiv
 	''' bracketed IN lists. pFolha greater than 0 selects the payroll-ledger tables (FICHAFINANC_*).
 	''' Zero selects the employment-data tables.
 	''' </summary>
-	Public Function fMontaFiltroRelatNovo(ByRef pFrm As VBLibrary.VB6Form, ByRef pFiltros() As TEstruturaFiltros, ByRef pIdxDad As Short, ByRef pFolha As Short) As Object
+	Public Function fMontaFiltroRelatNovo(ByRef pFrm As Object, ByRef pFiltros() As TEstruturaFiltros, ByRef pIdxDad As Short, ByRef pFolha As Short) As Object
 		' ‘================================================================================
 		' ‘  DEFINIÇÃO DE COMANDOS DE FILTROS PARA RELATÓRIOS DE DEMONSTRATIVO INDIVIDUAL
 		' ‘--------------------------------------------------------------------------------
@@ -437,9 +437,9 @@ Partial Module B_FiltrosDemIndiv
 										VComandoSQL = VComandoSQL & " AND "
 										' The date is written as year, month and day numbers, so
 										' the formula does not depend on the regional date format.
-										VComandoSQL = VComandoSQL & "{FICHAFINANC_HEADER.fihDtInicVigencia} =  CDate (" & Year(.DtInicVigencia) & "," & Month(.DtInicVigencia) & "," & Day(.DtInicVigencia) & ")"
+										VComandoSQL = VComandoSQL & "{FICHAFINANC_HEADER.fihDtInicVigencia} =  CDate (" & Year(.DtInicVigencia) & "," & Month(.DtInicVigencia) & "," & DateAndTime.Day(.DtInicVigencia) & ")"
 										VComandoSQL = VComandoSQL & " AND "
-										VComandoSQL = VComandoSQL & "{FICHAFINANC_HEADER.fihDtFimVigencia} = CDate (" & Year(.DtFimVigencia) & "," & Month(.DtFimVigencia) & "," & Day(.DtFimVigencia) & ")"
+										VComandoSQL = VComandoSQL & "{FICHAFINANC_HEADER.fihDtFimVigencia} = CDate (" & Year(.DtFimVigencia) & "," & Month(.DtFimVigencia) & "," & DateAndTime.Day(.DtFimVigencia) & ")"
 										VComandoSQL = VComandoSQL & " AND "
 										VComandoSQL = VComandoSQL & "{FICHAFINANC_HEADER.fihCaracFolha} = " & .CaracFolha
 										VComandoSQL = VComandoSQL & ")"

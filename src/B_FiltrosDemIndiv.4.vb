@@ -15,7 +15,7 @@ Partial Module B_FiltrosDemIndiv
     '| de filtros de dependencias            |
     '| ENTRADA: pFrm (tela instanciada)      |
     '|          pIdxFolha (1=historico Folha)|
-    Public Function fMontaLinks(ByRef pFrm As VB6Form, ByRef pIdxFolha As Short) As String
+    Public Function fMontaLinks(ByRef pFrm As Object, ByRef pIdxFolha As Short) As String
         On Error GoTo L1
 
         Dim vSQL As String = ""

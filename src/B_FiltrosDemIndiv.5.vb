@@ -9,7 +9,7 @@ Module B_FiltrosDemIndiv
     ''' Rebuilds one tab per visible filter; each output index is left at -1 when no visible filter
     ''' of that kind exists, and rIdxBanco is only ever reset.
     ''' </summary>
-    Public Sub sAjustaControles(ByRef pFrm As VB6Form, ByRef pFiltros() As TEstruturaFiltros, ByRef rIdxFolha As Short, ByRef rIdxBanco As Short, ByRef rIdxRubri As Short)
+    Public Sub sAjustaControles(ByRef pFrm As Object, ByRef pFiltros() As TEstruturaFiltros, ByRef rIdxFolha As Short, ByRef rIdxBanco As Short, ByRef rIdxRubri As Short)
         Dim I As Short
         Dim wIdx As Short
         Dim wRet As Short

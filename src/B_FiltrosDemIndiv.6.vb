@@ -12,7 +12,7 @@ Partial Module B_FiltrosDemIndiv
 	''' pIdxObj as the target. Company, payroll, rubric and employee lists run only on the pLoad
 	''' value checked in their own case. Any other pIdxDad value leaves the control untouched.
 	''' </summary>
-	Public Sub sCarregaDadosNovo(ByRef pFrm As VB6Form, ByRef pFiltros() As TEstruturaFiltros, ByRef pIdxObj As Short, ByRef pIdxDad As Short, ByRef pFolha As Short, Optional ByRef pLoad As Boolean = False)
+	Public Sub sCarregaDadosNovo(ByRef pFrm As Object, ByRef pFiltros() As TEstruturaFiltros, ByRef pIdxObj As Short, ByRef pIdxDad As Short, ByRef pFolha As Short, Optional ByRef pLoad As Boolean = False)
 		On Error GoTo ErrorHandler
 		
 		' Only the payroll case (9) uses this object. It is released at LR_Saida whatever path is

@@ -24,7 +24,7 @@ Partial Module B_FiltrosDemIndiv
 
     End Sub
 
-    Public Sub sCarregaVetorFolha(ByRef pFrm As VB6Form)
+    Public Sub sCarregaVetorFolha(ByRef pFrm As Object)
 
         On Error GoTo TrataErro
 

@@ -2,7 +2,7 @@ Partial Module B_FiltrosNovo77
 
 
     '=================================================================================
-    Private Sub sMontaFROMCrSql77(ByRef pFrm As VBLibrary.VB6Form)
+    Private Sub sMontaFROMCrSql77(ByRef pFrm As Object)
         '=================================================================================
         On Error GoTo L_ERRO
 

@@ -28,7 +28,7 @@ Partial Module B_FiltrosNovo77
     ''' module array vFiltros and the flags bUsaCrSql and bUsaSisEFL on every call, then runs the
     ''' FROM builder for the same form.
     ''' </summary>
-    Public Function fMontaEstruturaGuias77(ByRef pFrm As VBLibrary.VB6Form, Optional ByRef pUsaCRSql As Boolean = False) As TEstruturaFiltros77()
+    Public Function fMontaEstruturaGuias77(ByRef pFrm As Object, Optional ByRef pUsaCRSql As Boolean = False) As TEstruturaFiltros77()
         'On Error GoTo L31
         Dim vListaSel() As TEstruturaFiltros77
         Dim iContIndAux As Short

@@ -13,7 +13,7 @@ Partial Module B_FiltrosNovo77
 	''' pFiltros is never read. For example, with a 5000 x 9000 frame and 1200-wide buttons, the
 	''' list spans 600 to 4500 down, the select-all button sits at left 7680 and clear-all at 6360.
 	''' </summary>
-	Public Sub sAjustaControles77(ByRef pFrm As VB6Form, ByRef pFiltros() As TEstruturaFiltros77, ByRef rIdxFolha As Short, ByRef rIdxBanco As Short, ByRef rIdxRubri As Short)
+	Public Sub sAjustaControles77(ByRef pFrm As Object, ByRef pFiltros() As TEstruturaFiltros77, ByRef rIdxFolha As Short, ByRef rIdxBanco As Short, ByRef rIdxRubri As Short)
 10000:	On Error GoTo TrataErro
 10005:	Dim j As Short
 10010:	Dim f As Short

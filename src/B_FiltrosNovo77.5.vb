@@ -9,7 +9,7 @@ Partial Module B_FiltrosNovo77
     ''' captions. The module-level vFiltros is indexed by data id. Any error is passed to
     ''' CR_TrataErros.
     ''' </summary>
-    Public Sub sCarregaDados77(ByRef pFrm As VB6Form, _
+    Public Sub sCarregaDados77(ByRef pFrm As Object, _
                                ByRef pFiltros() As TEstruturaFiltros77, _
                                ByRef pIdxDad As Short, _
                                Optional ByRef pLoad As Boolean = False)

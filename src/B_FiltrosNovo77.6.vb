@@ -16,7 +16,7 @@ Partial Module B_FiltrosNovo77
     ''' current company and workstation (HSIS.CodEmpresa, HSIS.NroEstacao). pLoad matters only for
     ''' efil_Pessoas. A pIdxDad with no Case does nothing beyond switching the mouse pointer.
     ''' </summary>
-    Private Sub sCarregaDadosCrSql77(ByRef pFrm As VBLibrary.VB6Form, ByRef pFiltros() As TEstruturaFiltros77, ByRef pIdxDad As Short, Optional ByRef pLoad As Boolean = False)
+    Private Sub sCarregaDadosCrSql77(ByRef pFrm As Object, ByRef pFiltros() As TEstruturaFiltros77, ByRef pIdxDad As Short, Optional ByRef pLoad As Boolean = False)
 
         On Error GoTo L13
 

@@ -8,7 +8,7 @@ Partial Module B_FiltrosNovo77
     ''' to HSIS.CodEmpresa. Both options are ByRef but never assigned here, so the caller's values
     ''' stay as passed.
     ''' </summary>
-    Sub sMonta_Restricao_EFL77(ByRef pFrm As VBLibrary.VB6Form, _
+    Sub sMonta_Restricao_EFL77(ByRef pFrm As Object, _
                                Optional ByRef pUsaRestricao As Boolean = False, _
                                Optional ByRef pUsaPorEmpresa As Boolean = False)
 

@@ -14,7 +14,7 @@ Partial Module B_FiltrosNovo77
 	''' above zero, removes pairs outside the user's profiles. Removal runs in three passes:
 	''' department level, then branch level, then company level.
 	''' </summary>
-	Public Sub sMonta_Restricao_EFL_Novo77(ByRef pFrm As VBLibrary.VB6Form, ByRef pUsaRestricao As Boolean)
+	Public Sub sMonta_Restricao_EFL_Novo77(ByRef pFrm As Object, ByRef pUsaRestricao As Boolean)
 		
 		' Reused for the INSERT, each profile SELECT and each DELETE, so each statement is built
 		' from an empty or fresh string.

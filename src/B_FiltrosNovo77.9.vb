@@ -5,7 +5,7 @@ Partial Module B_FiltrosNovo77
 #Region " Módulo para formação da SQL "
 
 	'--------------------------------------------------------------------------------
-	Private Sub sMontaFROM77(ByRef pFrm As VB6Form)
+	Private Sub sMontaFROM77(ByRef pFrm As Object)
 		'--------------------------------------------------------------------------------
 		On Error GoTo LbErro
 

@@ -216,4 +216,48 @@ hErro:
         sCR_s77EnviaEmail(False, pForm, pCodPessoa, pCodPessoaAux, pTipo, pEnvioAuto, pCustomID, pMsgAux)
     End Sub
 
+    ''' <summary>
+    ''' Queues notice pTipo in EML_AVISO for its people (one row per notice and person, dated today).
+    ''' pCodPessoa (or pCodPessoaAux) names one person; with neither, notice 4 (vacations due) goes to
+    ''' every person of the company whose concession period ends within DiasPrazoFerias days, of the
+    ''' person types and situations of the module options. pFNativo, pForm, pEnvioAuto, pCustomID and
+    ''' pMsgAux concern the sending itself, which the mail service does from the queue.
+    ''' </summary>
+    Private Sub sCR_s77EnviaEmail(ByVal pFNativo As Boolean, ByRef pForm As Object, ByVal pCodPessoa As Integer, ByVal pCodPessoaAux As Integer, ByVal pTipo As Short, ByRef pEnvioAuto As Boolean, ByRef pCustomID As String, ByRef pMsgAux As String)
+        Dim lPessoas As New System.Collections.Generic.List(Of Integer)
+
+        If pCodPessoa <> 0 Then
+            lPessoas.Add(pCodPessoa)
+        ElseIf pCodPessoaAux <> 0 Then
+            lPessoas.Add(pCodPessoaAux)
+        ElseIf pTipo = 4 AndAlso mDiasPrazoFerias > 0 Then
+            Dim sTipos As String = "," & UCase(Replace(F_REM.F_Opcoes.TpPessoaMensFerias & "", " ", "")) & ","
+            Dim sSits As String = "," & UCase(Replace(F_REM.F_Opcoes.TpSituacaoMensFerias & "", " ", "")) & ","
+            Dim cmd As New ADODB.Command
+            cmd.ActiveConnection = HSIS.BDConexao
+            cmd.CommandText = "SELECT DISTINCT A.hfaCodPessoa, P.pesTipoPessoa, M.mteUltSituacao" & _
+                " FROM HIST_FERIAS_AQS A INNER JOIN MATRICULA_EXTERNA M ON M.mteCodPessoa = A.hfaCodPessoa" & _
+                " INNER JOIN PESSOA_PESS P ON P.pesCodPessoa = A.hfaCodPessoa" & _
+                " WHERE M.mteCodEmpresa = ? AND (M.mteCandidato = 0 OR M.mteCandidato IS NULL) AND A.hfaDiasSaldo > 0" & _
+                " AND A.hfaFimPerAquisitivo BETWEEN ? AND ?"
+            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 0, HSIS.CodEmpresa))
+            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 0, Today.AddMonths(-12)))
+            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 0, Today.AddDays(mDiasPrazoFerias).AddMonths(-12)))
+            Dim rs As ADODB.Recordset = cmd.Execute()
+            Do While Not rs.EOF
+                Dim sTp As String = "," & UCase(Trim("" & rs.Fields("pesTipoPessoa").Value)) & ","
+                Dim sSit As String = "," & UCase(Trim("" & rs.Fields("mteUltSituacao").Value)) & ","
+                If (sTipos = ",," OrElse InStr(sTipos, sTp) > 0) AndAlso (sSits = ",," OrElse InStr(sSits, sSit) > 0) Then
+                    lPessoas.Add(CInt(rs.Fields("hfaCodPessoa").Value))
+                End If
+                rs.MoveNext()
+            Loop
+            rs.Close()
+        End If
+
+        For Each lCod As Integer In lPessoas
+            CR_77EmailEnviado(pTipo, lCod, True)
+        Next
+    End Sub
+
 End Module

@@ -1531,4 +1531,9 @@ LError:
         End If
         txVal.Text = VB6Methods.Format6(txVal.Text, "Fixed", 0, 0)
     End Sub
+    ' Grava no registry a escolha "Substitui lançamento", lida de volta ao abrir o movimento.
+    Private Sub chkSomaMov_Click()
+        F_REM.F_fSetModoMovimento(crEnumOpRegistry.cr1GravaRegistry, chkSomaMov.Value)
+    End Sub
+
 End Class

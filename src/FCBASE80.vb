@@ -8,6 +8,7 @@ Imports System.Security
 Module F_Main
 
     Public oREMObj As New oREMLib
+    Public gsCommand As String
 
 
     Public Sub Main()
@@ -21,7 +22,7 @@ Module F_Main
         ' This must run before any form or control is created to take effect.
         Application.EnableVisualStyles()
 
-        CR77LibLogin.HSIS.NroModulo = ModCodigo.REM
+        CR77LibLogin.HSIS.NroModulo = ModCodigo.[REM]
         CR77LibLogin.HSIS.NroChaveModKey = 0
 
         'INICIALIZACAO DA VERSAO
@@ -34,7 +35,7 @@ Module F_Main
         ReDim aCommand(0)
 
         ' Command() returns the arguments after the program name as one string.
-        gsCommand = Command()
+        gsCommand = Interaction.Command()
 
         ' Backslash wins: if both separators appear, only backslash splits.
         If (InStr(gsCommand, "\") > 0) Then

@@ -1476,16 +1476,16 @@ Partial Class f77ExpFichaFinancNewFlex
                 If IsDate6(mskDtInicial.FormattedText) And IsDate6(mskDtFinal.FormattedText) Then
                     ' Dates are passed as Date(year, month, day), so the formula does not depend
                     ' on a date text format.
-                    Sql = Sql & " AND {PESSOA_FUNC.pfuDtInicioContrato} IN Date(" & Year(CDate(mskDtInicial.FormattedText)) & "," & Month(CDate(mskDtInicial.FormattedText)) & "," & Day(CDate(mskDtInicial.FormattedText)) & ")"
-                    Sql = Sql & " To Date(" & Year(CDate(mskDtFinal.FormattedText)) & "," & Month(CDate(mskDtFinal.FormattedText)) & "," & Day(CDate(mskDtFinal.FormattedText)) & ")"
+                    Sql = Sql & " AND {PESSOA_FUNC.pfuDtInicioContrato} IN Date(" & Year(CDate(mskDtInicial.FormattedText)) & "," & Month(CDate(mskDtInicial.FormattedText)) & "," & DateAndTime.Day(CDate(mskDtInicial.FormattedText)) & ")"
+                    Sql = Sql & " To Date(" & Year(CDate(mskDtFinal.FormattedText)) & "," & Month(CDate(mskDtFinal.FormattedText)) & "," & DateAndTime.Day(CDate(mskDtFinal.FormattedText)) & ")"
                 End If
                 If IsDate6(txeDtPgInicial.FormattedText) And IsDate6(txeDtPgFinal.FormattedText) Then
-                    Sql = Sql & " AND {FICHAFINANC_HEADER.fihDataPagto} In Date(" & Year(CDate(txeDtPgInicial.FormattedText)) & "," & Month(CDate(txeDtPgInicial.FormattedText)) & "," & Day(CDate(txeDtPgInicial.FormattedText)) & ")"
-                    Sql = Sql & " To Date(" & Year(CDate(txeDtPgFinal.FormattedText)) & "," & Month(CDate(txeDtPgFinal.FormattedText)) & "," & Day(CDate(txeDtPgFinal.FormattedText)) & ")"
+                    Sql = Sql & " AND {FICHAFINANC_HEADER.fihDataPagto} In Date(" & Year(CDate(txeDtPgInicial.FormattedText)) & "," & Month(CDate(txeDtPgInicial.FormattedText)) & "," & DateAndTime.Day(CDate(txeDtPgInicial.FormattedText)) & ")"
+                    Sql = Sql & " To Date(" & Year(CDate(txeDtPgFinal.FormattedText)) & "," & Month(CDate(txeDtPgFinal.FormattedText)) & "," & DateAndTime.Day(CDate(txeDtPgFinal.FormattedText)) & ")"
                 End If
                 If IsDate6(mskDtRescInicial.FormattedText) And IsDate6(mskDtRescFinal.FormattedText) Then
-                    Sql = Sql & " AND {PESSOA_FUNC.pffDtRescisao} In Date(" & Year(CDate(mskDtRescInicial.FormattedText)) & "," & Month(CDate(mskDtRescInicial.FormattedText)) & "," & Day(CDate(mskDtRescInicial.FormattedText)) & ")"
-                    Sql = Sql & " To Date(" & Year(CDate(mskDtRescFinal.FormattedText)) & "," & Month(CDate(mskDtRescFinal.FormattedText)) & "," & Day(CDate(mskDtRescFinal.FormattedText)) & ")"
+                    Sql = Sql & " AND {PESSOA_FUNC.pffDtRescisao} In Date(" & Year(CDate(mskDtRescInicial.FormattedText)) & "," & Month(CDate(mskDtRescInicial.FormattedText)) & "," & DateAndTime.Day(CDate(mskDtRescInicial.FormattedText)) & ")"
+                    Sql = Sql & " To Date(" & Year(CDate(mskDtRescFinal.FormattedText)) & "," & Month(CDate(mskDtRescFinal.FormattedText)) & "," & DateAndTime.Day(CDate(mskDtRescFinal.FormattedText)) & ")"
                 End If
                 'time
                 If (UBound6(vTime, 1) > 0) And (UBound6(vTime, 1) < lstTime.ListCount) Then

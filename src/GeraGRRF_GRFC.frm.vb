@@ -86,7 +86,7 @@ Partial Friend Class f77Grrf
         vNomeEmpresa = ""
 
         ' Every field is blanked first, so a line skipped by Ignore keeps its blank default.
-        With TD_Grrf10
+        With New TD_Grrf10
             .grr10TpReg.Value = "10"
             .grr10TpInscr.Value = Space(1)
             .grr10NrInscr.Value = Space(14)

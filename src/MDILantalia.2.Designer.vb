@@ -190,7 +190,7 @@ Partial Class MDILantalia
         '
         'ImageList1_Control
         '
-        Me.ImageList1_Control.ImageStream = CType(resources.GetObject("ImageList1_Control.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.ImageList1_Control.Images.AddStrip(New System.Drawing.Bitmap(480, 16)) ' the toolbar art is missing: 30 blank images
         Me.ImageList1_Control.TransparentColor = System.Drawing.Color.Transparent
         Me.ImageList1_Control.Images.SetKeyName(0, "")
         Me.ImageList1_Control.Images.SetKeyName(1, "")

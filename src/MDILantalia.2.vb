@@ -414,7 +414,7 @@ Partial Friend Class MDILantalia
             End If
         End With
 
-        If Not CR77Lib.CR_f77Inicializa(VisualBasic6_Support.App6.PrevInstance, Command(), HSIS.NroModulo) Then GoTo SemAcessoLib
+        If Not CR77Lib.CR_f77Inicializa(VisualBasic6_Support.App6.PrevInstance, Interaction.Command(), HSIS.NroModulo) Then GoTo SemAcessoLib
 
         n = CR77Lib.CR_f77VerificaAtualizacao()
         ' Loading continues only when n is 0 or 1.

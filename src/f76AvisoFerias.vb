@@ -400,12 +400,12 @@ ClicadoError:
                 dTemp = DateAdd6("d", Convert.ToDouble(txNroDias.Text), txeDataIni.FormattedText)
                 ' Only a lower bound is applied here. For example, 10 days from day 5 of a month
                 ' gives Date(year,month,15), and every start on or after that day matches.
-                sSelFormula = sSelFormula & " AND {PROGRAMACAO_FERIAS.prfInicUsofruicao}>=Date(" & Year(dTemp) & "," & Month(dTemp) & "," & Day(dTemp) & ")"
+                sSelFormula = sSelFormula & " AND {PROGRAMACAO_FERIAS.prfInicUsofruicao}>=Date(" & Year(dTemp) & "," & Month(dTemp) & "," & DateAndTime.Day(dTemp) & ")"
             Else
                 '*** Periodo
                 dDataInicio = txeDataInicio.FormattedText
                 dDataFinal = txeDataFinal.FormattedText
-                sSelFormula = sSelFormula & " AND {PROGRAMACAO_FERIAS.prfInicUsofruicao} in Date(" & Year(dDataInicio) & "," & Month(dDataInicio) & "," & Day(dDataInicio) & ")" & " to  Date(" & Year(dDataFinal) & "," & Month(dDataFinal) & "," & Day(dDataFinal) & ")"
+                sSelFormula = sSelFormula & " AND {PROGRAMACAO_FERIAS.prfInicUsofruicao} in Date(" & Year(dDataInicio) & "," & Month(dDataInicio) & "," & DateAndTime.Day(dDataInicio) & ")" & " to  Date(" & Year(dDataFinal) & "," & Month(dDataFinal) & "," & DateAndTime.Day(dDataFinal) & ")"
             End If
             ' Branch, cost centre and employee are exclusive. Cost centre also filters by the
             ' branch in iNroFilial.

@@ -410,7 +410,7 @@ Partial Friend Class f76ChequePagImp
         Selecao = Selecao & " and  {CHEQUE_PAGTO.chqDtInicVigencia} >= Date("
         Selecao = Selecao & Year(CDate(PC_dDtIniVig)) & ","
         Selecao = Selecao & Month(CDate(PC_dDtIniVig)) & ","
-        Selecao = Selecao & Day(CDate(PC_dDtIniVig)) & ")"
+        Selecao = Selecao & DateAndTime.Day(CDate(PC_dDtIniVig)) & ")"
         Selecao = Selecao & " and {CHEQUE_PAGTO.chqCaracFolha} = " & PC_iFolhaComplem
 
         If Me.optOpc(1).Value = True Then
@@ -427,7 +427,7 @@ Partial Friend Class f76ChequePagImp
             Selecao = Selecao & " and  {CHEQUE_PAGTO.chqDtInicVigencia} >= Date("
             Selecao = Selecao & Year(CDate(PC_dDtIniVig)) & ","
             Selecao = Selecao & Month(CDate(PC_dDtIniVig)) & ","
-            Selecao = Selecao & Day(CDate(PC_dDtIniVig)) & ")"
+            Selecao = Selecao & DateAndTime.Day(CDate(PC_dDtIniVig)) & ")"
             Selecao = Selecao & " and {CHEQUE_PAGTO.chqCaracFolha} = " & PC_iFolhaComplem
             Selecao = Selecao & " AND {CHEQUE_PAGTO.chqCodPessoa} =" & lCodPessoa
         End If
@@ -435,7 +435,7 @@ Partial Friend Class f76ChequePagImp
             Selecao = Selecao & " AND {CHEQUE_PAGTO.chqDtFimVigencia} <= Date("
             Selecao = Selecao & Year(CDate(PC_dDtFimVig)) & ","
             Selecao = Selecao & Month(CDate(PC_dDtFimVig)) & ","
-            Selecao = Selecao & Day(CDate(PC_dDtFimVig)) & ")"
+            Selecao = Selecao & DateAndTime.Day(CDate(PC_dDtFimVig)) & ")"
         End If
         ' The date range is matched against chqDataPagtoOrig, which always holds the payment date
         ' from the record. A typed payment date therefore does not change which cheques are
@@ -444,10 +444,10 @@ Partial Friend Class f76ChequePagImp
             Selecao = Selecao & " AND {CHEQUE_PAGTO.chqDataPagtoOrig} in Date("
             Selecao = Selecao & Year(CDate(BcoPgto)) & ","
             Selecao = Selecao & Month(CDate(BcoPgto)) & ","
-            Selecao = Selecao & Day(CDate(BcoPgto)) & ") to  Date("
+            Selecao = Selecao & DateAndTime.Day(CDate(BcoPgto)) & ") to  Date("
             Selecao = Selecao & Year(CDate(CodEmp)) & ","
             Selecao = Selecao & Month(CDate(CodEmp)) & ","
-            Selecao = Selecao & Day(CDate(CodEmp)) & ")"
+            Selecao = Selecao & DateAndTime.Day(CDate(CodEmp)) & ")"
         End If
         For j = 1 To NumReg
             If j = 1 Then
@@ -604,7 +604,7 @@ CR_Trata_Erro:
         Selecao = Selecao & " and  {CHEQUE_PAGTO.chqDtInicVigencia} >= Date("
         Selecao = Selecao & Year(CDate(PC_dDtIniVig)) & ","
         Selecao = Selecao & Month(CDate(PC_dDtIniVig)) & ","
-        Selecao = Selecao & Day(CDate(PC_dDtIniVig)) & ")"
+        Selecao = Selecao & DateAndTime.Day(CDate(PC_dDtIniVig)) & ")"
         Selecao = Selecao & " and {CHEQUE_PAGTO.chqCaracFolha} = " & PC_iFolhaComplem
 
         If Me.optOpc(1).Value = True Then
@@ -620,7 +620,7 @@ CR_Trata_Erro:
             Selecao = Selecao & " and  {CHEQUE_PAGTO.chqDtInicVigencia} >= Date("
             Selecao = Selecao & Year(CDate(PC_dDtIniVig)) & ","
             Selecao = Selecao & Month(CDate(PC_dDtIniVig)) & ","
-            Selecao = Selecao & Day(CDate(PC_dDtIniVig)) & ")"
+            Selecao = Selecao & DateAndTime.Day(CDate(PC_dDtIniVig)) & ")"
             Selecao = Selecao & " and {CHEQUE_PAGTO.chqCaracFolha} = " & PC_iFolhaComplem
             Selecao = Selecao & " AND {CHEQUE_PAGTO.chqCodPessoa} =" & lCodPessoa
         End If
@@ -628,7 +628,7 @@ CR_Trata_Erro:
             Selecao = Selecao & " AND {CHEQUE_PAGTO.chqDtFimVigencia} <= Date("
             Selecao = Selecao & Year(CDate(PC_dDtFimVig)) & ","
             Selecao = Selecao & Month(CDate(PC_dDtFimVig)) & ","
-            Selecao = Selecao & Day(CDate(PC_dDtFimVig)) & ")"
+            Selecao = Selecao & DateAndTime.Day(CDate(PC_dDtFimVig)) & ")"
         End If
 
         If CRLib80.CRBiblioteca.GetTextBoxValue(Me.txeDataInicio) <> "" Then
@@ -642,10 +642,10 @@ CR_Trata_Erro:
             Selecao = Selecao & " AND {CHEQUE_PAGTO.chqDataPagtoOrig} in Date("
             Selecao = Selecao & Year(CDate(vDtIni)) & ","
             Selecao = Selecao & Month(CDate(vDtIni)) & ","
-            Selecao = Selecao & Day(CDate(vDtIni)) & ") to  Date("
+            Selecao = Selecao & DateAndTime.Day(CDate(vDtIni)) & ") to  Date("
             Selecao = Selecao & Year(CDate(vDtFin)) & ","
             Selecao = Selecao & Month(CDate(vDtFin)) & ","
-            Selecao = Selecao & Day(CDate(vDtFin)) & ")"
+            Selecao = Selecao & DateAndTime.Day(CDate(vDtFin)) & ")"
         End If
 
         Report1.SelectionFormula = Selecao

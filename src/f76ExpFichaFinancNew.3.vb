@@ -1231,21 +1231,21 @@ Partial Friend Class f76ExpFichaFinancNew
                 IsDate6(mskDtFinal.FormattedText) Then
                 ' Crystal needs Date(year, month, day), so each mask date is split into its parts.
                 Sql = Sql & " AND {PESSOA_FUNC.pfuDtInicioContrato} IN Date(" & _
-                Year(mskDtInicial.FormattedText) & "," & Month(mskDtInicial.FormattedText) & "," & Day(mskDtInicial.FormattedText) & ")"
-                Sql = Sql & " To Date(" & Year(mskDtFinal.FormattedText) & "," & Month(mskDtFinal.FormattedText) & "," & Day(mskDtFinal.FormattedText) & ")"
+                Year(mskDtInicial.FormattedText) & "," & Month(mskDtInicial.FormattedText) & "," & DateAndTime.Day(mskDtInicial.FormattedText) & ")"
+                Sql = Sql & " To Date(" & Year(mskDtFinal.FormattedText) & "," & Month(mskDtFinal.FormattedText) & "," & DateAndTime.Day(mskDtFinal.FormattedText) & ")"
             End If
 
             If IsDate6(txeDtPgInicial.FormattedText) And _
                 IsDate6(txeDtPgFinal.FormattedText) Then
                 Sql = Sql & " AND {FICHAFINANC_HEADER.fihDataPagto} In Date(" & _
-                Year(txeDtPgInicial.FormattedText) & "," & Month(txeDtPgInicial.FormattedText) & "," & Day(txeDtPgInicial.FormattedText) & ")"
-                Sql = Sql & " To Date(" & Year(txeDtPgFinal.FormattedText) & "," & Month(txeDtPgFinal.FormattedText) & "," & Day(txeDtPgFinal.FormattedText) & ")"
+                Year(txeDtPgInicial.FormattedText) & "," & Month(txeDtPgInicial.FormattedText) & "," & DateAndTime.Day(txeDtPgInicial.FormattedText) & ")"
+                Sql = Sql & " To Date(" & Year(txeDtPgFinal.FormattedText) & "," & Month(txeDtPgFinal.FormattedText) & "," & DateAndTime.Day(txeDtPgFinal.FormattedText) & ")"
             End If
 
             If IsDate6(mskDtRescInicial.FormattedText) And _
                 IsDate6(mskDtRescFinal.FormattedText) Then
-                Sql = Sql & " AND {PESSOA_FUNC.pffDtRescisao} In Date(" & Year(mskDtRescInicial.FormattedText) & "," & Month(mskDtRescInicial.FormattedText) & "," & Day(mskDtRescInicial.FormattedText) & ")"
-                Sql = Sql & " To Date(" & Year(mskDtRescFinal.FormattedText) & "," & Month(mskDtRescFinal.FormattedText) & "," & Day(mskDtRescFinal.FormattedText) & ")"
+                Sql = Sql & " AND {PESSOA_FUNC.pffDtRescisao} In Date(" & Year(mskDtRescInicial.FormattedText) & "," & Month(mskDtRescInicial.FormattedText) & "," & DateAndTime.Day(mskDtRescInicial.FormattedText) & ")"
+                Sql = Sql & " To Date(" & Year(mskDtRescFinal.FormattedText) & "," & Month(mskDtRescFinal.FormattedText) & "," & DateAndTime.Day(mskDtRescFinal.FormattedText) & ")"
             End If
 
             If UBound6(vTime, 1) > 0 And UBound6(vTime, 1) < lstTime.ListCount Then

@@ -364,6 +364,14 @@ L0:
         End If
     End Sub
 
+    Private Sub chkFCLicRem_Click() Handles chkFCLicRem.Click
+        If Not lfLoading Then
+            lfAtualiza = True
+            cmdAtualiza.Enabled = True
+        End If
+        lfFCLicRem = (chkFCLicRem.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked)
+    End Sub
+
     Private Sub sMontaTelaJR()
 
         Dim i As Short

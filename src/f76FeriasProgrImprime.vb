@@ -79,12 +79,12 @@ Partial Friend Class f76FeriasProgrImprime
         sRestUsuario = sRestUsuario & " and {PROGRAMACAO_FERIAS.prfInicUsofruicao} >= Date(" & _
                        CStr(Year(DatI)) & "," & _
                        CStr(Month(DatI)) & "," & _
-                       CStr(Day(DatI)) & ")"
+                       CStr(DateAndTime.Day(DatI)) & ")"
 
         sRestUsuario = sRestUsuario & " and {PROGRAMACAO_FERIAS.prfInicUsofruicao} <= Date(" & _
                        CStr(Year(DatF)) & "," & _
                        CStr(Month(DatF)) & "," & _
-                       CStr(Day(DatF)) & ")"
+                       CStr(DateAndTime.Day(DatF)) & ")"
 
         ' This text is appended without a separator, so it must carry its own leading connector.
         sRestrDatas = CR77Lib.CR_GetSqlRelRestricao(CR77LibLogin.HSIS.CodEmpresa, "{MATRICULA_EXTERNA.mteNroFilial}", "{PESSOA_FUNC.pfuCodLotacao}", CR77Lib.oModObj.CR_TipoRestricao)

@@ -78,11 +78,11 @@ Partial Class f76FichaFinancOcorrencia
         If CR77Lib.PC_iFolhaComplem = 4 Then
             ' Payroll characteristic 4 matches the exact start date. Any other value takes
             ' every header starting on or after it.
-            SqlS = SqlS & " and {FICHAFINANC_HEADER.fihDtInicVigencia} = Date(" & Year(PC_dDtIniVig) & "," & Month(PC_dDtIniVig) & "," & Day(PC_dDtIniVig) & ")"
+            SqlS = SqlS & " and {FICHAFINANC_HEADER.fihDtInicVigencia} = Date(" & Year(PC_dDtIniVig) & "," & Month(PC_dDtIniVig) & "," & DateAndTime.Day(PC_dDtIniVig) & ")"
         Else
             ' Dates are passed to Date(year, month, day) from their parts, so the formula does
             ' not depend on how dates are written.
-            SqlS = SqlS & " and {FICHAFINANC_HEADER.fihDtInicVigencia} >= Date(" & Year(PC_dDtIniVig) & "," & Month(PC_dDtIniVig) & "," & Day(PC_dDtIniVig) & ")"
+            SqlS = SqlS & " and {FICHAFINANC_HEADER.fihDtInicVigencia} >= Date(" & Year(PC_dDtIniVig) & "," & Month(PC_dDtIniVig) & "," & DateAndTime.Day(PC_dDtIniVig) & ")"
         End If
 
         'fihCaracFolha
@@ -100,7 +100,7 @@ Partial Class f76FichaFinancOcorrencia
         ' Payroll type 2 skips the end date limit.
         If CR77Lib.PC_iTipoFlCalc <> 2 Then
             'fim vigencia
-            SqlS = SqlS & " AND {FICHAFINANC_HEADER.fihDtFimVigencia} <= Date(" & Year(PC_dDtFimVig) & "," & Month(PC_dDtFimVig) & "," & Day(PC_dDtFimVig) & ")"
+            SqlS = SqlS & " AND {FICHAFINANC_HEADER.fihDtFimVigencia} <= Date(" & Year(PC_dDtFimVig) & "," & Month(PC_dDtFimVig) & "," & DateAndTime.Day(PC_dDtFimVig) & ")"
         End If
 
         Report1.SelectionFormula = SqlS

@@ -43,7 +43,7 @@ Partial Friend Class f76FichaFinanceiraImprime
 
         On Error GoTo trataErro
         Var_SQL = "SELECT tflCodFolha,tflDenominRotina "
-        Var_SQL = Var_SQL & " FROM TIPOFOLHA WHERE tflCodEmpresa = '" & Replace(Lantalia.CR77Lib.P_EmpTpFolha, "'", "''") & "'"
+        Var_SQL = Var_SQL & " FROM TIPOFOLHA WHERE tflCodEmpresa = '" & Replace(CR77Lib.P_EmpTpFolha, "'", "''") & "'"
         'uqAcerto: jun/2011 trocado para CodFolha conforme indicação de alterar no futuro pois a mesma será mais abrangente que o int2(m)
         Rst_sql2 = CR77LibLogin.HSIS.BDConexao.Execute(Var_SQL)
         If Not Rst_sql2.EOF Then

@@ -168,9 +168,9 @@ Friend Class f76FolhaPagImprime
         If PC_iFolhaComplem = 4 Then
             ' The date is split into Year, Month and Day inside Date(y,m,d), so the formula does
             ' not depend on how dates are written as text.
-            sLoc = sLoc & " and {FICHAFINANC_HEADER.fihDtInicVigencia} = " & "Date(" & Year(CDate(PC_dDtIniVig)) & "," & Month(CDate(PC_dDtIniVig)) & "," & Day(CDate(PC_dDtIniVig)) & ")"
+            sLoc = sLoc & " and {FICHAFINANC_HEADER.fihDtInicVigencia} = " & "Date(" & Year(CDate(PC_dDtIniVig)) & "," & Month(CDate(PC_dDtIniVig)) & "," & DateAndTime.Day(CDate(PC_dDtIniVig)) & ")"
         Else
-            sLoc = sLoc & " and {FICHAFINANC_HEADER.fihDtInicVigencia} >= " & "Date(" & Year(CDate(PC_dDtIniVig)) & "," & Month(CDate(PC_dDtIniVig)) & "," & Day(CDate(PC_dDtIniVig)) & ")"
+            sLoc = sLoc & " and {FICHAFINANC_HEADER.fihDtInicVigencia} >= " & "Date(" & Year(CDate(PC_dDtIniVig)) & "," & Month(CDate(PC_dDtIniVig)) & "," & DateAndTime.Day(CDate(PC_dDtIniVig)) & ")"
         End If
 
         sLoc = sLoc & " and {FICHAFINANC_HEADER.fihCaracFolha} = " & CStr(PC_iFolhaComplem)
@@ -204,12 +204,12 @@ Friend Class f76FolhaPagImprime
 
         If opSelDatas(0).Value = True Then
             ' The range is inclusive at both ends.
-            sLoc = sLoc & " AND {PESSOA_FIS_FUNC.pffDtRescisao} in " & "Date(" & Year(CDate(Ano)) & "," & Month(CDate(Ano)) & "," & Day(CDate(Ano)) & ") to " & " Date(" & Year(CDate(Mes)) & "," & Month(CDate(Mes)) & "," & Day(CDate(Mes)) & ")"
+            sLoc = sLoc & " AND {PESSOA_FIS_FUNC.pffDtRescisao} in " & "Date(" & Year(CDate(Ano)) & "," & Month(CDate(Ano)) & "," & DateAndTime.Day(CDate(Ano)) & ") to " & " Date(" & Year(CDate(Mes)) & "," & Month(CDate(Mes)) & "," & DateAndTime.Day(CDate(Mes)) & ")"
         End If
 
         ' Type 2 skips the end-of-validity bound.
         If PC_iTipoFlCalc <> 2 Then
-            sLoc = sLoc & " AND {FICHAFINANC_HEADER.fihDtFimVigencia} <= " & "Date(" & Year(CDate(PC_dDtFimVig)) & "," & Month(CDate(PC_dDtFimVig)) & "," & Day(CDate(PC_dDtFimVig)) & ")"
+            sLoc = sLoc & " AND {FICHAFINANC_HEADER.fihDtFimVigencia} <= " & "Date(" & Year(CDate(PC_dDtFimVig)) & "," & Month(CDate(PC_dDtFimVig)) & "," & DateAndTime.Day(CDate(PC_dDtFimVig)) & ")"
         End If
 
         ' The access restriction is appended last, exactly as returned.

@@ -110,19 +110,19 @@ Partial Friend Class f76MemoriaCalculoImp
 		' Identificação da competencia e tipo da folha
 		SelectionFormula = SelectionFormula & "{MEMORIA_CALCULO.memDataCompet} =" & CR77Lib.PC_lCompetencia & " and"
 		SelectionFormula = SelectionFormula & "{MEMORIA_CALCULO.memTipoFolhaSecund} = '" & CR77Lib.PC_sTpFolha & "' and  "
-		SelectionFormula = SelectionFormula & "{MEMORIA_CALCULO.memDtInicVigencia} >= Date(" & Year(CDate(CR77Lib.PC_dDtIniVig)) & "," & Month(CDate(CR77Lib.PC_dDtIniVig)) & "," & Day(CDate(CR77Lib.PC_dDtIniVig)) & ") and "
+		SelectionFormula = SelectionFormula & "{MEMORIA_CALCULO.memDtInicVigencia} >= Date(" & Year(CDate(CR77Lib.PC_dDtIniVig)) & "," & Month(CDate(CR77Lib.PC_dDtIniVig)) & "," & DateAndTime.Day(CDate(CR77Lib.PC_dDtIniVig)) & ") and "
 		SelectionFormula = SelectionFormula & "{MEMORIA_CALCULO.memCaracFolha} = " & CR77Lib.PC_iFolhaComplem
 		If CR77Lib.PC_iTipoFlCalc = 2 Then 
 			' Each date is rebuilt as Date(year, month, day) from its parts, so the formula does
 			' not carry regional date text.
-			SelectionFormula = SelectionFormula & " AND {MEMORIA_CALCULO.memDtInicVigencia} in Date(" & Year(CDate(vSelDataIni)) & "," & Month(CDate(vSelDataIni)) & "," & Day(CDate(vSelDataIni)) & ") to  Date(" & Year(CDate(vSelDataFim)) & "," & Month(CDate(vSelDataFim)) & "," & Day(CDate(vSelDataFim)) & ")"
+			SelectionFormula = SelectionFormula & " AND {MEMORIA_CALCULO.memDtInicVigencia} in Date(" & Year(CDate(vSelDataIni)) & "," & Month(CDate(vSelDataIni)) & "," & DateAndTime.Day(CDate(vSelDataIni)) & ") to  Date(" & Year(CDate(vSelDataFim)) & "," & Month(CDate(vSelDataFim)) & "," & DateAndTime.Day(CDate(vSelDataFim)) & ")"
 		ElseIf CR77Lib.PC_iTipoFlCalc = 3 Then 
-			SelectionFormula = SelectionFormula & " AND {SELECAO_RESCISAO.rscDataRescisao} in Date(" & Year(CDate(vSelDataIni)) & "," & Month(CDate(vSelDataIni)) & "," & Day(CDate(vSelDataIni)) & ") to  Date(" & Year(CDate(vSelDataFim)) & "," & Month(CDate(vSelDataFim)) & "," & Day(CDate(vSelDataFim)) & ")"
+			SelectionFormula = SelectionFormula & " AND {SELECAO_RESCISAO.rscDataRescisao} in Date(" & Year(CDate(vSelDataIni)) & "," & Month(CDate(vSelDataIni)) & "," & DateAndTime.Day(CDate(vSelDataIni)) & ") to  Date(" & Year(CDate(vSelDataFim)) & "," & Month(CDate(vSelDataFim)) & "," & DateAndTime.Day(CDate(vSelDataFim)) & ")"
 		End If
 		' Type 2 skips the end-of-validity cap. Its own start-date range above bounds the rows
 		' instead.
 		If CR77Lib.PC_iTipoFlCalc <> 2 Then 
-			SelectionFormula = SelectionFormula & " and  {MEMORIA_CALCULO.memDtFimVigencia} <= Date(" & Year(CDate(CR77Lib.PC_dDtFimVig)) & "," & Month(CDate(CR77Lib.PC_dDtFimVig)) & "," & Day(CDate(CR77Lib.PC_dDtFimVig)) & ")"
+			SelectionFormula = SelectionFormula & " and  {MEMORIA_CALCULO.memDtFimVigencia} <= Date(" & Year(CDate(CR77Lib.PC_dDtFimVig)) & "," & Month(CDate(CR77Lib.PC_dDtFimVig)) & "," & DateAndTime.Day(CDate(CR77Lib.PC_dDtFimVig)) & ")"
 		End If
 		' Monta formula de restricao 
 		sSelFilFun = CR77Lib.CR_GetSqlRelRestricao(CR77LibLogin.HSIS.CodEmpresa, "{MATRICULA_EXTERNA.mteNroFilial}", "{PESSOA_FUNC.pfuCodLotacao}", CType(CR77Lib.oModObj.CR_TipoRestricao, CRRegMgr80.crEnumTipoRestricao))

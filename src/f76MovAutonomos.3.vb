@@ -422,4 +422,9 @@ ErrorHandler:
         End With
     End Sub
 
+    ' Grava no registry a escolha "Substitui lançamento", lida de volta ao abrir o movimento.
+    Private Sub chkSomaMov_Click() Handles chkSomaMov.Click
+        F_REM.F_fSetModoMovimento(crEnumOpRegistry.cr1GravaRegistry, chkSomaMov.Value)
+    End Sub
+
 End Class

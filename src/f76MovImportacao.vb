@@ -5,7 +5,7 @@ Imports VB = Microsoft.VisualBasic
 Imports VBLibrary
 
 Partial Friend Class f76MovImportacao
-	Inherits VB6.VB6Form
+	Inherits VB6Form
         Private oCmDialog As New VBLibrary.VB6CommonDialog
 	''' <summary>
 	''' Person code resolved by fImportaMov for the current row and read by cmdProcessa_Click when
@@ -981,4 +981,9 @@ Competencia:
 		End If
 		
 	End Sub
+    ' Grava no registry a escolha "Substitui lançamento", lida de volta ao abrir o movimento.
+    Private Sub chkSomaMov_Click()
+        F_REM.F_fSetModoMovimento(crEnumOpRegistry.cr1GravaRegistry, chkSomaMov.Value)
+    End Sub
+
 End Class

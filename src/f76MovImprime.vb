@@ -178,7 +178,7 @@ L1:
         sCriterio = sCriterio & " AND {MOVIMENTO.movTipoFolhaSecund} = '" & PC_sTpFolha & "'"
         ' Dates go into the selection formula as Date(year,month,day) rather than as text, so
         ' the comparison does not depend on the locale format.
-        sCriterio = sCriterio & " AND {MOVIMENTO.movDtInicVigencial} >= Date(" & Year(PC_dDtIniVig) & "," & Month(PC_dDtIniVig) & "," & Day(PC_dDtIniVig) & ")"
+        sCriterio = sCriterio & " AND {MOVIMENTO.movDtInicVigencial} >= Date(" & Year(PC_dDtIniVig) & "," & Month(PC_dDtIniVig) & "," & DateAndTime.Day(PC_dDtIniVig) & ")"
 
         'IDENTIFICAÇÃO DE PROCESSAMENTO
         If chkSelMovImp.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked Then
@@ -201,7 +201,7 @@ L1:
         End If
         'se nao for para inserir folhas futuras
         If PC_iTipoFlCalc <> 2 AndAlso ckFolFut.Value = VBLibrary.VBRUN.CheckBoxConstants.vbUnchecked Then
-            sCriterio = sCriterio & " AND {MOVIMENTO.movDtFimVigencia} <= Date(" & Year(PC_dDtFimVig) & "," & Month(PC_dDtFimVig) & "," & Day(PC_dDtFimVig) & ")"
+            sCriterio = sCriterio & " AND {MOVIMENTO.movDtFimVigencia} <= Date(" & Year(PC_dDtFimVig) & "," & Month(PC_dDtFimVig) & "," & DateAndTime.Day(PC_dDtFimVig) & ")"
         End If
         'se tiver alguma rubrica selecionada
         If opRub.Item(1).Value = True Then

@@ -994,4 +994,9 @@ Erro_Rotina:
         Me.txVal.Text = Format6(Me.txVal.Text, "#,##0.00")
         '--------------------------------------
     End Sub
+    ' Grava no registry a escolha "Substitui lançamento", lida de volta ao abrir o movimento.
+    Private Sub chkSomaMov_Click()
+        F_REM.F_fSetModoMovimento(crEnumOpRegistry.cr1GravaRegistry, chkSomaMov.Value)
+    End Sub
+
 End Class

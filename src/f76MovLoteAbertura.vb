@@ -1865,4 +1865,9 @@ L0:
     End Sub
 
 
+    ' Grava no registry a escolha "Substitui lançamento", lida de volta ao abrir o movimento.
+    Private Sub chkSomaMov_Click()
+        F_REM.F_fSetModoMovimento(crEnumOpRegistry.cr1GravaRegistry, chkSomaMov.Value)
+    End Sub
+
 End Class

@@ -1141,4 +1141,9 @@ Err_sMontaGrid:
         txVal.Text = Format6(txVal.Text, "#,##0.00", 0, 0)
         If Len6(txRef.Text) = 0 Then txRef.Text = CStr(0)
     End Sub
+    ' Grava no registry a escolha "Substitui lançamento", lida de volta ao abrir o movimento.
+    Private Sub chkSomaMov_Click()
+        F_REM.F_fSetModoMovimento(crEnumOpRegistry.cr1GravaRegistry, chkSomaMov.Value)
+    End Sub
+
 End Class

@@ -1259,4 +1259,9 @@ Fim:
         End If
         txVal.Text = Format6(txVal.Text, "Fixed", 0, 0)
     End Sub
+    ' Grava no registry a escolha "Substitui lançamento", lida de volta ao abrir o movimento.
+    Private Sub chkSomaMov_Click()
+        F_REM.F_fSetModoMovimento(crEnumOpRegistry.cr1GravaRegistry, chkSomaMov.Value)
+    End Sub
+
 End Class

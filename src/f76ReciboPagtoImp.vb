@@ -308,11 +308,11 @@ L0:
             ' group query.
             sSelForm1 = sSelForm0
 
-            sSelForm0 = sSelForm0 & " and {FICHAFINANC_HEADER.fihDtInicVigencia} >= Date(" & Year(PC_dDtIniVig) & "," & Month(PC_dDtIniVig) & "," & Day(PC_dDtIniVig) & ") "
+            sSelForm0 = sSelForm0 & " and {FICHAFINANC_HEADER.fihDtInicVigencia} >= Date(" & Year(PC_dDtIniVig) & "," & Month(PC_dDtIniVig) & "," & DateAndTime.Day(PC_dDtIniVig) & ") "
             sSelForm1 = sSelForm1 & " and FICHAFINANC_HEADER.fihDtInicVigencia >= " & oLib.CR_FormatData(PC_dDtIniVig, HSIS.BDClasse)
 
             If Not PC_iTipoFlCalc = 2 Then
-                sSelForm0 = sSelForm0 & " and {FICHAFINANC_HEADER.fihDtFimVigencia} <= Date(" & Year(PC_dDtFimVig) & "," & Month(PC_dDtFimVig) & "," & Day(PC_dDtFimVig) & ")"
+                sSelForm0 = sSelForm0 & " and {FICHAFINANC_HEADER.fihDtFimVigencia} <= Date(" & Year(PC_dDtFimVig) & "," & Month(PC_dDtFimVig) & "," & DateAndTime.Day(PC_dDtFimVig) & ")"
                 sSelForm1 = sSelForm1 & " and FICHAFINANC_HEADER.fihDtFimVigencia <= " & oLib.CR_FormatData(PC_dDtFimVig, HSIS.BDClasse)
             End If
 

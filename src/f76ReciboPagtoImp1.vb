@@ -336,10 +336,10 @@ Imp:
         ' The date terms differ per syntax: Date(y,m,d) for the report, and CR_FormatData for the
         ' database type in use.
         SqlStrQrd = sParam
-        sParam = sParam & " and {FICHAFINANC_HEADER.fihDtInicVigencia} >= " & "Date(" & Year(CDate(PC_dDtIniVig)) & "," & Month(CDate(PC_dDtIniVig)) & "," & Day(CDate(PC_dDtIniVig)) & ") "
+        sParam = sParam & " and {FICHAFINANC_HEADER.fihDtInicVigencia} >= " & "Date(" & Year(CDate(PC_dDtIniVig)) & "," & Month(CDate(PC_dDtIniVig)) & "," & DateAndTime.Day(CDate(PC_dDtIniVig)) & ") "
         SqlStrQrd = SqlStrQrd & " and FICHAFINANC_HEADER.fihDtInicVigencia >= " & CR77Lib.oLib.CR_FormatData(PC_dDtIniVig, HSIS.BDClasse)
         If PC_iTipoFlCalc <> 2 Then 'Só verifica datas se não escolhido Ambas
-            sParam = sParam & " and {FICHAFINANC_HEADER.fihDtFimVigencia} <= " & "Date(" & Year(CDate(PC_dDtFimVig)) & "," & Month(CDate(PC_dDtFimVig)) & "," & Day(CDate(PC_dDtFimVig)) & ")"
+            sParam = sParam & " and {FICHAFINANC_HEADER.fihDtFimVigencia} <= " & "Date(" & Year(CDate(PC_dDtFimVig)) & "," & Month(CDate(PC_dDtFimVig)) & "," & DateAndTime.Day(CDate(PC_dDtFimVig)) & ")"
             SqlStrQrd = SqlStrQrd & " and FICHAFINANC_HEADER.fihDtFimVigencia <= " & CR77Lib.oLib.CR_FormatData(PC_dDtFimVig, HSIS.BDClasse)
         End If
         ' defini se formata estrutura de lotação

@@ -563,7 +563,7 @@ errofGetInicPerAqs:
                             wAno13s = Val(Strings.Left(wAnoComp, 4)) - 1
                         End If
                         'Monta a variável com o período
-                        wSrch = Format6(Day(wDtIniPA), "00", 0, 0) & "/" & Format6(Month(wDtIniPA), "00", 0, 0) & "/" & Format6(wAno13s, "0000", 0, 0)
+                        wSrch = Format6(DateAndTime.Day(wDtIniPA), "00", 0, 0) & "/" & Format6(Month(wDtIniPA), "00", 0, 0) & "/" & Format6(wAno13s, "0000", 0, 0)
                         'Verifica se a variável foi igual se não incremetna at´me definir a matriz
                         If sData <> wSrch Then
                             wLupSec = wLupSec + 1
@@ -579,7 +579,7 @@ errofGetInicPerAqs:
                         .TextoSecao = "Período Aquisitivo: " & sData & "  a  " & wDtFimComp
                     Else
                         'No caso de Analítico com dias, não é imprimido dedução de faltas
-                        wSrch = Format6(Day(wDtIniPA), "00", 0, 0) & "/" & Format6(Month(wDtIniPA), "00", 0, 0) & "/" & Format6(Year(dset.Fields("movDtLancamento").Value), "0000", 0, 0)
+                        wSrch = Format6(DateAndTime.Day(wDtIniPA), "00", 0, 0) & "/" & Format6(Month(wDtIniPA), "00", 0, 0) & "/" & Format6(Year(dset.Fields("movDtLancamento").Value), "0000", 0, 0)
 
                         If sData <> wSrch Then
                             wLupSec = wLupSec + 1

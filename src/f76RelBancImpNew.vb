@@ -206,14 +206,14 @@ TrataErro:
             If chkEmissaoGeral.Value = VBRUN.CheckBoxConstants.vbUnchecked Then '21/11/2006 - Inclusão de chkEmissaoGeral.value='Unchecked' $$
                 ' Pads or cuts the code to exactly 17 characters so fSelLotacao can read it by
                 ' fixed position.
-                lstLotac.AddItem(Left(Trim(dsetaux.Fields("lotCodlotacao").Value) & Space(17), 17) & " - " & dsetaux.Fields("lotDenominacao").Value)
+                lstLotac.AddItem(Strings.Left(Trim(dsetaux.Fields("lotCodlotacao").Value) & Space(17), 17) & " - " & dsetaux.Fields("lotDenominacao").Value)
             Else
                 If CR77Lib.P_EmpLotac <> "000" Then
                     ' The company is padded to 3 characters inside parentheses and followed by
                     ' two spaces, which puts the code at character 7.
-                    lstLotac.AddItem("(" & Left(dsetaux.Fields("lotCodEmpresa").Value & Space(3), 3) & ")  " & Left(Trim(dsetaux.Fields("lotCodlotacao").Value) & Space(17), 17) & " - " & dsetaux.Fields("lotDenominacao").Value)
+                    lstLotac.AddItem("(" & Strings.Left(dsetaux.Fields("lotCodEmpresa").Value & Space(3), 3) & ")  " & Strings.Left(Trim(dsetaux.Fields("lotCodlotacao").Value) & Space(17), 17) & " - " & dsetaux.Fields("lotDenominacao").Value)
                 Else
-                    lstLotac.AddItem(Left(Trim(dsetaux.Fields("lotCodlotacao").Value) & Space(17), 17) & " - " & dsetaux.Fields("lotDenominacao").Value)
+                    lstLotac.AddItem(Strings.Left(Trim(dsetaux.Fields("lotCodlotacao").Value) & Space(17), 17) & " - " & dsetaux.Fields("lotDenominacao").Value)
                 End If
             End If
             dsetaux.MoveNext()

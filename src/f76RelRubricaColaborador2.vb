@@ -295,15 +295,15 @@ L1:
             If nInd = 1 Then
                 sFormula = sFormula & " AND (({FICHAFINANC_HEADER.fihTipoFolhaSecund} = '" & vtCodFolha(nInd) & "'"
                 If (vtTpFol(nInd) <> 2) Then
-                    sFormula = sFormula & " AND {FICHAFINANC_HEADER.fihDtInicVigencia} = Date(" & Year(vtDtInicVigencia(nInd)) & "," & Month(vtDtInicVigencia(nInd)) & "," & Day(vtDtInicVigencia(nInd)) & ")"
-                    sFormula = sFormula & " AND {FICHAFINANC_HEADER.fihDtFimVigencia} = Date(" & Year(vtDtFimVigencia(nInd)) & "," & Month(vtDtFimVigencia(nInd)) & "," & Day(vtDtFimVigencia(nInd)) & ")"
+                    sFormula = sFormula & " AND {FICHAFINANC_HEADER.fihDtInicVigencia} = Date(" & Year(vtDtInicVigencia(nInd)) & "," & Month(vtDtInicVigencia(nInd)) & "," & DateAndTime.Day(vtDtInicVigencia(nInd)) & ")"
+                    sFormula = sFormula & " AND {FICHAFINANC_HEADER.fihDtFimVigencia} = Date(" & Year(vtDtFimVigencia(nInd)) & "," & Month(vtDtFimVigencia(nInd)) & "," & DateAndTime.Day(vtDtFimVigencia(nInd)) & ")"
                 End If
                 sFormula = sFormula & " AND {FICHAFINANC_HEADER.fihCaracFolha} = " & vtCaracFolha(nInd) & ")"
             Else
                 sFormula = sFormula & " OR ({FICHAFINANC_HEADER.fihTipoFolhaSecund} = '" & vtCodFolha(nInd) & "'"
                 If (vtTpFol(nInd) <> 2) Then
-                    sFormula = sFormula & " AND {FICHAFINANC_HEADER.fihDtInicVigencia} = Date(" & Year(vtDtInicVigencia(nInd)) & "," & Month(vtDtInicVigencia(nInd)) & "," & Day(vtDtInicVigencia(nInd)) & ")"
-                    sFormula = sFormula & " AND {FICHAFINANC_HEADER.fihDtFimVigencia} = Date(" & Year(vtDtFimVigencia(nInd)) & "," & Month(vtDtFimVigencia(nInd)) & "," & Day(vtDtFimVigencia(nInd)) & ")"
+                    sFormula = sFormula & " AND {FICHAFINANC_HEADER.fihDtInicVigencia} = Date(" & Year(vtDtInicVigencia(nInd)) & "," & Month(vtDtInicVigencia(nInd)) & "," & DateAndTime.Day(vtDtInicVigencia(nInd)) & ")"
+                    sFormula = sFormula & " AND {FICHAFINANC_HEADER.fihDtFimVigencia} = Date(" & Year(vtDtFimVigencia(nInd)) & "," & Month(vtDtFimVigencia(nInd)) & "," & DateAndTime.Day(vtDtFimVigencia(nInd)) & ")"
                 End If
                 sFormula = sFormula & " AND {FICHAFINANC_HEADER.fihCaracFolha} = " & vtCaracFolha(nInd) & ")"
             End If

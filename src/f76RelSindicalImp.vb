@@ -365,12 +365,12 @@ TrataErro:
                                             "Date(" & _
                                             Year(vtDtInicVigencia(iColCtrl)) & "," & _
                                             Month(vtDtInicVigencia(iColCtrl)) & "," & _
-                                            Day(vtDtInicVigencia(iColCtrl)) & ")"
+                                            DateAndTime.Day(vtDtInicVigencia(iColCtrl)) & ")"
                     sSelecao = sSelecao & " AND {FICHAFINANC_HEADER.fihDtFimVigencia} = " & _
                                             "Date(" & _
                                             Year(vtDtFimVigencia(iColCtrl)) & "," & _
                                             Month(vtDtFimVigencia(iColCtrl)) & "," & _
-                                            Day(vtDtFimVigencia(iColCtrl)) & ")"
+                                            DateAndTime.Day(vtDtFimVigencia(iColCtrl)) & ")"
                 End If
                 sSelecao = sSelecao & " AND {FICHAFINANC_HEADER.fihCaracFolha} = " & vtCaracFolha(iColCtrl) & ")"
             Else
@@ -380,12 +380,12 @@ TrataErro:
                                             "Date(" & _
                                             Year(vtDtInicVigencia(iColCtrl)) & "," & _
                                             Month(vtDtInicVigencia(iColCtrl)) & "," & _
-                                            Day(vtDtInicVigencia(iColCtrl)) & ")"
+                                            DateAndTime.Day(vtDtInicVigencia(iColCtrl)) & ")"
                     sSelecao = sSelecao & " AND {FICHAFINANC_HEADER.fihDtFimVigencia} = " & _
                                             "Date(" & _
                                             Year(vtDtFimVigencia(iColCtrl)) & "," & _
                                             Month(vtDtFimVigencia(iColCtrl)) & "," & _
-                                            Day(vtDtFimVigencia(iColCtrl)) & ")"
+                                            DateAndTime.Day(vtDtFimVigencia(iColCtrl)) & ")"
                 End If
                 sSelecao = sSelecao & " AND {FICHAFINANC_HEADER.fihCaracFolha} = " & vtCaracFolha(iColCtrl) & ")"
 

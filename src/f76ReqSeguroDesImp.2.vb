@@ -322,7 +322,7 @@ Partial Friend Class f76ReqSeguroDesImp
             ' Day and month are padded to two digits and only the last two year digits are kept,
             ' e.g. 5 March 2001 prints as 05 03 01. Sex prints 1 for any nonzero value and 2 for
             ' zero.
-            wRetExec = fImpLinha((Space(9) & fEspaceja(Strings.Right("00" & CStr(Day(rLiNew.Fields("pfuDtInicioContrato").Value)), 2)) & Space(1) & fEspaceja(Strings.Right("00" & CStr(Month(rLiNew.Fields("pfuDtInicioContrato").Value)), 2)) & Space(1) & fEspaceja(Strings.Right(CStr(Year(rLiNew.Fields("pfuDtInicioContrato").Value)), 2)) & Space(6) & fEspaceja(Strings.Right("00" & CStr(Day(rLiNew.Fields("pffDtRescisao").Value)), 2)) & Space(1) & fEspaceja(Strings.Right("00" & CStr(Month(rLiNew.Fields("pffDtRescisao").Value)), 2)) & Space(1) & fEspaceja(Strings.Right(CStr(Year(rLiNew.Fields("pffDtRescisao").Value)), 2)) & Space(14) & (If(rLiNew.Fields("pfiSexo").Value <> 0, 1, 2)) & Space(9) & wComp & Space(6) & fEspaceja(Strings.Right("00" & CStr(Day(rLiNew.Fields("pfiDataNascim").Value)), 2)) & Space(1) & fEspaceja(Strings.Right("00" & CStr(Month(rLiNew.Fields("pfiDataNascim").Value)), 2)) & Space(1) & fEspaceja(Strings.Right(CStr(Year(rLiNew.Fields("pfiDataNascim").Value)), 2)) & Space(5) & fEspaceja(Int(rLiNew.Fields("CHSemanal").Value))), 1)
+            wRetExec = fImpLinha((Space(9) & fEspaceja(Strings.Right("00" & CStr(DateAndTime.Day(rLiNew.Fields("pfuDtInicioContrato").Value)), 2)) & Space(1) & fEspaceja(Strings.Right("00" & CStr(Month(rLiNew.Fields("pfuDtInicioContrato").Value)), 2)) & Space(1) & fEspaceja(Strings.Right(CStr(Year(rLiNew.Fields("pfuDtInicioContrato").Value)), 2)) & Space(6) & fEspaceja(Strings.Right("00" & CStr(DateAndTime.Day(rLiNew.Fields("pffDtRescisao").Value)), 2)) & Space(1) & fEspaceja(Strings.Right("00" & CStr(Month(rLiNew.Fields("pffDtRescisao").Value)), 2)) & Space(1) & fEspaceja(Strings.Right(CStr(Year(rLiNew.Fields("pffDtRescisao").Value)), 2)) & Space(14) & (If(rLiNew.Fields("pfiSexo").Value <> 0, 1, 2)) & Space(9) & wComp & Space(6) & fEspaceja(Strings.Right("00" & CStr(DateAndTime.Day(rLiNew.Fields("pfiDataNascim").Value)), 2)) & Space(1) & fEspaceja(Strings.Right("00" & CStr(Month(rLiNew.Fields("pfiDataNascim").Value)), 2)) & Space(1) & fEspaceja(Strings.Right(CStr(Year(rLiNew.Fields("pfiDataNascim").Value)), 2)) & Space(5) & fEspaceja(Int(rLiNew.Fields("CHSemanal").Value))), 1)
 
             wRetExec = fImpLinha("", 2)
 
@@ -364,7 +364,7 @@ Partial Friend Class f76ReqSeguroDesImp
             ' As above, 4+1 against 5 keeps the form rows in step.
             If ChkSelCmp(3).Value = VBRUN.CheckBoxConstants.vbChecked Then
                 wRetExec = fImpLinha("", 4)
-                wRetExec = fImpLinha(Space(10) & fEspaceja(wPis) & Space(5) & fEspaceja(Strings.Right("00" & CStr(Day(rLiNew.Fields("pffDtRescisao").Value)), 2)) & Space(1) & fEspaceja(Strings.Right("00" & CStr(Month(rLiNew.Fields("pffDtRescisao").Value)), 2)) & Space(1) & fEspaceja(Strings.Right(CStr(Year(rLiNew.Fields("pffDtRescisao").Value)), 2)), 1)
+                wRetExec = fImpLinha(Space(10) & fEspaceja(wPis) & Space(5) & fEspaceja(Strings.Right("00" & CStr(DateAndTime.Day(rLiNew.Fields("pffDtRescisao").Value)), 2)) & Space(1) & fEspaceja(Strings.Right("00" & CStr(Month(rLiNew.Fields("pffDtRescisao").Value)), 2)) & Space(1) & fEspaceja(Strings.Right(CStr(Year(rLiNew.Fields("pffDtRescisao").Value)), 2)), 1)
             Else
                 wRetExec = fImpLinha("", 5)
             End If

@@ -370,17 +370,17 @@ Partial Friend Class f76ReqSeguroDesImp
 			
 			'Dados de rescisão
 			Variavel = Space(5)
-			Variavel = Variavel & fEspaceja(VB.Right("00" & Day(RsLin.Fields("pfuDtInicioContrato").Value), 2)) & Space(1)
+			Variavel = Variavel & fEspaceja(VB.Right("00" & DateAndTime.Day(RsLin.Fields("pfuDtInicioContrato").Value), 2)) & Space(1)
 			Variavel = Variavel & fEspaceja(VB.Right("00" & Month(RsLin.Fields("pfuDtInicioContrato").Value), 2)) & Space(1)
 			' Only the last two digits of the year are printed, so 2019 prints as "19".
 			Variavel = Variavel & fEspaceja(VB.Right(Year(RsLin.Fields("pfuDtInicioContrato").Value), 2)) & Space(4)
-			Variavel = Variavel & fEspaceja(VB.Right("00" & Day(RsLin.Fields("pffDtRescisao").Value), 2)) & Space(1)
+			Variavel = Variavel & fEspaceja(VB.Right("00" & DateAndTime.Day(RsLin.Fields("pffDtRescisao").Value), 2)) & Space(1)
 			Variavel = Variavel & fEspaceja(VB.Right("00" & Month(RsLin.Fields("pffDtRescisao").Value), 2)) & Space(1)
 			Variavel = Variavel & fEspaceja(VB.Right(Year(RsLin.Fields("pffDtRescisao").Value), 2)) & Space(12)
 			' Prints 1 for any non-zero sex code and 2 for zero.
 			Variavel = Variavel & If(RsLin.Fields("pfiSexo").Value <> 0, 1, 2) & Space(11)
 			Variavel = Variavel & sGrau & Space(4)
-			Variavel = Variavel & fEspaceja(VB.Right("00" & Day(RsLin.Fields("pfiDataNascim").Value), 2)) & Space(1)
+			Variavel = Variavel & fEspaceja(VB.Right("00" & DateAndTime.Day(RsLin.Fields("pfiDataNascim").Value), 2)) & Space(1)
 			Variavel = Variavel & fEspaceja(VB.Right("00" & Month(RsLin.Fields("pfiDataNascim").Value), 2)) & Space(1)
 			Variavel = Variavel & fEspaceja(VB.Right(Year(RsLin.Fields("pfiDataNascim").Value), 2)) & Space(4)
 			Variavel = Variavel & fEspaceja(Int(RsLin.Fields("CHSemanal").Value))
@@ -443,7 +443,7 @@ Partial Friend Class f76ReqSeguroDesImp
 				iErro = fImpLinha("", 3)
 				Variavel = Space(5)
 				Variavel = Variavel & fEspaceja(sPIS) & Space(5)
-				Variavel = Variavel & fEspaceja(VB.Right("00" & Day(RsLin.Fields("pffDtRescisao").Value), 2)) & Space(1)
+				Variavel = Variavel & fEspaceja(VB.Right("00" & DateAndTime.Day(RsLin.Fields("pffDtRescisao").Value), 2)) & Space(1)
 				Variavel = Variavel & fEspaceja(VB.Right("00" & Month(RsLin.Fields("pffDtRescisao").Value), 2)) & Space(1)
 				Variavel = Variavel & fEspaceja(VB.Right(Year(RsLin.Fields("pffDtRescisao").Value), 2))
 				iErro = fImpLinha(Variavel, 1)

@@ -283,8 +283,8 @@ Partial Friend Class f76ResumoFinanceiroNvImp2
         ' The date is passed as Date(year, month, day) built from parts, so the formula does not
         ' depend on how dates are written as text.
         If oLib.CR_fIsDate(txDataPgto(0).FormattedText) And oLib.CR_fIsDate(txDataPgto(1).FormattedText) Then
-            sFormula = sFormula & " AND ({FICHAFINANC_HEADER.fihDataPagto} >= Date(" & Year(CDate(txDataPgto(0).FormattedText)) & "," & Month(CDate(txDataPgto(0).FormattedText)) & "," & Day(CDate(txDataPgto(0).FormattedText)) & ")"
-            sFormula = sFormula & " AND {FICHAFINANC_HEADER.fihDataPagto} <= Date(" & Year(CDate(txDataPgto(1).FormattedText)) & "," & Month(CDate(txDataPgto(1).FormattedText)) & "," & Day(CDate(txDataPgto(1).FormattedText)) & "))"
+            sFormula = sFormula & " AND ({FICHAFINANC_HEADER.fihDataPagto} >= Date(" & Year(CDate(txDataPgto(0).FormattedText)) & "," & Month(CDate(txDataPgto(0).FormattedText)) & "," & DateAndTime.Day(CDate(txDataPgto(0).FormattedText)) & ")"
+            sFormula = sFormula & " AND {FICHAFINANC_HEADER.fihDataPagto} <= Date(" & Year(CDate(txDataPgto(1).FormattedText)) & "," & Month(CDate(txDataPgto(1).FormattedText)) & "," & DateAndTime.Day(CDate(txDataPgto(1).FormattedText)) & "))"
         End If
 
 		Report1.SelectionFormula = sFormula

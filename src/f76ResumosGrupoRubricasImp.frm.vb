@@ -415,16 +415,16 @@ Partial Friend Class f76ResumosGrupoRubricasImp3
                 ' For a sheet of type 2, only the code, period and characteristic must match.
                 ' The validity start and end dates are matched only for the other types.
                 If vtTpFol(j) <> 2 Then
-                    wWhere = wWhere & " AND {FICHAFINANC_HEADER.fihDtInicVigencia} = Date(" & Year(vtDtInicVigencia(j)) & "," & Month(vtDtInicVigencia(j)) & "," & Day(vtDtInicVigencia(j)) & ")"
-                    wWhere = wWhere & " AND {FICHAFINANC_HEADER.fihDtFimVigencia} = Date(" & Year(vtDtFimVigencia(j)) & "," & Month(vtDtFimVigencia(j)) & "," & Day(vtDtFimVigencia(j)) & ")"
+                    wWhere = wWhere & " AND {FICHAFINANC_HEADER.fihDtInicVigencia} = Date(" & Year(vtDtInicVigencia(j)) & "," & Month(vtDtInicVigencia(j)) & "," & DateAndTime.Day(vtDtInicVigencia(j)) & ")"
+                    wWhere = wWhere & " AND {FICHAFINANC_HEADER.fihDtFimVigencia} = Date(" & Year(vtDtFimVigencia(j)) & "," & Month(vtDtFimVigencia(j)) & "," & DateAndTime.Day(vtDtFimVigencia(j)) & ")"
                 End If
                 wWhere = wWhere & " AND {FICHAFINANC_HEADER.fihCaracFolha} = " & vtCaracFolha(j) & ")"
             Else
                 wWhere = wWhere & " OR ({FICHAFINANC_HEADER.fihTipoFolhaSecund} = '" & vtCodFolha(j) & "'"
                 wWhere = wWhere & " AND {FICHAFINANC_HEADER.fihDataCompet} = " & vtCompetencia(j)
                 If vtTpFol(j) <> 2 Then
-                    wWhere = wWhere & " AND {FICHAFINANC_HEADER.fihDtInicVigencia} = Date(" & Year(vtDtInicVigencia(j)) & "," & Month(vtDtInicVigencia(j)) & "," & Day(vtDtInicVigencia(j)) & ")"
-                    wWhere = wWhere & " AND {FICHAFINANC_HEADER.fihDtFimVigencia} = Date(" & Year(vtDtFimVigencia(j)) & "," & Month(vtDtFimVigencia(j)) & "," & Day(vtDtFimVigencia(j)) & ")"
+                    wWhere = wWhere & " AND {FICHAFINANC_HEADER.fihDtInicVigencia} = Date(" & Year(vtDtInicVigencia(j)) & "," & Month(vtDtInicVigencia(j)) & "," & DateAndTime.Day(vtDtInicVigencia(j)) & ")"
+                    wWhere = wWhere & " AND {FICHAFINANC_HEADER.fihDtFimVigencia} = Date(" & Year(vtDtFimVigencia(j)) & "," & Month(vtDtFimVigencia(j)) & "," & DateAndTime.Day(vtDtFimVigencia(j)) & ")"
                 End If
                 wWhere = wWhere & " AND {FICHAFINANC_HEADER.fihCaracFolha} = " & vtCaracFolha(j) & ")"
             End If

@@ -145,12 +145,12 @@ Partial Class f76ResumosImpNew2
                 ' For example, 001.AB gives 001AB. A code with no "." gives q = 0, Left then
                 ' raises an error, and the handler reports it.
                 q = InStr(grCot.Text, ".")
-                vtCodFolha(i) = Left(grCot.Text, q - 1) & Right(grCot.Text, 2)
+                vtCodFolha(i) = VB.Left(grCot.Text, q - 1) & VB.Right(grCot.Text, 2)
                 grCot.Col = 3
                 q = InStr(grCot.Text, "/")
                 ' The competence is the text before "/" plus its last two characters. For example,
                 ' 03/2010 gives 0310.
-                vtCompetencia(i) = Left(grCot.Text, q - 1) & Right(grCot.Text, 2)
+                vtCompetencia(i) = VB.Left(grCot.Text, q - 1) & VB.Right(grCot.Text, 2)
                 grCot.Col = 4
                 vtDtInicVigencia(i) = grCot.Text
                 grCot.Col = 5
@@ -358,7 +358,7 @@ Partial Class f76ResumosImpNew2
                     FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihNroFilial} = " & cbFilial.ItemData(cbFilial.ListIndex)
                     ' Only the first NroPosLot characters of the selected lotação are matched as a
                     ' prefix. NroPosLot is set above only in this structure mode.
-                    FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihCodLotacao} startswith '" & Left(sLotac, NroPosLot) & "'"
+                    FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihCodLotacao} startswith '" & VB.Left(sLotac, NroPosLot) & "'"
                 End If
             ElseIf opCriQbr(1).Value Then
                 FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihNroFilial} = " & cbFilial.ItemData(cbFilial.ListIndex)
@@ -371,7 +371,7 @@ Partial Class f76ResumosImpNew2
                     FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihNroFilial} = " & cbFilial.ItemData(cbFilial.ListIndex)
                     ' The cost center is matched as a prefix of NroPosCc characters, the same way
                     ' as lotação.
-                    FiltroSel = FiltroSel & " AND {MAPA_CUSTO.mapCodCentroCusto} startswith '" & Left(txNomeCentroCusto.Text, NroPosCc) & "'"
+                    FiltroSel = FiltroSel & " AND {MAPA_CUSTO.mapCodCentroCusto} startswith '" & VB.Left(txNomeCentroCusto.Text, NroPosCc) & "'"
                 End If
             ElseIf opCriQbr(3).Value Then
                 FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihNroFilial} = " & cbFilial.ItemData(cbFilial.ListIndex)
@@ -389,16 +389,16 @@ Partial Class f76ResumosImpNew2
                 ' A sheet of type 2 is matched only on code, competence and characteristic. Every
                 ' other type must also match its start and end validity dates exactly.
                 If vtTpFol(l) <> 2 Then
-                    FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihDtInicVigencia} = Date(" & Year(vtDtInicVigencia(l)) & "," & Month(vtDtInicVigencia(l)) & "," & Day(vtDtInicVigencia(l)) & ")"
-                    FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihDtFimVigencia} = Date(" & Year(vtDtFimVigencia(l)) & "," & Month(vtDtFimVigencia(l)) & "," & Day(vtDtFimVigencia(l)) & ")"
+                    FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihDtInicVigencia} = Date(" & Year(vtDtInicVigencia(l)) & "," & Month(vtDtInicVigencia(l)) & "," & DateAndTime.Day(vtDtInicVigencia(l)) & ")"
+                    FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihDtFimVigencia} = Date(" & Year(vtDtFimVigencia(l)) & "," & Month(vtDtFimVigencia(l)) & "," & DateAndTime.Day(vtDtFimVigencia(l)) & ")"
                 End If
                 FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihCaracFolha} = " & vtCaracFolha(l) & ")"
             Else
                 FiltroSel = FiltroSel & " OR ({FICHAFINANC_HEADER.fihTipoFolhaSecund} = '" & vtCodFolha(l) & "'"
                 FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihDataCompet} = " & vtCompetencia(l)
                 If vtTpFol(l) <> 2 Then
-                    FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihDtInicVigencia} = Date(" & Year(vtDtInicVigencia(l)) & "," & Month(vtDtInicVigencia(l)) & "," & Day(vtDtInicVigencia(l)) & ")"
-                    FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihDtFimVigencia} = Date(" & Year(vtDtFimVigencia(l)) & "," & Month(vtDtFimVigencia(l)) & "," & Day(vtDtFimVigencia(l)) & ")"
+                    FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihDtInicVigencia} = Date(" & Year(vtDtInicVigencia(l)) & "," & Month(vtDtInicVigencia(l)) & "," & DateAndTime.Day(vtDtInicVigencia(l)) & ")"
+                    FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihDtFimVigencia} = Date(" & Year(vtDtFimVigencia(l)) & "," & Month(vtDtFimVigencia(l)) & "," & DateAndTime.Day(vtDtFimVigencia(l)) & ")"
                 End If
                 FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihCaracFolha} = " & vtCaracFolha(l) & ")"
             End If
@@ -412,7 +412,7 @@ Partial Class f76ResumosImpNew2
         'dataponta inicio e fim de apuração ATS
         If DtIniRef <> "" Then
             ' Crystal's "in Date to Date" includes both ends of the range.
-            FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihDataInicioATS} in Date(" & Year(DtIniRef) & "," & Month(DtIniRef) & "," & Day(DtIniRef) & ")" & " to  Date(" & Year(DtFimRef) & "," & Month(DtFimRef) & "," & Day(DtFimRef) & ")"
+            FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihDataInicioATS} in Date(" & Year(DtIniRef) & "," & Month(DtIniRef) & "," & DateAndTime.Day(DtIniRef) & ")" & " to  Date(" & Year(DtFimRef) & "," & Month(DtFimRef) & "," & DateAndTime.Day(DtFimRef) & ")"
         End If
 
         'add novo - tipo de pessoa
@@ -423,10 +423,10 @@ Partial Class f76ResumosImpNew2
         If lstTipoPessoa.SelCount > 0 Then
             For l = 0 To (lstTipoPessoa.ListCount - 1)
                 If lstTipoPessoa.Selected(l) = True Then
-                    stTipoPessoa = stTipoPessoa & "'" & Left(lstTipoPessoa.List(l), 2) & "', "
+                    stTipoPessoa = stTipoPessoa & "'" & VB.Left(lstTipoPessoa.List(l), 2) & "', "
                 End If
             Next
-            stTipoPessoa = Left(stTipoPessoa, VB6Methods.Len6(stTipoPessoa) - 2)
+            stTipoPessoa = VB.Left(stTipoPessoa, VB6Methods.Len6(stTipoPessoa) - 2)
             If lstTipoPessoa.SelCount <> lstTipoPessoa.ListCount Then
                 FiltroSel = FiltroSel & " AND "
                 FiltroSel = FiltroSel & "{FICHAFINANC_HEADER.fihTipoPessoa} IN [" & stTipoPessoa & "]"
@@ -441,8 +441,8 @@ Partial Class f76ResumosImpNew2
         If CR77Lib.oLib.CR_fIsDate(txDataPgto(0).FormattedText) And CR77Lib.oLib.CR_fIsDate(txDataPgto(1).FormattedText) Then
             ' Both payment dates are inclusive bounds. The filter is added only when both fields
             ' hold valid dates.
-            FiltroSel = FiltroSel & " AND ({FICHAFINANC_HEADER.fihDataPagto} >= Date(" & Year(txDataPgto(0).FormattedText) & "," & Month(txDataPgto(0).FormattedText) & "," & Day(txDataPgto(0).FormattedText) & ")"
-            FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihDataPagto} <= Date(" & Year(txDataPgto(1).FormattedText) & "," & Month(txDataPgto(1).FormattedText) & "," & Day(txDataPgto(1).FormattedText) & "))"
+            FiltroSel = FiltroSel & " AND ({FICHAFINANC_HEADER.fihDataPagto} >= Date(" & Year(txDataPgto(0).FormattedText) & "," & Month(txDataPgto(0).FormattedText) & "," & DateAndTime.Day(txDataPgto(0).FormattedText) & ")"
+            FiltroSel = FiltroSel & " AND {FICHAFINANC_HEADER.fihDataPagto} <= Date(" & Year(txDataPgto(1).FormattedText) & "," & Month(txDataPgto(1).FormattedText) & "," & DateAndTime.Day(txDataPgto(1).FormattedText) & "))"
         End If
 
         Report1.SelectionFormula = FiltroSel

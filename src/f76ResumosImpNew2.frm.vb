@@ -151,7 +151,7 @@ Partial Friend Class f76ResumosImpNew2
             txeDataFinal.Text = PC_dDtFimVig
         End If
 
-        If CR77Lib.oSegMgr.CR_Restricao = crEnumTipoRestricao.crTrNenhuma Then
+        If CR77Lib.oSegMgr.CR_Restricao = CRRegMgr80.crEnumTipoRestricao.crTrNenhuma Then
             optOpc(3).Enabled = True
         Else
             optOpc(3).Enabled = False
@@ -160,7 +160,7 @@ Partial Friend Class f76ResumosImpNew2
 
         ' At location-level restriction or above, grouping by GPS or cost centre and their lookups
         ' are disabled.
-        If CR77Lib.oModObj.CR_TipoRestricao >= crEnumTipoRestricao.crTrLotacao Then
+        If CR77Lib.oModObj.CR_TipoRestricao >= CRRegMgr80.crEnumTipoRestricao.crTrLotacao Then
             opTpRes(1).Enabled = False
             opCriQbr(1).Enabled = False
             opCriQbr(2).Enabled = False

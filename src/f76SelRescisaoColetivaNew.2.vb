@@ -221,11 +221,11 @@ Partial Class f76SelRescisaoColetivaNew
                         ' left, under 15.
                         ldAvIndAvos = VB6VariantMethods.DateAdd6("m", -1, lCompDtResc13)
                         lQtDias = CR77Lib.oLib.CR_fUltimoDiaMes(Month(CDate(ldAvIndAvos)), Year(CDate(ldAvIndAvos)))
-                        If Day(CDate(lDtIni)) > lQtDias Then
+                        If DateAndTime.Day(CDate(lDtIni)) > lQtDias Then
                             lDtIni = VB6Methods.Format6(lQtDias, "0#", 0, 0) & "/" & VB6Methods.Format6(Month(CDate(ldAvIndAvos)), "0#", 0, 0) & "/" & Year(CDate(ldAvIndAvos))
                             lDtIni = VB6Methods.Format6(lDtIni, "dd/mm/yyyy", 0, 0)
                         Else
-                            lDtIni = VB6Methods.Format6(Day(CDate(lDtIni)), "0#", 0, 0) & "/" & VB6Methods.Format6(Month(CDate(ldAvIndAvos)), "0#", 0, 0) & "/" & Year(CDate(ldAvIndAvos))
+                            lDtIni = VB6Methods.Format6(DateAndTime.Day(CDate(lDtIni)), "0#", 0, 0) & "/" & VB6Methods.Format6(Month(CDate(ldAvIndAvos)), "0#", 0, 0) & "/" & Year(CDate(ldAvIndAvos))
                             lDtIni = VB6Methods.Format6(lDtIni, "dd/mm/yyyy", 0, 0)
                         End If
                         lQtDias = VB6VariantMethods.DateDiff6("d", lDtIni, lCompDtResc13, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) + 1
@@ -335,7 +335,7 @@ Partial Class f76SelRescisaoColetivaNew
                 ' Within a single month only the inclusive days count, and 15 or more make one
                 ' avo.
                 If Month(CDate(lDtIni)) = Month(CDate(lCompDtResc13)) And Year(CDate(lDtIni)) = Year(CDate(lCompDtResc13)) Then
-                    lQtDias = Day(CDate(lCompDtResc13)) - Day(CDate(lDtIni)) + 1
+                    lQtDias = DateAndTime.Day(CDate(lCompDtResc13)) - DateAndTime.Day(CDate(lDtIni)) + 1
                     If lQtDias > 30 Then
                         lQtAvos = lQtAvos + 1
                         lQtDias = lQtDias - 30
@@ -347,9 +347,9 @@ Partial Class f76SelRescisaoColetivaNew
                     If lQtDias >= 15 Then lQtAvos = lQtAvos + 1
                 Else
                     lQtDias = CR77Lib.oLib.CR_fUltimoDiaMes(Month(CDate(lDtIni)), Year(CDate(lDtIni)))
-                    liDia = lQtDias - Day(CDate(lDtIni)) + 1
+                    liDia = lQtDias - DateAndTime.Day(CDate(lDtIni)) + 1
                     If liDia >= 15 Then lQtAvos = lQtAvos + 1
-                    liDia = Day(CDate(lCompDtResc13))
+                    liDia = DateAndTime.Day(CDate(lCompDtResc13))
                     If liDia > 30 Then
                         lQtAvos = lQtAvos + 1
                         liDia = liDia - 30
@@ -425,11 +425,11 @@ Partial Class f76SelRescisaoColetivaNew
                 lQtAvos = VB6VariantMethods.DateDiff6("m", DT.dtAdmis, lCompDtResc13, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
                 If lQtAvos < 0 Then lQtAvos = 0
                 'Verificação de faltas superior a 15 no ano de admissão
-                liDia = Day(CDate(DT.dtAdmis))
+                liDia = DateAndTime.Day(CDate(DT.dtAdmis))
                 ' An admission day past the end of the termination month is clamped. Admission on
                 ' day 31 and termination on day 30 of a 30-day month leave 0 days.
                 If liDia > CR77Lib.oLib.CR_fUltimoDiaMes(Month(CDate(txDtResc.FormattedText)), Year(CDate(txDtResc.FormattedText))) Then liDia = CR77Lib.oLib.CR_fUltimoDiaMes(Month(CDate(txDtResc.FormattedText)), Year(CDate(txDtResc.FormattedText)))
-                lQtDias = Day(CDate(txDtResc.FormattedText)) - liDia
+                lQtDias = DateAndTime.Day(CDate(txDtResc.FormattedText)) - liDia
                 If lQtDias >= 15 Then lQtAvos = lQtAvos + 1
                 iTServico = lQtAvos
                 '------------------------------------------------------------------

@@ -298,10 +298,10 @@ Partial Friend Class f76SelRescisaoEditaNew
 					lnDias = CR77Lib.oLib.CR_fUltimoDiaMes(CShort(Month(CDate(sData))), CShort(Year(CDate(sData))))
 					' Caps the start day at the last day of that month, so a start on day 31 still
 					' forms a valid date in a 30-day month.
-					If Day(CDate(sInIUltAqs)) > lnDias Then
+					If DateAndTime.Day(CDate(sInIUltAqs)) > lnDias Then
 						sInIUltAqs = VB6Methods.Format6(VB6Methods.Format6(lnDias, "0#") & "/" & VB6Methods.Format6(Month(CDate(sData)), "0#") & "/" & CStr(Year(CDate(sData))), "dd/mm/yyyy")
 					Else
-						sInIUltAqs = VB6Methods.Format6(VB6Methods.Format6(Day(CDate(sInIUltAqs)), "0#") & "/" & VB6Methods.Format6(Month(CDate(sData)), "0#") & "/" & CStr(Year(CDate(sData))), "dd/mm/yyyy")
+						sInIUltAqs = VB6Methods.Format6(VB6Methods.Format6(DateAndTime.Day(CDate(sInIUltAqs)), "0#") & "/" & VB6Methods.Format6(Month(CDate(sData)), "0#") & "/" & CStr(Year(CDate(sData))), "dd/mm/yyyy")
 					End If
 					lnDias = VB6VariantMethods.DateDiff6("d", sInIUltAqs, sFimUltAqs) + 1
 				Case Else
@@ -524,7 +524,7 @@ NAORECALCULARFALTASEFERIAS:
 		
 		' Within one month, 15 or more days count as one month.
 		If Month(CDate(sInIUltAqs)) = Month(CDate(sFimUltAqs)) And Year(CDate(sInIUltAqs)) = Year(CDate(sFimUltAqs)) Then
-			lnDias = Day(CDate(sFimUltAqs)) - Day(CDate(sInIUltAqs)) + 1
+			lnDias = DateAndTime.Day(CDate(sFimUltAqs)) - DateAndTime.Day(CDate(sInIUltAqs)) + 1
 			If lnDias > 30 Then
 				nMeses = nMeses + 1
 				lnDias = lnDias - 30
@@ -541,11 +541,11 @@ NAORECALCULARFALTASEFERIAS:
 			' month counts if its day is 15 or more. Example: 10 Jan to 20 Jun gives 4 inner
 			' months plus 22 days and 20 days, so 6.
 			lnDias = CR77Lib.oLib.CR_fUltimoDiaMes(CShort(Month(CDate(sInIUltAqs))), CShort(Year(CDate(sInIUltAqs))))
-			lDiaMes = lnDias - Day(CDate(sInIUltAqs)) + 1
+			lDiaMes = lnDias - DateAndTime.Day(CDate(sInIUltAqs)) + 1
 			If lDiaMes >= 15 Then
 				nMeses = nMeses + 1
 			End If
-			lDiaMes = Day(CDate(sFimUltAqs))
+			lDiaMes = DateAndTime.Day(CDate(sFimUltAqs))
 			If lDiaMes > 30 Then
 				nMeses = nMeses + 1
 				lDiaMes = lDiaMes - 30
@@ -615,13 +615,13 @@ NAORECALCULARFALTASEFERIAS:
 		If nMeses < 0 Then
 			nMeses = 0
 		End If
-		lDiaMes = Day(CDate(DT.dtAdmis))
+		lDiaMes = DateAndTime.Day(CDate(DT.dtAdmis))
 		' Caps the admission day at the length of the termination month. Example: admission on day
 		' 31 and termination on 30 Apr gives 0 leftover days, so no extra month.
 		If lDiaMes > CR77Lib.oLib.CR_fUltimoDiaMes(CShort(Month(CDate(txDtResc.FormattedText))), CShort(Year(CDate(txDtResc.FormattedText)))) Then
 			lDiaMes = CR77Lib.oLib.CR_fUltimoDiaMes(CShort(Month(CDate(txDtResc.FormattedText))), CShort(Year(CDate(txDtResc.FormattedText))))
 		End If
-		lnDias = Day(CDate(txDtResc.FormattedText)) - lDiaMes
+		lnDias = DateAndTime.Day(CDate(txDtResc.FormattedText)) - lDiaMes
 		If lnDias >= 15 Then
 			nMeses = nMeses + 1
 		End If
@@ -748,10 +748,10 @@ USANDOSUBIUMENTO:
 				Case Is >= 0
 					sData = VB6VariantMethods.DateAdd6("m", -1, sFimUltAqs)
 					lnDias = CR77Lib.oLib.CR_fUltimoDiaMes(CShort(Month(CDate(sData))), CShort(Year(CDate(sData))))
-					If Day(CDate(sInIUltAqs)) > lnDias Then
+					If DateAndTime.Day(CDate(sInIUltAqs)) > lnDias Then
 						sInIUltAqs = VB6Methods.Format6(VB6Methods.Format6(lnDias, "0#") & "/" & VB6Methods.Format6(Month(CDate(sData)), "0#") & "/" & CStr(Year(CDate(sData))), "dd/mm/yyyy")
 					Else
-						sInIUltAqs = VB6Methods.Format6(VB6Methods.Format6(Day(CDate(sInIUltAqs)), "0#") & "/" & VB6Methods.Format6(Month(CDate(sData)), "0#") & "/" & CStr(Year(CDate(sData))), "dd/mm/yyyy")
+						sInIUltAqs = VB6Methods.Format6(VB6Methods.Format6(DateAndTime.Day(CDate(sInIUltAqs)), "0#") & "/" & VB6Methods.Format6(Month(CDate(sData)), "0#") & "/" & CStr(Year(CDate(sData))), "dd/mm/yyyy")
 					End If
 					lnDias = VB6VariantMethods.DateDiff6("d", sInIUltAqs, sFimUltAqs) + 1
 				Case Else

@@ -118,7 +118,7 @@ Partial Friend Class f76SelRescisaoEditaNewDP
                 Else
                     iAvos = VB6VariantMethods.DateDiff6("m", VB6Methods.CDate6(dIniX), dResc)
                     ' This compares against today's day of the month, not the termination day.
-                    If Day(VB6Methods.CDate6(dIniX)) > Day(Today) Then
+                    If DateAndTime.Day(VB6Methods.CDate6(dIniX)) > DateAndTime.Day(Today) Then
                         iAvos = iAvos - 1
                     End If
                     ' Negative values are cut to zero here, before the absence months are

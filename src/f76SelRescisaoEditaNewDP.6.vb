@@ -337,10 +337,10 @@ lb_continua_1:
 
                 ' This clamps the start day to the length of the target month, e.g. a start on the
                 ' 31st becomes the 30th in April.
-                If Day(CDate(sdtIniPerAqs)) > DiffDia Then
+                If DateAndTime.Day(CDate(sdtIniPerAqs)) > DiffDia Then
                     sdtIniPerAqs = VB6Methods.Format6(VB6Methods.Format6(DiffDia, "0#", 0, 0) & "/" & VB6Methods.Format6(Month(CDate(MovAtual_K)), "0#", 0, 0) & "/" & Year(CDate(MovAtual_K)), "dd/mm/yyyy", 0, 0)
                 Else
-                    sdtIniPerAqs = VB6Methods.Format6(VB6Methods.Format6(Day(CDate(sdtIniPerAqs)), "0#", 0, 0) & "/" & VB6Methods.Format6(Month(CDate(MovAtual_K)), "0#", 0, 0) & "/" & Year(CDate(MovAtual_K)), "dd/mm/yyyy", 0, 0)
+                    sdtIniPerAqs = VB6Methods.Format6(VB6Methods.Format6(DateAndTime.Day(CDate(sdtIniPerAqs)), "0#", 0, 0) & "/" & VB6Methods.Format6(Month(CDate(MovAtual_K)), "0#", 0, 0) & "/" & Year(CDate(MovAtual_K)), "dd/mm/yyyy", 0, 0)
                 End If
 
                 DiffDia = VB6VariantMethods.DateDiff6("d", sdtIniPerAqs, dtComp, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) + 1
@@ -609,7 +609,7 @@ lb_retorno_zentatra:
         ' Start and end in the same month: only the day span counts, and 15 or more days is one
         ' share.
         If Month(CDate(sdtIniPerAqs)) = Month(dtComp) And Year(CDate(sdtIniPerAqs)) = Year(dtComp) Then
-            DiffDia = Day(CDate(dtComp)) - Day(CDate(sdtIniPerAqs)) + 1
+            DiffDia = DateAndTime.Day(CDate(dtComp)) - DateAndTime.Day(CDate(sdtIniPerAqs)) + 1
             If DiffDia > 30 Then
                 DiffMes = DiffMes + 1
                 DiffDia = DiffDia - 30
@@ -628,9 +628,9 @@ lb_retorno_zentatra:
             ' start day. The last month counts if its day is 15 or more. Example: a start on the
             ' 20th of a 31-day month gives 12 days, not counted.
             DiffDia = CR77Lib.oLib.CR_fUltimoDiaMes(Month(CDate(sdtIniPerAqs)), Year(CDate(sdtIniPerAqs)))
-            LoopMov = DiffDia - Day(CDate(sdtIniPerAqs)) + 1
+            LoopMov = DiffDia - DateAndTime.Day(CDate(sdtIniPerAqs)) + 1
             If LoopMov >= 15 Then DiffMes = DiffMes + 1
-            LoopMov = Day(CDate(dtComp))
+            LoopMov = DateAndTime.Day(CDate(dtComp))
             If LoopMov > 30 Then
                 DiffMes = DiffMes + 1
                 LoopMov = LoopMov - 30
@@ -714,11 +714,11 @@ lb_retorno_zentatra:
         'PARA EVITAR CONTAR UM MÊS A MAIS NO TEMPO DE SERVIÇO (EM CUMPRIMENTO DO AVISO)
         '-------------------------------------------------------------------------------
 
-        LoopMov = Day(CDate(DT.dtAdmis))
+        LoopMov = DateAndTime.Day(CDate(DT.dtAdmis))
         If LoopMov > CR77Lib.oLib.CR_fUltimoDiaMes(Month(CDate(Me.txDtResc.FormattedText)), Year(CDate(Me.txDtResc.FormattedText))) Then
             LoopMov = CR77Lib.oLib.CR_fUltimoDiaMes(Month(CDate(Me.txDtResc.FormattedText)), Year(CDate(Me.txDtResc.FormattedText)))
         End If
-        DiffDia = Day(CDate(Me.txDtResc.FormattedText)) - LoopMov
+        DiffDia = DateAndTime.Day(CDate(Me.txDtResc.FormattedText)) - LoopMov
         If DiffDia >= 15 Then DiffMes = DiffMes + 1
         '-----------------------------------------------
 
@@ -853,10 +853,10 @@ rotina_Zentatra:
 
                     DiffDia = CR77Lib.oLib.CR_fUltimoDiaMes(Month(CDate(MovAtual_K)), Year(CDate(MovAtual_K)))
 
-                    If Day(CDate(sdtIniPerAqs)) > DiffDia Then
+                    If DateAndTime.Day(CDate(sdtIniPerAqs)) > DiffDia Then
                         sdtIniPerAqs = VB6Methods.Format6(VB6Methods.Format6(DiffDia, "0#", 0, 0) & "/" & VB6Methods.Format6(Month(CDate(MovAtual_K)), "0#", 0, 0) & "/" & Year(CDate(MovAtual_K)), "dd/mm/yyyy", 0, 0)
                     Else
-                        sdtIniPerAqs = VB6Methods.Format6(VB6Methods.Format6(Day(CDate(sdtIniPerAqs)), "0#", 0, 0) & "/" & VB6Methods.Format6(Month(CDate(MovAtual_K)), "0#", 0, 0) & "/" & Year(CDate(MovAtual_K)), "dd/mm/yyyy", 0, 0)
+                        sdtIniPerAqs = VB6Methods.Format6(VB6Methods.Format6(DateAndTime.Day(CDate(sdtIniPerAqs)), "0#", 0, 0) & "/" & VB6Methods.Format6(Month(CDate(MovAtual_K)), "0#", 0, 0) & "/" & Year(CDate(MovAtual_K)), "dd/mm/yyyy", 0, 0)
                     End If
 
                     DiffDia = VB6VariantMethods.DateDiff6("d", sdtIniPerAqs, dtComp, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) + 1

@@ -231,10 +231,10 @@ No_Erro_DefFisico:
             Case Is >= 0
                 ldAuxIni = DateAdd6("m", -1, ldFimAus)
                 llNroDiasMeses = CR77Lib.oLib.CR_fUltimoDiaMes(Month(ldAuxIni), Year(ldAuxIni))
-                If Day(ldIniAus) > llNroDiasMeses Then
+                If DateAndTime.Day(ldIniAus) > llNroDiasMeses Then
                     ldIniAus = Format6(Format6(llNroDiasMeses, "0#") & "/" & Format6(Month(ldAuxIni), "0#") & "/" & CStr(Year(ldAuxIni)), "dd/mm/yyyy")
                 Else
-                    ldIniAus = Format6(Format6(Day(ldIniAus), "0#") & "/" & Format6(Month(ldAuxIni), "0#") & "/" & CStr(Year(ldAuxIni)), "dd/mm/yyyy")
+                    ldIniAus = Format6(Format6(DateAndTime.Day(ldIniAus), "0#") & "/" & Format6(Month(ldAuxIni), "0#") & "/" & CStr(Year(ldAuxIni)), "dd/mm/yyyy")
                 End If
                 llNroDiasMeses = DateDiff6("d", ldIniAus, ldFimAus) + 1
             Case Else
@@ -369,7 +369,7 @@ No_Erro_DefFisico:
         ' Within a single month, days are counted in 30-day blocks, and a leftover of 15 or more
         ' days is one avo.
         If Month(ldIniAus) = Month(ldFimAus) And Year(ldIniAus) = Year(ldFimAus) Then
-            llNroDiasMeses = Day(ldFimAus) - Day(ldIniAus) + 1
+            llNroDiasMeses = DateAndTime.Day(ldFimAus) - DateAndTime.Day(ldIniAus) + 1
             If llNroDiasMeses > 30 Then
                 llAvos = llAvos + 1
                 llNroDiasMeses = llNroDiasMeses - 30
@@ -383,11 +383,11 @@ No_Erro_DefFisico:
             End If
         Else
             llNroDiasMeses = CR77Lib.oLib.CR_fUltimoDiaMes(Month(ldIniAus), Year(ldIniAus))
-            llAuxDias = llNroDiasMeses - Day(ldIniAus) + 1
+            llAuxDias = llNroDiasMeses - DateAndTime.Day(ldIniAus) + 1
             If llAuxDias >= 15 Then
                 llAvos = llAvos + 1
             End If
-            llAuxDias = Day(ldFimAus)
+            llAuxDias = DateAndTime.Day(ldFimAus)
             If llAuxDias > 30 Then
                 llAvos = llAvos + 1
                 llAuxDias = llAuxDias - 30
@@ -427,7 +427,7 @@ No_Erro_DefFisico:
                     ' notice, one avo is offered. Otherwise the user is offered zero avos. A No
                     ' answer keeps the computed count.
                     If llMsg = 12 Then
-                        If Month(ldFimAus) = 1 And Day(ldFimAus) >= 15 And chkAvisoPrevio.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked Then
+                        If Month(ldFimAus) = 1 And DateAndTime.Day(ldFimAus) >= 15 And chkAvisoPrevio.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked Then
                             lsMens = lsMens & " Em função do aviso prévio será gerado 1(um) avo de 13. Salário! Confirma?"
                             If MsgBox6(lsMens, vbQuestion Or vbYesNo, "Aviso") = vbYes Then
                                 llAvos = 1
@@ -462,14 +462,14 @@ No_Erro_DefFisico:
         llAvos = DateDiff6("m", DT.dtAdmis, ldFimAus)
         If llAvos < 0 Then llAvos = 0
 
-        llAuxDias = Day(DT.dtAdmis)
+        llAuxDias = DateAndTime.Day(DT.dtAdmis)
         ' The admission day is clamped to the length of the termination month. For example,
         ' admission on the 31st against a termination on 28 February uses 28. A difference of 15
         ' or more days adds a month of service.
         If llAuxDias > CR77Lib.oLib.CR_fUltimoDiaMes(Month(txDtResc.FormattedText), Year(txDtResc.FormattedText)) Then
             llAuxDias = CR77Lib.oLib.CR_fUltimoDiaMes(Month(txDtResc.FormattedText), Year(txDtResc.FormattedText))
         End If
-        llNroDiasMeses = Day(txDtResc.FormattedText) - llAuxDias
+        llNroDiasMeses = DateAndTime.Day(txDtResc.FormattedText) - llAuxDias
         If llNroDiasMeses >= 15 Then
             llAvos = llAvos + 1
         End If

@@ -575,7 +575,7 @@ Erro_Pesquisa:
 		TT = TT & " and {FICHAFINANC_HEADER.fihTipoFolhaSecund} = '" & CR77Lib.PC_sTpFolha & "'"
 		' The date is passed as Date(year, month, day) built from its parts, so the formula does
 		' not depend on how the date text is formatted.
-		TT = TT & " and {FICHAFINANC_HEADER.fihDtInicVigencia} >= Date(" & Year(CDate(CR77Lib.PC_dDtIniVig)) & "," & Month(CDate(CR77Lib.PC_dDtIniVig)) & "," & Day(CDate(CR77Lib.PC_dDtIniVig)) & ")"
+		TT = TT & " and {FICHAFINANC_HEADER.fihDtInicVigencia} >= Date(" & Year(CDate(CR77Lib.PC_dDtIniVig)) & "," & Month(CDate(CR77Lib.PC_dDtIniVig)) & "," & DateAndTime.Day(CDate(CR77Lib.PC_dDtIniVig)) & ")"
 		TT = TT & " and {FICHAFINANC_HEADER.fihCaracFolha} = " & CR77Lib.PC_iFolhaComplem
 		' Ties the report to the rows staged for this workstation by the Exclui/Salva calls above.
 		TT = TT & " and {TERMO_RESC_HEADER.trhNroEstacao} = " & CR77LibLogin.HSIS.NroEstacao

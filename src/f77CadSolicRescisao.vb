@@ -609,7 +609,7 @@ Partial Friend Class f77CadSolicRescisao
                         ' The text is split into four 250-character pieces, and sCarregaObjeto
                         ' joins them back. A 600-character text gives 250, 250, 100 and an empty
                         ' fourth piece. Text beyond 1000 characters is dropped.
-                        .Justificativa1 = Left(txJustificativa1.Text, 250)
+                        .Justificativa1 = Strings.Left(txJustificativa1.Text, 250)
                         .Justificativa2 = Mid(txJustificativa1.Text, 251, 250)
                         .Justificativa3 = Mid(txJustificativa1.Text, 501, 250)
                         .Justificativa4 = Mid(txJustificativa1.Text, 751, 250)
@@ -625,7 +625,7 @@ Partial Friend Class f77CadSolicRescisao
                         End If
 
                         .CodSolicitante = lCodPessoaRequisitante
-                        .ObservacaoSolic1 = Left(txObservacaoSolic1.Text, 250)
+                        .ObservacaoSolic1 = Strings.Left(txObservacaoSolic1.Text, 250)
                         .ObservacaoSolic2 = Mid(txObservacaoSolic1.Text, 251, 250)
                         .ObservacaoSolic3 = Mid(txObservacaoSolic1.Text, 501, 250)
                         .ObservacaoSolic4 = Mid(txObservacaoSolic1.Text, 751, 250)
@@ -637,7 +637,7 @@ Partial Friend Class f77CadSolicRescisao
                             .DataAprovacao = ""
                         End If
 
-                        .ObservacaoAprov1 = Left(txObservacaoAprov1.Text, 250)
+                        .ObservacaoAprov1 = Strings.Left(txObservacaoAprov1.Text, 250)
                         .ObservacaoAprov2 = Mid(txObservacaoAprov1.Text, 251, 250)
                         .ObservacaoAprov3 = Mid(txObservacaoAprov1.Text, 501, 250)
                         .ObservacaoAprov4 = Mid(txObservacaoAprov1.Text, 751, 250)
@@ -842,7 +842,7 @@ Trata_Erro:
                 .DataFim = mskDataFim_000.FormattedText
             End If
 
-            .Carrega(HSIS.CodEmpresa)
+            .Carrega(HSIS.CodEmpresa, 0)
             ' The loop variable is the form field oSolic, so after loading it refers to the last
             ' listed request. SELECT later raises it with only NroSolicitacao changed.
             For Each oSolic In .SolicRescisoes

@@ -86,7 +86,7 @@ Friend Class f77CalendHeader
 
         CRTBAR1.CR_SetBarra("1222201")
 
-        Dim PrivilegiosIndicadores As F_REM.clsPriv_Indicadores = F_REM.F_Priv
+        Dim PrivilegiosIndicadores As TD_Privilegio = F_REM.F_Priv
 
         lsUsrPrivInd = PrivilegiosIndicadores.CalendarioPagamento
 

@@ -436,7 +436,7 @@ Partial Friend Class f77ConsigaLinxExportaColaborador
 
             ' Progress captures the UI synchronization context when it is created, so
             ' ReportProgress runs on the UI thread and can touch ProgressBar.
-            Dim Progresso = New Microsoft.Progress(Of Integer)
+            Dim Progresso = New Progress(Of Integer)
             AddHandler Progresso.ProgressChanged, AddressOf ReportProgress
 
             Using Servico As ServicosConsigaLinx = New ServicosConsigaLinx(HSIS.BDConexao, HSIS.BDClasse, ApiToken, EOrigemServico.Enviar)

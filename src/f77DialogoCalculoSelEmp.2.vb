@@ -380,9 +380,9 @@ Partial Class f77DialogoCalculoSelEmp
 			liCadNorRed = -1
 		Else
 			' Changing the person type empties the registration list.
-			If lsTpPessoa <> Left(Texto, iPos - 1) Then lstMatriculas.Items.Clear()
+			If lsTpPessoa <> VB.Left(Texto, iPos - 1) Then lstMatriculas.Items.Clear()
 			
-			lsTpPessoa = Left(Texto, iPos - 1)
+			lsTpPessoa = VB.Left(Texto, iPos - 1)
 			iPos = oFAD.CR_fGetAgrupMatricula(lsTpPessoa, lsCdAgrMatr)
 			
 			lfPesMat = -1

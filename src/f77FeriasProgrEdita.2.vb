@@ -448,7 +448,7 @@ Partial Friend Class f77FeriasProgrEdita
                     If Month(Today) > Month(dtutLP) Then
                         lbLPOK = False
                     ElseIf Month(Today) = Month(dtutLP) Then
-                        If Day(Today) >= Day(dtutLP) Then
+                        If DateAndTime.Day(Today) >= DateAndTime.Day(dtutLP) Then
                             lbLPOK = False
                         End If
                     End If

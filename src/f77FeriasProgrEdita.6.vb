@@ -115,7 +115,7 @@ Partial Friend Class f77FeriasProgrEdita
                     ' the month has not reached the start day. Example: start 20/01 and today
                     ' 10/04 gives 3, then 2.
                     liMeses = DateDiff6("m", CDate6(lsIniPerAqs), Today, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-                    If Day(CDate6(lsIniPerAqs)) > Day(Today) Then liMeses = liMeses - 1
+                    If DateAndTime.Day(CDate6(lsIniPerAqs)) > DateAndTime.Day(Today) Then liMeses = liMeses - 1
                     If liMeses < 0 Then liMeses = 0
                     If liDiasAfastadosAnoBiss > 0 Then
                         liMeses = liMeses - liDiasAfastadosAnoBiss
@@ -235,7 +235,7 @@ Partial Friend Class f77FeriasProgrEdita
             'verifica qtd de meses de direito por período aquisitivo
             If DateDiff6("yyyy", CDate6(lsFimPerAqs), lsUltimoDia, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) <= 0 Then
                 liMeses = DateDiff6("m", CDate6(lsIniPerAqs), lsUltimoDia, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-                If Day(CDate6(lsIniPerAqs)) > Day(CDate(lsUltimoDia)) Then liMeses = liMeses - 1
+                If DateAndTime.Day(CDate6(lsIniPerAqs)) > DateAndTime.Day(CDate(lsUltimoDia)) Then liMeses = liMeses - 1
                 ' Absence months are subtracted before the 0 to 12 clamp in this pass, so the
                 ' result stays within that range.
                 If liDiasAfastadosAnoBiss > 0 Then liMeses = liMeses - liDiasAfastadosAnoBiss
@@ -330,7 +330,7 @@ Partial Friend Class f77FeriasProgrEdita
                     'verifica qtd de meses de direito por período aquisitivo
                     If DateDiff6("yyyy", CDate6(lsFimPerAqs), lsUltimoDia, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) <= 0 Then
                         liMeses = DateDiff6("m", CDate6(lsIniPerAqs), lsUltimoDia, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-                        If Day(CDate6(lsIniPerAqs)) > Day(CDate(lsUltimoDia)) Then liMeses = liMeses - 1
+                        If DateAndTime.Day(CDate6(lsIniPerAqs)) > DateAndTime.Day(CDate(lsUltimoDia)) Then liMeses = liMeses - 1
                         If liMeses < 0 Then liMeses = 0
                         If liMeses > 12 Then liMeses = 12
                         If liDiasAfastadosAnoBiss > 0 Then

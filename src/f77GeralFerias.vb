@@ -118,21 +118,21 @@ Partial Friend Class f77GeralFerias
         sSqlRel = sSqlRel & "{MEMORIA_CALCULO.memTipoFolhaSecund} = '" & PC_sTpFolha & "' and  "
         ' The date is rebuilt from year, month and day so the formula does not depend on the
         ' regional date format.
-        sSqlRel = sSqlRel & "{MEMORIA_CALCULO.memDtInicVigencia} >= Date(" & Year(PC_dDtIniVig) & "," & Month(PC_dDtIniVig) & "," & Day(PC_dDtIniVig) & ") and "
+        sSqlRel = sSqlRel & "{MEMORIA_CALCULO.memDtInicVigencia} >= Date(" & Year(PC_dDtIniVig) & "," & Month(PC_dDtIniVig) & "," & DateAndTime.Day(PC_dDtIniVig) & ") and "
         sSqlRel = sSqlRel & "{MEMORIA_CALCULO.memCaracFolha} = " & PC_iFolhaComplem
 
         ' Type 2 filters by the start-of-validity range. Type 3 filters by termination date.
         If PC_iTipoFlCalc = 2 Then
 
-            sSqlRel = sSqlRel & " AND {MEMORIA_CALCULO.memDtInicVigencia} in Date(" & Year(vIniVig) & "," & Month(vIniVig) & "," & Day(vIniVig) & ") to  Date(" & Year(vFimVig) & "," & Month(vFimVig) & "," & Day(vFimVig) & ")"
+            sSqlRel = sSqlRel & " AND {MEMORIA_CALCULO.memDtInicVigencia} in Date(" & Year(vIniVig) & "," & Month(vIniVig) & "," & DateAndTime.Day(vIniVig) & ") to  Date(" & Year(vFimVig) & "," & Month(vFimVig) & "," & DateAndTime.Day(vFimVig) & ")"
         ElseIf PC_iTipoFlCalc = 3 Then
-            sSqlRel = sSqlRel & " AND {SELECAO_RESCISAO.rscDataRescisao} in Date(" & Year(vIniVig) & "," & Month(vIniVig) & "," & Day(vIniVig) & ") to  Date(" & Year(vFimVig) & "," & Month(vFimVig) & "," & Day(vFimVig) & ")"
+            sSqlRel = sSqlRel & " AND {SELECAO_RESCISAO.rscDataRescisao} in Date(" & Year(vIniVig) & "," & Month(vIniVig) & "," & DateAndTime.Day(vIniVig) & ") to  Date(" & Year(vFimVig) & "," & Month(vFimVig) & "," & DateAndTime.Day(vFimVig) & ")"
         End If
 
         ' Type 2 is not capped by the payroll end-of-validity date, because its range filter
         ' already bounds it.
         If PC_iTipoFlCalc <> 2 Then
-            sSqlRel = sSqlRel & " and  {MEMORIA_CALCULO.memDtFimVigencia} <= Date(" & Year(PC_dDtFimVig) & "," & Month(PC_dDtFimVig) & "," & Day(PC_dDtFimVig) & ")"
+            sSqlRel = sSqlRel & " and  {MEMORIA_CALCULO.memDtFimVigencia} <= Date(" & Year(PC_dDtFimVig) & "," & Month(PC_dDtFimVig) & "," & DateAndTime.Day(PC_dDtFimVig) & ")"
         End If
 
         ' The access restriction is appended last. This report checks it against the employee
@@ -452,9 +452,9 @@ Trata_Erro:
         sSqlEmpr = sSqlEmpr & " AND {FICHAFINANC_HEADER.fihTipoFolhaSecund} = '" & PC_sTpFolha & "'  "
         ' Complement type 4 must match the start date exactly. Other types accept any later start.
         If PC_iFolhaComplem = 4 Then
-            sSqlEmpr = sSqlEmpr & " AND {FICHAFINANC_HEADER.fihDtInicVigencia} = Date(" & Year(PC_dDtIniVig) & "," & Month(PC_dDtIniVig) & "," & Day(PC_dDtIniVig) & ") "
+            sSqlEmpr = sSqlEmpr & " AND {FICHAFINANC_HEADER.fihDtInicVigencia} = Date(" & Year(PC_dDtIniVig) & "," & Month(PC_dDtIniVig) & "," & DateAndTime.Day(PC_dDtIniVig) & ") "
         Else
-            sSqlEmpr = sSqlEmpr & " AND {FICHAFINANC_HEADER.fihDtInicVigencia} >= Date(" & Year(PC_dDtIniVig) & "," & Month(PC_dDtIniVig) & "," & Day(PC_dDtIniVig) & ") "
+            sSqlEmpr = sSqlEmpr & " AND {FICHAFINANC_HEADER.fihDtInicVigencia} >= Date(" & Year(PC_dDtIniVig) & "," & Month(PC_dDtIniVig) & "," & DateAndTime.Day(PC_dDtIniVig) & ") "
         End If
 
 
@@ -463,7 +463,7 @@ Trata_Erro:
         sSqlEmpr = sSqlEmpr & " AND {LOTACAO.lotCodEmpresa} in ['" & P_EmpLotac & "', '']"
         ' The receipt is always limited to vacations whose use starts inside the typed date range,
         ' whatever the payroll type.
-        sSqlEmpr = sSqlEmpr & " AND {HIST_FERIAS_GOZO.hfgInicUsoFruicao} in Date(" & Year(vIniVig) & "," & Month(vIniVig) & "," & Day(vIniVig) & ") to  Date(" & Year(vFimVig) & "," & Month(vFimVig) & "," & Day(vFimVig) & ")"
+        sSqlEmpr = sSqlEmpr & " AND {HIST_FERIAS_GOZO.hfgInicUsoFruicao} in Date(" & Year(vIniVig) & "," & Month(vIniVig) & "," & DateAndTime.Day(vIniVig) & ") to  Date(" & Year(vFimVig) & "," & Month(vFimVig) & "," & DateAndTime.Day(vFimVig) & ")"
         If optOpc(1).Value Then
             sSqlEmpr = sSqlEmpr & " AND {FICHAFINANC_HEADER.fihNroFilial} = " & CStr(iNroFilial)
         ElseIf optOpc(2).Value Then
@@ -476,7 +476,7 @@ Trata_Erro:
 
         'Só testa se é revisão
         If PC_iTipoFlCalc <> 2 Then
-            sSqlEmpr = sSqlEmpr & " and  {FICHAFINANC_HEADER.fihDtFimVigencia} <= Date(" & Year(PC_dDtFimVig) & "," & Month(PC_dDtFimVig) & "," & Day(PC_dDtFimVig) & ")"
+            sSqlEmpr = sSqlEmpr & " and  {FICHAFINANC_HEADER.fihDtFimVigencia} <= Date(" & Year(PC_dDtFimVig) & "," & Month(PC_dDtFimVig) & "," & DateAndTime.Day(PC_dDtFimVig) & ")"
         End If
         If chkGpsEsp.Value = 1 And Trim(txCodGRPS.Text) <> "" Then
             ' The GRPS code is inserted unquoted and compared as a number. The field's initial

@@ -300,14 +300,14 @@ Partial Friend Class f77GeralRescisao
 			' Dates print as day, month and two-digit year, so 7 March 2015 prints as "07 03 15".
 			' Sex 0 prints 2, and any other value prints 1. Weekly hours are truncated, so 44.5
 			' prints 44.
-			If fImpLinha(Space(9) & fEspaceja(Strings.Right("00" & Day(RSDocto.Fields("pfuDtInicioContrato").Value), 2)) & _
+			If fImpLinha(Space(9) & fEspaceja(Strings.Right("00" & DateAndTime.Day(RSDocto.Fields("pfuDtInicioContrato").Value), 2)) & _
 			  Space(1) & fEspaceja(Strings.Right("00" & Month(RSDocto.Fields("pfuDtInicioContrato").Value), 2)) & _
 			  Space(1) & fEspaceja(Strings.Right(Year(RSDocto.Fields("pfuDtInicioContrato").Value), 2)) & _
-			  Space(6) & fEspaceja(Strings.Right("00" & Day(RSDocto.Fields("pffDtRescisao").Value), 2)) & _
+			  Space(6) & fEspaceja(Strings.Right("00" & DateAndTime.Day(RSDocto.Fields("pffDtRescisao").Value), 2)) & _
 			  Space(1) & fEspaceja(Strings.Right("00" & Month(RSDocto.Fields("pffDtRescisao").Value), 2)) & _
 			  Space(1) & fEspaceja(Strings.Right(Year(RSDocto.Fields("pffDtRescisao").Value), 2)) & _
 			  Space(14) & If(RSDocto.Fields("pfiSexo").Value = 0, 2, 1) & _
-			  Space(9) & sGrInstr & Space(6) & fEspaceja(Strings.Right("00" & Day(RSDocto.Fields("pfiDataNascim").Value), 2)) & _
+			  Space(9) & sGrInstr & Space(6) & fEspaceja(Strings.Right("00" & DateAndTime.Day(RSDocto.Fields("pfiDataNascim").Value), 2)) & _
 			  Space(1) & fEspaceja(Strings.Right("00" & Month(RSDocto.Fields("pfiDataNascim").Value), 2)) & _
 			  Space(1) & fEspaceja(Strings.Right(Year(RSDocto.Fields("pfiDataNascim").Value), 2)) & _
 			  Space(5) & fEspaceja(Int(RSDocto.Fields("CHSemanal").Value)), 1) Then Exit Do
@@ -342,7 +342,7 @@ Partial Friend Class f77GeralRescisao
 			
 			If ChkSelCmp(3).Value = System.Windows.Forms.CheckState.Checked Then
 				If fImpLinha("", 4) Then Exit Do
-				If fImpLinha(Space(10) & fEspaceja(sPis) & Space(5) & fEspaceja(Strings.Right("00" & Day(RSDocto.Fields("pffDtRescisao").Value), 2)) & Space(1) & fEspaceja(Strings.Right("00" & Month(RSDocto.Fields("pffDtRescisao").Value), 2)) & Space(1) & fEspaceja(Strings.Right(Year(RSDocto.Fields("pffDtRescisao").Value), 2)), 1) Then Exit Do
+				If fImpLinha(Space(10) & fEspaceja(sPis) & Space(5) & fEspaceja(Strings.Right("00" & DateAndTime.Day(RSDocto.Fields("pffDtRescisao").Value), 2)) & Space(1) & fEspaceja(Strings.Right("00" & Month(RSDocto.Fields("pffDtRescisao").Value), 2)) & Space(1) & fEspaceja(Strings.Right(Year(RSDocto.Fields("pffDtRescisao").Value), 2)), 1) Then Exit Do
 			Else
 				If fImpLinha("", 5) Then Exit Do
 			End If

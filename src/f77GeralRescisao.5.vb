@@ -70,10 +70,10 @@ Partial Friend Class f77GeralRescisao
         Do While Not RSSQL.EOF
             s = fImpLinha(Space(5) & "Matricula: " & RSSQL.Fields("mteNroMatrExterno").Value & Space(5) & "Lotacao: " & RSSQL.Fields("pfuCodLotacao").Value, 1)
             s = fImpLinha("", 6)
-            s = fImpLinha(Space(5) & fEspaceja(CR77Lib.oLib.CR_fEliminaAcentos(Left(RSSQL.Fields("pesNomeExtenso").Value, 38), False)), 1)
+            s = fImpLinha(Space(5) & fEspaceja(CR77Lib.oLib.CR_fEliminaAcentos(Strings.Left(RSSQL.Fields("pesNomeExtenso").Value, 38), False)), 1)
             s = fImpLinha("", 2)
             sNomeMae = Space(38)
-            If Not IsDBNull(RSSQL.Fields("pfiNomeMae").Value) Then sNomeMae = Left(RSSQL.Fields("pfiNomeMae").Value, 38)
+            If Not IsDBNull(RSSQL.Fields("pfiNomeMae").Value) Then sNomeMae = Strings.Left(RSSQL.Fields("pfiNomeMae").Value, 38)
             s = fImpLinha(Space(5) & fEspaceja(CR77Lib.oLib.CR_fEliminaAcentos(sNomeMae, False)), 1)
             s = fImpLinha("", 2)
             sEndPeriodista = Space(30)
@@ -135,9 +135,9 @@ Partial Friend Class f77GeralRescisao
             ' Each branch advances the same number of lines (1+2+1+2 against 3+3), so later fields
             ' still land on the preprinted boxes whether or not the address is printed.
             If ChkSelCmp(1).Value = VBRUN.CheckBoxConstants.vbChecked Then
-                s = fImpLinha(Space(5) & fEspaceja(CR77Lib.oLib.CR_fEliminaAcentos(Left(CR77Lib.oModObj.CR_fGetCodPteCarac("TPLOGRAD", "" & RSSQL.Fields("PESESEndTpLogradouro").Value, 0) & " " & RSSQL.Fields("pesEndRua").Value & " " & RSSQL.Fields("pesEndNumero").Value, 38), False)), 1)
+                s = fImpLinha(Space(5) & fEspaceja(CR77Lib.oLib.CR_fEliminaAcentos(Strings.Left(CR77Lib.oModObj.CR_fGetCodPteCarac("TPLOGRAD", "" & RSSQL.Fields("PESESEndTpLogradouro").Value, 0) & " " & RSSQL.Fields("pesEndRua").Value & " " & RSSQL.Fields("pesEndNumero").Value, 38), False)), 1)
                 s = fImpLinha("", 2)
-                s = fImpLinha(Space(5) & fEspaceja(Left(CR77Lib.oLib.CR_fEliminaAcentos(sEndComplem, False) & Space(14), 14)) & Space(3) & fEspaceja(Left(sEndCEP, 5)) & Space(3) & fEspaceja(Right(sEndCEP, 3)) & Space(3) & fEspaceja(sEndEstado) & Space(3) & fEspaceja(Left(sEndTelefone, 10)), 1)
+                s = fImpLinha(Space(5) & fEspaceja(Strings.Left(CR77Lib.oLib.CR_fEliminaAcentos(sEndComplem, False) & Space(14), 14)) & Space(3) & fEspaceja(Strings.Left(sEndCEP, 5)) & Space(3) & fEspaceja(Strings.Right(sEndCEP, 3)) & Space(3) & fEspaceja(sEndEstado) & Space(3) & fEspaceja(Strings.Left(sEndTelefone, 10)), 1)
                 s = fImpLinha("", 2)
             Else
                 s = fImpLinha("", 3)
@@ -170,7 +170,7 @@ Partial Friend Class f77GeralRescisao
             End If
             ' Zero-padding fills the fixed boxes, e.g. CTPS "1234" prints as "0001234". A missing
             ' value was set to spaces, so it prints blank rather than as zeros.
-            s = fImpLinha(Space(5) & fEspaceja(sPis) & Space(5) & fEspaceja(Right("0000000" & sCtpsNumero, 7)) & Space(1) & fEspaceja(Right("000" & sCtpsSerie, 3)) & Space(1) & fEspaceja(sCtpsEstado) & Space(5) & fEspaceja(sCpfNumero), 1)
+            s = fImpLinha(Space(5) & fEspaceja(sPis) & Space(5) & fEspaceja(Strings.Right("0000000" & sCtpsNumero, 7)) & Space(1) & fEspaceja(Strings.Right("000" & sCtpsSerie, 3)) & Space(1) & fEspaceja(sCtpsEstado) & Space(5) & fEspaceja(sCpfNumero), 1)
             s = fImpLinha("", 1)
             ' Type 1 formats the full CGC with mask 4; any other type formats the CEI number with
             ' mask 5. If the mask lookup fails, the method returns before the file is sent to the
@@ -205,7 +205,7 @@ Partial Friend Class f77GeralRescisao
                 ' Zero padding is limited to five digits, e.g. a 12-digit CEI becomes "00" plus
                 ' the number (14 characters), but anything under 9 digits comes out shorter than
                 ' 14.
-                s = fImpLinha(Space(5) & Space(8) & RSSQL.Fields("empTipoEmpresa").Value & Space(4) & fEspaceja(Right("00000" & RSSQL.Fields("filCEINumero").Value, 14)) & Space(4) & fEspaceja(cod_ativ) & Space(2) & If(Me.ChkSelCmp(0).Value <> VBRUN.CheckBoxConstants.vbChecked, "", Chr(15) & fCentraliza(CR77Lib.oLib.CR_fEliminaAcentos(sRazaoSocial, False)) & Chr(18)), 1)
+                s = fImpLinha(Space(5) & Space(8) & RSSQL.Fields("empTipoEmpresa").Value & Space(4) & fEspaceja(Strings.Right("00000" & RSSQL.Fields("filCEINumero").Value, 14)) & Space(4) & fEspaceja(cod_ativ) & Space(2) & If(Me.ChkSelCmp(0).Value <> VBRUN.CheckBoxConstants.vbChecked, "", Chr(15) & fCentraliza(CR77Lib.oLib.CR_fEliminaAcentos(sRazaoSocial, False)) & Chr(18)), 1)
             End If
             sEnd = CR77Lib.oLib.CR_fEliminaAcentos(CR77Lib.oLib.CR_fCheckTexto(CR77Lib.oModObj.CR_fGetCodPteCarac("TPLOGRAD", "" & RSSQL.Fields("filCodTipoLogradouro").Value, 0) & " " & Trim("" & RSSQL.Fields("filEndRua").Value)), False) & " " & Trim("" & RSSQL.Fields("filEndNumero").Value) & " " & Trim("" & RSSQL.Fields("filEndComplem").Value)
             s = fImpLinha(If(Me.ChkSelCmp(0).Value <> VBRUN.CheckBoxConstants.vbChecked, "", Space(61) & Chr(15) & fCentraliza(sEnd) & Chr(18)), 1)
@@ -221,14 +221,14 @@ Partial Friend Class f77GeralRescisao
                 ' Capped at 38 so the padding on the CBO line never goes negative; a missing title
                 ' is 30 spaces.
                 If VB6Methods.Len6(sDenominacao) > 38 Then
-                    sDenominacao = Left(RSSQL.Fields("Denominacao").Value, 38)
+                    sDenominacao = Strings.Left(RSSQL.Fields("Denominacao").Value, 38)
                 End If
             End If
             sEnd = CR77Lib.oLib.CR_fEliminaAcentos(CR77Lib.oLib.CR_fCheckTexto(Trim("" & RSSQL.Fields("filEndCidade").Value)), False) & " - " & RSSQL.Fields("filEndEstado").Value
             ' The CBO is printed as five digits, a dash and the last digit, e.g. "123456" gives
             ' "12345 - 6". The title is padded to 41 columns so the city starts in a fixed
             ' position.
-            s = fImpLinha(Space(5) & fEspaceja(Left(sAux, 5)) & " - " & Right(sAux, 1) & Space(2) & CR77Lib.oLib.CR_fEliminaAcentos(sDenominacao, False) & Space(41 - VB6Methods.Len6(sDenominacao)) & If(Me.ChkSelCmp(0).Value <> VBRUN.CheckBoxConstants.vbChecked, "", Chr(15) & fCentraliza(sEnd) & Chr(18)), 1)
+            s = fImpLinha(Space(5) & fEspaceja(Strings.Left(sAux, 5)) & " - " & Strings.Right(sAux, 1) & Space(2) & CR77Lib.oLib.CR_fEliminaAcentos(sDenominacao, False) & Space(41 - VB6Methods.Len6(sDenominacao)) & If(Me.ChkSelCmp(0).Value <> VBRUN.CheckBoxConstants.vbChecked, "", Chr(15) & fCentraliza(sEnd) & Chr(18)), 1)
             s = fImpLinha("", 5)
             sGrauInstrucao = " "
             ' The stored level is mapped to a one-digit form code. 55, 60, 65 and 75 all give 9,
@@ -261,11 +261,11 @@ Partial Friend Class f77GeralRescisao
             End Select
             ' Dates are printed as two-digit day, month and year. Sex 0 prints 2 and any other
             ' value prints 1. Weekly hours are truncated, so 44.5 prints 44.
-            s = fImpLinha(Space(5) & fEspaceja(Right("00" & Day(RSSQL.Fields("pfuDtInicioContrato").Value), 2)) & Space(1) & fEspaceja(Right("00" & Month(RSSQL.Fields("pfuDtInicioContrato").Value), 2)) & Space(1) & fEspaceja(Right(Year(RSSQL.Fields("pfuDtInicioContrato").Value), 2)) & Space(4) & fEspaceja(Right("00" & Day(RSSQL.Fields("pffDtRescisao").Value), 2)) & Space(1) & fEspaceja(Right("00" & Month(RSSQL.Fields("pffDtRescisao").Value), 2)) & Space(1) & fEspaceja(Right(Year(RSSQL.Fields("pffDtRescisao").Value), 2)) & Space(12) & If(RSSQL.Fields("pfiSexo").Value = 0, 2, 1) & Space(11) & sGrauInstrucao & Space(4) & fEspaceja(Right("00" & Day(RSSQL.Fields("pfiDataNascim").Value), 2)) & Space(1) & fEspaceja(Right("00" & Month(RSSQL.Fields("pfiDataNascim").Value), 2)) & Space(1) & fEspaceja(Right(Year(RSSQL.Fields("pfiDataNascim").Value), 2)) & Space(4) & fEspaceja(Int(RSSQL.Fields("CHSemanal").Value)), 1)
+            s = fImpLinha(Space(5) & fEspaceja(Strings.Right("00" & DateAndTime.Day(RSSQL.Fields("pfuDtInicioContrato").Value), 2)) & Space(1) & fEspaceja(Strings.Right("00" & Month(RSSQL.Fields("pfuDtInicioContrato").Value), 2)) & Space(1) & fEspaceja(Strings.Right(Year(RSSQL.Fields("pfuDtInicioContrato").Value), 2)) & Space(4) & fEspaceja(Strings.Right("00" & DateAndTime.Day(RSSQL.Fields("pffDtRescisao").Value), 2)) & Space(1) & fEspaceja(Strings.Right("00" & Month(RSSQL.Fields("pffDtRescisao").Value), 2)) & Space(1) & fEspaceja(Strings.Right(Year(RSSQL.Fields("pffDtRescisao").Value), 2)) & Space(12) & If(RSSQL.Fields("pfiSexo").Value = 0, 2, 1) & Space(11) & sGrauInstrucao & Space(4) & fEspaceja(Strings.Right("00" & DateAndTime.Day(RSSQL.Fields("pfiDataNascim").Value), 2)) & Space(1) & fEspaceja(Strings.Right("00" & Month(RSSQL.Fields("pfiDataNascim").Value), 2)) & Space(1) & fEspaceja(Strings.Right(Year(RSSQL.Fields("pfiDataNascim").Value), 2)) & Space(4) & fEspaceja(Int(RSSQL.Fields("CHSemanal").Value)), 1)
             s = fImpLinha("", 2)
             ' Each salary is read as a digit string whose last two characters are cents, e.g.
             ' "0000123456" prints as "00001234" and "56".
-            s = fImpLinha(Space(5) & fEspaceja(RSSQL.Fields("sdeApMes").Value) & Space(2) & fEspaceja(Left(RSSQL.Fields("sdeApSal").Value, 8)) & Space(1) & fEspaceja(Right(RSSQL.Fields("sdeApSal").Value, 2)) & Space(1) & fEspaceja(RSSQL.Fields("sdePeMes").Value) & Space(2) & fEspaceja(Left(RSSQL.Fields("sdePeSal").Value, 8)) & Space(1) & fEspaceja(Right(RSSQL.Fields("sdePeSal").Value, 2)) & Space(2) & fEspaceja(RSSQL.Fields("sdeUlMes").Value) & Space(2) & fEspaceja(Left(RSSQL.Fields("sdeUlSal").Value, 8)) & Space(1) & fEspaceja(Right(RSSQL.Fields("sdeUlSal").Value, 2)) & Space(2), 1)
+            s = fImpLinha(Space(5) & fEspaceja(RSSQL.Fields("sdeApMes").Value) & Space(2) & fEspaceja(Strings.Left(RSSQL.Fields("sdeApSal").Value, 8)) & Space(1) & fEspaceja(Strings.Right(RSSQL.Fields("sdeApSal").Value, 2)) & Space(1) & fEspaceja(RSSQL.Fields("sdePeMes").Value) & Space(2) & fEspaceja(Strings.Left(RSSQL.Fields("sdePeSal").Value, 8)) & Space(1) & fEspaceja(Strings.Right(RSSQL.Fields("sdePeSal").Value, 2)) & Space(2) & fEspaceja(RSSQL.Fields("sdeUlMes").Value) & Space(2) & fEspaceja(Strings.Left(RSSQL.Fields("sdeUlSal").Value, 8)) & Space(1) & fEspaceja(Strings.Right(RSSQL.Fields("sdeUlSal").Value, 2)) & Space(2), 1)
             s = fImpLinha("", 2)
             ' A month count typed on the form overrides the stored one. It is printed only when
             ' ChkSelCmp(4) is checked.
@@ -276,7 +276,7 @@ Partial Friend Class f77GeralRescisao
             End If
             ' Right 10 keeps the last ten characters before the split, so a longer total drops its
             ' leading characters: "001234567890" prints as "12345678" and "90".
-            s = fImpLinha(Space(5) & fEspaceja(Left(Right(RSSQL.Fields("sdeSomaUltSal").Value, 10), 8)) & Space(1) & fEspaceja(Right(RSSQL.Fields("sdeSomaUltSal").Value, 2)) & Space(53) & If(ChkSelCmp(4).Value = VBRUN.CheckBoxConstants.vbChecked, fEspaceja(sAvUlt36Meses), ""), 1)
+            s = fImpLinha(Space(5) & fEspaceja(Strings.Left(Strings.Right(RSSQL.Fields("sdeSomaUltSal").Value, 10), 8)) & Space(1) & fEspaceja(Strings.Right(RSSQL.Fields("sdeSomaUltSal").Value, 2)) & Space(53) & If(ChkSelCmp(4).Value = VBRUN.CheckBoxConstants.vbChecked, fEspaceja(sAvUlt36Meses), ""), 1)
             s = fImpLinha("", 2)
             ' Prints 1 only when the notice was indemnified (value 1); every other value prints 2.
             s = fImpLinha(Space(5) & Space(20) & fEspaceja(RSSQL.Fields("sdeUl6Meses").Value) & Space(18) & If(RSSQL.Fields("pffAvisoIndenizado").Value = 1, 1, 2), 1)
@@ -290,7 +290,7 @@ Partial Friend Class f77GeralRescisao
             ' 3+1 against 4 lines, for the same alignment reason.
             If ChkSelCmp(3).Value = VBRUN.CheckBoxConstants.vbChecked Then
                 s = fImpLinha("", 3)
-                s = fImpLinha(Space(5) & fEspaceja(sPis) & Space(5) & fEspaceja(Right("00" & Day(RSSQL.Fields("pffDtRescisao").Value), 2)) & Space(1) & fEspaceja(Right("00" & Month(RSSQL.Fields("pffDtRescisao").Value), 2)) & Space(1) & fEspaceja(Right(Year(RSSQL.Fields("pffDtRescisao").Value), 2)), 1)
+                s = fImpLinha(Space(5) & fEspaceja(sPis) & Space(5) & fEspaceja(Strings.Right("00" & DateAndTime.Day(RSSQL.Fields("pffDtRescisao").Value), 2)) & Space(1) & fEspaceja(Strings.Right("00" & Month(RSSQL.Fields("pffDtRescisao").Value), 2)) & Space(1) & fEspaceja(Strings.Right(Year(RSSQL.Fields("pffDtRescisao").Value), 2)), 1)
             Else
                 s = fImpLinha("", 4)
             End If

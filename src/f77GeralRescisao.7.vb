@@ -412,11 +412,11 @@ Partial Friend Class f77GeralRescisao
                         wstrFormula6 = wstrFormula6 & " AND {RGL_HORARIO.CodEmpresa} in ['" & CR77Lib.P_EmpHorar & "', '']"
                         wstrFormula6 = wstrFormula6 & " AND {FICHAFINANC_HEADER.fihDataCompet} =" & PC_lCompetencia
                         wstrFormula6 = wstrFormula6 & " AND {FICHAFINANC_HEADER.fihTipoFolhaSecund} = '" & PC_sTpFolha & "'"
-                        wstrFormula6 = wstrFormula6 & " AND {FICHAFINANC_HEADER.fihDtInicVigencia} >= Date(" & Year(CDate(PC_dDtIniVig)) & "," & Month(CDate(PC_dDtIniVig)) & "," & Day(CDate(PC_dDtIniVig)) & ")"
+                        wstrFormula6 = wstrFormula6 & " AND {FICHAFINANC_HEADER.fihDtInicVigencia} >= Date(" & Year(CDate(PC_dDtIniVig)) & "," & Month(CDate(PC_dDtIniVig)) & "," & DateAndTime.Day(CDate(PC_dDtIniVig)) & ")"
                         wstrFormula6 = wstrFormula6 & " AND {FICHAFINANC_HEADER.fihCaracFolha} = " & PC_iFolhaComplem
                         ' The rescission period always comes from the two dates validated at the
                         ' start of the routine.
-                        wstrFormula6 = wstrFormula6 & " AND {PESSOA_FIS_FUNC.pffDtRescisao} in Date(" & Year(wrkData1) & "," & Month(wrkData1) & "," & Day(wrkData1) & ") to  Date(" & Year(wrkData2) & "," & Month(wrkData2) & "," & Day(wrkData2) & ")"
+                        wstrFormula6 = wstrFormula6 & " AND {PESSOA_FIS_FUNC.pffDtRescisao} in Date(" & Year(wrkData1) & "," & Month(wrkData1) & "," & DateAndTime.Day(wrkData1) & ") to  Date(" & Year(wrkData2) & "," & Month(wrkData2) & "," & DateAndTime.Day(wrkData2) & ")"
                         If optOpc(0).Value = True Then
                             wstrFormula6 = wstrFormula6 & " AND {FICHAFINANC_HEADER.fihNroFilial} = " & iNroFilial
                         Else
@@ -429,7 +429,7 @@ Partial Friend Class f77GeralRescisao
                             End If
                         End If
                         If (PC_iTipoFlCalc <> 2) Then
-                            wstrFormula6 = wstrFormula6 & " AND  {FICHAFINANC_HEADER.fihDtFimVigencia} <= Date(" & Year(PC_dDtFimVig) & "," & Month(PC_dDtFimVig) & "," & Day(PC_dDtFimVig) & ")"
+                            wstrFormula6 = wstrFormula6 & " AND  {FICHAFINANC_HEADER.fihDtFimVigencia} <= Date(" & Year(PC_dDtFimVig) & "," & Month(PC_dDtFimVig) & "," & DateAndTime.Day(PC_dDtFimVig) & ")"
                         End If
 
                         If ((chkGpsEsp.Value = 1) And (Trim(txCodGRPS.Text) <> "")) And OpEstilo(2).Value = True Then

@@ -1159,7 +1159,7 @@ Next_oTRD:
 		s_SelFormula = "{FICHAFINANC_HEADER.fihCodEmpresa} = " & "'" & CR77LibLogin.HSIS.CodEmpresa & "'"
 		s_SelFormula = s_SelFormula & " and " & "{FICHAFINANC_HEADER.fihDataCompet} =" & CR77Lib.PC_lCompetencia
 		s_SelFormula = s_SelFormula & " and " & "{FICHAFINANC_HEADER.fihTipoFolhaSecund} = " & "'" & CR77Lib.PC_sTpFolha & "'"
-		s_SelFormula = s_SelFormula & " and " & "{FICHAFINANC_HEADER.fihDtInicVigencia} >= " & "Date(" & Year(CR77Lib.PC_dDtIniVig) & "," & Month(CR77Lib.PC_dDtIniVig) & "," & Day(CR77Lib.PC_dDtIniVig) & ")"
+		s_SelFormula = s_SelFormula & " and " & "{FICHAFINANC_HEADER.fihDtInicVigencia} >= " & "Date(" & Year(CR77Lib.PC_dDtIniVig) & "," & Month(CR77Lib.PC_dDtIniVig) & "," & DateAndTime.Day(CR77Lib.PC_dDtIniVig) & ")"
 		s_SelFormula = s_SelFormula & " and " & "{FICHAFINANC_HEADER.fihCaracFolha} = " & CR77Lib.PC_iFolhaComplem
 
 		' Both work tables are filled under this workstation number, and the report reads only

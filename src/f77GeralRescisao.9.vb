@@ -83,21 +83,21 @@ Partial Friend Class f77GeralRescisao
 
 		pSF1 = pSF1 & "{MEMORIA_CALCULO.memDataCompet} =" & CR77Lib.PC_lCompetencia & " and"
 		pSF1 = pSF1 & "{MEMORIA_CALCULO.memTipoFolhaSecund} = '" & CR77Lib.PC_sTpFolha & "' and  "
-		pSF1 = pSF1 & "{MEMORIA_CALCULO.memDtInicVigencia} >= Date(" & Year(CDate(CR77Lib.PC_dDtIniVig)) & "," & Month(CDate(CR77Lib.PC_dDtIniVig)) & "," & Day(CDate(CR77Lib.PC_dDtIniVig)) & ") and "
+		pSF1 = pSF1 & "{MEMORIA_CALCULO.memDtInicVigencia} >= Date(" & Year(CDate(CR77Lib.PC_dDtIniVig)) & "," & Month(CDate(CR77Lib.PC_dDtIniVig)) & "," & DateAndTime.Day(CDate(CR77Lib.PC_dDtIniVig)) & ") and "
 		pSF1 = pSF1 & "{MEMORIA_CALCULO.memCaracFolha} = " & CR77Lib.PC_iFolhaComplem
 
 		If CR77Lib.PC_iTipoFlCalc = 2 Then
 			' Type 2 filters on the start of validity and type 3 on the termination date, both
 			' against the range checked at the top.
-			pSF1 = pSF1 & " AND {MEMORIA_CALCULO.memDtInicVigencia} in Date(" & Year(CDate(dDtIni)) & "," & Month(CDate(dDtIni)) & "," & Day(CDate(dDtIni)) & ") to " & " Date(" & Year(CDate(dDtFim)) & "," & Month(CDate(dDtFim)) & "," & Day(CDate(dDtFim)) & ")"
+			pSF1 = pSF1 & " AND {MEMORIA_CALCULO.memDtInicVigencia} in Date(" & Year(CDate(dDtIni)) & "," & Month(CDate(dDtIni)) & "," & DateAndTime.Day(CDate(dDtIni)) & ") to " & " Date(" & Year(CDate(dDtFim)) & "," & Month(CDate(dDtFim)) & "," & DateAndTime.Day(CDate(dDtFim)) & ")"
 		ElseIf CR77Lib.PC_iTipoFlCalc = 3 Then
-			pSF1 = pSF1 & " AND {SELECAO_RESCISAO.rscDataRescisao} in Date(" & Year(CDate(dDtIni)) & "," & Month(CDate(dDtIni)) & "," & Day(CDate(dDtIni)) & ") to " & " Date(" & Year(CDate(dDtFim)) & "," & Month(CDate(dDtFim)) & "," & Day(CDate(dDtFim)) & ")"
+			pSF1 = pSF1 & " AND {SELECAO_RESCISAO.rscDataRescisao} in Date(" & Year(CDate(dDtIni)) & "," & Month(CDate(dDtIni)) & "," & DateAndTime.Day(CDate(dDtIni)) & ") to " & " Date(" & Year(CDate(dDtFim)) & "," & Month(CDate(dDtFim)) & "," & DateAndTime.Day(CDate(dDtFim)) & ")"
 		End If
 
 		' For type 2 the typed date range above already bounds the period, so the end-of-validity
 		' limit applies only to the other types.
 		If CR77Lib.PC_iTipoFlCalc <> 2 Then
-			pSF1 = pSF1 & " and " & " {MEMORIA_CALCULO.memDtFimVigencia} <= Date(" & Year(CDate(CR77Lib.PC_dDtFimVig)) & "," & Month(CDate(CR77Lib.PC_dDtFimVig)) & "," & Day(CDate(CR77Lib.PC_dDtFimVig)) & ")"
+			pSF1 = pSF1 & " and " & " {MEMORIA_CALCULO.memDtFimVigencia} <= Date(" & Year(CDate(CR77Lib.PC_dDtFimVig)) & "," & Month(CDate(CR77Lib.PC_dDtFimVig)) & "," & DateAndTime.Day(CDate(CR77Lib.PC_dDtFimVig)) & ")"
 		End If
 
 		fHeader = CR77Lib.CR_GetSqlRelRestricao(CR77LibLogin.HSIS.CodEmpresa, "{MATRICULA_EXTERNA.mteNroFilial}", "{PESSOA_FUNC.pfuCodLotacao}", CR77Lib.oModObj.CR_TipoRestricao)

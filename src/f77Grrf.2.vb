@@ -75,7 +75,7 @@ Partial Class f77Grrf
 
         ' Day and month are zero-padded to two digits and the year is taken as is. 5 March 2019
         ' gives "05032019", filling the 8-character admission date.
-        dd = Microsoft.VisualBasic.Right("0" & Day(dsetgro.Fields("pfuDtInicioContrato").Value), 2)
+        dd = Microsoft.VisualBasic.Right("0" & DateAndTime.Day(dsetgro.Fields("pfuDtInicioContrato").Value), 2)
         mm = Microsoft.VisualBasic.Right("0" & Month(dsetgro.Fields("pfuDtInicioContrato").Value), 2)
         aa = Year(dsetgro.Fields("pfuDtInicioContrato").Value)
 

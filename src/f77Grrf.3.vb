@@ -41,14 +41,14 @@ Partial Friend Class f77Grrf
 		End If
 		' Pads the number with zeros on the left to 14 characters and keeps only the rightmost 14.
 		' "12345" becomes "00000000012345".
-		TD_Grrf42.grr42NrInscr.Value = Right("00000000000000" & inscr_empr, 14)
+		TD_Grrf42.grr42NrInscr.Value = Strings.Right("00000000000000" & inscr_empr, 14)
 		
 		' The contractor's inscription is used only when the collection type is 2 or 3. Otherwise
 		' both fields are zero-filled. The same test is repeated when the row is saved and must
 		' stay the same.
 		If dsetgro.Fields("grpTipoRecolhimento").Value = 2 Or dsetgro.Fields("grpTipoRecolhimento").Value = 3 Then
 			TD_Grrf42.grr42TpInscrTom.Value = dsetgro.Fields("grtTpInscrTom").Value
-			TD_Grrf42.grr42NrInscrTom.Value = Right("00000000000000" & dsetgro.Fields("grtInscrTom").Value, 14)
+			TD_Grrf42.grr42NrInscrTom.Value = Strings.Right("00000000000000" & dsetgro.Fields("grtInscrTom").Value, 14)
 		Else
 			TD_Grrf42.grr42TpInscrTom.Value = VBLibrary.VB6Methods.String6(1, "0")
 			TD_Grrf42.grr42NrInscrTom.Value = VBLibrary.VB6Methods.String6(14, "0")
@@ -58,31 +58,31 @@ Partial Friend Class f77Grrf
 		TD_Grrf42.grr42NrFun.Value = VBLibrary.VB6Methods.Format6(dsetgro.Fields("pfiPISNumeroDigito").Value, "@@@@@@@@@@@", 0, 0)
 		' The day and month are padded to two digits and followed by a four-digit year, giving an
 		' 8-character date. Day 5 of month 3 gives "05" and "03".
-		dd = Right("0" & Microsoft.VisualBasic.DateAndTime.Day(dsetgro.Fields("pfuDtInicioContrato").Value), 2)
-		mm = Right("0" & Microsoft.VisualBasic.DateAndTime.Month(dsetgro.Fields("pfuDtInicioContrato").Value), 2)
+		dd = Strings.Right("0" & Microsoft.VisualBasic.DateAndTime.Day(dsetgro.Fields("pfuDtInicioContrato").Value), 2)
+		mm = Strings.Right("0" & Microsoft.VisualBasic.DateAndTime.Month(dsetgro.Fields("pfuDtInicioContrato").Value), 2)
 		aa = Year(dsetgro.Fields("pfuDtInicioContrato").Value)
 		TD_Grrf42.grr42DtAdm.Value = dd & mm & aa
 		TD_Grrf42.grr42CatTrab.Value = CategTrab
 		' The names are cut to 15 characters. A shorter name makes the line shorter than 360
 		' characters.
-		TD_Grrf42.grr42DenCred1.Value = Left(SGrupo69N, 15)
+		TD_Grrf42.grr42DenCred1.Value = Strings.Left(SGrupo69N, 15)
 		' Takes the 13 whole digits and the 2 decimals and drops the separator, so the field is 15
 		' digits with two implied decimals. For example, 1234.5 becomes "0000000001234.50" and
 		' then "000000000123450".
-		TD_Grrf42.grr42VlrCred1.Value = Left(VBLibrary.VB6Methods.Format6(SGrupo69V, "0000000000000.00", 0, 0), 13) & Right(VBLibrary.VB6Methods.Format6(SGrupo69V, "0000000000000.00", 0, 0), 2)
-		TD_Grrf42.grr42DenCred2.Value = Left(SGrupo70N, 15)
-		TD_Grrf42.grr42VlrCred2.Value = Left(VBLibrary.VB6Methods.Format6(SGrupo70V, "0000000000000.00", 0, 0), 13) & Right(VBLibrary.VB6Methods.Format6(SGrupo70V, "0000000000000.00", 0, 0), 2)
-		TD_Grrf42.grr42DenCred3.Value = Left(SGrupo71N, 15)
-		TD_Grrf42.grr42VlrCred3.Value = Left(VBLibrary.VB6Methods.Format6(SGrupo71V, "0000000000000.00", 0, 0), 13) & Right(VBLibrary.VB6Methods.Format6(SGrupo71V, "0000000000000.00", 0, 0), 2)
-		TD_Grrf42.grr42DenCred4.Value = Left(SGrupo72N, 15)
-		TD_Grrf42.grr42VlrCred4.Value = Left(VBLibrary.VB6Methods.Format6(SGrupo72V, "0000000000000.00", 0, 0), 13) & Right(VBLibrary.VB6Methods.Format6(SGrupo72V, "0000000000000.00", 0, 0), 2)
+		TD_Grrf42.grr42VlrCred1.Value = Strings.Left(VBLibrary.VB6Methods.Format6(SGrupo69V, "0000000000000.00", 0, 0), 13) & Strings.Right(VBLibrary.VB6Methods.Format6(SGrupo69V, "0000000000000.00", 0, 0), 2)
+		TD_Grrf42.grr42DenCred2.Value = Strings.Left(SGrupo70N, 15)
+		TD_Grrf42.grr42VlrCred2.Value = Strings.Left(VBLibrary.VB6Methods.Format6(SGrupo70V, "0000000000000.00", 0, 0), 13) & Strings.Right(VBLibrary.VB6Methods.Format6(SGrupo70V, "0000000000000.00", 0, 0), 2)
+		TD_Grrf42.grr42DenCred3.Value = Strings.Left(SGrupo71N, 15)
+		TD_Grrf42.grr42VlrCred3.Value = Strings.Left(VBLibrary.VB6Methods.Format6(SGrupo71V, "0000000000000.00", 0, 0), 13) & Strings.Right(VBLibrary.VB6Methods.Format6(SGrupo71V, "0000000000000.00", 0, 0), 2)
+		TD_Grrf42.grr42DenCred4.Value = Strings.Left(SGrupo72N, 15)
+		TD_Grrf42.grr42VlrCred4.Value = Strings.Left(VBLibrary.VB6Methods.Format6(SGrupo72V, "0000000000000.00", 0, 0), 13) & Strings.Right(VBLibrary.VB6Methods.Format6(SGrupo72V, "0000000000000.00", 0, 0), 2)
 		
-		TD_Grrf42.grr42DenDed1.Value = Left(SGrupo73N, 15)
-		TD_Grrf42.grr42VlrDed1.Value = Left(VBLibrary.VB6Methods.Format6(SGrupo73V, "0000000000000.00", 0, 0), 13) & Right(VBLibrary.VB6Methods.Format6(SGrupo73V, "0000000000000.00", 0, 0), 2)
-		TD_Grrf42.grr42DenDed2.Value = Left(SGrupo74N, 15)
-		TD_Grrf42.grr42VlrDed2.Value = Left(VBLibrary.VB6Methods.Format6(SGrupo74V, "0000000000000.00", 0, 0), 13) & Right(VBLibrary.VB6Methods.Format6(SGrupo74V, "0000000000000.00", 0, 0), 2)
-		TD_Grrf42.grr42DenDed3.Value = Left(SGrupo75N, 15)
-		TD_Grrf42.grr42VlrDed3.Value = Left(VBLibrary.VB6Methods.Format6(SGrupo75V, "0000000000000.00", 0, 0), 13) & Right(VBLibrary.VB6Methods.Format6(SGrupo75V, "0000000000000.00", 0, 0), 2)
+		TD_Grrf42.grr42DenDed1.Value = Strings.Left(SGrupo73N, 15)
+		TD_Grrf42.grr42VlrDed1.Value = Strings.Left(VBLibrary.VB6Methods.Format6(SGrupo73V, "0000000000000.00", 0, 0), 13) & Strings.Right(VBLibrary.VB6Methods.Format6(SGrupo73V, "0000000000000.00", 0, 0), 2)
+		TD_Grrf42.grr42DenDed2.Value = Strings.Left(SGrupo74N, 15)
+		TD_Grrf42.grr42VlrDed2.Value = Strings.Left(VBLibrary.VB6Methods.Format6(SGrupo74V, "0000000000000.00", 0, 0), 13) & Strings.Right(VBLibrary.VB6Methods.Format6(SGrupo74V, "0000000000000.00", 0, 0), 2)
+		TD_Grrf42.grr42DenDed3.Value = Strings.Left(SGrupo75N, 15)
+		TD_Grrf42.grr42VlrDed3.Value = Strings.Left(VBLibrary.VB6Methods.Format6(SGrupo75V, "0000000000000.00", 0, 0), 13) & Strings.Right(VBLibrary.VB6Methods.Format6(SGrupo75V, "0000000000000.00", 0, 0), 2)
 		
 		TD_Grrf42.grr42Fill2.Value = Space(96)
 		TD_Grrf42.grr42FinalLin.Value = "*"
@@ -102,10 +102,10 @@ Partial Friend Class f77Grrf
 		With oGrrf
 			.CodEmpresa = sCodEmp
 			.TpEmp = TD_Grrf42.grr42TpInscr.Value
-			.Inscr = Right("00000000000000" & inscr_empr, 14)
+			.Inscr = Strings.Right("00000000000000" & inscr_empr, 14)
 			If dsetgro.Fields("grpTipoRecolhimento").Value = 2 Or dsetgro.Fields("grpTipoRecolhimento").Value = 3 Then
 				.TpTom = dsetgro.Fields("grtTpInscrTom").Value
-				.InscrTom = Right("00000000000000" & dsetgro.Fields("grtInscrTom").Value, 14)
+				.InscrTom = Strings.Right("00000000000000" & dsetgro.Fields("grtInscrTom").Value, 14)
 			Else
 				.TpTom = 0
 				.InscrTom = VBLibrary.VB6Methods.String6(14, "0")
@@ -118,7 +118,7 @@ Partial Friend Class f77Grrf
 			.NrReg = "0"
 			' The record is 360 characters and is stored as 250 plus 110. Changing any field width
 			' shifts every later field and splits it at the wrong point.
-			.Parte1 = Left(Reg42Tx, 250)
+			.Parte1 = Strings.Left(Reg42Tx, 250)
 			.Parte2 = Mid(Reg42Tx, 251, 110)
 			.Salva()
 			' A true Retorno means the save failed. The caller gets -1 and no later step of this
@@ -278,7 +278,7 @@ ErrorHandler:
 		With oGrrf
 			.CodEmpresa = sCodEmp
 			.TpEmp = TD_Grrf10.grr10TpInscr.Value
-			.Inscr = Right("00000000000000" & inscr_empr, 14)
+			.Inscr = Strings.Right("00000000000000" & inscr_empr, 14)
 			.TpTom = 0
 			.InscrTom = VBLibrary.VB6Methods.String6(14, "0")
 			.AgrupReg = 0
@@ -287,7 +287,7 @@ ErrorHandler:
 			.CategTrab = "00"
 			.TpReg = "10"
 			.NrReg = "0"
-			.Parte1 = Left(Reg10Tx, 250)
+			.Parte1 = Strings.Left(Reg10Tx, 250)
 			.Parte2 = Mid(Reg10Tx, 251, 110)
 			.Salva()
 			If .Retorno Then
@@ -339,7 +339,7 @@ Erro:
 			.CategTrab = "00"
 			.TpReg = "90"
 			.NrReg = "0"
-			.Parte1 = Left(Reg90Tx, 250)
+			.Parte1 = Strings.Left(Reg90Tx, 250)
 			.Parte2 = Mid(Reg90Tx, 251, 110)
 			.Salva()
 			If .Retorno Then

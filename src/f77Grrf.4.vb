@@ -417,7 +417,7 @@ TrataErro:
             .grr00EMail.Value = endEMail & ""
             ' Receipt date is written as ddmmaaaa. An invalid date makes CDate raise an error
             ' handled at TrataErro.
-            dd = Strings.Right("0" & Day(CDate(txeDtRec.FormattedText)), 2)
+            dd = Strings.Right("0" & DateAndTime.Day(CDate(txeDtRec.FormattedText)), 2)
             mm = Strings.Right("0" & Month(CDate(txeDtRec.FormattedText)), 2)
             aa = Year(CDate(txeDtRec.FormattedText))
             .grr00DtRecGrrf.Value = dd & mm & aa

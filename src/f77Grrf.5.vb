@@ -124,7 +124,7 @@ Partial Friend Class f77Grrf
         TD_Grrf40.grr40NrFun.Value = Format6(dsetgro.Fields("pfiPISNumeroDigito").Value, "@@@@@@@@@@@")
         ' Dates are written as ddmmyyyy. For example, day 5 and month 3 give "0503", followed by
         ' the four-digit year.
-        dd = Strings.Right("0" & Day(CDate(dsetgro.Fields("pfuDtInicioContrato").Value)), 2)
+        dd = Strings.Right("0" & DateAndTime.Day(CDate(dsetgro.Fields("pfuDtInicioContrato").Value)), 2)
         mm = Strings.Right("0" & Month(CDate(dsetgro.Fields("pfuDtInicioContrato").Value)), 2)
         aa = CStr(Year(CDate(dsetgro.Fields("pfuDtInicioContrato").Value)))
         TD_Grrf40.grr40DtAdm.Value = dd & mm & aa
@@ -178,7 +178,7 @@ Partial Friend Class f77Grrf
                 TD_Grrf40.grr40GrauInstr.Value = "13"
         End Select
 
-        dd = Strings.Right("0" & Day(CDate(dsetgro.Fields("pfiDataNascim").Value)), 2)
+        dd = Strings.Right("0" & DateAndTime.Day(CDate(dsetgro.Fields("pfiDataNascim").Value)), 2)
         mm = Strings.Right("0" & Month(CDate(dsetgro.Fields("pfiDataNascim").Value)), 2)
         aa = CStr(Year(CDate(dsetgro.Fields("pfiDataNascim").Value)))
         TD_Grrf40.grr40DtNas.Value = dd & mm & aa
@@ -188,14 +188,14 @@ Partial Friend Class f77Grrf
         ' Builds a 6-character code from "00" and the first 4 characters of the base CBO.
         TD_Grrf40.grr40CodCBO.Value = "00" & Strings.Left(Trim(sBaseCBO), 4)
 
-        dd = Strings.Right("0" & Day(CDate(dsetgro.Fields("pffFGTSDtOpcao").Value)), 2)
+        dd = Strings.Right("0" & DateAndTime.Day(CDate(dsetgro.Fields("pffFGTSDtOpcao").Value)), 2)
         mm = Strings.Right("0" & Month(CDate(dsetgro.Fields("pffFGTSDtOpcao").Value)), 2)
         aa = CStr(Year(CDate(dsetgro.Fields("pffFGTSDtOpcao").Value)))
         TD_Grrf40.grr40DtOpc.Value = dd & mm & aa
 
         TD_Grrf40.grr40CodMov.Value = dsetgro.Fields("pffFGTSCausaResc").Value
 
-        dd = Strings.Right("0" & Day(CDate(dsetgro.Fields("pffDtRescisao").Value)), 2)
+        dd = Strings.Right("0" & DateAndTime.Day(CDate(dsetgro.Fields("pffDtRescisao").Value)), 2)
         mm = Strings.Right("0" & Month(CDate(dsetgro.Fields("pffDtRescisao").Value)), 2)
         aa = CStr(Year(CDate(dsetgro.Fields("pffDtRescisao").Value)))
         TD_Grrf40.grr40DtMov.Value = dd & mm & aa
@@ -245,7 +245,7 @@ Partial Friend Class f77Grrf
         ' notice leaves eight blanks.
         If TD_Grrf40.grr40IndAvisoPrevio.Value = "1" Or TD_Grrf40.grr40IndAvisoPrevio.Value = "3" Then
             If Not IsDBNull(dsetgro.Fields("pffDtAvisoPrevio").Value) Then
-                dd = Strings.Right("0" & Day(CDate(dsetgro.Fields("pffDtAvisoPrevio").Value)), 2)
+                dd = Strings.Right("0" & DateAndTime.Day(CDate(dsetgro.Fields("pffDtAvisoPrevio").Value)), 2)
                 mm = Strings.Right("0" & Month(CDate(dsetgro.Fields("pffDtAvisoPrevio").Value)), 2)
                 aa = CStr(Year(CDate(dsetgro.Fields("pffDtAvisoPrevio").Value)))
                 TD_Grrf40.grr40DtInicioAvPrevio.Value = dd & mm & aa
@@ -272,13 +272,13 @@ Partial Friend Class f77Grrf
         ' The typed date is applied first. A stored rscDtHomologDissidio then overwrites it, so
         ' the database value wins when both exist.
         If GetTextBoxValue(txeDataDissidio) <> "" Then
-            dd = Strings.Right("0" & Day(CDate(txeDataDissidio.FormattedText)), 2)
+            dd = Strings.Right("0" & DateAndTime.Day(CDate(txeDataDissidio.FormattedText)), 2)
             mm = Strings.Right("0" & Month(CDate(txeDataDissidio.FormattedText)), 2)
             aa = CStr(Year(CDate(txeDataDissidio.FormattedText)))
             TD_Grrf40.grr40DtHomologDissidio.Value = dd & mm & aa
         End If
         If Not IsDBNull(dsetgro.Fields("rscDtHomologDissidio").Value) Then
-            dd = Strings.Right("0" & Day(CDate(dsetgro.Fields("rscDtHomologDissidio").Value)), 2)
+            dd = Strings.Right("0" & DateAndTime.Day(CDate(dsetgro.Fields("rscDtHomologDissidio").Value)), 2)
             mm = Strings.Right("0" & Month(CDate(dsetgro.Fields("rscDtHomologDissidio").Value)), 2)
             aa = CStr(Year(CDate(dsetgro.Fields("rscDtHomologDissidio").Value)))
             TD_Grrf40.grr40DtHomologDissidio.Value = dd & mm & aa

@@ -571,7 +571,7 @@ L2:
         Else
             Report1.SetFormula("PessoaContato= '" & CR77Lib.oLib.CR_fEliminaAcentos(Trim(contato), False) & "'", 5)
         End If
-        Report1.SetFormula("DiaDoc= " & Day(txeDtDoc.FormattedText), 6)
+        Report1.SetFormula("DiaDoc= " & DateAndTime.Day(txeDtDoc.FormattedText), 6)
         Report1.SetFormula("MesDoc= '" & NomeMes & "'", 7)
         Report1.SetFormula("AnoDoc= " & Year(txeDtDoc.FormattedText), 8)
         Report1.SetFormula("ImpCodTot= " & ckImpTotais.Value, 9)

@@ -130,8 +130,8 @@ Partial Friend Class f77LicPremioAviso
         ' The range is applied only when both dates are valid. A single filled date is ignored.
         ' Date(y,m,d) is built from parts; for 5 March 2024 the clause reads Date(2024,3,5).
         If IsDate(vsDtIni) And IsDate(vsDtFin) Then
-            vsWhere &= " AND {PROGRAMACAO_LIC_PREMIO.plpInicUsofruicao} >= Date(" & Year(CDate(vsDtIni)) & "," & Month(CDate(vsDtIni)) & "," & Day(CDate(vsDtIni)) & ")"
-            vsWhere &= " AND {PROGRAMACAO_LIC_PREMIO.plpInicUsofruicao} <= Date(" & Year(CDate(vsDtFin)) & "," & Month(CDate(vsDtFin)) & "," & Day(CDate(vsDtFin)) & ")"
+            vsWhere &= " AND {PROGRAMACAO_LIC_PREMIO.plpInicUsofruicao} >= Date(" & Year(CDate(vsDtIni)) & "," & Month(CDate(vsDtIni)) & "," & DateAndTime.Day(CDate(vsDtIni)) & ")"
+            vsWhere &= " AND {PROGRAMACAO_LIC_PREMIO.plpInicUsofruicao} <= Date(" & Year(CDate(vsDtFin)) & "," & Month(CDate(vsDtFin)) & "," & DateAndTime.Day(CDate(vsDtFin)) & ")"
         End If
 
         ' Verifica Filiais selecionadas

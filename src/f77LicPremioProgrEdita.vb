@@ -925,7 +925,7 @@ TrataErro:
                     bModoInclusao = False
                 ElseIf CDbl(VB.Left(CStr(F_REM.F_plpDataCompet), 4)) - Year(dtUltPgtoLP) = 5 _
                         AndAlso CDbl(VB.Right(CStr(F_REM.F_plpDataCompet), 2)) >= Month(dtUltPgtoLP) _
-                        AndAlso Day(Today) >= Day(dtUltPgtoLP) Then
+                        AndAlso DateAndTime.Day(Today) >= DateAndTime.Day(dtUltPgtoLP) Then
                     ' - Habilita o sistema para programação de Licença Prêmio
                     bModoInclusao = False
                 End If
@@ -1675,7 +1675,7 @@ TrataErro:
                     ' Whole months to today, one less when today's day is before the start day. A
                     ' start of 15/03/2023 and today 10/09/2023 give 6 - 1 = 5 avos.
                     iAvos = CShort(VB6VariantMethods.DateDiff6("m", VB6Methods.CDate6(dDtIniAqsReal), Today, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1))
-                    If Day(VB6Methods.CDate6(dDtIniAqsReal)) > Day(Today) Then
+                    If DateAndTime.Day(VB6Methods.CDate6(dDtIniAqsReal)) > DateAndTime.Day(Today) Then
                         iAvos = iAvos - 1
                     End If
                     If iAvos < 0 Then
@@ -1784,7 +1784,7 @@ TrataErro:
             ' - Calcula os avos
             If VB6VariantMethods.DateDiff6("yyyy", VB6Methods.CDate6(dFimPeriodo), sUltDiaCompet, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) <= 0 Then
                 iAvos = CShort(VB6VariantMethods.DateDiff6("m", VB6Methods.CDate6(dDtIniAqsReal), sUltDiaCompet, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1))
-                If Day(VB6Methods.CDate6(dDtIniAqsReal)) > Day(CDate(sUltDiaCompet)) Then
+                If DateAndTime.Day(VB6Methods.CDate6(dDtIniAqsReal)) > DateAndTime.Day(CDate(sUltDiaCompet)) Then
                     iAvos = iAvos - 1
                 End If
                 If iMesesAfast > 0 Then
@@ -1876,7 +1876,7 @@ TrataErro:
                     End If
                     If VB6VariantMethods.DateDiff6("yyyy", VB6Methods.CDate6(dFimPeriodo), sUltDiaCompet, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) <= 0 Then
                         iAvos = CShort(VB6VariantMethods.DateDiff6("m", VB6Methods.CDate6(dDtIniAqsReal), sUltDiaCompet, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1))
-                        If Day(VB6Methods.CDate6(dDtIniAqsReal)) > Day(CDate(sUltDiaCompet)) Then
+                        If DateAndTime.Day(VB6Methods.CDate6(dDtIniAqsReal)) > DateAndTime.Day(CDate(sUltDiaCompet)) Then
                             iAvos = iAvos - 1
                         End If
                         If iAvos < 0 Then

@@ -257,9 +257,9 @@ Partial Class f77RelResumosColunavel
 11090:				sWhereEmp = sWhereEmp & "{FICHAFINANC_HEADER.fihDataCompet} = " & .Competencia
 11095:				sWhereEmp = sWhereEmp & " AND "
 11100:				If .TipoFolha <> 2 Then
-11105:					sWhereEmp = sWhereEmp & "{FICHAFINANC_HEADER.fihDtInicVigencia} =  CDate (" & Year(CDate(.DtInicVigencia)) & "," & Month(CDate(.DtInicVigencia)) & "," & Day(CDate(.DtInicVigencia)) & ")"
+11105:					sWhereEmp = sWhereEmp & "{FICHAFINANC_HEADER.fihDtInicVigencia} =  CDate (" & Year(CDate(.DtInicVigencia)) & "," & Month(CDate(.DtInicVigencia)) & "," & DateAndTime.Day(CDate(.DtInicVigencia)) & ")"
 11110:					sWhereEmp = sWhereEmp & " AND "
-11115:					sWhereEmp = sWhereEmp & "{FICHAFINANC_HEADER.fihDtFimVigencia} = CDate (" & Year(CDate(.DtFimVigencia)) & "," & Month(CDate(.DtFimVigencia)) & "," & Day(CDate(.DtFimVigencia)) & ")"
+11115:					sWhereEmp = sWhereEmp & "{FICHAFINANC_HEADER.fihDtFimVigencia} = CDate (" & Year(CDate(.DtFimVigencia)) & "," & Month(CDate(.DtFimVigencia)) & "," & DateAndTime.Day(CDate(.DtFimVigencia)) & ")"
 11120:					sWhereEmp = sWhereEmp & " AND "
 11125:				End If
 11130:				sWhereEmp = sWhereEmp & "{FICHAFINANC_HEADER.fihCaracFolha} = " & .CaracFolha
@@ -330,14 +330,14 @@ Partial Class f77RelResumosColunavel
 		
 11405:	If oLib.CR_fIsDate(mskDataATS(0).FormattedText) And oLib.CR_fIsDate(mskDataATS(1).FormattedText) Then
 11410:		sWhereEmp = sWhereEmp & " AND {FICHAFINANC_HEADER.fihDataInicioATS} in "
-11415:		sWhereEmp = sWhereEmp & "Date(" & Year(CDate(mskDataATS(0).FormattedText)) & "," & Month(CDate(mskDataATS(0).FormattedText)) & "," & Day(CDate(mskDataATS(0).FormattedText)) & ")"
+11415:		sWhereEmp = sWhereEmp & "Date(" & Year(CDate(mskDataATS(0).FormattedText)) & "," & Month(CDate(mskDataATS(0).FormattedText)) & "," & DateAndTime.Day(CDate(mskDataATS(0).FormattedText)) & ")"
 11420:		sWhereEmp = sWhereEmp & " to "
-11425:		sWhereEmp = sWhereEmp & "Date(" & Year(CDate(mskDataATS(1).FormattedText)) & "," & Month(CDate(mskDataATS(1).FormattedText)) & "," & Day(CDate(mskDataATS(1).FormattedText)) & ")"
+11425:		sWhereEmp = sWhereEmp & "Date(" & Year(CDate(mskDataATS(1).FormattedText)) & "," & Month(CDate(mskDataATS(1).FormattedText)) & "," & DateAndTime.Day(CDate(mskDataATS(1).FormattedText)) & ")"
 11430:	End If
 		
 11435:	If oLib.CR_fIsDate(mskDataPgto(0).FormattedText) And oLib.CR_fIsDate(mskDataPgto(1).FormattedText) Then
-11440:		sWhereEmp = sWhereEmp & " AND ({FICHAFINANC_HEADER.fihDataPagto} >= CDate(" & Year(CDate(mskDataPgto(0).FormattedText)) & "," & Month(CDate(mskDataPgto(0).FormattedText)) & "," & Day(CDate(mskDataPgto(0).FormattedText)) & ")"
-11445:		sWhereEmp = sWhereEmp & " AND {FICHAFINANC_HEADER.fihDataPagto} <= CDate(" & Year(CDate(mskDataPgto(1).FormattedText)) & "," & Month(CDate(mskDataPgto(1).FormattedText)) & "," & Day(CDate(mskDataPgto(1).FormattedText)) & "))"
+11440:		sWhereEmp = sWhereEmp & " AND ({FICHAFINANC_HEADER.fihDataPagto} >= CDate(" & Year(CDate(mskDataPgto(0).FormattedText)) & "," & Month(CDate(mskDataPgto(0).FormattedText)) & "," & DateAndTime.Day(CDate(mskDataPgto(0).FormattedText)) & ")"
+11445:		sWhereEmp = sWhereEmp & " AND {FICHAFINANC_HEADER.fihDataPagto} <= CDate(" & Year(CDate(mskDataPgto(1).FormattedText)) & "," & Month(CDate(mskDataPgto(1).FormattedText)) & "," & DateAndTime.Day(CDate(mskDataPgto(1).FormattedText)) & "))"
 11450:	End If
 		
 11455:	sWhere = CR_GetSqlRelRestricao(HSIS.CodEmpresa, "{FICHAFINANC_HEADER.fihNroFilial}", "{FICHAFINANC_HEADER.fihCodLotacao}", oModObj.CR_TipoRestricao)

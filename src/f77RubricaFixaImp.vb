@@ -303,8 +303,8 @@ L1:
                 ' Year, Month and Day are taken from the masked text as parsed by the current
                 ' culture. They are then rebuilt as a Crystal Date(y,m,d), so the formula does not
                 ' depend on a date string format.
-                vSql = vSql & " and {RUBRICA_FIXA.rfxDtInicioVigencia} >= Date(" & Year(vDtIniVig) & "," & Month(vDtIniVig) & "," & Day(vDtIniVig) & ") "
-                vSql = vSql & " and {RUBRICA_FIXA.rfxDtInicioVigencia} <= Date(" & Year(vDtFimVig) & "," & Month(vDtFimVig) & "," & Day(vDtFimVig) & ") "
+                vSql = vSql & " and {RUBRICA_FIXA.rfxDtInicioVigencia} >= Date(" & Year(vDtIniVig) & "," & Month(vDtIniVig) & "," & DateAndTime.Day(vDtIniVig) & ") "
+                vSql = vSql & " and {RUBRICA_FIXA.rfxDtInicioVigencia} <= Date(" & Year(vDtFimVig) & "," & Month(vDtFimVig) & "," & DateAndTime.Day(vDtFimVig) & ") "
             End If
 
             ' The two checkboxes clear each other in their Click handlers, so at most one status
@@ -351,8 +351,8 @@ L1:
 
             'Seleção de Períodos
             If IsDate6(vDtIniVig) Then
-                vSql = vSql & " {RUBRICA_FIXA.rfxDtInicioVigencia} >= Date(" & Year(vDtIniVig) & "," & Month(vDtIniVig) & "," & Day(vDtIniVig) & ") "
-                vSql = vSql & " and {RUBRICA_FIXA.rfxDtInicioVigencia} <= Date(" & Year(vDtFimVig) & "," & Month(vDtFimVig) & "," & Day(vDtFimVig) & ") "
+                vSql = vSql & " {RUBRICA_FIXA.rfxDtInicioVigencia} >= Date(" & Year(vDtIniVig) & "," & Month(vDtIniVig) & "," & DateAndTime.Day(vDtIniVig) & ") "
+                vSql = vSql & " and {RUBRICA_FIXA.rfxDtInicioVigencia} <= Date(" & Year(vDtFimVig) & "," & Month(vDtFimVig) & "," & DateAndTime.Day(vDtFimVig) & ") "
             End If
 
             If vSit = 1 Then

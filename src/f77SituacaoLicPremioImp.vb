@@ -134,7 +134,7 @@ Partial Friend Class f77SituacaoLicPremioImp
         lsFor = lsFor & " AND {HIST_LIC_PREMIO_GOZO_TEMP.NroEstacao} = " & HSIS.NroEstacao
 
         If Check1.Value = 1 Then
-            lsFor = lsFor & " AND {PESSOA_FIS_FUNC.pffPerAquisitivo} < Date(" & Year(pComp) & "," & Month(pComp) & "," & Day(pComp) & ")"
+            lsFor = lsFor & " AND {PESSOA_FIS_FUNC.pffPerAquisitivo} < Date(" & Year(pComp) & "," & Month(pComp) & "," & DateAndTime.Day(pComp) & ")"
         End If
         '22/04/2014: trecho responsável por verificar se existe algum nível de restrição, e se houver, verificar quais
         p = CR_GetSqlRelRestricao(HSIS.CodEmpresa, "{MATRICULA_EXTERNA.mteNroFilial}", "{PESSOA_FUNC.pfuCodLotacao}", oModObj.CR_TipoRestricao)
@@ -327,7 +327,7 @@ ImpErro:
                 ' passed. Start 10/03/2015 and today 20/05/2024 gives 9+1 = 10 periods; today
                 ' 01/02/2024 gives 9.
                 If Month(CDate6(datAux)) = Month(Today) Then
-                    If Day(CDate6(datAux)) <= Day(Today) Then
+                    If DateAndTime.Day(CDate6(datAux)) <= DateAndTime.Day(Today) Then
                         Inc = Inc + 1
                     End If
                 Else
@@ -352,7 +352,7 @@ ImpErro:
                         ' 05/08/2024 gives 5-1 = 4. Periods whose end lies two or more calendar
                         ' years back always count as 12.
                         pRetErr = DateDiff6("m", CDate6(dIniPer), Today)
-                        If Day(CDate6(dIniPer)) > Day(Today) Then
+                        If DateAndTime.Day(CDate6(dIniPer)) > DateAndTime.Day(Today) Then
                             pRetErr = pRetErr - 1
                         End If
                         If pRetErr < 0 Then

@@ -2390,7 +2390,7 @@ Partial Friend Class f77TermoRescisaoNewImp
         strWhere = "{FICHAFINANC_HEADER.fihCodEmpresa} = '" & CR77LibLogin.HSIS.CodEmpresa & "'"
         strWhere = strWhere & " and {FICHAFINANC_HEADER.fihDataCompet} =" & CR77Lib.PC_lCompetencia
         strWhere = strWhere & " and {FICHAFINANC_HEADER.fihTipoFolhaSecund} = '" & CR77Lib.PC_sTpFolha & "'"
-        strWhere = strWhere & " and {FICHAFINANC_HEADER.fihDtInicVigencia} >= Date(" & Year(CR77Lib.PC_dDtIniVig) & "," & Month(CR77Lib.PC_dDtIniVig) & "," & Day(CR77Lib.PC_dDtIniVig) & ")"
+        strWhere = strWhere & " and {FICHAFINANC_HEADER.fihDtInicVigencia} >= Date(" & Year(CR77Lib.PC_dDtIniVig) & "," & Month(CR77Lib.PC_dDtIniVig) & "," & DateAndTime.Day(CR77Lib.PC_dDtIniVig) & ")"
         strWhere = strWhere & " and {FICHAFINANC_HEADER.fihCaracFolha} = " & CR77Lib.PC_iFolhaComplem
         strWhere = strWhere & " and {TERMO_RESC_HEADER.trhNroEstacao} = " & CR77LibLogin.HSIS.NroEstacao
 

@@ -1185,7 +1185,7 @@ ProximoDet:
         sSqlAux = sSqlAux & " and {FICHAFINANC_HEADER.fihDataCompet} =" & PC_lCompetencia
         sSqlAux = sSqlAux & " and {FICHAFINANC_HEADER.fihTipoFolhaSecund} = '" & PC_sTpFolha & "'"
         sSqlAux = sSqlAux & " and {FICHAFINANC_HEADER.fihDtInicVigencia} >= "
-        sSqlAux = sSqlAux & "Date(" & Year(CDate(PC_dDtIniVig)) & "," & Month(CDate(PC_dDtIniVig)) & "," & Day(CDate(PC_dDtIniVig)) & ")"
+        sSqlAux = sSqlAux & "Date(" & Year(CDate(PC_dDtIniVig)) & "," & Month(CDate(PC_dDtIniVig)) & "," & DateAndTime.Day(CDate(PC_dDtIniVig)) & ")"
         sSqlAux = sSqlAux & " and {FICHAFINANC_HEADER.fihCaracFolha} = " & PC_iFolhaComplem
         sSqlAux = sSqlAux & " and {TERMO_RESC_HEADER.trhNroEstacao} = " & HSIS.NroEstacao
         ' The selection limits the report to this company, payroll and workstation, with the start

@@ -398,9 +398,9 @@ Partial Friend Class f77RelFolhaPagResumoColunavel
 11290:              sSql = sSql & "{FICHAFINANC_HEADER.fihDataCompet} = " & .Competencia
 11295:              sSql = sSql & " AND "
 11300:              If .TipoFolha <> 2 Then
-11305:                  sSql = sSql & "{FICHAFINANC_HEADER.fihDtInicVigencia} =  CDate (" & Year(CDate(.DtInicVigencia)) & "," & Month(CDate(.DtInicVigencia)) & "," & Day(CDate(.DtInicVigencia)) & ")"
+11305:                  sSql = sSql & "{FICHAFINANC_HEADER.fihDtInicVigencia} =  CDate (" & Year(CDate(.DtInicVigencia)) & "," & Month(CDate(.DtInicVigencia)) & "," & DateAndTime.Day(CDate(.DtInicVigencia)) & ")"
 11310:                  sSql = sSql & " AND "
-11315:                  sSql = sSql & "{FICHAFINANC_HEADER.fihDtFimVigencia} = CDate (" & Year(CDate(.DtFimVigencia)) & "," & Month(CDate(.DtFimVigencia)) & "," & Day(CDate(.DtFimVigencia)) & ")"
+11315:                  sSql = sSql & "{FICHAFINANC_HEADER.fihDtFimVigencia} = CDate (" & Year(CDate(.DtFimVigencia)) & "," & Month(CDate(.DtFimVigencia)) & "," & DateAndTime.Day(CDate(.DtFimVigencia)) & ")"
 11320:                  sSql = sSql & " AND "
 11325:
                     End If

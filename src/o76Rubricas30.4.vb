@@ -2,6 +2,7 @@ Imports ADODB
 
 Partial Friend Class o76Rubricas30
     Implements System.IDisposable
+    Private sSQL As String
 
     '----------------------------------------------------------------------------------------------------------------------------
     ' Utilização do e_Social

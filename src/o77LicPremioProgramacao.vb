@@ -1099,7 +1099,7 @@ Trata_Erro_MoveDados:
                 ' A first period starting on 1 January counts one extra year. So a start on 1
                 ' January of year Y with the latest start in year Y+8 also reaches an iDif of 10
                 ' (8 + 1 + 1).
-                If Day(VB6Methods.CDate6(sInicPerAqts)) = 1 AndAlso Month(VB6Methods.CDate6(sInicPerAqts)) = 1 Then
+                If DateAndTime.Day(VB6Methods.CDate6(sInicPerAqts)) = 1 AndAlso Month(VB6Methods.CDate6(sInicPerAqts)) = 1 Then
                     iDif = iDif + 1
                 End If
                 'Descobre quantos periodos de 5 anos cabem entre as datas

@@ -1,0 +1,133 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class f76Resumo
+    Inherits VBLibrary.VB6Form
+
+    'VB6 Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing Then
+                If Not (components Is Nothing) Then
+                    components.Dispose()
+                End If
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the VB6 Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    ' NOTE: The following procedure is required by the VB6 Form Designer
+    ' It can be modified using the VB6 Form Designer.  
+    ' Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(f76Resumo))
+        Me.Picture1 = New VBLibrary.VB6PictureBox()
+        Me.Label15 = New VBLibrary.VB6Label()
+        Me.Label16 = New VBLibrary.VB6Label()
+        Me.CRTBAR1 = New CRToolBar80.CRTBAR()
+        Me.txResumo = New VBLibrary.VB6TextBox()
+        CType(Me.Picture1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Picture1.SuspendLayout()
+        CType(Me.CRTBAR1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Picture1
+        '
+        Me.Picture1.BackColor = System.Drawing.SystemColors.Window
+        Me.Picture1.BorderStyle = VBLibrary.VB6BorderStyleConstants.[Single]
+        Me.Picture1.Controls.Add(Me.Label15)
+        Me.Picture1.Controls.Add(Me.Label16)
+        Me.Picture1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Picture1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Picture1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Picture1.Location = New System.Drawing.Point(0, 0)
+        Me.Picture1.Name = "Picture1"
+        Me.Picture1.Size = New System.Drawing.Size(561, 49)
+        Me.Picture1.TabIndex = 90
+        '
+        'Label15
+        '
+        Me.Label15.AutoSize = True
+        Me.Label15.BackColor = System.Drawing.SystemColors.Control
+        Me.Label15.BackStyle = VBLibrary.VB6BackStyleConstants.Transparent
+        Me.Label15.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label15.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label15.Location = New System.Drawing.Point(12, 4)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(64, 13)
+        Me.Label15.TabIndex = 92
+        Me.Label15.Text = "Resumo"
+        '
+        'Label16
+        '
+        Me.Label16.AutoSize = True
+        Me.Label16.BackColor = System.Drawing.SystemColors.Control
+        Me.Label16.BackStyle = VBLibrary.VB6BackStyleConstants.Transparent
+        Me.Label16.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label16.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label16.Location = New System.Drawing.Point(24, 24)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(190, 13)
+        Me.Label16.TabIndex = 91
+        Me.Label16.Text = "Ocorrências do processamento coletivo"
+        '
+        'CRTBAR1
+        '
+        Me.CRTBAR1.Align = VBLibrary.VBRUN.AlignConstants.vbAlignTop
+        Me.CRTBAR1.BackColor = System.Drawing.SystemColors.Control
+        Me.CRTBAR1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.CRTBAR1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CRTBAR1.Location = New System.Drawing.Point(0, 49)
+        Me.CRTBAR1.Name = "CRTBAR1"
+        Me.CRTBAR1.Size = New System.Drawing.Size(561, 39)
+        Me.CRTBAR1.TabIndex = 93
+        '
+        'txResumo
+        '
+        Me.txResumo.BackColor = System.Drawing.SystemColors.Window
+        Me.txResumo.Font = New System.Drawing.Font("Courier New", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txResumo.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txResumo.Location = New System.Drawing.Point(8, 96)
+        Me.txResumo.Multiline = True
+        Me.txResumo.Name = "txResumo"
+        Me.txResumo.ReadOnly = True
+        Me.txResumo.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me.txResumo.Size = New System.Drawing.Size(545, 297)
+        Me.txResumo.TabIndex = 0
+        Me.txResumo.WordWrap = False
+        '
+        'f76Resumo
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.BorderStyle = VBLibrary.VBRUN.FormBorderStyleConstants.FixedSingle
+        Me.ClientSize = New System.Drawing.Size(561, 401)
+        Me.Controls.Add(Me.CRTBAR1)
+        Me.Controls.Add(Me.Picture1)
+        Me.Controls.Add(Me.txResumo)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Location = New System.Drawing.Point(120, 90)
+        Me.MaxButton = False
+        Me.MinButton = False
+        Me.MinimizeBox = False
+        Me.Name = "f76Resumo"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        Me.Text = "Resumo"
+        CType(Me.Picture1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Picture1.ResumeLayout(False)
+        Me.Picture1.PerformLayout()
+        CType(Me.CRTBAR1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Public WithEvents Picture1 As VBLibrary.VB6PictureBox
+    Public WithEvents Label15 As VBLibrary.VB6Label
+    Public WithEvents Label16 As VBLibrary.VB6Label
+    Public WithEvents CRTBAR1 As CRToolBar80.CRTBAR
+    Public WithEvents txResumo As VBLibrary.VB6TextBox
+End Class
