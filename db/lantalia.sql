@@ -628,8 +628,8 @@ CREATE TABLE GRRF (
   grrInscr VARCHAR(60),
   grrInscrTom VARCHAR(60),
   grrNrReg VARCHAR(60),
-  grrParte1 VARCHAR(60),
-  grrParte2 VARCHAR(60),
+  grrParte1 VARCHAR(250),
+  grrParte2 VARCHAR(110),
   grrPisPasep VARCHAR(60),
   grrTpEmp INT,
   grrTpReg VARCHAR(60),
@@ -645,7 +645,7 @@ CREATE TABLE GRRF_OCORR (
   groNroFilialAtu INT,
   groNroMatrExterno INT,
   groNroSeql INT,
-  groOcorrencia VARCHAR(2)
+  groOcorrencia VARCHAR(255)
 );
 
 CREATE TABLE GRUPAMENTO (
@@ -1628,7 +1628,8 @@ CREATE TABLE SELECAO_RESCISAO (
   rscPartFolEsp SMALLINT,
   rscDtIniCalcDesligado DATE,
   rscDtFimCalcDesligado DATE,
-  rscConsIdConsig SMALLINT
+  rscConsIdConsig SMALLINT,
+  rscGeracaoGRRF SMALLINT
 );
 
 CREATE TABLE SINDICATO (
@@ -1826,7 +1827,14 @@ CREATE TABLE TIPOFOLHA (
   tflLiqZero SMALLINT,
   tflTipoRegPrev SMALLINT,
   tflProcessos VARCHAR(20),
-  tflDenominFolha VARCHAR(60)
+  tflDenominFolha VARCHAR(60),
+  tflTipoFolhaESocial SMALLINT,
+  tflTipoBenPrev VARCHAR(10),
+  tflCodManad VARCHAR(1),
+  tflNaoEmiteRecibo SMALLINT,
+  tflPartRescisao SMALLINT,
+  tflFolhaBeneficios SMALLINT,
+  tflFolhaAutonomos SMALLINT
 );
 
 CREATE TABLE TIPOFOLHA_APROPR (

@@ -128,7 +128,7 @@ Partial Class f77CalendImp
         'txeDtIni
         '
         Me.txeDtIni.AllowPromptAsInput = False
-        Me.txeDtIni.ClipMode = VBLibrary.MSMask.ClipModeConstants.mskIncludeLiterals
+        Me.txeDtIni.ClipMode = VBLibrary.MSMask.ClipModeConstants.mskExcludeLiterals
         Me.txeDtIni.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txeDtIni.HidePromptOnLeave = True
         Me.txeDtIni.Location = New System.Drawing.Point(36, 20)
@@ -156,7 +156,7 @@ Partial Class f77CalendImp
         'txeDtFim
         '
         Me.txeDtFim.AllowPromptAsInput = False
-        Me.txeDtFim.ClipMode = VBLibrary.MSMask.ClipModeConstants.mskIncludeLiterals
+        Me.txeDtFim.ClipMode = VBLibrary.MSMask.ClipModeConstants.mskExcludeLiterals
         Me.txeDtFim.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txeDtFim.HidePromptOnLeave = True
         Me.txeDtFim.Location = New System.Drawing.Point(148, 20)

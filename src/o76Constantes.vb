@@ -128,4 +128,9 @@ Module o76Constantes
         MOV_LISTA_FOLHAS = 16
     End Enum
 
+    ' Retorno dos métodos das classes de dados (f76RubricaEdita compara .Retorno com Retorno.Normal).
+    Public Enum Retorno
+        Normal = 0
+    End Enum
+
 End Module

@@ -8,7 +8,7 @@ Imports CR77LibLogin
 ''' and what follows the check (boot-up, the main window): the licence stand-in always refuses,
 ''' so tests begin behind it. Messages are recorded and answered from Respostas (default: Yes/OK).
 ''' </summary>
-Public Module Programa
+Friend Module Programa
 
     Public ReadOnly Mensagens As New List(Of String)
     Public ReadOnly Respostas As New Queue(Of MsgBoxResult)
@@ -39,8 +39,53 @@ Public Module Programa
         HConexLoginAtivo.UserID = "ADMIN"
         HConexLoginAtivo.UsrNivel = 0
         Assert.True(CR77LibConfig.CR_f77BuscaConfiguracao())
+        HSIS.BDCnxString = HSIS.BDCnxString.Replace("Database=lantalia", "Database=" & TestDb.Banco)
         Assert.True(CR77Lib.CR_f77AbreConexao(0, False, 0, False, "", ""))
         Assert.True(CR77LibLogin.CR_f77Login(False, False, ""))
+    End Sub
+
+    ''' <summary>Behind the licence check: boot-up and the main window, as Main continues.</summary>
+    Public Function AbreMDI() As MDILantalia
+        Assert.True(CR77Lib.CR_f77BootUp())
+        Dim m As New MDILantalia
+        m.Show()
+        Application.DoEvents()
+        Return m
+    End Function
+
+    ''' <summary>Opens the main window and chooses the company in cbEmpresa, as the user does.</summary>
+    Public Function AbreMDIComEmpresa(Optional codEmpresa As String = "001") As MDILantalia
+        Dim m = AbreMDI()
+        For i As Integer = 0 To m.cbEmpresa.Items.Count - 1
+            If m.cbEmpresa.Items(i).ToString().StartsWith(codEmpresa) Then m.cbEmpresa.SelectedIndex = i
+        Next
+        Application.DoEvents()
+        Assert.Equal(codEmpresa, HSIS.CodEmpresa)
+        Return m
+    End Function
+
+    ''' <summary>
+    ''' Runs acao on the first open form of type T as soon as it shows, from the message loop,
+    ''' so that it also reaches a form shown modally (Show(1)) by the code the test then calls.
+    ''' </summary>
+    Public Sub QuandoAbrir(Of T As Form)(acao As Action(Of T))
+        Dim tm As New Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                If f Is Nothing Then Exit Sub
+                                tm.Stop()
+                                tm.Dispose()
+                                acao(f)
+                            End Sub
+        tm.Start()
+    End Sub
+
+    ''' <summary>Closes every open form (the main window and its children) between tests.</summary>
+    Public Sub FechaTudo()
+        For Each f In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
+            f.Dispose()
+        Next
+        Application.DoEvents()
     End Sub
 
 End Module

@@ -13,6 +13,9 @@ Public Module TestDb
 
     Public ReadOnly Property CnxString As String = "Server=127.0.0.1;Port=3307;User ID=lantalia;Password=lantalia;Convert Zero Datetime=True"
 
+    ''' <summary>The database the tests use: lantalia, as Lantalia.ini names it, unless LANTALIA_TESTDB names another.</summary>
+    Public ReadOnly Property Banco As String = If(Environment.GetEnvironmentVariable("LANTALIA_TESTDB"), "lantalia")
+
     Private Function Schema() As List(Of String)
         If mSchema Is Nothing Then
             Dim dir = New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
@@ -31,9 +34,9 @@ Public Module TestDb
     Public Sub Recria(ParamArray linhas() As String)
         Dim cn As New ADODB.Connection
         cn.Open(CnxString)
-        cn.Execute("DROP DATABASE IF EXISTS lantalia")
-        cn.Execute("CREATE DATABASE lantalia CHARACTER SET utf8mb4")
-        cn.Execute("USE lantalia")
+        cn.Execute("DROP DATABASE IF EXISTS " & Banco)
+        cn.Execute("CREATE DATABASE " & Banco & " CHARACTER SET utf8mb4")
+        cn.Execute("USE " & Banco)
         For Each s In Schema().Concat(linhas)
             cn.Execute(s)
         Next
@@ -43,7 +46,7 @@ Public Module TestDb
     ''' <summary>Reads one value from the database (the first column of the first row, or Nothing).</summary>
     Public Function Valor(sql As String) As Object
         Dim cn As New ADODB.Connection
-        cn.Open(CnxString & ";Database=lantalia")
+        cn.Open(CnxString & ";Database=" & Banco)
         Dim rs = cn.Execute(sql)
         Dim v As Object = Nothing
         If Not rs.EOF Then v = rs.Fields(0).Value
