@@ -18,11 +18,7 @@ Public Module TestDb
 
     Private Function Schema() As List(Of String)
         If mSchema Is Nothing Then
-            Dim dir = New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-            Do Until File.Exists(Path.Combine(dir.FullName, "db", "lantalia.sql"))
-                dir = dir.Parent
-            Loop
-            Dim text = File.ReadAllText(Path.Combine(dir.FullName, "db", "lantalia.sql"))
+            Dim text = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "lantalia.sql"))
             text = Regex.Replace(text, "^--.*$", "", RegexOptions.Multiline)
             mSchema = text.Split({";" & vbLf, ";" & vbCrLf}, StringSplitOptions.None).
                 Select(Function(s) s.Trim()).Where(Function(s) s <> "").ToList()
