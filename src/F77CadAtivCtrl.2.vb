@@ -22,6 +22,7 @@ Partial Friend Class F77CadAtivCtrl
                 fLoading = True
                 TxCodAtividade.Text = CStr(oCadAtividade.Proximo())
                 fLoading = False
+                sHabilitaCampos(True)
                 grGrid.Enabled = False
                 CRTBAR1.CR_SetBarra("2222100")
                 TxDenAtividade.SetFocus()
@@ -30,6 +31,7 @@ Partial Friend Class F77CadAtivCtrl
                 If iCodigo <= 0 Then Exit Sub
                 sCarregaObjeto()
                 fInclusao = False
+                sHabilitaCampos(True)
                 grGrid.Enabled = False
                 CRTBAR1.CR_SetBarra("2222100")
 
@@ -96,10 +98,19 @@ L1:
 
     Private Sub sFechaEdicao()
         sLimpaTela()
+        sHabilitaCampos(False)
         fInclusao = False
         grGrid.Enabled = True
         sCarregaGrade()
         CRTBAR1.CR_SetBarra("1222200")
+    End Sub
+
+    ''' <summary>The fields of the activity (disabled in the designer) open while one is being edited; the code is given by the program.</summary>
+    Private Sub sHabilitaCampos(ByVal pHabilita As Boolean)
+        TxDenAtividade.Enabled = pHabilita
+        TxDiaPrevistoAtiv.Enabled = pHabilita
+        cbCodAtivMitadex.Enabled = pHabilita
+        ChkPesHabilitado.Enabled = pHabilita
     End Sub
 
 End Class

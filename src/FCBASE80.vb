@@ -85,7 +85,7 @@ Module F_Main
             Dim TesteMDI As MDILantalia
             ' Reached only if settings load, the connection opens, login and licence checks pass
             ' and boot-up returns True, in that order. The first False ends Main with no window.
-            TesteMDI = New MDILantalia
+            TesteMDI = MDILantalia
             TesteMDI.Show()
         End If
 

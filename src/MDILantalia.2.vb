@@ -621,7 +621,7 @@ SemAcessoLib:
         HSIS.BDConexao = Nothing
         MousePointer = VBRUN.MousePointerConstants.vbDefault
 
-        F_REM.oOpcMgr = Nothing
+        F_REM.oOpcMgr = New CROpcMgr80.CRGerenciadorOpcoes()
 
     End Sub
 

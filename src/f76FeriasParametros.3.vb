@@ -369,7 +369,8 @@ L0:
             lfAtualiza = True
             cmdAtualiza.Enabled = True
         End If
-        lfFCLicRem = (chkFCLicRem.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked)
+        ' Stored as the checkbox value (0/1): sMontaTela reads it back with CInt into Value.
+        lfFCLicRem = chkFCLicRem.Value
     End Sub
 
     Private Sub sMontaTelaJR()

@@ -21,6 +21,7 @@ Partial Friend Class f76FolhasCadastro
             Case "INCLUI"
                 If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.crPrivIncluir, 0) Then Exit Sub
                 sLimpaTela()
+                sHabilitaEdicao(True)
                 lfModoEdicao = 1
                 lsCodFolha = ""
                 txeTpFolha.Enabled = True
@@ -41,6 +42,7 @@ Partial Friend Class f76FolhasCadastro
 
             Case "CANCELA"
                 sLimpaTela()
+                sHabilitaEdicao(False)
                 txeTpFolha.Enabled = False
                 lfModoEdicao = 0
                 CRTBAR1.CR_SetBarra("1002201")
@@ -106,11 +108,20 @@ L0:
             cmdRubricas.Enabled = True
             lfLoading = False
             lfModoEdicao = 2
+            sHabilitaEdicao(True)
         End If
         rs.Close()
         txeTpFolha.Enabled = False
         CRTBAR1.CR_SetBarra("1002201")
         MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+    End Sub
+
+    ''' <summary>The editor's frames (disabled in the designer) open while a type is being edited.</summary>
+    Private Sub sHabilitaEdicao(ByVal pHabilita As Boolean)
+        frEdicao.Enabled = pHabilita
+        frEdicao2.Enabled = pHabilita
+        frEdicao3.Enabled = pHabilita
+        frEdicao4.Enabled = pHabilita
     End Sub
 
     ''' <summary>Validates the editor and inserts or updates the payroll type.</summary>

@@ -149,13 +149,13 @@ Partial Friend Class f76ResumoFinanceiroNvImp2
 				If F_REM.F_Opcoes.VincEspFolhaUsr Then
 					If CR77Lib.oModObj.CR_f76VerifPerfilFolha((hRs.Fields("tflCodFolha").Value)) = True Then
 						' "00\.00" shows the code with a literal dot, so 101 becomes "01.01".
-						pLstTpFol.AddItem(Format(hRs.Fields("tflCodFolha").Value, "00\.00") & " - " & hRs.Fields("tflDenominRotina").Value)
+						pLstTpFol.AddItem(VBLibrary.VB6Methods.Format6(hRs.Fields("tflCodFolha").Value, "00\.00") & " - " & hRs.Fields("tflDenominRotina").Value)
 						iX = iX + 1
 						' The array's upper bound follows the number of items added.
 						ReDim Preserve vtTpFol(iX)
 					End If
 				Else
-					pLstTpFol.AddItem(Format(hRs.Fields("tflCodFolha").Value, "00\.00") & " - " & hRs.Fields("tflDenominRotina").Value)
+					pLstTpFol.AddItem(VBLibrary.VB6Methods.Format6(hRs.Fields("tflCodFolha").Value, "00\.00") & " - " & hRs.Fields("tflDenominRotina").Value)
 					iX = iX + 1
 					ReDim Preserve vtTpFol(iX)
 				End If

@@ -93,7 +93,7 @@ TrataErro:
             " rscESDiretorNaoEmpregado, rscESMotivoCancelamento, rscESDtCancelamento, rscESMotivoCancelamentoObs," & _
             " rscESNrInscricaoSucessao, rscConsInsConsig, rscConsNrContr, rscConsInsConsig1, rscConsNrContr1, rscConsInsConsig2," & _
             " rscConsNrContr2, rscConsInsConsig3, rscConsNrContr3, rscPartFolEsp, rscDtIniCalcDesligado, rscDtFimCalcDesligado," & _
-            " rscIdSelecao) VALUES (" & Strings.Left(Strings.StrDup(71, "?,"), 141) & ")", _
+            " rscIdSelecao) VALUES (" & Strings.Left(Replace(Space(71), " ", "?,"), 141) & ")", _
             CInt(DT.lCodPess), lCompet, fDataResc(txDtResc.FormattedText), fDataResc(txDtPagto.FormattedText), _
             Trim(txCausaResc.Text), Trim(txCausaFGTS.Text), Trim(txCausaRAIS.Text), Trim(txCausaCAGED.Text), Trim(txCausaHomologNet.Text), Trim(txTipoContrTRCT.Text), _
             Trim(txMotSaida.Text), Trim(txCodSaque.Text), fChk(chkAvisoInd), _

@@ -380,6 +380,10 @@ L5:     CR_sExibeMsg(Err.Number, "Operação")
                 SetaConexao(.BDConexao)
                 .BDClasse = HSIS.BDClasse
             End With
+            With oHistChefias
+                SetaConexao(.BDConexao)
+                .BDClasse = HSIS.BDClasse
+            End With
         End If
 
         If F_REM.F_rscModoAbre = 0 Then

@@ -34,7 +34,7 @@ Partial Class f76SelRescisaoEditaNew
     Private oQH As o76CargaHoraria
     Private Descarrega As Boolean
     Private SetaNome As Boolean
-    Private lCodPessoaSup As Integer
+    Private lCodPessoaSup As Integer = -1
     ''' <summary>
     ''' Until assigned, each of these holds Date.MinValue, so any test for a date that was never set
     ''' has to compare against that value.

@@ -273,6 +273,10 @@ Partial Friend Class f76SelRescisaoEditaNewDP
 				Call SetaConexao(.BDConexao)
 				.BDClasse = HSIS.BDClasse
 			End With
+			With oHistChefias
+				Call SetaConexao(.BDConexao)
+				.BDClasse = HSIS.BDClasse
+			End With
 		End If
 		
 		' Tab 6 was disabled earlier and is enabled only in the branch that builds and loads the

@@ -53,7 +53,7 @@ Partial Class f76SelRescisaoEditaNewDP
     Private SetaNome As Boolean
 
     'Líder Superior da Pessoa Resicindida
-    Private lCodPessoaSup As Integer
+    Private lCodPessoaSup As Integer = -1
 
     ''' <summary>
     ''' Dim at class level is Private. Until assigned, both hold Date.MinValue (1/1/0001), so an

@@ -6,8 +6,9 @@ Imports VBLibrary
 Partial Friend Class f77CalendHeader
 
     ''' <summary>
-    ''' Toolbar of the payment calendars: INCLUI clears the editor for a new calendar, EDITA (also
-    ''' a double click on the grid) loads the one chosen (REM_CodCalend), EXCLUI deletes it with
+    ''' Toolbar of the payment calendars: INCLUI clears the editor (the frame frEdicao, shown over
+    ''' the grid while editing) for a new calendar, EDITA (also a double click on the grid) loads
+    ''' the one chosen (REM_CodCalend), EXCLUI deletes it with
     ''' its days, SALVA writes it (FIN_CALEND_HEADER), CANCELA drops the edit and IMPRIME prints
     ''' the calendars.
     ''' </summary>
@@ -28,6 +29,8 @@ Partial Friend Class f77CalendHeader
                 iModoEdicao = 1
                 txCodGrupo.Enabled = True
                 frEdicao.Enabled = True
+                frEdicao.Visible = True
+                frEdicao.BringToFront()
                 cmdCalendario.Enabled = False
                 CRTBAR1.CR_SetBarra("2222101")
                 txCodGrupo.SetFocus()
@@ -135,6 +138,8 @@ L1:
                 iModoEdicao = 2
                 txCodGrupo.Enabled = False
                 frEdicao.Enabled = True
+                frEdicao.Visible = True
+                frEdicao.BringToFront()
                 CRTBAR1.CR_SetBarra("2212101")
             End If
         End With
@@ -188,6 +193,7 @@ L1:
         fLoading = False
         iModoEdicao = 0
         txCodGrupo.Enabled = True
+        frEdicao.Visible = False
         smostragrid()
         CRTBAR1.CR_SetBarra("1222201")
     End Sub

@@ -858,7 +858,7 @@ TrataErro:
 	' - Procura pelos dados da pessoa selecionada
 	Private Function fBuscaDados(ByVal pMatric As Integer) As Short
 		' - Modo de inclusão
-		Dim bModoInclusao As Boolean
+		Dim bModoInclusao As Boolean = True
 		On Error GoTo TrataErro
 		' - Auxiliar
 		Dim sSQL As String = ""

@@ -7,12 +7,19 @@ Option Explicit On
 Friend Class o77CRLib
 
     ''' <summary>
-    ''' Value of a recordset field, with NULL given back as Nothing, which a caller's conversion
-    ''' turns into "", 0 or the empty date.
+    ''' Value of a recordset field, with NULL given back as 0 for a numeric column (callers format
+    ''' and convert it as a number) and as Nothing otherwise, which a caller's conversion turns
+    ''' into "" or the empty date.
     ''' </summary>
     Public Function GetDBValue(ByVal pCampo As ADODB.Field) As Object
         If pCampo Is Nothing Then Return Nothing
-        If IsDBNull(pCampo.Value) Then Return Nothing
+        If IsDBNull(pCampo.Value) Then
+            Select Case pCampo.Type
+                Case ADODB.DataTypeEnum.adSmallInt, ADODB.DataTypeEnum.adInteger, ADODB.DataTypeEnum.adBigInt, ADODB.DataTypeEnum.adDouble, ADODB.DataTypeEnum.adNumeric
+                    Return 0
+            End Select
+            Return Nothing
+        End If
         Return pCampo.Value
     End Function
 

@@ -150,11 +150,15 @@ Friend Class oMatrExterna
 
         oCmd = New ADODB.Command
         oCmd.ActiveConnection = mvarCn
-        strSql = "SELECT * FROM MATRICULA_EXTERNA WHERE mteCodEmpresa = ? AND mteNroFilial = ?"
-        strSql = strSql & " AND COALESCE(mteCodAgrupMatr, '') = ?"
+        ' Branch 0 and a blank group take every branch and group (the collective vacation schedule
+        ' passes them for "all").
+        strSql = "SELECT * FROM MATRICULA_EXTERNA WHERE mteCodEmpresa = ? AND (mteNroFilial = ? OR ? = 0)"
+        strSql = strSql & " AND (COALESCE(mteCodAgrupMatr, '') = ? OR ? = '')"
         strSql = strSql & " AND COALESCE(mteCandidato, 0) = ?"
         sParametro(oCmd, "" & mmteCodEmpresa)
         sParametro(oCmd, CInt(mmteNroFilial))
+        sParametro(oCmd, CInt(mmteNroFilial))
+        sParametro(oCmd, Trim("" & mmteCodAgrupMatr))
         sParametro(oCmd, Trim("" & mmteCodAgrupMatr))
         sParametro(oCmd, CInt(mmteCandidato))
         If Not mvarTotalSet Then

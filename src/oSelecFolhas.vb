@@ -101,7 +101,10 @@ Friend Class oSelecFolhas
         End Set
     End Property
 
-    ''' <summary>tflTipoFolha of the payroll code in the company given to MontaSet (0 = normal).</summary>
+    ''' <summary>
+    ''' The payroll's type counted from 0 (tflTipoFolha - 1: 0 = normal), as the forms add 1 to
+    ''' it to get the type CR_fGetTipoFolha gives.
+    ''' </summary>
     Public ReadOnly Property TipoFolha() As Short
         Get
             TipoFolha = mtflTipoFolha
@@ -915,7 +918,7 @@ Err_Carrega:
             mpclCodEmpresa = "" & .Fields("pclCodEmpresa").Value
             mpclCodFolha = "" & .Fields("pclCodFolha").Value
             mpclCodFolhaAprop = Trim("" & .Fields("pclCodFolhaAprop").Value)
-            mtflTipoFolha = fCurto(.Fields("tflTipoFolha").Value)
+            mtflTipoFolha = fCurto(.Fields("tflTipoFolha").Value) - 1S
             mpclDataCompetencia = fInteiro(.Fields("pclDataCompetencia").Value)
             mpclDataCompetComplem = fLeData(.Fields("pclDataCompetComplem").Value)
             mpclDtInicVigencia = fLeData(.Fields("pclDtInicVigencia").Value)

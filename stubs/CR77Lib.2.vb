@@ -1433,11 +1433,10 @@ Namespace Global.CR77Lib
             If pControle Is Nothing Then Return ""
             Dim m As MaskedTextBox = TryCast(pControle, MaskedTextBox)
             If m IsNot Nothing Then
-                Dim antes As MaskFormat = m.TextMaskFormat
-                m.TextMaskFormat = MaskFormat.ExcludePromptAndLiterals
-                Dim s As String = m.Text
-                m.TextMaskFormat = antes
-                Return Trim(s)
+                ' Read from the mask's provider: switching TextMaskFormat raises TextChanged again
+                ' and, inside a Change handler under Mono, still gives the literals.
+                If m.Mask = "" Then Return Trim(m.Text)
+                Return Trim(m.MaskedTextProvider.ToString(False, False))
             End If
             Dim c As Control = TryCast(pControle, Control)
             If c IsNot Nothing Then Return Trim(c.Text)

@@ -39,9 +39,10 @@ Namespace Global.CR77Lib
         crErroTimeOut = 3234
     End Enum
 
+    ''' <summary>How the termination editor opens: 0 = a new selection (blank, person free), else the person's.</summary>
     Public Enum crEnumModoAbreTelas
-        CrModoInclui = 1
-        CrModoAltera = 2
+        CrModoInclui = 0
+        CrModoAltera = 1
     End Enum
 
     Public Enum TrataErros
@@ -315,14 +316,31 @@ Namespace Global.CR77Lib
 #End Region
 
 #Region "Messages"
-        ''' <summary>Shows message pCodigo (with the current error's text when it is that error) titled pTitulo.</summary>
+        ''' <summary>
+        ''' Shows message pCodigo (with the current error's text when it is that error) titled pTitulo.
+        ''' A message with no title and no error, as the lists end with CR_sExibeMsg(1, ""), is a note
+        ''' on the first panel of the main window's status bar.
+        ''' </summary>
         Public Sub CR_sExibeMsg(ByVal pCodigo As Integer, ByVal pTitulo As String)
             If pCodigo <> 0 AndAlso Err.Number = pCodigo AndAlso Err.Description <> "" Then
                 oErr.CR_ExibeErros(pCodigo, Err.Description, MsgBoxStyle.Critical, pTitulo, Global.Lantalia.o76Constantes.smtNormal)
-            Else
+            ElseIf Trim(pTitulo & "") <> "" OrElse Not fNotaNaBarra("Mensagem nº " & pCodigo & ".") Then
                 oErr.CR_Msg(pCodigo, MsgBoxStyle.Exclamation, pTitulo)
             End If
         End Sub
+
+        Private Function fNotaNaBarra(ByVal pTexto As String) As Boolean
+            Dim mdi As System.Windows.Forms.Form = TryCast(CR77LibView.FMDI, System.Windows.Forms.Form)
+            If mdi Is Nothing OrElse mdi.IsDisposed Then Return False
+            For Each c As System.Windows.Forms.Control In mdi.Controls
+                Dim barra As System.Windows.Forms.StatusStrip = TryCast(c, System.Windows.Forms.StatusStrip)
+                If barra IsNot Nothing AndAlso barra.Items.Count > 0 Then
+                    barra.Items(0).Text = pTexto
+                    Return True
+                End If
+            Next
+            Return False
+        End Function
 
         ''' <summary>Shows the error held by pErro (number, description, source) titled pTitulo.</summary>
         Public Sub CR_s77ExibeMsg(ByVal pErro As ErrObject, ByVal pTitulo As String)

@@ -59,15 +59,9 @@ Namespace Global.CRLib80
             If pCaixa Is Nothing Then Return ""
             If TypeOf pCaixa Is MaskedTextBox Then
                 Dim m As MaskedTextBox = DirectCast(pCaixa, MaskedTextBox)
-                If m.Mask <> "" Then
-                    Dim antes As MaskFormat = m.TextMaskFormat
-                    Try
-                        m.TextMaskFormat = MaskFormat.ExcludePromptAndLiterals
-                        Return m.Text.Trim()
-                    Finally
-                        m.TextMaskFormat = antes
-                    End Try
-                End If
+                ' Read from the mask's provider: switching TextMaskFormat raises TextChanged again
+                ' and, inside a Change handler under Mono, still gives the literals.
+                If m.Mask <> "" Then Return m.MaskedTextProvider.ToString(False, False).Trim()
                 Return m.Text.Trim()
             End If
             If TypeOf pCaixa Is Control Then Return DirectCast(pCaixa, Control).Text.Trim()

@@ -163,7 +163,10 @@ Namespace Global.CRToolBar80
                 .Image = DesenhaIcone(simbolo, cor),
                 .TextImageRelation = TextImageRelation.ImageAboveText,
                 .Tag = "Key" & ChrW(13) & chave & ChrW(10)}
-            AddHandler it.Click, Sub(sender As Object, e As EventArgs) RaiseEvent Clicado(mBotoes(nro))
+            ' A disabled or hidden button raises nothing (Mono's PerformClick does not check it).
+            AddHandler it.Click, Sub(sender As Object, e As EventArgs)
+                                     If it.Enabled AndAlso it.Available Then RaiseEvent Clicado(mBotoes(nro))
+                                 End Sub
             mItens(nro) = it
             mBotoes(nro) = New VBLibrary.VB6Button(it)
             mBarra.Items.Add(it)

@@ -200,7 +200,7 @@ Namespace Global.ConsigaLinx.API
             Dim lista As New List(Of ColaboradorModel)
             Dim sql As String = "SELECT M.mteCodPessoa, M.mteNroMatrExterno, M.mteNomeExtenso, M.mteCodEmpresa, M.mteNroFilial, M.mteCandidato," &
                 " E.empRazaoSocial, F.filNomeFilial, P.pesTipoPessoa, P.pesEmail, T.tppDenominacao, PF.pfiCPFNumeroDigito," &
-                " FU.pfuDtInicioContrato, FU.pffDtRescisao, C.clbIdConsigaLinx, C.clbDataUltimoEnvio, C.clbOutroConsignado," &
+                " FU.pfuDtInicioContrato, FF.pffDtRescisao, C.clbIdConsigaLinx, C.clbDataUltimoEnvio, C.clbOutroConsignado," &
                 " (SELECT COUNT(*) FROM PESSOA_FUNC S WHERE S.pfuCodPessoaSuperv = M.mteCodPessoa) AS QtdSubordinados" &
                 " FROM MATRICULA_EXTERNA M" &
                 " LEFT JOIN EMPRESA E ON E.empCodEmpresa = M.mteCodEmpresa" &
@@ -209,6 +209,7 @@ Namespace Global.ConsigaLinx.API
                 " LEFT JOIN TIPO_PESSOA T ON T.tppCodTipoPessoa = P.pesTipoPessoa" &
                 " LEFT JOIN PESSOA_FISICA PF ON PF.pfiCodPessoa = M.mteCodPessoa" &
                 " LEFT JOIN PESSOA_FUNC FU ON FU.pfuCodPessoa = M.mteCodPessoa" &
+                " LEFT JOIN PESSOA_FIS_FUNC FF ON FF.pffCodPessoa = M.mteCodPessoa" &
                 " LEFT JOIN CONSIGALINX_COLABORADOR C ON C.clbCodPessoa = M.mteCodPessoa" &
                 filtro &
                 " ORDER BY M.mteCodEmpresa, M.mteNroFilial, M.mteNomeExtenso"

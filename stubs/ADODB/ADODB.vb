@@ -45,7 +45,12 @@ Namespace ADODB
     End Enum
 
     Public Enum DataTypeEnum
+        adSmallInt = 2
         adInteger = 3
+        adDouble = 5
+        adBigInt = 20
+        adNumeric = 131
+        adDBTimeStamp = 135
         adVarChar = 200
         adVarWChar = 202
     End Enum
@@ -136,9 +141,20 @@ Namespace ADODB
     Public Class Field
         Private ReadOnly mValue As Object
         Public ReadOnly Property Name As String
-        Friend Sub New(name As String, value As Object)
+        ''' <summary>The column's type as ADO names it (text and other columns read as adVarChar).</summary>
+        Public ReadOnly Property Type As DataTypeEnum
+        Friend Sub New(name As String, value As Object, tipo As System.Type)
             Me.Name = name
             mValue = value
+            Select Case System.Type.GetTypeCode(tipo)
+                Case TypeCode.Byte, TypeCode.SByte, TypeCode.Int16, TypeCode.UInt16 : Me.Type = DataTypeEnum.adSmallInt
+                Case TypeCode.Int32, TypeCode.UInt32 : Me.Type = DataTypeEnum.adInteger
+                Case TypeCode.Int64, TypeCode.UInt64 : Me.Type = DataTypeEnum.adBigInt
+                Case TypeCode.Single, TypeCode.Double : Me.Type = DataTypeEnum.adDouble
+                Case TypeCode.Decimal : Me.Type = DataTypeEnum.adNumeric
+                Case TypeCode.DateTime : Me.Type = DataTypeEnum.adDBTimeStamp
+                Case Else : Me.Type = DataTypeEnum.adVarChar
+            End Select
         End Sub
         ''' <summary>The column's value; a NULL is DBNull.Value.</summary>
         Public ReadOnly Property Value As Object
@@ -171,6 +187,7 @@ Namespace ADODB
     ''' <summary>A forward-only, read-only set of rows, read whole when it is opened.</summary>
     Public Class Recordset
         Private mNames As New List(Of String)
+        Private mTipos As New List(Of System.Type)
         Private mIndex As New Dictionary(Of String, Integer)(StringComparer.OrdinalIgnoreCase)
         Private mRows As New List(Of Object())
         Private mPos As Integer
@@ -184,6 +201,7 @@ Namespace ADODB
                     If rd.FieldCount > 0 Then
                         For i As Integer = 0 To rd.FieldCount - 1
                             rs.mNames.Add(rd.GetName(i))
+                            rs.mTipos.Add(rd.GetFieldType(i))
                             If Not rs.mIndex.ContainsKey(rd.GetName(i)) Then rs.mIndex.Add(rd.GetName(i), i)
                         Next
                         Do While rd.Read()
@@ -205,7 +223,7 @@ Namespace ADODB
         ''' <summary>Opens the rows of Source on ActiveConnection, at most MaxRecords of them when it is set.</summary>
         Public Sub Open(Source As Object, ActiveConnection As Object, Optional CursorType As CursorTypeEnum = CursorTypeEnum.adOpenUnspecified, Optional LockType As LockTypeEnum = LockTypeEnum.adLockUnspecified, Optional Options As Integer = -1)
             Dim rs = Run(CType(ActiveConnection, Connection).NewCommand(CStr(Source)), Nothing, MaxRecords)
-            mNames = rs.mNames : mIndex = rs.mIndex : mRows = rs.mRows
+            mNames = rs.mNames : mTipos = rs.mTipos : mIndex = rs.mIndex : mRows = rs.mRows
             mPos = 0 : mOpen = True
         End Sub
 
@@ -261,7 +279,7 @@ Namespace ADODB
                 i = CInt(Index)
             End If
             If EOF Then Throw New AdoException("Não há registro atual.", &H800A0BCD, Nothing)
-            Return New Field(mNames(i), mRows(mPos)(i))
+            Return New Field(mNames(i), mRows(mPos)(i), mTipos(i))
         End Function
     End Class
 

@@ -331,6 +331,23 @@ Namespace VBLibrary
         Public Sub ZOrder(Optional Position As Integer = 0)
             If Position = 0 Then BringToFront() Else SendToBack()
         End Sub
+
+        Private mBorderStyle As Integer = 1
+
+        ''' <summary>VB6 BorderStyle: 0 draws neither the frame's line nor its caption, 1 draws them.</summary>
+        Public Property BorderStyle As Integer
+            Get
+                Return mBorderStyle
+            End Get
+            Set(value As Integer)
+                mBorderStyle = value
+                Invalidate()
+            End Set
+        End Property
+
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            If mBorderStyle <> 0 Then MyBase.OnPaint(e)
+        End Sub
     End Class
 
     Public Class VB6FrameNoBorder
@@ -343,10 +360,23 @@ Namespace VBLibrary
         Public Shadows Event KeyPress(ByRef KeyAscii As Short)
         Public Shadows Event KeyDown(ByRef KeyCode As Short, ByRef Shift As Short)
         Private mVB6Mask As String = ""
+        ' True between a key the user typed and the text change it makes (AutoTab).
+        Private mTeclou As Boolean
 
         Public Sub New()
             Culture = VB6Methods.PtBR
         End Sub
+
+        ''' <summary>VB6 Container: the control (frame, tab page, form) that holds this one.</summary>
+        Public Shadows Property Container As Control
+            Get
+                Return Parent
+            End Get
+            Set(value As Control)
+                value.Controls.Add(Me)
+                BringToFront()
+            End Set
+        End Property
 
         Public Property ClipMode As MSMask.ClipModeConstants
         Public Property AutoTab As Boolean
@@ -361,7 +391,10 @@ Namespace VBLibrary
             End Get
             Set(value As String)
                 mVB6Mask = If(value, "")
+                ' The text typed before keeps its place under the new mask (Mono would clear it).
+                Dim antes As String = Text
                 MyBase.Mask = ToNetMask(mVB6Mask)
+                If antes <> "" AndAlso Text = "" Then MyBase.Text = antes
             End Set
         End Property
 
@@ -392,15 +425,15 @@ Namespace VBLibrary
             Return sb.ToString()
         End Function
 
-        ''' <summary>VB6 Text: what was typed with the mask's literals ("05/01/2023"), empty
-        ''' when nothing was typed, whatever TextMaskFormat the designer set.</summary>
+        ''' <summary>Text: what was typed, with the mask's literals ("05/01/2023") when the designer's
+        ''' TextMaskFormat includes them, without ("05012023") when not; empty when nothing was typed.</summary>
         Public Shadows Property Text As String
             Get
                 If String.IsNullOrEmpty(MyBase.Mask) Then Return MyBase.Text
                 Dim mtp As MaskedTextProvider = MaskedTextProvider
                 If mtp Is Nothing Then Return MyBase.Text
                 If mtp.AssignedEditPositionCount = 0 Then Return ""
-                Return mtp.ToString(False, True)
+                Return mtp.ToString(False, (TextMaskFormat And MaskFormat.IncludeLiterals) <> 0)
             End Get
             Set(value As String)
                 MyBase.Text = value
@@ -453,7 +486,10 @@ Namespace VBLibrary
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             MyBase.OnTextChanged(e)
             If Not VB6Form.Initializing Then RaiseEvent Change()
-            If AutoTab AndAlso Focused AndAlso MaskCompleted AndAlso Not String.IsNullOrEmpty(MyBase.Mask) Then
+            ' VB6 AutoTab moves on only when the user's typing fills the mask, not when code sets the
+            ' text or the mask (a mask set in GotFocus would otherwise move the focus while it lands).
+            If mTeclou AndAlso AutoTab AndAlso Focused AndAlso MaskCompleted AndAlso Not String.IsNullOrEmpty(MyBase.Mask) Then
+                mTeclou = False
                 Parent?.SelectNextControl(Me, True, True, True, True)
             End If
         End Sub
@@ -466,7 +502,13 @@ Namespace VBLibrary
             ElseIf k <> AscW(e.KeyChar) Then
                 e.KeyChar = ChrW(k)
             End If
+            mTeclou = Not e.Handled
             MyBase.OnKeyPress(e)
+        End Sub
+
+        Protected Overrides Sub OnKeyUp(e As KeyEventArgs)
+            mTeclou = False
+            MyBase.OnKeyUp(e)
         End Sub
 
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
@@ -490,10 +532,17 @@ Namespace VBLibrary
         Public Property ScaleWidth As Single
         Public Property ScaleHeight As Single
 
-        ''' <summary>VB6 Picture: the image shown (the same instance comes back).</summary>
+        Private mSemImagem As Image
+
+        ''' <summary>VB6 Picture: the image shown (the same instance comes back); the designer puts
+        ''' the VB6 picture in BackgroundImage. Like VB6's empty StdPicture, a box without a picture
+        ''' still gives one same (blank) picture object, never Nothing.</summary>
         Public Property Picture As Image
             Get
-                Return Image
+                If Image IsNot Nothing Then Return Image
+                If BackgroundImage IsNot Nothing Then Return BackgroundImage
+                If mSemImagem Is Nothing Then mSemImagem = New Bitmap(1, 1)
+                Return mSemImagem
             End Get
             Set(value As Image)
                 Image = value
@@ -1165,16 +1214,26 @@ Namespace VBLibrary
                 Return mOwner.TabPages.Count
             End Get
         End Property
+        ' As in VB6, adding or clearing tabs raises no Click, even when the first tab becomes selected.
+        Private Sub SemClique(acao As Action)
+            Dim ts As VB6TabStrip = TryCast(mOwner, VB6TabStrip)
+            If ts IsNot Nothing Then ts.SemClique = True
+            Try
+                acao()
+            Finally
+                If ts IsNot Nothing Then ts.SemClique = False
+            End Try
+        End Sub
         Public Sub Clear()
-            mOwner.TabPages.Clear()
+            SemClique(Sub() mOwner.TabPages.Clear())
         End Sub
         Public Function Add(Optional Index As Object = Nothing, Optional Key As Object = Nothing, Optional Caption As Object = Nothing) As VB6Tab
             Dim p As New TabPage(If(Caption Is Nothing, "", CStr(Caption)))
             If Key IsNot Nothing Then p.Name = CStr(Key)
             If Index Is Nothing OrElse CInt(Index) > mOwner.TabPages.Count Then
-                mOwner.TabPages.Add(p)
+                SemClique(Sub() mOwner.TabPages.Add(p))
             Else
-                mOwner.TabPages.Insert(CInt(Index) - 1, p)
+                SemClique(Sub() mOwner.TabPages.Insert(CInt(Index) - 1, p))
             End If
             Return New VB6Tab(p)
         End Function
@@ -1215,9 +1274,11 @@ Namespace VBLibrary
         Protected Overrides Sub OnClick(e As EventArgs)
         End Sub
 
+        Friend SemClique As Boolean
+
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)
-            If Not VB6Form.Initializing Then MyBase.OnClick(e)
+            If Not VB6Form.Initializing AndAlso Not SemClique Then MyBase.OnClick(e)
         End Sub
 
         Private Sub BeginInit6() Implements ISupportInitialize.BeginInit
@@ -1837,13 +1898,25 @@ Namespace VBLibrary
             End Set
         End Property
 
+        ''' <summary>When set, answers the file dialogs in the user's place (tests): the file name
+        ''' chosen, Nothing to cancel.</summary>
+        Public Shared Property FileDialogHook As Func(Of FileDialog, String)
+
         Private Sub RunFileDialog(d As FileDialog)
             d.FileName = If(FileName, "")
             d.Filter = If(Filter, "")
             If FilterIndex > 0 Then d.FilterIndex = FilterIndex
             d.InitialDirectory = If(InitDir, "")
             d.Title = If(DialogTitle, "")
-            If d.ShowDialog(ParentForm) = DialogResult.OK Then
+            Dim ok As Boolean
+            If FileDialogHook IsNot Nothing Then
+                Dim escolhido As String = FileDialogHook(d)
+                ok = escolhido IsNot Nothing
+                If ok Then d.FileName = escolhido
+            Else
+                ok = d.ShowDialog(ParentForm) = DialogResult.OK
+            End If
+            If ok Then
                 FileName = d.FileName
                 FilterIndex = d.FilterIndex
             ElseIf CancelError Then
@@ -2062,12 +2135,25 @@ Namespace VBLibrary
     Public Class VB6Control
         Inherits Control
 
+        ''' <summary>VB6 Container: the control (frame, tab page, form) that holds this one.</summary>
+        Public Shadows Property Container As Control
+            Get
+                Return Parent
+            End Get
+            Set(value As Control)
+                value.Controls.Add(Me)
+                BringToFront()
+            End Set
+        End Property
+
+        ' A size worked out in twips from a container measured in pixels (frame.Height - 1200) can
+        ' come out below zero; such a size is ignored and the control keeps its own.
         Public Shadows Property Width As Integer
             Get
                 Return MyBase.Width * 15
             End Get
             Set(value As Integer)
-                MyBase.Width = value \ 15
+                If value > 0 Then MyBase.Width = value \ 15
             End Set
         End Property
 
@@ -2076,7 +2162,7 @@ Namespace VBLibrary
                 Return MyBase.Height * 15
             End Get
             Set(value As Integer)
-                MyBase.Height = value \ 15
+                If value > 0 Then MyBase.Height = value \ 15
             End Set
         End Property
     End Class

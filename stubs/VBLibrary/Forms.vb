@@ -270,6 +270,9 @@ Namespace VBLibrary
         End Sub
 
         Protected Overrides Sub OnShown(e As EventArgs)
+            ' Mono's ShowDialog disables every open form, this one too when Load6 loaded it before
+            ' Show 1; a form cannot be shown modally while disabled, so it is enabled again here.
+            If mShowingModal AndAlso Not Enabled Then Enabled = True
             MyBase.OnShown(e)
             If Not mActivatedOnce Then
                 mActivatedOnce = True
@@ -352,6 +355,13 @@ Namespace VBLibrary
             IsMdiContainer = True
             Current = Me
         End Sub
+
+        ''' <summary>VB6 MDIForm.ActiveForm: the active MDI child, Nothing when no child is open.</summary>
+        Public Shadows ReadOnly Property ActiveForm As Form
+            Get
+                Return ActiveMdiChild
+            End Get
+        End Property
 
         Protected Overrides Sub OnFormClosed(e As FormClosedEventArgs)
             MyBase.OnFormClosed(e)

@@ -456,7 +456,7 @@ Namespace VBLibrary
                 Return mDgv.BackgroundColor
             End Get
             Set(value As Color)
-                mDgv.BackgroundColor = value
+                mDgv.BackgroundColor = If(value.IsEmpty, SystemColors.AppWorkspace, value)
             End Set
         End Property
 
@@ -483,7 +483,7 @@ Namespace VBLibrary
                 Return mDgv.GridColor
             End Get
             Set(value As Color)
-                mDgv.GridColor = value
+                mDgv.GridColor = If(value.IsEmpty, SystemColors.ControlDark, value)
             End Set
         End Property
 

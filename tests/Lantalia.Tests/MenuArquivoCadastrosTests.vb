@@ -41,6 +41,28 @@ Public Class MenuArquivoCadastrosTests
         Application.DoEvents()
     End Sub
 
+    ''' <summary>The next pick list chooses the row whose first column is codigo.</summary>
+    Private Shared Sub Escolhe(codigo As String)
+        CRPLst80.PL.EscolhaHook = Function(pl, t) t.Rows.Cast(Of System.Data.DataRow)().ToList().FindIndex(Function(r) CStr(r(0)).Trim() = codigo)
+    End Sub
+
+    ''' <summary>A user's click on a cell of a grid (row and column from 0, the fixed row included).</summary>
+    Private Shared Sub ClicaCelula(g As VBLibrary.VB6MSFlexGrid, linha As Integer, coluna As Integer)
+        Dim dgv = Todos(g).OfType(Of DataGridView)().First()
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+            Invoke(dgv, {New DataGridViewCellEventArgs(coluna, linha)})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Nos(l As IEnumerable(Of TreeNode)) As IEnumerable(Of TreeNode)
+        Return l.SelectMany(Function(n) {n}.Concat(Nos(n.Nodes.Cast(Of TreeNode)())))
+    End Function
+
+    ''' <summary>The report request recorded by the report manager stand-in.</summary>
+    Private Shared Function Relatorio() As String
+        Return IO.File.ReadAllText(CRRelMgr80.CRGerenciadorRelatorios.UltimoArquivo)
+    End Function
+
     Private Shared Function Todos(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Todos(x)))
     End Function
@@ -58,8 +80,9 @@ Public Class MenuArquivoCadastrosTests
         Assert.Equal("Ativo", f.lblSituacao.Caption)
 
         f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
+        Assert.True(f.txeDataIni.Enabled)
         f.txeDataIni.Text = "01/03/2024"
-        CRPLst80.PL.EscolhaHook = Function(pl, t) t.Rows.IndexOf(t.Select("cadCodDetAssunto = '05'")(0))
+        Escolhe("05")
         f.cmdPlist(0).PerformClick()
         Assert.Equal("05", f.txCodSit.Text)
         f.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA
@@ -67,10 +90,12 @@ Public Class MenuArquivoCadastrosTests
         f.grCot.Row = 1 : f.grCot.Col = 0
         Assert.Equal("01/03/2024", f.grCot.Text)
 
-        f.SSTab1.Tab = 1
-        f.txUltSituacao.Text = "05"
+        f.SSTab1.Tab = 1                                ' last situation: picked, then saved
+        Escolhe("05")
+        f.cmdPlist(1).PerformClick()
+        Assert.Equal("Férias", f.lblSituacao.Caption)
         f.cmdAltSit.PerformClick()
-        Assert.Equal("05", TestDb.Valor("SELECT mteUltSituacao FROM MATRICULA_EXTERNA WHERE mteCodPessoa = 10"))
+        Assert.Equal(5, CInt(TestDb.Valor("SELECT mteUltSituacao FROM MATRICULA_EXTERNA WHERE mteCodPessoa = 10")))
     End Sub
 
     <Fact>
@@ -103,8 +128,8 @@ Public Class MenuArquivoCadastrosTests
                 d.AcceptButton.PerformClick()
             End Sub)
         m.mnuArqOpc_004.PerformClick()
-        Dim hash = CStr(TestDb.Valor("SELECT Senha FROM SIS_USUARIO WHERE CodUsuario = 'ADMIN'"))
-        Assert.Equal(64, hash.Length)
+        Dim sha = Security.Cryptography.SHA256.Create().ComputeHash(Text.Encoding.UTF8.GetBytes("nova"))
+        Assert.Equal(String.Concat(sha.Select(Function(b) b.ToString("x2"))), TestDb.Valor("SELECT Senha FROM SIS_USUARIO WHERE CodUsuario = 'ADMIN'"))
         Assert.Equal(1L, CLng(TestDb.Valor("SELECT COUNT(*) FROM SIS_TRILHA_AUDITORIA WHERE trlDescricao = 'Troca de Senha'")))
     End Sub
 
@@ -112,6 +137,13 @@ Public Class MenuArquivoCadastrosTests
     Public Sub Arquivo_BloqueiaModulo_TravaMenusEDesbloqueiaComLogin()
         Programa.Entra()
         Dim m = Programa.AbreMDIComEmpresa()
+        m.mnuCadOpc_004.PerformClick()
+        Dim f = Aberta(Of f76Grupos)()
+        m.mnuArqOpc_005.PerformClick()                  ' refused while a window is open
+        Assert.Contains("Feche todas as telas para bloquear o Módulo!", Programa.Mensagens)
+        Assert.Equal("ATIVO", m.stBar_Panel7.Text)
+        f.Close()
+        Application.DoEvents()
         m.mnuArqOpc_005.PerformClick()
         Assert.Equal("BLOQUEADO", m.stBar_Panel7.Text)
         Assert.Equal("B", m.mnuArqOpc_005.Tag)
@@ -134,6 +166,10 @@ Public Class MenuArquivoCadastrosTests
         m.mnuArqOpc_006.PerformClick()
         Assert.Equal(Not antes, HSIS.MostraTituloTBar)
         Assert.Equal(HSIS.MostraTituloTBar, m.mnuArqOpc_006.Checked)
+        m.mnuativ_000.PerformClick()                    ' a form opened now follows the choice
+        Dim f = Aberta(Of F77CadAtivCtrl)()
+        Dim sai = Todos(f.CRTBAR1).OfType(Of ToolStrip)().First().Items("tbSAI")
+        Assert.Equal(If(antes, ToolStripItemDisplayStyle.Image, ToolStripItemDisplayStyle.ImageAndText), sai.DisplayStyle)
         m.mnuArqOpc_006.PerformClick()
         Assert.Equal(antes, HSIS.MostraTituloTBar)
     End Sub
@@ -149,6 +185,234 @@ Public Class MenuArquivoCadastrosTests
         m.Toolbar_Button1.PerformClick()                ' SAI
         Application.DoEvents()
         Assert.True(m.IsDisposed OrElse Not m.Visible)
+    End Sub
+
+    '--- Cadastros --------------------------------------------------------------------------
+
+    <Fact>
+    Public Sub Cadastros_Regras_IniciaOEditorDeRegrasComASessao()
+        Programa.Entra()
+        Dim m = Programa.AbreMDIComEmpresa()
+        Environment.SetEnvironmentVariable("LANTALIA_SEM_JANELA", "1")
+        Dim log = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "BIN", "LDRMgr80.log")
+        If IO.File.Exists(log) Then IO.File.Delete(log)
+        m.mnuCadOpc_000.PerformClick()
+        Dim limite = Now.AddSeconds(10)
+        Do Until IO.File.Exists(log) OrElse Now > limite
+            Threading.Thread.Sleep(100)
+        Loop
+        Assert.True(IO.File.Exists(log), String.Join("|", Programa.Mensagens))
+        Dim texto = IO.File.ReadAllText(log)
+        Assert.Contains("usuário 'ADMIN'", texto)
+        Assert.Contains("empresa '001'", texto)
+    End Sub
+
+    <Fact>
+    Public Sub Cadastros_Rubricas_MostraAsRubricasEOEditorSalvaUmaNova()
+        Programa.Entra("INSERT INTO RUBRICA (rubCodEmpresa, rubCodigoRubrica, rubDenominacao, rubNomeReduzido, rubTipo, rubComposicao, rubTipoReferencia, rubOrdemEmissao, RUBINDIMPRESSAO, rubPrioridade, rubGravaFicha, rubParticipaRateio, rubRateioRubrBase, rubAutoComplem) VALUES ('001', 10, 'Salário base', 'Salário', 'P', 'I', 'V', 1, 1, 1, 1, 0, 0, 0)")
+        Dim m = Programa.AbreMDIComEmpresa()
+        m.mnuCadOpc_001.PerformClick()
+        Dim f = Aberta(Of f76RubricaCadastro)()
+        Assert.Contains(Nos(CType(f.TWRub, TreeView).Nodes.Cast(Of TreeNode)()), Function(n) n.Text.StartsWith("10") AndAlso n.Text.EndsWith("- Salário base"))
+
+        f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
+        Dim e = Aberta(Of f76RubricaEditaESocial30)()
+        Assert.True(e.txCodRub.Enabled AndAlso e.txDenom.Enabled)
+        e.txCodRub.Text = "20"
+        e.txDenom.Text = "Horas extras"
+        e.txNomeRed.Text = "H.Extras"
+        e.txTpRef.Text = "H"
+        e.cbTpRub.ListIndex = 0
+        e.cbNatRub.ListIndex = 1
+        If e.cbFilial.ListIndex < 0 Then e.cbFilial.ListIndex = 0
+        e.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA
+        Assert.Equal("Horas extras", TestDb.Valor("SELECT rubDenominacao FROM RUBRICA WHERE rubCodEmpresa = '001' AND rubCodigoRubrica = 20"))
+        Assert.Equal("P", TestDb.Valor("SELECT rubTipo FROM RUBRICA WHERE rubCodigoRubrica = 20"))
+        Assert.Equal("I", TestDb.Valor("SELECT rubComposicao FROM RUBRICA WHERE rubCodigoRubrica = 20"))
+    End Sub
+
+    <Fact>
+    Public Sub Cadastros_RubricasFixas_MostraAsDoColaboradorEIncluiUmaPorMatricula()
+        Dim linhas = Pessoa.Concat({
+            "INSERT INTO RUBRICA (rubCodEmpresa, rubCodigoRubrica, rubDenominacao, rubTipo, rubComposicao) VALUES ('001', 30, 'Vale refeição', 'D', 'F'), ('001', 31, 'Adicional fixo', 'P', 'F')",
+            "INSERT INTO RUBRICA_FIXA (rfxCodEmpresa, rfxCodigoRubrica, rfxNroRubSequencial, rfxDtInicioVigencia, rfxCriCodEmpresa, rfxCriNroFilial, rfxCriCodLotacao, rfxCriCodSindicato, rfxCriCodCargo, rfxCriCodPessoa, rfxValor, rfxHabilitado, rfxMatrizAcesso) VALUES ('001', 30, 1, '2024-01-01', '001', 1, '', '', '', 10, 150.00, '1', '010000')"}).ToArray()
+        Programa.Entra(linhas)
+        Dim m = Programa.AbreMDIComEmpresa()
+        m.mnuCadOpc_002.PerformClick()
+        Dim f = Aberta(Of f77RubricasFixasGuiaNew)()
+        EscolhePessoa(f.CRMATR1)
+        Dim textos = Enumerable.Range(0, f.grRubFx.Cols).Select(Function(c) CStr(f.grRubFx.TextMatrix(1, c))).ToList()
+        Assert.Contains("30", textos.Select(Function(t) t.Trim()))
+        Assert.Contains(textos, Function(t) t.Contains("Vale refeição"))
+
+        ' New fixed rubric 31 by registration: no access pattern yet ("create?" Yes), key form, editor.
+        f.txCodRub.Text = "31"
+        f.txOrdem.Text = "1"
+        f.txeDtIniVig.Text = "01/02/2024"
+        Programa.QuandoAbrir(Of f76RubFixChave)(
+            Sub(k)
+                k.ckCmp(1).Value = 1                    ' by registration
+                k.cmdContinua.PerformClick()
+            End Sub)
+        Programa.QuandoAbrir(Of f76RubFixEdita)(
+            Sub(e)
+                e.text1(1).Text = "123"
+                e.txNroVzs.Text = "0"
+                e.txValor.Text = "80,50"
+                e.CRTBAR1.CR_ClicaBotao(6)              ' SALVA
+                e.CRTBAR1.CR_ClicaBotao(1)              ' SAI
+            End Sub)
+        f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
+        Assert.Equal(80.5D, CDec(TestDb.Valor("SELECT rfxValor FROM RUBRICA_FIXA WHERE rfxCodigoRubrica = 31 AND rfxCriCodPessoa = 10 AND rfxDtInicioVigencia = '2024-02-01'")))
+        Assert.Equal("010001", TestDb.Valor("SELECT rfxMatrizAcesso FROM RUBRICA_FIXA WHERE rfxCodigoRubrica = 31"))
+    End Sub
+
+    <Fact>
+    Public Sub Cadastros_Grupos_IncluiGrupoEMostraNaGrade()
+        Programa.Entra()
+        Dim m = Programa.AbreMDIComEmpresa()
+        m.mnuCadOpc_004.PerformClick()
+        Dim f = Aberta(Of f76Grupos)()
+        f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
+        Assert.True(f.txCodigo.Enabled AndAlso f.txDenominacao.Enabled)
+        f.txCodigo.Text = "7"
+        f.txDenominacao.Text = "Proventos fixos"
+        f.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA
+        Assert.Equal("Proventos fixos", TestDb.Valor("SELECT grpDenominacao FROM GRUPO WHERE grpCodEmpresa = '001' AND grpCodGrupo = 7"))
+        f.CRTBAR1.CR_ClicaBotao(7)                      ' CANCELA reloads the grid
+        Assert.Contains("Proventos fixos", Enumerable.Range(0, f.Grid1.Cols).Select(Function(c) CStr(f.Grid1.TextMatrix(1, c))))
+    End Sub
+
+    <Fact>
+    Public Sub Cadastros_FolhasEProcedimentos_IncluiTipoDeFolhaEMostraNaArvore()
+        Programa.Entra()
+        Dim m = Programa.AbreMDIComEmpresa()
+        m.mnuCadOpc_006.PerformClick()
+        Dim f = Aberta(Of f76FolhasCadastro)()
+        f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
+        Assert.True(f.txeTpFolha.Enabled AndAlso f.txDenom.Enabled AndAlso f.cbTpFol.Enabled)
+        f.txeTpFolha.Text = "01.01"
+        f.txDenom.Text = "Folha mensal"
+        f.cbTpFol.ListIndex = 0
+        f.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA
+        Assert.Equal("Folha mensal", TestDb.Valor("SELECT tflDenominFolha FROM TIPOFOLHA WHERE tflCodEmpresa = '001' AND tflCodFolha = '0101'"))
+        Assert.Equal(1, CInt(TestDb.Valor("SELECT tflTipoFolha FROM TIPOFOLHA WHERE tflCodFolha = '0101'")))
+        Assert.Contains(Nos(CType(f.TWFolhas, TreeView).Nodes.Cast(Of TreeNode)()), Function(n) n.Text.Contains("Folha mensal"))
+    End Sub
+
+    <Fact>
+    Public Sub Cadastros_TabelasDeFaixas_CriaFaixaImprimeEExcluiATabela()
+        Programa.Entra()
+        Dim m = Programa.AbreMDIComEmpresa()
+        m.mnuCadOpc_007.PerformClick()
+        Dim f = Aberta(Of f76TabFaixas)()
+        f.optModo(1).PerformClick()                     ' company table (Local)
+        f.txCodTab.Text = "T01"
+        f.txeDtIni.Text = "01/01/2024"
+        f.txedtFim.Text = "31/12/2024"
+        f.cmdBusca.PerformClick()                       ' not found: "create?" Yes
+        Assert.True(f.txNrofx.Enabled AndAlso f.txlimSup.Enabled)
+        f.txDenom.Text = "Tabela de teste"
+        f.txNrofx.Text = "1"
+        f.txlimSup.Text = "1000,00"
+        f.txAgreg.Text = "0"
+        f.txDed.Text = "50,00"
+        f.cmdOper(4).PerformClick()                     ' Salva
+        Assert.Equal("Tabela de teste", TestDb.Valor("SELECT tabDenominacao FROM TABELA_HEADER WHERE tabCodEmpresa = '001' AND tabCodTabela = 'T01'"))
+        Assert.Equal(1000D, CDec(TestDb.Valor("SELECT tbfValorLimiteSup FROM TABELA_FAIXA WHERE tbfCodTabela = 'T01' AND tbfNroFaixa = 1 AND tbfDtInicVigencia = '2024-01-01'")))
+        Assert.Equal(50D, CDec(TestDb.Valor("SELECT tbfValorDeduzir FROM TABELA_FAIXA WHERE tbfCodTabela = 'T01'")))
+
+        f.CRTBAR1.CR_ClicaBotao(9)                      ' IMPRIME
+        Dim imp = Aberta(Of f76TabFaixaImprime)()
+        imp.CRTBAR1.CR_ClicaBotao(9)
+        Assert.Contains("rrtbfx", Relatorio())
+        Assert.Contains("{TABELA_HEADER.tabCodTabela} = 'T01'", Relatorio())
+
+        Programa.QuandoAbrir(Of f76TabFaixaExclusao)(
+            Sub(d)
+                d.optExcl(1).Value = True
+                d.cmdOK.PerformClick()
+            End Sub)
+        f.cmdExcTab.PerformClick()
+        Assert.Equal(0L, CLng(TestDb.Valor("SELECT COUNT(*) FROM TABELA_FAIXA WHERE tbfCodTabela = 'T01'")))
+        Assert.Equal(0L, CLng(TestDb.Valor("SELECT COUNT(*) FROM TABELA_HEADER WHERE tabCodTabela = 'T01'")))
+    End Sub
+
+    <Fact>
+    Public Sub Cadastros_Atividades_CadastroGeralIncluiAtividade()
+        Programa.Entra()
+        Dim m = Programa.AbreMDIComEmpresa()
+        m.mnuativ_000.PerformClick()
+        Dim f = Aberta(Of F77CadAtivCtrl)()
+        f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
+        Assert.Equal("1", f.TxCodAtividade.Text)
+        Assert.True(f.TxDenAtividade.Enabled AndAlso f.cbCodAtivMitadex.Enabled)
+        f.TxDenAtividade.Text = "Fechar movimento"
+        f.TxDiaPrevistoAtiv.Text = "5"
+        f.cbCodAtivMitadex.ListIndex = 0
+        f.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA
+        Assert.Equal("Fechar movimento", TestDb.Valor("SELECT DenAtividade FROM CAD_ATIV_CTRL WHERE CodAtividade = '1'"))
+        Assert.Equal("1", CStr(TestDb.Valor("SELECT CodAtivMitadex FROM CAD_ATIV_CTRL WHERE CodAtividade = '1'")))
+        f.grGrid.Row = 1 : f.grGrid.Col = 1
+        Assert.Equal("Fechar movimento", f.grGrid.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Cadastros_Atividades_ControleDeExecucaoGeraAsDaCompetenciaEMarcaRealizada()
+        Programa.Entra("INSERT INTO CAD_ATIV_CTRL (CodAtividade, CodAtivMitadex, DenAtividade, DiaPrevistoAtiv, Habilitado) VALUES ('1', '1', 'Fechar movimento', '5', 0)")
+        Dim m = Programa.AbreMDIComEmpresa()
+        m.mnuativ_001.PerformClick()
+        Dim f = Aberta(Of F77AtivExecuta)()
+        Dim compet = CInt(Format(Today, "yyyyMM"))
+        f.cmdOper(1).PerformClick()                     ' Gerar atividades da competência
+        Assert.Equal(1L, CLng(TestDb.Valor("SELECT COUNT(*) FROM CAD_ATIV_EXEC WHERE CodEmpresa = '001' AND Competencia = " & compet & " AND CodAtividade = '1'")))
+        f.grGrid.Row = 1 : f.grGrid.Col = 1
+        Assert.Equal("Fechar movimento", f.grGrid.Text)
+
+        ClicaCelula(f.grGrid, 1, 0)                     ' the activity, then EDITA: done today
+        f.CRTBAR1.CR_ClicaBotao(4)
+        f.ChkAtivRealizada.Value = 1
+        f.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA, with a line in the history
+        Assert.Equal(1, CInt(TestDb.Valor("SELECT AtivRealizada FROM CAD_ATIV_EXEC WHERE CodAtividade = '1' AND Competencia = " & compet)))
+        Assert.Equal(Today, CDate(TestDb.Valor("SELECT DataRealizacao FROM CAD_ATIV_EXEC WHERE CodAtividade = '1'")))
+        Assert.Equal("ADMIN", TestDb.Valor("SELECT CodUsuario FROM CAD_ATIV_EXEC_LOG WHERE CodAtividade = '1' AND AtivRealizada = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub Cadastros_CalendarioDePagamentos_IncluiGeraFeriadoEImprime()
+        Programa.Entra()
+        Dim m = Programa.AbreMDIComEmpresa()
+        m.mnuCadOpc_010.PerformClick()
+        Dim f = Aberta(Of f77CalendHeader)()
+        f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
+        Assert.True(f.txCodGrupo.Enabled AndAlso f.txDenom.Visible)
+        f.txCodGrupo.Text = "C1"
+        f.txDenom.Text = "Calendário da matriz"
+        f.opAbrang(1).PerformClick()                    ' scope: company
+        Escolhe("001")
+        f.cmdPList(1).PerformClick()
+        Assert.Equal("Empresa Modelo Ltda", f.txEmpresa.Text)
+        f.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA
+        Assert.Equal("001", TestDb.Valor("SELECT CodEmpresa FROM FIN_CALEND_HEADER WHERE CodCalend = 'C1'"))
+        Assert.Equal(1, CInt(TestDb.Valor("SELECT Abrangencia FROM FIN_CALEND_HEADER WHERE CodCalend = 'C1'")))
+
+        ClicaCelula(f.grGrade, 1, 0)
+        f.cmdCalendario.PerformClick()
+        Dim d = Aberta(Of f77CalendDetalhe)()
+        d.SSTab1.Tab = 1
+        d.txAnoInicial.Text = "2024"
+        d.txAnoFinal.Text = "2024"
+        d.chkMarcaDomingo.Value = 0
+        d.txeDataFeriado.Text = "25/12/2024"
+        d.cmdAdd.PerformClick()
+        d.cmdGeraCalendario.PerformClick()
+        Assert.Equal(2, CInt(TestDb.Valor("SELECT TipoOcorrencia FROM FIN_CALEND_DETALHE WHERE CodCalend = 'C1' AND Dia = '2024-12-25'")))
+
+        d.CRTBAR1.CR_ClicaBotao(9)                      ' IMPRIME
+        Dim imp = Aberta(Of f77CalendImp)()
+        imp.CRTBAR1.CR_ClicaBotao(9)
+        Assert.Contains("rrcldr", Relatorio())
+        Assert.Contains("{FIN_CALEND_DETALHE.CodCalend} = 'C1'", Relatorio())
     End Sub
 
     '--- Opções, Ajuda, toolbar --------------------------------------------------------------
@@ -204,6 +468,83 @@ Public Class MenuArquivoCadastrosTests
         m.Toolbar_Button5.PerformClick()                ' CALC: already running, nothing started
         Assert.Empty(Programa.Mensagens)
         calc.Close()
+    End Sub
+
+    '--- Rules the jobs rest on -------------------------------------------------------------
+
+    <Fact>
+    Public Sub Regra_UsuarioSemPrivilegio_MenuDesligadoEInclusaoRecusada()
+        Programa.Entra(
+            "INSERT INTO SIS_USUARIO (CodUsuario, NomeUsuario, Senha, Nivel, NomeNivel, PrivilegioNivel, Habilitado, TempoMaxInatividade, RestricaoHorario) VALUES ('OPER', 'Operador', NULL, 1, 'Operador', '', 1, 0, 0)",
+            "INSERT INTO SIS_USUARIO_PERFIL (CodUsuario, CodPerfil) VALUES ('OPER', 'CONSULTA')",
+            "INSERT INTO SIS_PERFIL_EMPRESA (CodPerfil, CodEmpresa) VALUES ('CONSULTA', '001')",
+            "INSERT INTO SIS_PERFIL_FILIAL (CodPerfil, CodEmpresa, NroFilial) VALUES ('CONSULTA', '001', 1)",
+            "INSERT INTO SIS_PERFIL_RECURSO (CodPerfil, NroModulo, CodRecurso, Privilegio) VALUES ('CONSULTA', 6, 'CADASTRO', 'L'), ('CONSULTA', 6, 'GRUPO', 'L')")
+        HConexLoginAtivo.UserID = "OPER"                 ' the user on the command line
+        Assert.True(CR77LibLogin.CR_f77Login(False, False, ""))
+        Dim m = Programa.AbreMDIComEmpresa()
+        Assert.True(m.mnuCadastros.Enabled)
+        Assert.False(m.mnuCadOpc_001.Enabled)           ' no privilege on RUBRICA
+        Assert.False(m.Toolbar_Button9.Enabled)         ' nor its toolbar button
+
+        m.mnuCadOpc_004.PerformClick()                  ' GRUPO: read only
+        Dim f = Aberta(Of f76Grupos)()
+        f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
+        Assert.Contains(Programa.Mensagens, Function(s) s.Contains("OPER não tem privilégio de inclusão"))
+        Assert.False(f.frEdicao.Enabled)
+        f.txCodigo.Text = "8"
+        f.txDenominacao.Text = "Sem direito"
+        f.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA is refused as well
+        Assert.Equal(0L, CLng(TestDb.Valor("SELECT COUNT(*) FROM GRUPO")))
+    End Sub
+
+    <Fact>
+    Public Sub Regra_ListaDeEscolha_PreencheOCampoSoQuandoOBotaoSeAplica()
+        Programa.Entra("INSERT INTO TPBNPRPP (cadCodDetAssunto, cadDenominacao) VALUES ('01', 'Aposentadoria'), ('02', 'Pensão')")
+        Dim m = Programa.AbreMDIComEmpresa()
+        m.Toolbar_Button11.PerformClick()               ' FOLHAS
+        Dim f = Aberta(Of f76FolhasCadastro)()
+        f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
+        f.cbRegPrev.ListIndex = 1                       ' RGPS: no benefit type
+        Assert.False(f.cmdPLst(0).Enabled)
+        f.cbRegPrev.ListIndex = 3                       ' benefits: the "..." list applies
+        Assert.True(f.cmdPLst(0).Enabled)
+        CRPLst80.PL.EscolhaHook = Function(pl, t) -1    ' cancelled: nothing changes
+        f.cmdPLst(0).PerformClick()
+        Assert.Equal("", f.txTipoBenPrev.Text)
+        Escolhe("02")
+        f.cmdPLst(0).PerformClick()
+        Assert.Equal("02", f.txTipoBenPrev.Text)
+        Assert.Equal("Pensão", f.lblTipoBenPrev.Caption)
+        f.txeTpFolha.Text = "09.01"
+        f.txDenom.Text = "Benefícios"
+        f.cbTpFol.ListIndex = 3
+        f.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA
+        Assert.Equal("02", TestDb.Valor("SELECT tflTipoBenPrev FROM TIPOFOLHA WHERE tflCodFolha = '0901'"))
+        Assert.Equal(3, CInt(TestDb.Valor("SELECT tflTipoRegPrev FROM TIPOFOLHA WHERE tflCodFolha = '0901'")))
+    End Sub
+
+    <Fact>
+    Public Sub Regra_BotaoDaBarra_ChegaAoTratadorDaTelaSoQuandoHabilitado()
+        Programa.Entra()
+        Dim m = Programa.AbreMDIComEmpresa()
+        m.mnuativ_000.PerformClick()
+        Dim f = Aberta(Of F77CadAtivCtrl)()
+        Dim itens = Todos(f.CRTBAR1).OfType(Of ToolStrip)().First().Items
+        Assert.False(itens("tbSALVA").Enabled)
+        itens("tbSALVA").PerformClick()                 ' disabled: the handler is not reached
+        Assert.Empty(Programa.Mensagens)
+        itens("tbINCLUI").PerformClick()
+        Assert.Equal("1", f.TxCodAtividade.Text)
+        f.TxDenAtividade.Text = "Conferir cálculo"
+        f.TxDiaPrevistoAtiv.Text = "10"
+        f.cbCodAtivMitadex.ListIndex = 1
+        Assert.True(itens("tbSALVA").Enabled)           ' an edit turns SALVA on
+        itens("tbSALVA").PerformClick()
+        Assert.Equal("4", CStr(TestDb.Valor("SELECT CodAtivMitadex FROM CAD_ATIV_CTRL WHERE CodAtividade = '1'")))
+        itens("tbSAI").PerformClick()
+        Application.DoEvents()
+        Assert.False(Application.OpenForms.OfType(Of F77CadAtivCtrl)().Any())
     End Sub
 
 End Class

@@ -25,13 +25,53 @@ Friend Module Programa
         Return MsgBoxResult.Ok
     End Function
 
+    ''' <summary>
+    ''' A fresh program run in the same process: the selected payroll (PC_*) and the interface state
+    ''' (I_*) of the previous test are cleared, and no test hook is left set.
+    ''' </summary>
+    Private Sub ZeraSessao()
+        For Each t In GetType(MDILantalia).Assembly.GetTypes().Where(Function(x) x.Namespace = "CR77Lib")
+            For Each f In t.GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static)
+                If (f.Name.StartsWith("PC_") OrElse f.Name.StartsWith("I_")) AndAlso Not f.IsLiteral AndAlso Not f.IsInitOnly Then
+                    f.SetValue(Nothing, If(f.FieldType Is GetType(String), "", If(f.FieldType.IsValueType, Activator.CreateInstance(f.FieldType), Nothing)))
+                End If
+            Next
+        Next
+        CRPLst80.PL.EscolhaHook = Nothing
+        CR77Lib.CRCalendario.EscolhaHook = Nothing
+        CRResMgr80.CRGerenciadorResumos.ExibeHook = Nothing
+        VBLibrary.VB6CommonDialog.FileDialogHook = Nothing
+    End Sub
+
+    Private mVigia As Timer
+
+    ''' <summary>
+    ''' A few forms call the runtime's own MsgBox, which no hook answers: while a test runs, such a
+    ''' box is recorded in Mensagens and closed.
+    ''' </summary>
+    Private Sub VigiaCaixas()
+        If mVigia IsNot Nothing Then mVigia.Dispose()
+        mVigia = New Timer With {.Interval = 100}
+        AddHandler mVigia.Tick, Sub()
+                                    For Each caixa In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name.Contains("MessageBox")).ToList()
+                                        Dim campo = caixa.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                                        Mensagens.Add(caixa.Text & ": " & If(campo Is Nothing, "", CStr(campo.GetValue(caixa))))
+                                        caixa.Close()
+                                    Next
+                                End Sub
+        mVigia.Start()
+    End Sub
+
     ''' <summary>A fresh database with the test's rows; settings, connection and login as Main does them.</summary>
     Public Sub Entra(ParamArray linhas() As String)
+        FechaTudo()
+        ZeraSessao()
         TestDb.Recria(linhas)
         VisualBasic6_Support.EnsureVB6LibraryInitialization()
         Mensagens.Clear()
         Respostas.Clear()
         VBLibrary.VB6Methods.MsgBoxHook = AddressOf Responde
+        VigiaCaixas()
         CRRelMgr80.CRGerenciadorRelatorios.ExibeJanela = False
         HSIS.NroModulo = ModCodigo.[REM]
         HConexLoginAtivo.FonteDados = "LANTALIA"
@@ -47,7 +87,8 @@ Friend Module Programa
     ''' <summary>Behind the licence check: boot-up and the main window, as Main continues.</summary>
     Public Function AbreMDI() As MDILantalia
         Assert.True(CR77Lib.CR_f77BootUp())
-        Dim m As New MDILantalia
+        ' The default instance, as Main opens it: the forms write to the main window by that name.
+        Dim m = Lantalia.My.MyProject.Forms.MDILantalia
         m.Show()
         Application.DoEvents()
         Return m
@@ -65,13 +106,15 @@ Friend Module Programa
     End Function
 
     ''' <summary>
-    ''' Runs acao on the first open form of type T as soon as it shows, from the message loop,
-    ''' so that it also reaches a form shown modally (Show(1)) by the code the test then calls.
+    ''' Runs acao on the first open form of type T as soon as it shows and has finished loading
+    ''' (a Load that calls DoEvents would otherwise let it run inside the Load), from the message
+    ''' loop, so that it also reaches a form shown modally (Show(1)) by the code the test then calls.
     ''' </summary>
     Public Sub QuandoAbrir(Of T As Form)(acao As Action(Of T))
+        Dim emCarga = GetType(VBLibrary.VB6Form).GetField("mInLoad", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
         Dim tm As New Timer With {.Interval = 50}
         AddHandler tm.Tick, Sub()
-                                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso Not (TypeOf x Is VBLibrary.VB6Form AndAlso CBool(emCarga.GetValue(x))))
                                 If f Is Nothing Then Exit Sub
                                 tm.Stop()
                                 tm.Dispose()
