@@ -170,13 +170,13 @@ Friend Class o76BancoHoras
             sSql = "INSERT INTO BANCO_HORAS (crbCodEmpresa, crbDataCompet, crbCodPessoa, crbNroFilial, crbCodLotacao, crbCodCargo,"
             sSql = sSql & " crbTipoPessoa, crbNroMatrExterno, crbTotalSub1, crbTotalSub2, crbTotalSub3, crbTotalSub4)"
             sSql = sSql & " VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
-            fComando(sSql, mcrbCodEmpresa, mcrbDataCompet, mcrbCodPessoa, mcrbNroFilial, mcrbCodLotacao, mcrbCodCargo, _
+            fComandoBD(mCnx, sSql, mcrbCodEmpresa, mcrbDataCompet, mcrbCodPessoa, mcrbNroFilial, mcrbCodLotacao, mcrbCodCargo, _
                      mcrbTipoPessoa, mcrbNroMatrExterno, mcrbTotalSub1, mcrbTotalSub2, mcrbTotalSub3, mcrbTotalSub4).Execute()
         Else
             sSql = "UPDATE BANCO_HORAS SET crbCodCargo = ?, crbTipoPessoa = ?, crbNroMatrExterno = ?,"
             sSql = sSql & " crbTotalSub1 = ?, crbTotalSub2 = ?, crbTotalSub3 = ?, crbTotalSub4 = ?"
             sSql = sSql & " WHERE crbCodEmpresa = ? AND crbDataCompet = ? AND crbCodPessoa = ? AND crbNroFilial = ? AND crbCodLotacao = ?"
-            fComando(sSql, mcrbCodCargo, mcrbTipoPessoa, mcrbNroMatrExterno, mcrbTotalSub1, mcrbTotalSub2, mcrbTotalSub3, mcrbTotalSub4, _
+            fComandoBD(mCnx, sSql, mcrbCodCargo, mcrbTipoPessoa, mcrbNroMatrExterno, mcrbTotalSub1, mcrbTotalSub2, mcrbTotalSub3, mcrbTotalSub4, _
                      mcrbCodEmpresa, mcrbDataCompet, mcrbCodPessoa, mcrbNroFilial, mcrbCodLotacao).Execute()
         End If
         mRetorno = 0
@@ -191,7 +191,7 @@ Err_Salva:
     Public Sub Exclui()
         On Error GoTo Err_Exclui
 
-        fComando("DELETE FROM BANCO_HORAS WHERE crbCodEmpresa = ?", mcrbCodEmpresa).Execute()
+        fComandoBD(mCnx, "DELETE FROM BANCO_HORAS WHERE crbCodEmpresa = ?", mcrbCodEmpresa).Execute()
         mRetorno = 0
         Exit Sub
 
@@ -199,33 +199,6 @@ Err_Exclui:
         Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "o76BancoHoras - Método: Exclui")
         mRetorno = 2
     End Sub
-
-    '--------------------------------------------------------------------------
-    ' Comando com parâmetros posicionais (?) na conexão da classe
-    '--------------------------------------------------------------------------
-    Private Function fComando(ByVal pSql As String, ByVal ParamArray pValores() As Object) As ADODB.Command
-        Dim cmd As New ADODB.Command
-        Dim v As Object
-        Dim s As String
-        cmd.ActiveConnection = mCnx
-        cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
-        cmd.CommandText = pSql
-        For Each v In pValores
-            If v Is Nothing OrElse IsDBNull(v) Then
-                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 1, DBNull.Value))
-            ElseIf TypeOf v Is Short OrElse TypeOf v Is Integer OrElse TypeOf v Is Byte Then
-                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 4, CInt(v)))
-            Else
-                If TypeOf v Is Double OrElse TypeOf v Is Single OrElse TypeOf v Is Decimal Then
-                    s = CDbl(v).ToString(System.Globalization.CultureInfo.InvariantCulture)
-                Else
-                    s = CStr(v)
-                End If
-                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(s)), s))
-            End If
-        Next
-        Return cmd
-    End Function
 
     Public Sub New()
         MyBase.New()

@@ -401,7 +401,7 @@ Friend Class o76FeriasProgramacao
             sSql = sSql & " ORDER BY prfNroPeriodoGozo ASC"
         End If
 
-        mvarDset = fComando(sSql, vPar.ToArray()).Execute()
+        mvarDset = fComandoBD(mvarCn, sSql, vPar.ToArray()).Execute()
 
         If mvarDset.EOF Then
             mvarRetorno = 1
@@ -440,7 +440,7 @@ Err_MontaSet:
 
         sSql = "DELETE FROM PROGRAMACAO_FERIAS"
         sSql = sSql & " WHERE prfCodPessoa = ? AND prfInicPerAquisitivo = ? AND prfNroPeriodoGozo = ?"
-        fComando(sSql, mprfCodPessoa, fDataSql(mprfInicPerAquisitivo), mprfNroPeriodoGozo).Execute()
+        fComandoBD(mvarCn, sSql, mprfCodPessoa, fDataSql(mprfInicPerAquisitivo), mprfNroPeriodoGozo).Execute()
         mvarRetorno = 0
         Exit Sub
 
@@ -460,7 +460,7 @@ Err_Exclui:
         sSql = "DELETE FROM PROGRAMACAO_FERIAS"
         sSql = sSql & " WHERE prfIdSelecao = ? AND prfCompetFerias = ?"
         sSql = sSql & " AND prfCodPessoa IN (SELECT mteCodPessoa FROM MATRICULA_EXTERNA WHERE mteCodEmpresa = ?)"
-        fComando(sSql, mprfIdSelecao, mprfCompetFerias, If(Trim(mvarCodEmpresa) <> "", mvarCodEmpresa, CR77LibLogin.HSIS.CodEmpresa)).Execute()
+        fComandoBD(mvarCn, sSql, mprfIdSelecao, mprfCompetFerias, If(Trim(mvarCodEmpresa) <> "", mvarCodEmpresa, CR77LibLogin.HSIS.CodEmpresa)).Execute()
         mvarRetorno = 0
         Exit Sub
 
@@ -519,21 +519,11 @@ Err_Exclui:
             sSql = sSql & " AND pfuTipoContrato = ?"
             vPar.Add(Trim(mvarTpContrato))
         End If
-        If Trim(mvarLotacI) <> "" Or Trim(mvarLotacF) <> "" Then
-            sSql = sSql & " AND pfuCodLotacao BETWEEN ? AND ?"
-            vPar.Add(If(Trim(mvarLotacI) <> "", Trim(mvarLotacI), Trim(mvarLotacF)))
-            vPar.Add(If(Trim(mvarLotacF) <> "", Trim(mvarLotacF), Trim(mvarLotacI)))
-        End If
-        sSql = sSql & fFiltroCargo(vPar)
-        If Trim(mvarCodArea) <> "" Then
-            sSql = sSql & " AND pfuCodLotacao IN (SELECT CodLotacao FROM CAD_AREA_LOTACAO WHERE CodEmpresa = ? AND CodArea = ?)"
-            vPar.Add(CR77Lib.P_EmpLotac)
-            vPar.Add(Trim(mvarCodArea))
-        End If
-        sSql = sSql & CR77Lib.CR_GetSqlAplRestricao(CR77LibLogin.HSIS.CodEmpresa, "mteNroFilial", "pfuCodLotacao", CR77Lib.oModObj.CR_TipoRestricao)
+        sSql = sSql & fFiltroLotacaoCargo(vPar, mvarLotacI, mvarLotacF, mvarCargoI, mvarCargoF)
+        sSql = sSql & fFiltroAreaRestricao(vPar, mvarCodArea)
         sSql = sSql & " ORDER BY mteNroMatrExterno ASC, mteCodPessoa ASC"
 
-        mvarDsetSel = fComando(sSql, vPar.ToArray()).Execute()
+        mvarDsetSel = fComandoBD(mvarCn, sSql, vPar.ToArray()).Execute()
 
         If mvarDsetSel.EOF Then
             mvarRetorno = 1
@@ -625,98 +615,6 @@ Err_MoveDados:
         Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "o76FeriasProgramacao - Método: MoveDadosSel")
         mvarRetorno = 2
     End Sub
-
-    '--------------------------------------------------------------------------
-    ' Faixa de cargos: códigos numéricos comparam como número ("10" depois de "9")
-    '--------------------------------------------------------------------------
-    Private Function fFiltroCargo(ByVal pPar As System.Collections.Generic.List(Of Object)) As String
-        Dim sI As String = Trim(mvarCargoI)
-        Dim sF As String = Trim(mvarCargoF)
-        If sI = "" And sF = "" Then Return ""
-        If sI = "" Then sI = sF
-        If sF = "" Then sF = sI
-        If IsNumeric(sI) And IsNumeric(sF) Then
-            If Val(sI) = 0 And Val(sF) = 0 Then Return ""
-            pPar.Add(CInt(Val(sI)))
-            pPar.Add(CInt(Val(sF)))
-            Return " AND CAST(pffCodCargo AS INT) BETWEEN ? AND ?"
-        End If
-        pPar.Add(sI)
-        pPar.Add(sF)
-        Return " AND pffCodCargo BETWEEN ? AND ?"
-    End Function
-
-    Private Function fOperador(ByVal pCondicao As Short) As String
-        Select Case pCondicao
-            Case 1 : Return ">"
-            Case 2 : Return "<"
-            Case 3 : Return ">="
-            Case 4 : Return "<="
-            Case 5 : Return "<>"
-            Case Else : Return "="
-        End Select
-    End Function
-
-    '--------------------------------------------------------------------------
-    ' Comando com parâmetros posicionais (?) na conexão da classe
-    '--------------------------------------------------------------------------
-    Private Function fComando(ByVal pSql As String, ByVal ParamArray pValores() As Object) As ADODB.Command
-        Dim cmd As New ADODB.Command
-        Dim v As Object
-        Dim s As String
-        cmd.ActiveConnection = mvarCn
-        cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
-        cmd.CommandText = pSql
-        For Each v In pValores
-            If v Is Nothing OrElse IsDBNull(v) Then
-                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 1, DBNull.Value))
-            ElseIf TypeOf v Is Short OrElse TypeOf v Is Integer OrElse TypeOf v Is Byte Then
-                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 4, CInt(v)))
-            Else
-                If TypeOf v Is Double OrElse TypeOf v Is Single OrElse TypeOf v Is Decimal Then
-                    s = CDbl(v).ToString(System.Globalization.CultureInfo.InvariantCulture)
-                Else
-                    s = CStr(v)
-                End If
-                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(s)), s))
-            End If
-        Next
-        Return cmd
-    End Function
-
-    '--------------------------------------------------------------------------
-    ' Data dd/mm/aaaa (ou Date) para o parâmetro aaaa-mm-dd; vazia ou inválida -> Null
-    '--------------------------------------------------------------------------
-    Private Function fDataSql(ByVal pData As Object) As Object
-        Dim d As Date
-        Dim s As String
-        If pData Is Nothing OrElse IsDBNull(pData) Then Return DBNull.Value
-        If TypeOf pData Is Date Then Return CDate(pData).ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture)
-        s = Trim(CStr(pData))
-        If s = "" Then Return DBNull.Value
-        If Date.TryParseExact(s, New String() {"dd/MM/yyyy", "d/M/yyyy", "dd/MM/yyyy HH:mm:ss", "d/M/yyyy H:mm:ss", "yyyy-MM-dd", "yyyy-MM-dd HH:mm:ss", "ddMMyyyy"}, _
-                              System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, d) _
-           OrElse Date.TryParse(s, New System.Globalization.CultureInfo("pt-BR"), System.Globalization.DateTimeStyles.None, d) Then
-            Return d.ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture)
-        End If
-        Return DBNull.Value
-    End Function
-
-    Private Function fLeData(ByVal pValor As Object) As String
-        If pValor Is Nothing OrElse IsDBNull(pValor) Then Return ""
-        If TypeOf pValor Is Date Then Return CDate(pValor).ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
-        Return CStr(pValor)
-    End Function
-
-    Private Function fLeTexto(ByVal pValor As Object) As String
-        If pValor Is Nothing OrElse IsDBNull(pValor) Then Return ""
-        Return CStr(pValor)
-    End Function
-
-    Private Function fLeNumero(ByVal pValor As Object) As Double
-        If pValor Is Nothing OrElse IsDBNull(pValor) Then Return 0
-        Return CDbl(pValor)
-    End Function
 
     Public Sub New()
         MyBase.New()

@@ -231,9 +231,9 @@ Err_Salva:
 
         mPendentes.Clear()
         If pTodasEmpresas Then
-            fComando("DELETE FROM GRAF_FINANCEIRO WHERE NroEstacao = ? AND CodRelatorio = ?", mNroEstacao, mCodRelatorio).Execute()
+            fComandoBD(mCnx, "DELETE FROM GRAF_FINANCEIRO WHERE NroEstacao = ? AND CodRelatorio = ?", mNroEstacao, mCodRelatorio).Execute()
         Else
-            fComando("DELETE FROM GRAF_FINANCEIRO WHERE NroEstacao = ? AND CodRelatorio = ? AND CodEmpresa = ?", _
+            fComandoBD(mCnx, "DELETE FROM GRAF_FINANCEIRO WHERE NroEstacao = ? AND CodRelatorio = ? AND CodEmpresa = ?", _
                      mNroEstacao, mCodRelatorio, mCodEmpresa).Execute()
         End If
         Exit Sub
@@ -262,7 +262,7 @@ Err_Exclui:
             mCnx.BeginTrans()
             bTransacao = True
         End If
-        fComando(sSql.ToString(), vValores.ToArray()).Execute()
+        fComandoBD(mCnx, sSql.ToString(), vValores.ToArray()).Execute()
         If bTransacao Then mCnx.CommitTrans()
         mPendentes.Clear()
         Return True
@@ -272,33 +272,6 @@ Err_Grava:
         If bTransacao Then mCnx.RollbackTrans()
         mPendentes.Clear()
         Return False
-    End Function
-
-    '--------------------------------------------------------------------------
-    ' Comando com parâmetros posicionais (?) na conexão da classe
-    '--------------------------------------------------------------------------
-    Private Function fComando(ByVal pSql As String, ByVal ParamArray pValores() As Object) As ADODB.Command
-        Dim cmd As New ADODB.Command
-        Dim v As Object
-        Dim s As String
-        cmd.ActiveConnection = mCnx
-        cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
-        cmd.CommandText = pSql
-        For Each v In pValores
-            If v Is Nothing OrElse IsDBNull(v) Then
-                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 1, DBNull.Value))
-            ElseIf TypeOf v Is Short OrElse TypeOf v Is Integer OrElse TypeOf v Is Byte Then
-                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 4, CInt(v)))
-            Else
-                If TypeOf v Is Double OrElse TypeOf v Is Single OrElse TypeOf v Is Decimal Then
-                    s = CDbl(v).ToString(System.Globalization.CultureInfo.InvariantCulture)
-                Else
-                    s = CStr(v)
-                End If
-                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(s)), s))
-            End If
-        Next
-        Return cmd
     End Function
 
     Public Sub New()

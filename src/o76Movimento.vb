@@ -733,11 +733,11 @@ Err_Carrega:
             mmovTipoFolha = Trim("" & .Fields("movTipoFolha").Value)
             mmovTipoFolhaSecund = Trim("" & .Fields("movTipoFolhaSecund").Value)
             mmovDataCompetencia = fInteiro(.Fields("movDataCompetencia").Value)
-            mmovDtInicVigencial = fLeData(.Fields("movDtInicVigencial").Value)
-            mmovDtFimVigencia = fLeData(.Fields("movDtFimVigencia").Value)
+            mmovDtInicVigencial = fLeDataValor(.Fields("movDtInicVigencial").Value)
+            mmovDtFimVigencia = fLeDataValor(.Fields("movDtFimVigencia").Value)
             mmovCodRubrica = CShort(fInteiro(.Fields("movCodRubrica").Value))
             mmovNroSequencial = CShort(fInteiro(.Fields("movNroSequencial").Value))
-            mmovDtLancamento = fLeData(.Fields("movDtLancamento").Value)
+            mmovDtLancamento = fLeDataValor(.Fields("movDtLancamento").Value)
             mmovCodLotacao = "" & .Fields("movCodLotacao").Value
             mmovCodCentroCusto = "" & .Fields("movCodCentroCusto").Value
             mmovNroMatrExterno = fInteiro(.Fields("movNroMatrExterno").Value)
@@ -808,22 +808,6 @@ Err_MoveDados:
             fData = dData.Date
         Else
             Err.Raise(13, "o76Movimento", "Data inválida: " & sTexto)
-        End If
-    End Function
-
-    Private Function fLeData(ByVal pValor As Object) As Object
-        If IsDBNull(pValor) OrElse pValor Is Nothing Then
-            fLeData = ""
-        Else
-            fLeData = CDate(pValor)
-        End If
-    End Function
-
-    Private Function fInteiro(ByVal pValor As Object) As Integer
-        If IsDBNull(pValor) OrElse pValor Is Nothing Then
-            fInteiro = 0
-        Else
-            fInteiro = CInt(pValor)
         End If
     End Function
 

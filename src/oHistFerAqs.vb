@@ -183,35 +183,6 @@ Err_MoveDados:
         Return cmd
     End Function
 
-    '--------------------------------------------------------------------------
-    ' Data dd/mm/aaaa (ou Date) para o parâmetro aaaa-mm-dd; vazia ou inválida -> Null
-    '--------------------------------------------------------------------------
-    Private Function fDataSql(ByVal pData As Object) As Object
-        Dim d As Date
-        Dim s As String
-        If pData Is Nothing OrElse IsDBNull(pData) Then Return DBNull.Value
-        If TypeOf pData Is Date Then Return CDate(pData).ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture)
-        s = Trim(CStr(pData))
-        If s = "" Then Return DBNull.Value
-        If Date.TryParseExact(s, New String() {"dd/MM/yyyy", "d/M/yyyy", "dd/MM/yyyy HH:mm:ss", "d/M/yyyy H:mm:ss", "yyyy-MM-dd", "yyyy-MM-dd HH:mm:ss", "ddMMyyyy"}, _
-                              System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, d) _
-           OrElse Date.TryParse(s, New System.Globalization.CultureInfo("pt-BR"), System.Globalization.DateTimeStyles.None, d) Then
-            Return d.ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture)
-        End If
-        Return DBNull.Value
-    End Function
-
-    Private Function fLeData(ByVal pValor As Object) As String
-        If pValor Is Nothing OrElse IsDBNull(pValor) Then Return ""
-        If TypeOf pValor Is Date Then Return CDate(pValor).ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
-        Return CStr(pValor)
-    End Function
-
-    Private Function fLeNumero(ByVal pValor As Object) As Double
-        If pValor Is Nothing OrElse IsDBNull(pValor) Then Return 0
-        Return CDbl(pValor)
-    End Function
-
     Public Sub New()
         MyBase.New()
         mvarCn = Nothing

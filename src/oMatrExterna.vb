@@ -216,14 +216,6 @@ Err_MoveDados:
         mvarRetorno = 2
     End Sub
 
-    Private Sub sParametro(ByVal pCmd As ADODB.Command, ByVal pValor As Object)
-        If TypeOf pValor Is Short OrElse TypeOf pValor Is Integer Then
-            pCmd.Parameters.Append(pCmd.CreateParameter("", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 4, CInt(pValor)))
-        Else
-            pCmd.Parameters.Append(pCmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(Len(CStr(pValor)), 1), CStr(pValor)))
-        End If
-    End Sub
-
     Public Sub New()
         MyBase.New()
         mvarCn = Nothing

@@ -197,8 +197,8 @@ Friend Class oMovimLote
             mmvlCodLote = "" & .Fields("mvlCodLote").Value
             mmvlDenomLote = "" & .Fields("mvlDenomLote").Value
             mmvlDataCompetencia = fInteiro(.Fields("mvlDataCompetencia").Value)
-            mmvlDtInicVigencia = fLeData(.Fields("mvlDtInicVigencia").Value)
-            mmvlDtFimVigencia = fLeData(.Fields("mvlDtFimVigencia").Value)
+            mmvlDtInicVigencia = fLeDataValor(.Fields("mvlDtInicVigencia").Value)
+            mmvlDtFimVigencia = fLeDataValor(.Fields("mvlDtFimVigencia").Value)
             mmvlTipoFolha = Trim("" & .Fields("mvlTipoFolha").Value)
             mmvlTipoFolhaSecund = Trim("" & .Fields("mvlTipoFolhaSecund").Value)
             mmvlQtdeLancamento = fInteiro(.Fields("mvlQtdeLancamento").Value)
@@ -353,22 +353,6 @@ Err_Exclui:
             fData = dData.Date
         Else
             Err.Raise(13, "oMovimLote", "Data inválida: " & sTexto)
-        End If
-    End Function
-
-    Private Function fLeData(ByVal pValor As Object) As Object
-        If IsDBNull(pValor) OrElse pValor Is Nothing Then
-            fLeData = ""
-        Else
-            fLeData = CDate(pValor)
-        End If
-    End Function
-
-    Private Function fInteiro(ByVal pValor As Object) As Integer
-        If IsDBNull(pValor) OrElse pValor Is Nothing Then
-            fInteiro = 0
-        Else
-            fInteiro = CInt(pValor)
         End If
     End Function
 

@@ -117,14 +117,14 @@ Friend Class oParamFerias
         strSql = "SELECT parFerNroParametro, parFerNroOcorPar, parFerDescricao, parFerValor, parFerLimite"
         strSql = strSql & " FROM PARAMETRO_FERIAS"
         If mvarTotalSet Then
-            cmd = fComando(strSql & " ORDER BY parFerNroParametro ASC, parFerNroOcorPar ASC")
+            cmd = fComandoBD(mvarCn, strSql & " ORDER BY parFerNroParametro ASC, parFerNroOcorPar ASC")
         ElseIf mparNroOcorPar > 0 Then
             strSql = strSql & " WHERE parFerNroParametro = ? AND parFerNroOcorPar = ?"
-            cmd = fComando(strSql, mparNroParametro, mparNroOcorPar)
+            cmd = fComandoBD(mvarCn, strSql, mparNroParametro, mparNroOcorPar)
         Else
             strSql = strSql & " WHERE parFerNroParametro = ?"
             strSql = strSql & " ORDER BY parFerNroParametro ASC, parFerNroOcorPar ASC"
-            cmd = fComando(strSql, mparNroParametro)
+            cmd = fComandoBD(mvarCn, strSql, mparNroParametro)
         End If
 
         mvarDset = cmd.Execute()
@@ -167,17 +167,17 @@ Err_MontaSet:
         Dim rs As ADODB.Recordset
         Dim strSql As String = ""
 
-        rs = fComando("SELECT COUNT(*) AS Qtde FROM PARAMETRO_FERIAS WHERE parFerNroParametro = ? AND parFerNroOcorPar = ?", _
+        rs = fComandoBD(mvarCn, "SELECT COUNT(*) AS Qtde FROM PARAMETRO_FERIAS WHERE parFerNroParametro = ? AND parFerNroOcorPar = ?", _
                       mparNroParametro, mparNroOcorPar).Execute()
 
         If CInt(rs.Fields("Qtde").Value) > 0 Then
             strSql = "UPDATE PARAMETRO_FERIAS SET parFerDescricao = ?, parFerValor = ?, parFerLimite = ?"
             strSql = strSql & " WHERE parFerNroParametro = ? AND parFerNroOcorPar = ?"
-            fComando(strSql, mparDescricao, mparValor, mparLimite, mparNroParametro, mparNroOcorPar).Execute()
+            fComandoBD(mvarCn, strSql, mparDescricao, mparValor, mparLimite, mparNroParametro, mparNroOcorPar).Execute()
         Else
             strSql = "INSERT INTO PARAMETRO_FERIAS (parFerNroParametro, parFerNroOcorPar, parFerDescricao, parFerValor, parFerLimite)"
             strSql = strSql & " VALUES (?, ?, ?, ?, ?)"
-            fComando(strSql, mparNroParametro, mparNroOcorPar, mparDescricao, mparValor, mparLimite).Execute()
+            fComandoBD(mvarCn, strSql, mparNroParametro, mparNroOcorPar, mparDescricao, mparValor, mparLimite).Execute()
         End If
         mvarRetorno = 0
         Exit Sub
@@ -191,7 +191,7 @@ Err_Salva:
     Public Sub Exclui()
         On Error GoTo Err_Exclui
 
-        fComando("DELETE FROM PARAMETRO_FERIAS WHERE parFerNroParametro = ? AND parFerNroOcorPar = ?", _
+        fComandoBD(mvarCn, "DELETE FROM PARAMETRO_FERIAS WHERE parFerNroParametro = ? AND parFerNroOcorPar = ?", _
                  mparNroParametro, mparNroOcorPar).Execute()
         mvarRetorno = 0
         Exit Sub
@@ -205,7 +205,7 @@ Err_Exclui:
     Public Sub ExcluiParam16()
         On Error GoTo Err_Exclui
 
-        fComando("DELETE FROM PARAMETRO_FERIAS WHERE parFerNroParametro = ?", CShort(16)).Execute()
+        fComandoBD(mvarCn, "DELETE FROM PARAMETRO_FERIAS WHERE parFerNroParametro = ?", CShort(16)).Execute()
         mvarRetorno = 0
         Exit Sub
 
@@ -219,7 +219,7 @@ Err_Exclui:
         On Error GoTo Err_Proximo
         Dim rs As ADODB.Recordset
 
-        rs = fComando("SELECT MAX(parFerNroOcorPar) AS Ultimo FROM PARAMETRO_FERIAS WHERE parFerNroParametro = ?", pNroParametro).Execute()
+        rs = fComandoBD(mvarCn, "SELECT MAX(parFerNroOcorPar) AS Ultimo FROM PARAMETRO_FERIAS WHERE parFerNroParametro = ?", pNroParametro).Execute()
         If rs.EOF OrElse IsDBNull(rs.Fields("Ultimo").Value) Then
             ProximoRegistro = 1
         Else
@@ -240,7 +240,7 @@ Err_Proximo:
         On Error GoTo Err_Busca
         Dim rs As ADODB.Recordset
 
-        rs = fComando("SELECT COUNT(*) AS Qtde FROM PARAMETRO_FERIAS WHERE parFerNroParametro = ? AND parFerValor = ?", _
+        rs = fComandoBD(mvarCn, "SELECT COUNT(*) AS Qtde FROM PARAMETRO_FERIAS WHERE parFerNroParametro = ? AND parFerValor = ?", _
                       mparNroParametro, mparValor).Execute()
         fBuscaChave = CInt(rs.Fields("Qtde").Value) > 0
         Exit Function
@@ -270,43 +270,6 @@ Err_MoveDados:
         Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "oParamFerias - Método: MoveDados")
         mvarRetorno = 2
     End Sub
-
-    '--------------------------------------------------------------------------
-    ' Comando com parâmetros posicionais (?) na conexão da classe
-    '--------------------------------------------------------------------------
-    Private Function fComando(ByVal pSql As String, ByVal ParamArray pValores() As Object) As ADODB.Command
-        Dim cmd As New ADODB.Command
-        Dim v As Object
-        Dim s As String
-        cmd.ActiveConnection = mvarCn
-        cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
-        cmd.CommandText = pSql
-        For Each v In pValores
-            If v Is Nothing OrElse IsDBNull(v) Then
-                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 1, DBNull.Value))
-            ElseIf TypeOf v Is Short OrElse TypeOf v Is Integer OrElse TypeOf v Is Byte Then
-                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 4, CInt(v)))
-            Else
-                If TypeOf v Is Double OrElse TypeOf v Is Single OrElse TypeOf v Is Decimal Then
-                    s = CDbl(v).ToString(System.Globalization.CultureInfo.InvariantCulture)
-                Else
-                    s = CStr(v)
-                End If
-                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(s)), s))
-            End If
-        Next
-        Return cmd
-    End Function
-
-    Private Function fLeTexto(ByVal pValor As Object) As String
-        If pValor Is Nothing OrElse IsDBNull(pValor) Then Return ""
-        Return CStr(pValor)
-    End Function
-
-    Private Function fLeNumero(ByVal pValor As Object) As Double
-        If pValor Is Nothing OrElse IsDBNull(pValor) Then Return 0
-        Return CDbl(pValor)
-    End Function
 
     Public Sub New()
         MyBase.New()

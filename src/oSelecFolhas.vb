@@ -920,10 +920,10 @@ Err_Carrega:
             mpclCodFolhaAprop = Trim("" & .Fields("pclCodFolhaAprop").Value)
             mtflTipoFolha = fCurto(.Fields("tflTipoFolha").Value) - 1S
             mpclDataCompetencia = fInteiro(.Fields("pclDataCompetencia").Value)
-            mpclDataCompetComplem = fLeData(.Fields("pclDataCompetComplem").Value)
-            mpclDtInicVigencia = fLeData(.Fields("pclDtInicVigencia").Value)
-            mpclDtFimVigencia = fLeData(.Fields("pclDtFimVigencia").Value)
-            mpclDataPagto = fLeData(.Fields("pclDataPagto").Value)
+            mpclDataCompetComplem = fLeDataValor(.Fields("pclDataCompetComplem").Value)
+            mpclDtInicVigencia = fLeDataValor(.Fields("pclDtInicVigencia").Value)
+            mpclDtFimVigencia = fLeDataValor(.Fields("pclDtFimVigencia").Value)
+            mpclDataPagto = fLeDataValor(.Fields("pclDataPagto").Value)
             mpclCaracFolha = fCurto(.Fields("pclCaracFolha").Value)
             mpclValidFolha = fCurto(.Fields("pclValidFolha").Value)
             mpclReserva = "" & .Fields("pclReserva").Value
@@ -1010,22 +1010,6 @@ Err_MoveDados:
             fCurto = 0
         Else
             fCurto = CShort(pValor)
-        End If
-    End Function
-
-    Private Function fInteiro(ByVal pValor As Object) As Integer
-        If IsDBNull(pValor) OrElse pValor Is Nothing Then
-            fInteiro = 0
-        Else
-            fInteiro = CInt(pValor)
-        End If
-    End Function
-
-    Private Function fLeData(ByVal pValor As Object) As Object
-        If IsDBNull(pValor) OrElse pValor Is Nothing Then
-            fLeData = ""
-        Else
-            fLeData = CDate(pValor)
         End If
     End Function
 
