@@ -302,6 +302,7 @@ Partial Friend Class f77CadSolicRescisao
         f76SelRescisaoGuia.CRMATR1.CR_SetPessoa(lCodPessoaRescisao)
 
         ''*Parâmetros de Demissão*
+        F_REM.F_rscModoAbre = crEnumModoAbreTelas.CrModoInclui
         VB6Methods.Load6(My.Forms.f76SelRescisaoEditaNew)
         My.Forms.f76SelRescisaoEditaNew.CRMATR1.CR_SetPessoa(lCodPessoaRescisao)
         My.Forms.f76SelRescisaoEditaNew.txCausaResc.Text = CStr(oSolic.CodCausaRescisao)

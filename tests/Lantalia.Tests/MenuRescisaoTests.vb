@@ -44,12 +44,14 @@ Public Class MenuRescisaoTests
                                            acao(f)
                                        Catch ex As Exception
                                            mErroModal = ex
-                                           ' Leaving after a failure: "save the changes?" is answered No.
+                                       End Try
+                                       If Not f.IsDisposed AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None Then
+                                           ' Still open (a failure, or the action did not leave): closed without saving.
+                                           If mErroModal Is Nothing Then mErroModal = New Exception(f.Name & " ficou aberta")
                                            Programa.Respostas.Clear()
                                            Programa.Respostas.Enqueue(MsgBoxResult.No)
-                                       Finally
-                                           If Not f.IsDisposed Then f.Close()
-                                       End Try
+                                           f.Close()
+                                       End If
                                    End Sub)
     End Sub
 
@@ -97,9 +99,21 @@ Public Class MenuRescisaoTests
             Assert.Equal(202405, CInt(TestDb.Valor("SELECT rscCompetRescisao FROM SELECAO_RESCISAO WHERE rscCodPessoa = 101")))
             Assert.Equal("SJ2", TestDb.Valor("SELECT rscCausaRescisao FROM SELECAO_RESCISAO WHERE rscCodPessoa = 101"))
             Assert.Equal(30, CInt(TestDb.Valor("SELECT rscNroDiasAviso FROM SELECAO_RESCISAO WHERE rscCodPessoa = 101")))
-            ' The list shows the new selection under the root.
+            ' The list shows the new selection under the root; chosen and edited, it is read back.
             Assert.Equal(2, g.TWSRsc.Nodes.Count)
-            Assert.Equal("1001 - Ana Souza", g.TWSRsc.Nodes(2).Text)
+            Dim no = g.TWSRsc.Nodes(2)
+            Assert.Equal("1001 - Ana Souza", no.Text)
+            GetType(TreeView).GetMethod("OnNodeMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                Invoke(g.TWSRsc, {New TreeNodeMouseClickEventArgs(no, MouseButtons.Left, 1, 0, 0)})
+            Dim lido As New List(Of String)
+            QuandoAbrir(Of f76SelRescisaoEditaNew)(
+                Sub(e)
+                    lido.AddRange({e.txCausaResc.Text, e.txMotSaida.Text, e.txDtIniAvi.FormattedText, e.txDtResc.FormattedText, e.txDtPagto.FormattedText, e.txDias.Text})
+                    e.CRTBAR1.CR_ClicaBotao(1)
+                End Sub)
+            g.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBEdita)
+            VerificaModal()
+            Assert.Equal({"SJ2", "11", "02/05/2024", "31/05/2024", "10/06/2024", "30"}, lido)
         Finally
             Programa.FechaTudo()
         End Try
@@ -162,6 +176,7 @@ Public Class MenuRescisaoTests
                     c.txDtPagto.Text = "05/06/2024"
                     c.txIdProc.Text = "LOTE1"
                     c.cmdPrograma.PerformClick()
+                    c.CRTBAR1.CR_ClicaBotao(1)
                 End Sub)
             g.cmdSelColetiva.PerformClick()
             VerificaModal()
@@ -207,6 +222,17 @@ Public Class MenuRescisaoTests
 
     <Fact>
     Public Sub Regras_DocumentosECalculoExigemFolhaDeRescisao()
+        ' With no payroll selected the calculation asks for one (131); HomologNet stays hidden.
+        Programa.Entra(Linhas())
+        Try
+            Dim m = Programa.AbreMDIComEmpresa()
+            Assert.False(m.mnuPagOpcRes_010.Visible)
+            m.mnuPagOpcRes_002.PerformClick()
+            Assert.Equal({"Mensagem nº 131."}, Programa.Mensagens)
+        Finally
+            Programa.FechaTudo()
+        End Try
+        ' With the monthly payroll (type 1) selected, the calculation and documents refuse (121) and open nothing.
         Programa.Entra(Linhas(Folha("0101")))
         Try
             Dim m = Programa.AbreMDIComEmpresa()
@@ -408,7 +434,11 @@ Public Class MenuRescisaoTests
 
     <Fact>
     Public Sub TermoRescisao_MontaOTrctDoColaboradorEPedeTermoEQuitacao()
-        Programa.Entra(Linhas(Folha("0301"), Colaborador(101, 1001, "Ana Souza"), FichaRescisao(101), GrupoSefip, GrupoTrct))
+        ' Alimony is the user-defined register field 5 (global parameter 10).
+        Programa.Entra(Linhas(Folha("0301"), Colaborador(101, 1001, "Ana Souza"), FichaRescisao(101), GrupoSefip, GrupoTrct,
+            {"INSERT INTO PARAMETRO_INSTALACAO (parInsNroSequencial, parInsNomeParametro, parInsConteudoParam) VALUES (10, 'Campo de pensão alimentícia', '5')",
+             "INSERT INTO ESTRUT_CAMPO_USUARIO (ecuUsuNroSeql, ecuUsuNomeCampo) VALUES (5, 'Pensão alimentícia')",
+             "INSERT INTO VALOR_CAMPO_USUARIO (vcuCodPessoa, vcuUsuNroSeql, vcuValorDbl) VALUES (101, 5, 450.00)"}))
         Try
             Dim m = Programa.AbreMDIComEmpresa()
             m.mnuPagOpcRes_004.PerformClick()
@@ -419,6 +449,7 @@ Public Class MenuRescisaoTests
             f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
             Assert.Empty(Programa.Mensagens)
             Assert.Equal(3000D, CDec(TestDb.Valor("SELECT trdValor1 FROM TERMO_RESC_DETALHE WHERE trdCodPessoa = 101 AND trdCodRubrica1 = 50")))
+            Assert.Equal(450D, CDec(TestDb.Valor("SELECT trhPensaoAlim FROM TERMO_RESC_HEADER WHERE trhCodPessoa = 101")))
             Dim r = Requisicao()
             Assert.Contains("Relatório: rrteqh", r)
             Assert.Contains("{TERMO_RESC_HEADER.trhNroEstacao} = 1", r)
@@ -537,5 +568,49 @@ Public Class MenuRescisaoTests
     Private Shared Function Todos(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Todos(x)))
     End Function
+
+    <Fact>
+    Public Sub SelecaoColetivaComplementar_MarcaOsDaCompetenciaEExclusaoColetivaTiraOLote()
+        ' 101 and 102 were terminated in May, 103 in April.
+        Programa.Entra(Linhas(Colaborador(101, 1001, "Ana Souza"), Colaborador(102, 1002, "Bruno Lima"), Colaborador(103, 1003, "Carla Dias"),
+            {"INSERT INTO SELECAO_RESCISAO (rscCodPessoa, rscCompetRescisao, rscDataRescisao, rscDataPagamento, rscComplementar, rscIdSelecao) VALUES " &
+                "(101, 202405, '2024-05-31', '2024-06-10', 0, ''), (102, 202405, '2024-05-20', '2024-05-30', 0, 'LOTE1'), (103, 202404, '2024-04-30', '2024-05-10', 0, '')"}))
+        CRPLst80.PL.EscolhaHook = Function(pl, tabela) Enumerable.Range(0, tabela.Rows.Count).First(Function(n) CStr(tabela.Rows(n)(0)) = "COMPL1")
+        Try
+            Dim m = Programa.AbreMDIComEmpresa()
+            m.mnuPagOpcRes_000.PerformClick()
+            Application.DoEvents()
+            Dim g = Application.OpenForms.OfType(Of f76SelRescisaoGuia)().Single()
+            Dim lista As New List(Of String)
+            QuandoAbrir(Of f76SelRescisaoColetivaRescCompl)(
+                Sub(c)
+                    c.txeCompet.Text = "202405"
+                    c.cmdExecSelec.PerformClick()
+                    lista.AddRange(Enumerable.Range(0, c.List1.ListCount).Select(Function(n) c.List1.List(n)))
+                    c.cmdSelTodos.PerformClick()
+                    c.txDtPagto.Text = "20/06/2024"
+                    c.txIdProc.Text = "COMPL1"
+                    c.cmdPrograma.PerformClick()
+                    c.CRTBAR1.CR_ClicaBotao(1)
+                End Sub)
+            g.cmdSelColetivaRescCompl.PerformClick()
+            VerificaModal()
+            Assert.Equal(2, lista.Count)
+            Assert.Equal(2L, CLng(TestDb.Valor("SELECT COUNT(*) FROM SELECAO_RESCISAO WHERE rscComplementar = 1 AND rscIdSelecao = 'COMPL1' AND rscDataPagamento = '2024-06-20' AND rscCodPessoa IN (101, 102)")))
+            Assert.Equal(0, CInt(TestDb.Valor("SELECT rscComplementar FROM SELECAO_RESCISAO WHERE rscCodPessoa = 103")))
+
+            ' The batch is picked for collective deletion and removed; April's selection stays.
+            g.txeDataCompet.Text = "2024/05"
+            g.cmdPLst(1).PerformClick()
+            Assert.Equal("COMPL1", g.txExclColet.Text)
+            g.cmdExclColet.PerformClick()
+            Assert.Contains("Mensagem nº 12.", Programa.Mensagens)
+            Assert.Equal(1L, CLng(TestDb.Valor("SELECT COUNT(*) FROM SELECAO_RESCISAO")))
+            Assert.Equal(103, CInt(TestDb.Valor("SELECT rscCodPessoa FROM SELECAO_RESCISAO")))
+        Finally
+            CRPLst80.PL.EscolhaHook = Nothing
+            Programa.FechaTudo()
+        End Try
+    End Sub
 
 End Class
