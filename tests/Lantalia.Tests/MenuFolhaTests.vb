@@ -13,10 +13,6 @@ Imports CR77LibLogin
 Public Class MenuFolhaTests
     Implements IDisposable
 
-    ' Real message boxes (MsgBox, as the Consignado Linx forms call it) answered with OK.
-    Private ReadOnly Caixas As New List(Of String)
-    Private mFechaCaixas As Timer
-
     ''' <summary>
     ''' A payroll 01.01 of 03/2024 of the given type selected by ADMIN in company 001 (pclReserva
     ''' "1" = closed), with person type 01 and two employees: 150 Ana Souza (1001) and 151 Bruno
@@ -114,22 +110,12 @@ Public Class MenuFolhaTests
         Return Requisicao()
     End Function
 
-    ''' <summary>Answers the real message boxes (MsgBox) with OK, recording their texts in Caixas.</summary>
-    Private Sub RespondeCaixas()
-        mFechaCaixas = New Timer With {.Interval = 50}
-        AddHandler mFechaCaixas.Tick, Sub()
-                                          For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-                                              If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
-                                                  Caixas.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
-                                                  f.DialogResult = DialogResult.OK
-                                              End If
-                                          Next
-                                      End Sub
-        mFechaCaixas.Start()
-    End Sub
+    ''' <summary>Waits for a message (MsgBox6 or, through the harness, the runtime's MsgBox) containing texto.</summary>
+    Private Shared Function Mensagem(texto As String) As Boolean
+        Return Espera(Function() Programa.Mensagens.Any(Function(x) x.Contains(texto)), 5)
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If mFechaCaixas IsNot Nothing Then mFechaCaixas.Dispose()
         CRPLst80.PL.EscolhaHook = Nothing
         Programa.FechaTudo()
         HSIS.CustomID = ""
@@ -265,7 +251,6 @@ Public Class MenuFolhaTests
         m.mnuPagOpcRes_002.PerformClick()
         Assert.Equal({"Mensagem nº 121.", "Mensagem nº 121."}, Programa.Mensagens.ToArray())
         Assert.Null(Aberto(Of f77DialogoCalculoSelEmp)())
-        Programa.FechaTudo()
         ' A closed payroll refuses every calculation, also from the toolbar.
         Programa.Entra(Folha(reserva:="1"))
         m = Programa.AbreMDIComEmpresa()
@@ -273,7 +258,6 @@ Public Class MenuFolhaTests
         m.mnuPagOpcFol_000.PerformClick()
         m.Toolbar_Button18.PerformClick()
         Assert.Equal({"Mensagem nº 462.", "Mensagem nº 462."}, Programa.Mensagens.ToArray())
-        Programa.FechaTudo()
         ' No payroll selected.
         Programa.Entra()
         m = Programa.AbreMDIComEmpresa()
@@ -481,15 +465,13 @@ Public Class MenuFolhaTests
         Programa.Entra(Juntas(Folha(), Bancos, ParametrosLinx, {"INSERT INTO PESSOA_FISICA (pfiCodPessoa, pfiCPFNumeroDigito) VALUES (1001, '52998224725'), (1002, '11144477735')"}))
         Dim m = Programa.AbreMDIComEmpresa()
         Assert.False(m.mnuPagOpc_010.Available)
-        RespondeCaixas()
         m.mnuConsgLinxOpcLicP_001.PerformClick()
         Dim f = Aberto(Of f77ConsigaLinxExportaColaborador)()
-        Assert.True(f IsNot Nothing, "no export form; " & String.Join(" | ", Caixas) & " | " & Msgs())
-        Assert.True(2 = f.grGrid.Rows.Count, String.Join(" | ", Caixas) & " | " & Msgs())
+        Assert.True(f IsNot Nothing, "no export form; " & Msgs())
+        Assert.True(2 = f.grGrid.Rows.Count, Msgs())
         f.btnSelecionarTodos.PerformClick()
         f.btnExportar.PerformClick()
-        Assert.True(Espera(Function() Caixas.Count > 0, 5))
-        Assert.Equal("Processo concluído com erros, revise o campo Status", Caixas.Last())
+        Assert.True(Mensagem("Processo concluído com erros, revise o campo Status"), Msgs())
         Assert.Contains("Serviço ConsigaLinx não pode ser acessado", CStr(f.grGrid.Rows(0).Cells("StatusAPI").Value))
     End Sub
 
@@ -497,10 +479,8 @@ Public Class MenuFolhaTests
     Public Sub ConsignadoLinx_SemToken_AvisaEFechaExportacao()
         Programa.Entra(Folha())
         Dim m = Programa.AbreMDIComEmpresa()
-        RespondeCaixas()
         m.mnuConsgLinxOpcLicP_001.PerformClick()
-        Assert.True(Espera(Function() Caixas.Count > 0, 5))
-        Assert.StartsWith("É necessário informar o código Token para continuar.", Caixas(0))
+        Assert.True(Mensagem("É necessário informar o código Token para continuar."), Msgs())
         Assert.True(Espera(Function() Aberto(Of f77ConsigaLinxExportaColaborador)() Is Nothing, 5))
     End Sub
 
@@ -510,16 +490,15 @@ Public Class MenuFolhaTests
             "INSERT INTO CONSIGALINX_INFORME_HEADER (IPHCODEMPRESA, IPHCOMPETENCIA, iphIdLote, iphTotalPrevisto) VALUES ('001', 202403, 'L77', 100.00)",
             "INSERT INTO CONSIGALINX_INFORME_PARCELA (ipdIdLote, ipdIdParcela, ipdCodPessoa, ipdIdContrato, ipdDataVencimento, ipdValor, ipdValorIncluidoNaFolha, ipdStatusDesconto, ipdStatusNotifRepasse) VALUES ('L77', 'P1', 1001, 'C-9', '2024-03-31', 100.00, 100.00, 1, 1)"}))
         Dim m = Programa.AbreMDIComEmpresa()
-        RespondeCaixas()
         m.mnuConsgLinxOpcLicP_002.PerformClick()
         Dim f = Aberto(Of f77ConsigaLinxVisualizarParcelas)()
-        Assert.True(Espera(Function() f.grGrid.Rows.Count > 0, 5), String.Join(" | ", Caixas) & " | " & Msgs())
+        Assert.True(Espera(Function() f.grGrid.Rows.Count > 0, 5), Msgs())
         Assert.Equal("Ana Souza", f.grGrid.Rows(0).Cells(1).Value)
         Assert.Equal("L77", f.lblIdLote.Text)
-        Assert.Contains(Caixas, Function(s) s.StartsWith("Existe 1 parcela não descontada"))
+        Assert.True(Mensagem("Existe 1 parcela não descontada ou descontada parcialmente."), Msgs())
         f.btnEnviarNotificacoes.PerformClick()
-        Assert.True(Espera(Function() Caixas.Any(Function(s) s.StartsWith("Ocorreu um erro ao tentar repassar")), 5), String.Join(" | ", Caixas))
-        Assert.Contains("Serviço ConsigaLinx não pode ser acessado", Caixas.Last())
+        Assert.True(Mensagem("Ocorreu um erro ao tentar repassar a confirmação das parcelas"), Msgs())
+        Assert.Contains("Serviço ConsigaLinx não pode ser acessado", Programa.Mensagens.Last())
         Dim r = Imprime(f)
         Assert.Contains("Relatório: rrclParcelas", r)
         Assert.Contains("Fórmula de seleção: {CONSIGALINX_INFORME_HEADER.IPHCOMPETENCIA} = 202403", r)
@@ -529,10 +508,9 @@ Public Class MenuFolhaTests
     Public Sub ConsignadoLinx_Relatorios_AnaliseDeCreditoImprimeColaboradores()
         Programa.Entra(Juntas(Folha(), Bancos, {"INSERT INTO PESSOA_FIS_FUNC (pffCodPessoa, pffValorSalario) VALUES (1001, 3500.00), (1002, 4200.00)"}))
         Dim m = Programa.AbreMDIComEmpresa()
-        RespondeCaixas()
         m.mnuConsgLinxOpcLicP_003.PerformClick()
         Dim f = Aberto(Of f77ConsigaLinxRelatorio)()
-        Assert.True(f IsNot Nothing, String.Join(" | ", Caixas) & " | " & Msgs())
+        Assert.True(f IsNot Nothing, Msgs())
         Dim r = Imprime(f)
         Assert.Contains("Relatório: rrclac", r)
         Assert.Contains("Fórmula de seleção: {MATRICULA_EXTERNA.mteCodPessoa} IN [1001,1002]", r)
