@@ -69,30 +69,8 @@ Public Class MenuFolhaTests
         Return String.Join(" | ", Programa.Mensagens)
     End Function
 
-    ''' <summary>The next pick list chooses the row that has valor in one of its columns.</summary>
-    Private Shared Sub Escolhe(valor As String)
-        CRPLst80.PL.EscolhaHook = Function(pl, t)
-                                      For i = 0 To t.Rows.Count - 1
-                                          If t.Rows(i).ItemArray.Any(Function(c) Not IsDBNull(c) AndAlso CStr(c).Trim() = valor) Then Return i
-                                      Next
-                                      Return -1
-                                  End Function
-    End Sub
 
-    ''' <summary>Picks the registration in a CRMATR selector through its "..." button.</summary>
-    Private Shared Sub EscolheMatricula(selector As Control, matricula As String)
-        Escolhe(matricula)
-        selector.Controls(0).Controls.OfType(Of Button)().First().PerformClick()
-        Application.DoEvents()
-    End Sub
 
-    ''' <summary>A click on a cell of a flex grid.</summary>
-    Private Shared Sub ClicaCelula(g As VBLibrary.VB6MSFlexGrid, linha As Integer, coluna As Integer)
-        Dim dgv = g.DataGridView
-        dgv.CurrentCell = dgv.Rows(linha).Cells(coluna)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(dgv, {New DataGridViewCellEventArgs(coluna, linha)})
-        Application.DoEvents()
-    End Sub
 
     ''' <summary>The request text the report manager wrote last.</summary>
     Private Shared Function Requisicao() As String

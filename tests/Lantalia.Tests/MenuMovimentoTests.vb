@@ -58,47 +58,9 @@ Public Class MenuMovimentoTests
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault()
     End Function
 
-    ''' <summary>
-    ''' Main behind the licence check, with the main window the program's forms reach by its name
-    ''' (its default instance), then the company chosen in cbEmpresa.
-    ''' </summary>
-    Private Shared Function AbreMDIComEmpresa() As MDILantalia
-        Assert.True(CR77Lib.CR_f77BootUp())
-        Dim m = Lantalia.My.MyProject.Forms.MDILantalia
-        m.Show()
-        Application.DoEvents()
-        For i As Integer = 0 To m.cbEmpresa.Items.Count - 1
-            If m.cbEmpresa.Items(i).ToString().StartsWith("001") Then m.cbEmpresa.SelectedIndex = i
-        Next
-        Application.DoEvents()
-        Assert.Equal("001", HSIS.CodEmpresa)
-        Return m
-    End Function
 
-    ''' <summary>The pick list answers with the first row that has a cell equal to valor.</summary>
-    Private Shared Sub Escolhe(valor As String)
-        CRPLst80.PL.EscolhaHook = Function(p, t)
-                                      For i As Integer = 0 To t.Rows.Count - 1
-                                          If t.Rows(i).ItemArray.Any(Function(c) Not IsDBNull(c) AndAlso CStr(c).Trim() = valor) Then Return i
-                                      Next
-                                      Return -1
-                                  End Function
-    End Sub
 
-    ''' <summary>Picks the registration in a CRMATR selector through its "..." button.</summary>
-    Private Shared Sub EscolheMatricula(selector As Control, matricula As String)
-        Escolhe(matricula)
-        selector.Controls(0).Controls.OfType(Of Button)().First().PerformClick()
-        Application.DoEvents()
-    End Sub
 
-    ''' <summary>A click on a cell of a flex grid.</summary>
-    Private Shared Sub ClicaCelula(g As VBLibrary.VB6MSFlexGrid, linha As Integer, coluna As Integer)
-        Dim dgv = g.DataGridView
-        dgv.CurrentCell = dgv.Rows(linha).Cells(coluna)
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dgv, {New DataGridViewCellEventArgs(coluna, linha)})
-        Application.DoEvents()
-    End Sub
 
     Private Shared Function Msgs() As String
         Return String.Join(" | ", Programa.Mensagens)

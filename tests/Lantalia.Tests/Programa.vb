@@ -131,4 +131,29 @@ Friend Module Programa
         Application.DoEvents()
     End Sub
 
+    ''' <summary>The next pick list chooses the row that has valor in one of its columns.</summary>
+    Public Sub Escolhe(valor As String)
+        CRPLst80.PL.EscolhaHook = Function(pl, t)
+                                      For i = 0 To t.Rows.Count - 1
+                                          If t.Rows(i).ItemArray.Any(Function(c) Not IsDBNull(c) AndAlso CStr(c).Trim() = valor) Then Return i
+                                      Next
+                                      Return -1
+                                  End Function
+    End Sub
+
+    ''' <summary>Picks the registration in a CRMATR selector through its "..." button.</summary>
+    Public Sub EscolheMatricula(selector As Control, matricula As String)
+        Escolhe(matricula)
+        selector.Controls(0).Controls.OfType(Of Button)().First().PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>A click on a cell of a flex grid.</summary>
+    Public Sub ClicaCelula(g As VBLibrary.VB6MSFlexGrid, linha As Integer, coluna As Integer)
+        Dim dgv = g.DataGridView
+        dgv.CurrentCell = dgv.Rows(linha).Cells(coluna)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dgv, {New DataGridViewCellEventArgs(coluna, linha)})
+        Application.DoEvents()
+    End Sub
+
 End Module
