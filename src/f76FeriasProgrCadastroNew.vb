@@ -380,7 +380,7 @@ L_Erro:
             For X = 0 To cbTpPes.ListCount - 1
                 sTexto = cbTpPes.List(X)
                 i = InStr(sTexto, "-")
-                If i > 0 AndAlso VB.Left(sTexto, i - 1) = F_REM.F_prfTpPessoa Then
+                If VB.Left(sTexto, i - 1) = F_REM.F_prfTpPessoa Then
                     cbTpPes.ListIndex = X
                     Exit For
                 End If
@@ -441,7 +441,7 @@ L_Erro:
                 For i = 0 To cbTpPes.ListCount - 1
                     sTexto = cbTpPes.List(i)
                     iResp = InStr(sTexto, "-")
-                    If iResp > 0 Then sTexto = VB.Left(sTexto, iResp - 1)
+                    sTexto = VB.Left(sTexto, iResp - 1)
                     If sTexto = F_REM.F_prfTpPessoa Then
                         cbTpPes.ListIndex = i
                         Exit For

@@ -382,7 +382,7 @@ Trata_Erro:
 				For liInd = 0 To cbTpPes.ListCount - 1
 					lsTmp = cbTpPes.List(liInd)
 					liResult = InStr(lsTmp, "-")
-					If liResult > 0 Then lsTmp = VB.Left(lsTmp, liResult - 1)
+					lsTmp = VB.Left(lsTmp, liResult - 1)
 					If lsTmp = F_REM.F_plpTpPessoa Then
 						cbTpPes.ListIndex = liInd
 						Exit For
@@ -416,7 +416,7 @@ Trata_Erro:
 				For liInd = 0 To cbTpPes.ListCount - 1
 					lsTmp = cbTpPes.List(liInd)
 					liResult = InStr(lsTmp, "-")
-					If liResult > 0 Then lsTmp = VB.Left(lsTmp, liResult - 1)
+					lsTmp = VB.Left(lsTmp, liResult - 1)
 					If lsTmp = F_REM.F_plpTpPessoa Then
 						cbTpPes.ListIndex = liInd
 						Exit For

@@ -1976,19 +1976,20 @@ Namespace Global.CR77Lib
         End Function
 
         ''' <summary>
-        ''' Fills a combo with the person types as "code-name"; pModo 3 or 4 puts "TODOS" first.
+        ''' Fills a combo with the person types as "code-name"; pModo 3 or 4 adds "TODOS" after them
+        ''' (the forms that look a type up by its "code-" prefix meet every type before it).
         ''' </summary>
         Public Sub CR_sCarregaTpPess(ByVal pCombo As Object, ByVal pModo As Integer)
             If pCombo Is Nothing Then Exit Sub
             Try
                 CRConsultaBD.ListaLimpa(pCombo)
-                If pModo = 3 OrElse pModo = 4 Then CRConsultaBD.ListaAdiciona(pCombo, "TODOS")
                 Dim rs As ADODB.Recordset = CRConsultaBD.Abre("SELECT tppCodTipoPessoa, tppDenominacao FROM TIPO_PESSOA ORDER BY tppCodTipoPessoa")
                 Do While Not rs.EOF
                     CRConsultaBD.ListaAdiciona(pCombo, CRConsultaBD.Campo(rs, "tppCodTipoPessoa") & "-" & CRConsultaBD.Campo(rs, "tppDenominacao"))
                     rs.MoveNext()
                 Loop
                 rs.Close()
+                If pModo = 3 OrElse pModo = 4 Then CRConsultaBD.ListaAdiciona(pCombo, "TODOS")
             Catch ex As Exception
                 Erro(ex)
             End Try
