@@ -211,6 +211,11 @@ Namespace VBLibrary
                     mHidingModal = False
                 End Try
                 If mUnloaded AndAlso Not IsDisposed Then Dispose()
+                ' As on Windows, the MDI window's active child is activated again when the modal
+                ' form closes (Mono does not do it), and its Activated/Activate handlers run.
+                Dim mdi = Application.OpenForms.OfType(Of VB6MdiForm)().FirstOrDefault()
+                Dim filho = If(mdi Is Nothing, Nothing, TryCast(mdi.ActiveMdiChild, VB6Form))
+                If filho IsNot Nothing AndAlso filho IsNot Me AndAlso Not filho.IsDisposed Then filho.OnActivated(EventArgs.Empty)
             Else
                 Dim owner As Form = TryCast(OwnerForm, Form)
                 If Visible Then

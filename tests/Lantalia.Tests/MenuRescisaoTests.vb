@@ -330,6 +330,8 @@ Public Class MenuRescisaoTests
             VerificaModal()
             Assert.Equal(#5/31/2024#, CDate(TestDb.Valor("SELECT rscDataRescisao FROM SELECAO_RESCISAO WHERE rscCodPessoa = 101")))
             Assert.Equal("11", TestDb.Valor("SELECT rscCodMotivoSaida FROM SELECAO_RESCISAO WHERE rscCodPessoa = 101"))
+            ' Back on the request when the editor closes, its Activated marks it approved.
+            Assert.Equal(1, CInt(TestDb.Valor("SELECT Situacao FROM REM_SOLICITACAO_RESCISAO")))
         Finally
             Programa.FechaTudo()
         End Try
