@@ -87,6 +87,9 @@ Module F_Main
             ' and boot-up returns True, in that order. The first False ends Main with no window.
             TesteMDI = MDILantalia
             TesteMDI.Show()
+            ' As in VB6, the program lives while the main window is loaded: its message loop runs
+            ' until the window is unloaded (QueryUnload and Unload run on its closing).
+            Application.Run(TesteMDI)
         End If
 
     End Sub

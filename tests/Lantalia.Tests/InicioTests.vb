@@ -16,6 +16,14 @@ Public Class InicioTests
             m = Programa.AbreMDIComEmpresa()
             Assert.Equal("001-Empresa Modelo Ltda", m.stBar_Panel2.Text)
             Assert.True(m.mnuPagto.Enabled)
+            ' Ajuda > Sobre shows the program's version, 8.0 as in the window's title.
+            Dim versao = ""
+            Programa.QuandoAbrir(Of f77InfoSessao)(Sub(f)
+                                                      versao = f.lblVersao.Caption
+                                                      f.Close()
+                                                  End Sub)
+            m.mnuAjuOpc_002.PerformClick()
+            Assert.StartsWith("8.0.0.0", versao)
         Finally
             Programa.FechaTudo()
         End Try
