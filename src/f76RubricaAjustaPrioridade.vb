@@ -201,9 +201,9 @@ TrataErro:
 			txPriNova.Text = ""
 		Else
 			frPrior.Enabled = True
-			' Reads the four characters after "#" as the pay item code.
+			' Reads the pay item code after "#", up to the separator " - ".
 			iPos = InStr(List1.List(List1.ListIndex), "#")
-			txCodRub.Text = Mid(List1.List(List1.ListIndex), iPos + 1, 4)
+			txCodRub.Text = Val(Mid(List1.List(List1.ListIndex), iPos + 1))
             CR77Lib.oModObj.CR_CodEmpTabela = CR77Lib.P_EmpRubrica
             txNomeRub.Text = CR77Lib.oModObj.CR_fGetNomeRub(CType(txCodRub.Text, Long))
             txPriAtu.Text = List1.ItemData(List1.ListIndex)

@@ -461,9 +461,7 @@ Erro_Executa:
 
         Dim clsSemVinc As New o77SindicatoNew
 
-        Dim sNomeColab As String
         Dim ip As Int16, iq As Int16
-        Dim lNroMatric As Integer
         Dim fPercentualAtualizar As Single
         Dim iAtual As Integer
         Dim bExisteColaboradorSemAprovacao As Boolean

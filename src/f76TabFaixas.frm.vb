@@ -192,7 +192,7 @@ Erro_Busca:
 				If UCase(F_sCodTab) = "INSS" Or UCase(F_sCodTab) = "IRRF" Then
 					iCodTabLegal = 1
 				End If
-				.DtInicVigencia = txeDtIni
+				.DtInicVigencia = txeDtIni.Text
 				.ExcluiTabela((F_fExclTab))
 				
 				If .Retorno = 0 Then

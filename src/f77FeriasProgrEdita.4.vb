@@ -128,6 +128,7 @@ Partial Friend Class f77FeriasProgrEdita
 		End If
 		
 		'Verifica se número de dias foi informado
+		lfLoading = True
 		If Trim(txDiasTotal.Text) = "" Then
 			' Blanks become 0 so the CDbl conversions below do not raise.
 			txDiasTotal.Text = 0

@@ -209,7 +209,9 @@ Public Class MenuArquivoCadastrosTests
 
     <Fact>
     Public Sub Cadastros_Rubricas_MostraAsRubricasEOEditorSalvaUmaNova()
-        Programa.Entra("INSERT INTO RUBRICA (rubCodEmpresa, rubCodigoRubrica, rubDenominacao, rubNomeReduzido, rubTipo, rubComposicao, rubTipoReferencia, rubOrdemEmissao, RUBINDIMPRESSAO, rubPrioridade, rubGravaFicha, rubParticipaRateio, rubRateioRubrBase, rubAutoComplem) VALUES ('001', 10, 'Salário base', 'Salário', 'P', 'I', 'V', 1, 1, 1, 1, 0, 0, 0)")
+        Programa.Entra("INSERT INTO RUBRICA (rubCodEmpresa, rubCodigoRubrica, rubDenominacao, rubNomeReduzido, rubTipo, rubComposicao, rubTipoReferencia, rubOrdemEmissao, RUBINDIMPRESSAO, rubPrioridade, rubGravaFicha, rubParticipaRateio, rubRateioRubrBase, rubAutoComplem) VALUES ('001', 10, 'Salário base', 'Salário', 'P', 'I', 'V', 1, 1, 1, 1, 0, 0, 0)",
+                       "INSERT INTO TIPOFOLHA (tflCodEmpresa, tflCodFolha, tflDenominRotina, tflTipoFolha, tflHabilitado) VALUES ('001', '0101', 'Mensal', 1, 1)",
+                       "INSERT INTO TIPOFOLHA_RUBRICA (ttrCodEmpresa, ttrCodigoRubrica, ttrTipoFolha) VALUES ('001', 10, '0101')")
         Dim m = Programa.AbreMDIComEmpresa()
         m.mnuCadOpc_001.PerformClick()
         Dim f = Aberta(Of f76RubricaCadastro)()
@@ -229,6 +231,16 @@ Public Class MenuArquivoCadastrosTests
         Assert.Equal("Horas extras", TestDb.Valor("SELECT rubDenominacao FROM RUBRICA WHERE rubCodEmpresa = '001' AND rubCodigoRubrica = 20"))
         Assert.Equal("P", TestDb.Valor("SELECT rubTipo FROM RUBRICA WHERE rubCodigoRubrica = 20"))
         Assert.Equal("I", TestDb.Valor("SELECT rubComposicao FROM RUBRICA WHERE rubCodigoRubrica = 20"))
+
+        ' Ajuste de Prioridade of payroll 0101: rubric 10 (a two-digit code) goes to priority 5.
+        e.cmdAjustePrior.PerformClick()
+        Dim a = Aberta(Of f76RubricaAjustaPrioridade)()
+        Escolhe("0101")
+        a.cmdPlst.PerformClick()
+        a.List1.ListIndex = Enumerable.Range(0, a.List1.ListCount).First(Function(i) CStr(a.List1.List(i)).Contains("#10 - "))
+        a.txPriNova.Text = "5"
+        a.cmdAltera.PerformClick()
+        Assert.Equal(5, CInt(TestDb.Valor("SELECT rubPrioridade FROM RUBRICA WHERE rubCodigoRubrica = 10")))
     End Sub
 
     <Fact>
@@ -302,7 +314,7 @@ Public Class MenuArquivoCadastrosTests
 
     <Fact>
     Public Sub Cadastros_TabelasDeFaixas_CriaFaixaImprimeEExcluiATabela()
-        Programa.Entra()
+        Programa.Entra("INSERT INTO TABELA_FAIXA (tbfCodEmpresa, tbfCodTabela, tbfDtInicVigencia, tbfDtFimVigencia, tbfNroFaixa, tbfValorLimiteSup) VALUES ('001', 'T01', '2023-01-01', '2023-12-31', 1, 900)")
         Dim m = Programa.AbreMDIComEmpresa()
         m.mnuCadOpc_007.PerformClick()
         Dim f = Aberta(Of f76TabFaixas)()
@@ -320,7 +332,7 @@ Public Class MenuArquivoCadastrosTests
         f.cmdOper(4).PerformClick()                     ' Salva
         Assert.Equal("Tabela de teste", TestDb.Valor("SELECT tabDenominacao FROM TABELA_HEADER WHERE tabCodEmpresa = '001' AND tabCodTabela = 'T01'"))
         Assert.Equal(1000D, CDec(TestDb.Valor("SELECT tbfValorLimiteSup FROM TABELA_FAIXA WHERE tbfCodTabela = 'T01' AND tbfNroFaixa = 1 AND tbfDtInicVigencia = '2024-01-01'")))
-        Assert.Equal(50D, CDec(TestDb.Valor("SELECT tbfValorDeduzir FROM TABELA_FAIXA WHERE tbfCodTabela = 'T01'")))
+        Assert.Equal(50D, CDec(TestDb.Valor("SELECT tbfValorDeduzir FROM TABELA_FAIXA WHERE tbfCodTabela = 'T01' AND tbfDtInicVigencia = '2024-01-01'")))
 
         f.CRTBAR1.CR_ClicaBotao(9)                      ' IMPRIME
         Dim imp = Aberta(Of f76TabFaixaImprime)()
@@ -328,6 +340,15 @@ Public Class MenuArquivoCadastrosTests
         Assert.Contains("rrtbfx", Relatorio())
         Assert.Contains("{TABELA_HEADER.tabCodTabela} = 'T01'", Relatorio())
 
+        ' Only the validity on screen (2024) goes; 2023 stays.
+        Dim antes = Programa.Mensagens.Count
+        Programa.QuandoAbrir(Of f76TabFaixaExclusao)(Sub(d) d.cmdOK.PerformClick())
+        f.cmdExcTab.PerformClick()
+        Assert.Equal({"Mensagem nº 12."}, Programa.Mensagens.Skip(antes))
+        Assert.Equal("2023-01-01", CStr(TestDb.Valor("SELECT GROUP_CONCAT(tbfDtInicVigencia) FROM TABELA_FAIXA WHERE tbfCodTabela = 'T01'")))
+        f.txeDtIni.Text = "01/01/2023"
+        f.txedtFim.Text = "31/12/2023"
+        f.cmdBusca.PerformClick()
         Programa.QuandoAbrir(Of f76TabFaixaExclusao)(
             Sub(d)
                 d.optExcl(1).Value = True

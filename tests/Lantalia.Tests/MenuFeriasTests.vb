@@ -614,6 +614,11 @@ Public Class MenuFeriasTests
                     Try
                         DigitaMatricula(e.CRMATR1, 101)
                         total = e.txDiasTotal.Text
+                        ' Ten days typed with no abono do not close the total: refused, not replaced.
+                        e.txeDtIniUsu.Text = "06/06/2023"
+                        e.txDias.Text = "10"
+                        Clica(e.CRTBAR1, "SALVA")
+                        e.txDias.Text = "20"
                         e.txeDtIniUsu.Text = "05/06/2023"
                         Clica(e.CRTBAR1, "SALVA")
                         ' Before the end of the acquisition period: the user does not confirm.
@@ -638,7 +643,7 @@ Public Class MenuFeriasTests
             Clica(cad.CRTBAR1, "INCLUI")
             Assert.Null(erro)
             Assert.Equal("20.00", total.Replace(",", "."))
-            Assert.Equal({"Data de início das férias é DSR ou Feriado!", "Mensagem nº 159.", "Mensagem nº 236.", "Mensagem nº 237."}, Programa.Mensagens.ToArray())
+            Assert.Equal({"Mensagem nº 237.", "Data de início das férias é DSR ou Feriado!", "Mensagem nº 159.", "Mensagem nº 236.", "Mensagem nº 237."}, Programa.Mensagens.ToArray())
             Assert.Equal("25/06/2023", salvo)
             Assert.Equal("2023-06-06|20", CStr(TestDb.Valor("SELECT CONCAT(prfInicUsoFruicao, '|', prfDiasGozados) FROM PROGRAMACAO_FERIAS")))
         Finally

@@ -149,9 +149,9 @@ Public Class MenuRescisaoTests
 
     <Fact>
     Public Sub SelecaoColetiva_ListaSoOsCandidatosDoFiltroEProgramaOsMarcados()
-        ' In 0101: 101 active, 102 on sick leave; 103 works in 0202, 104 is already terminated, 105 is a candidate.
+        ' In 0101: 101 active, 102 on sick leave, 106 admitted after the termination; 103 works in 0202, 104 is already terminated, 105 is a candidate.
         Programa.Entra(Linhas(Colaborador(101, 1001, "Ana Souza"), Colaborador(102, 1002, "Bruno Lima"), Colaborador(103, 1003, "Carla Dias", "0202"),
-            Colaborador(104, 1004, "Davi Reis"), Colaborador(105, 1005, "Eva Cruz"),
+            Colaborador(104, 1004, "Davi Reis"), Colaborador(105, 1005, "Eva Cruz"), Colaborador(106, 1006, "Gil Rocha", admissao:="2024-06-10"),
             {"UPDATE MATRICULA_EXTERNA SET mteUltSituacao = '5' WHERE mteCodPessoa = 102",
              "UPDATE MATRICULA_EXTERNA SET mteUltSituacao = '3' WHERE mteCodPessoa = 104",
              "UPDATE MATRICULA_EXTERNA SET mteCandidato = 1 WHERE mteCodPessoa = 105"}))
@@ -161,6 +161,7 @@ Public Class MenuRescisaoTests
             Application.DoEvents()
             Dim g = Application.OpenForms.OfType(Of f76SelRescisaoGuia)().Single()
             Dim lista As New List(Of String)
+            Dim resumo As String = ""
             QuandoAbrir(Of f76SelRescisaoColetivaNew)(
                 Sub(c)
                     c.txLotacI.Text = "0101"
@@ -175,12 +176,17 @@ Public Class MenuRescisaoTests
                     c.txDtResc.Text = "31/05/2024"
                     c.txDtPagto.Text = "05/06/2024"
                     c.txIdProc.Text = "LOTE1"
+                    Programa.QuandoAbrir(Of f76Resumo)(Sub(r)
+                                                          resumo = r.txResumo.Text
+                                                          r.Close()
+                                                      End Sub)
                     c.cmdPrograma.PerformClick()
                     c.CRTBAR1.CR_ClicaBotao(1)
                 End Sub)
             g.cmdSelColetiva.PerformClick()
             VerificaModal()
-            Assert.Equal({"1001 - Ana Souza  -  (Ativo)", "1002 - Bruno Lima  -  (Aux.Doença)"}, lista)
+            Assert.Equal({"1001 - Ana Souza  -  (Ativo)", "1002 - Bruno Lima  -  (Aux.Doença)", "1006 - Gil Rocha  -  (Ativo)"}, lista)
+            Assert.Contains("Demissão não pode ser anterior à admissão!! (1006 - Gil Rocha)", resumo)
             Assert.Equal(2L, CLng(TestDb.Valor("SELECT COUNT(*) FROM SELECAO_RESCISAO WHERE rscIdSelecao = 'LOTE1' AND rscCompetRescisao = 202405 AND rscCodPessoa IN (101, 102)")))
             Assert.Equal(2L, CLng(TestDb.Valor("SELECT COUNT(*) FROM SELECAO_RESCISAO")))
         Finally
