@@ -2131,7 +2131,8 @@ Namespace VBLibrary
         End Property
     End Class
 
-    ''' <summary>Common base of VB6 controls measured in twips (Width/Height, 15 twips a pixel).</summary>
+    ''' <summary>Common base of VB6 controls measured in twips (Left/Top/Width/Height, 15 twips a pixel),
+    ''' the scale of the forms that hold them.</summary>
     Public Class VB6Control
         Inherits Control
 
@@ -2143,6 +2144,24 @@ Namespace VBLibrary
             Set(value As Control)
                 value.Controls.Add(Me)
                 BringToFront()
+            End Set
+        End Property
+
+        Public Shadows Property Left As Integer
+            Get
+                Return MyBase.Left * 15
+            End Get
+            Set(value As Integer)
+                MyBase.Left = value \ 15
+            End Set
+        End Property
+
+        Public Shadows Property Top As Integer
+            Get
+                Return MyBase.Top * 15
+            End Get
+            Set(value As Integer)
+                MyBase.Top = value \ 15
             End Set
         End Property
 

@@ -91,6 +91,7 @@ Namespace VBLibrary
         End Enum
         Public Enum ScaleModeConstants
             vbUser = 0
+            vbTwips = 1
             vbPixels = 3
         End Enum
         ' Values equal System.Windows.Forms.ScrollBars (assigned to TextBox.ScrollBars).

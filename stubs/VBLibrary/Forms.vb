@@ -35,7 +35,8 @@ Namespace VBLibrary
 
         Public Property HelpContextID As Integer
         Public Property MDIChild As Boolean
-        Public Property ScaleMode As ScaleModeConstants = ScaleModeConstants.vbPixels
+        ''' <summary>As in VB6, a form measures its inside in twips unless it sets another scale.</summary>
+        Public Property ScaleMode As ScaleModeConstants = ScaleModeConstants.vbTwips
         Public Property DrawStyle As DrawStyleConstants
 
         ''' <summary>Overridden by each converted form: builds the controls and the control arrays.</summary>
@@ -268,6 +269,27 @@ Namespace VBLibrary
             End If
         End Sub
 
+        ''' <summary>VB6 Resize: raised when the form is sized by the user or by code, not when it fits
+        ''' itself to its controls (AutoSize) - a handler that fits the controls to the form would then
+        ''' shrink them again each time, to nothing.</summary>
+        Public Shadows Event Resize As EventHandler
+        Private mFitting As Boolean
+
+        Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+            Dim wasFitting As Boolean = mFitting
+            mFitting = True
+            Try
+                MyBase.OnLayout(e)
+            Finally
+                mFitting = wasFitting
+            End Try
+        End Sub
+
+        Protected Overrides Sub OnResize(e As EventArgs)
+            MyBase.OnResize(e)
+            If Not mFitting Then RaiseEvent Resize(Me, e)
+        End Sub
+
         Protected Overrides Sub OnActivated(e As EventArgs)
             MyBase.OnActivated(e)
             mActivatedOnce = True
@@ -358,6 +380,9 @@ Namespace VBLibrary
         Public Sub New()
             MyBase.New()
             IsMdiContainer = True
+            ' Its inside stays in pixels: the children size themselves from it (Me.Width =
+            ' FMDI.ScaleWidth - 120), and a form's own Width and Height are in pixels here.
+            ScaleMode = ScaleModeConstants.vbPixels
             Current = Me
         End Sub
 

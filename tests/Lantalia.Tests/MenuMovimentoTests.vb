@@ -218,8 +218,17 @@ Public Class MenuMovimentoTests
 
     <Fact>
     Public Sub Autonomo_SoParaCST0200_IncluiFolhaDeAutonomos()
+        ' Self-employed workers (type 05) Caio (500) and Dora (501), with entries on rubrics 201 and 202.
         Programa.Entra(Dados().Concat({
-            "INSERT INTO TIPOFOLHA (tflCodEmpresa, tflCodFolha, tflDenominFolha, tflDenominRotina, tflHabilitado, tflTipoFolha, tflIdFolha4) VALUES ('001', '0901', 'Autônomos', 'Autônomos', 0, 1, 1)"}).ToArray())
+            "INSERT INTO TIPOFOLHA (tflCodEmpresa, tflCodFolha, tflDenominFolha, tflDenominRotina, tflHabilitado, tflTipoFolha, tflIdFolha4) VALUES ('001', '0901', 'Autônomos', 'Autônomos', 0, 1, 1)",
+            "INSERT INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppCodAgrupMatr, tppPesFisCadastro, tppTipoFisJur) VALUES ('05', 'Autônomo', '05', 1, 0)",
+            "INSERT INTO TIPOFOLHA_TIPOPESSOA (ttpCodEmpresa, ttpTipoFolha, ttpTipoPessoa) VALUES ('001', '0101', '05')",
+            "INSERT INTO PESSOA_PESS (pesCodPessoa, pesNomeExtenso, pesNomeReduzido, pesTipoPessoa, pesNroFilial, pesMatrExterna) VALUES (2001, 'Caio Rocha', 'Caio', '05', 1, 500), (2002, 'Dora Melo', 'Dora', '05', 1, 501)",
+            "INSERT INTO PESSOA_FUNC (pfuCodPessoa) VALUES (2001), (2002)",
+            "INSERT INTO MATRICULA_EXTERNA (mteCodEmpresa, mteNroFilial, mteCodAgrupMatr, mteCandidato, mteCodPessoa, mteNomeExtenso, mteNroMatrExterno, mteUltSituacao) VALUES ('001', 1, '05', 0, 2001, 'Caio Rocha', 500, '01'), ('001', 1, '05', 0, 2002, 'Dora Melo', 501, '01')",
+            "INSERT INTO RUBRICA (rubCodEmpresa, rubCodigoRubrica, rubDenominacao, rubHabilitada, rubTipo) VALUES ('001', 201, 'Serviços', 0, 'P'), ('001', 202, 'Deslocamento', 0, 'P')",
+            "INSERT INTO MOVIMENTO (movCodEmpresa, movCodPessoa, movNroMatrExterno, movCodRubrica, movDataCompetencia, movDtInicVigencial, movTipoFolhaSecund, movDtLancamento, movCodLotacao, movReferencia, movValor) VALUES " &
+            "('001', 2001, 500, 201, 202403, '2024-03-01', '0901', '2024-03-10', 'XXXXXXXXXXXXXXXXX', 0, 800), ('001', 2002, 501, 201, 202403, '2024-03-01', '0901', '2024-03-10', 'XXXXXXXXXXXXXXXXX', 0, 900), ('001', 2002, 501, 202, 202403, '2024-03-01', '0901', '2024-03-10', 'XXXXXXXXXXXXXXXXX', 0, 50)"}).ToArray())
         Dim m = AbreMDIComEmpresa()
         Assert.False(m.mnuMovOpc_005.Available)
         Programa.FechaTudo()
@@ -242,6 +251,23 @@ Public Class MenuMovimentoTests
         f.txeDtPag.Text = "05/04/2024"
         f.cmdSalvar.PerformClick()
         Assert.True(1L = CLng(TestDb.Valor("SELECT COUNT(*) FROM PARAMCALC WHERE pclCodFolha = '0901' AND pclDataCompetencia = 202403 AND pclDtInicVigencia = '2024-03-01' AND pclDtFimVigencia = '2024-03-31'")), Msgs())
+
+        ' Person type 05, then each worker: the grid lists the saved entries; one is chosen, edited and deleted.
+        f.cbTpPess.ListIndex = 1
+        Escolhe("500")
+        f.cmdPlst(4).PerformClick()
+        Assert.False(Programa.Mensagens.Any(Function(s) s.Contains("Erro")), Msgs())
+        Assert.Equal("201", f.grLanc.TextMatrix(1, 1))
+        Escolhe("501")
+        f.cmdPlst(4).PerformClick()
+        Assert.Equal({"201", "202", ""}, {f.grLanc.TextMatrix(1, 1), f.grLanc.TextMatrix(2, 1), f.grLanc.TextMatrix(3, 1)})
+        Programa.ClicaCelula(f.grLanc, 2, 3)
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBEdita)
+        Assert.Equal("202", f.txCodRub.Text)
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBBotaoEXCLUI)
+        Assert.Equal(2L, Movimentos("movTipoFolhaSecund = '0901'"))
+        Assert.Equal(0L, Movimentos("movCodRubrica = 202"))
+        Assert.False(Programa.Mensagens.Any(Function(s) s.Contains("Erro")), Msgs())
     End Sub
 
     ''' <summary>A line of the CEF/PIS return file: PIS at 28, name at 60, benefit in cents from 144.</summary>
