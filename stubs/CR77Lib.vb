@@ -674,7 +674,7 @@ Namespace Global.CR77Lib
             Return s.Substring(0, 5) & "-" & s.Substring(5, 3)
         End Function
 
-        ''' <summary>True when pTexto is a registration number: digits only, 1 to 2147483647.</summary>
+        ''' <summary>True when pTexto is a registration number: digits only, 0 (no range) to 2147483647.</summary>
         Public Function CR_fValidaMatricula(ByVal pTexto As Object) As Boolean
             Dim s As String = Trim(CStr(pTexto & ""))
             If s = "" OrElse s.Length > 10 Then Return False
@@ -682,7 +682,7 @@ Namespace Global.CR77Lib
                 If Not Char.IsDigit(c) Then Return False
             Next
             Dim n As Long = CLng(s)
-            Return n > 0 AndAlso n <= Integer.MaxValue
+            Return n >= 0 AndAlso n <= Integer.MaxValue
         End Function
 
         Private Shared Function fDigitos(ByVal pValor As Object) As String
@@ -2381,7 +2381,7 @@ Namespace Global.CR77Lib
         ''' Fills a combo with the enabled branches of the lookup company (limited to the branches
         ''' of the user's profile when the profile lists any). pModo: 0 = number only;
         ''' 1, 2 = "nnnn - name"; 3 = "TODAS" first (ItemData 0) and then "nnnn - name".
-        ''' ItemData holds the branch number.
+        ''' ItemData holds the branch number; the first entry is left chosen.
         ''' </summary>
         Public Sub CR_sCarregaFiliais(ByVal pCombo As Object, Optional ByVal pModo As Integer = 2)
             If pCombo Is Nothing Then Exit Sub
@@ -2409,6 +2409,7 @@ Namespace Global.CR77Lib
                     rs.MoveNext()
                 Loop
                 rs.Close()
+                If pCombo.ListCount > 0 Then pCombo.ListIndex = 0
             Catch ex As Exception
                 Erro(ex)
             End Try
@@ -2815,7 +2816,8 @@ Namespace Global.CR77Lib
 
         ''' <summary>
         ''' Fills a combo with the person types as "code-name"; pModo 3 or 4 adds "TODOS" after them
-        ''' (the forms that look a type up by its "code-" prefix meet every type before it).
+        ''' (the forms that look a type up by its "code-" prefix meet every type before it). The
+        ''' first entry is left chosen.
         ''' </summary>
         Public Sub CR_sCarregaTpPess(ByVal pCombo As Object, ByVal pModo As Integer)
             If pCombo Is Nothing Then Exit Sub
@@ -2828,6 +2830,7 @@ Namespace Global.CR77Lib
                 Loop
                 rs.Close()
                 If pModo = 3 OrElse pModo = 4 Then CRConsultaBD.ListaAdiciona(pCombo, "TODOS")
+                If pCombo.ListCount > 0 Then pCombo.ListIndex = 0
             Catch ex As Exception
                 Erro(ex)
             End Try

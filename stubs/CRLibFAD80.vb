@@ -281,7 +281,7 @@ Namespace Global.CRLibFAD80
         ''' <summary>
         ''' Months ("avos": 15 days or more of the month) of the period the person spent on leave
         ''' (HIST_AFASTAMENTO) into pAvos, and the type of the longest leave into pTipo. True when
-        ''' there is a leave in the period.
+        ''' they could be read (no leave in the period: 0 and 0).
         ''' </summary>
         Public Function CR_fAvosAfastamento(ByVal pCodPessoa As Integer, ByVal pDtIni As Object, ByVal pDtFim As Object, ByRef pAvos As Object, ByRef pTipo As Object) As Boolean
             LimpaErro()
@@ -308,7 +308,7 @@ Namespace Global.CRLibFAD80
                     rs.MoveNext()
                 Loop
                 rs.Close()
-                If periodos.Count = 0 Then Return False
+                If periodos.Count = 0 Then Return True
                 Dim n As Integer = 0
                 Dim mes As New Date(d1.Value.Year, d1.Value.Month, 1)
                 Do While mes <= d2.Value

@@ -96,7 +96,7 @@ Namespace Global.CRToolBar80
 
     ''' <summary>Button and state constants the forms write without the enum's name.</summary>
     Public Module CRToolBarConstantes
-        Public Const CRTBTNADD As crEnumTBBotoes = crEnumTBBotoes.crTBInclui
+        Public Const CRTBTNADD As crEnumTBBotoes = crEnumTBBotoes.crTbSalva
         Public Const CRTBTNEDT As crEnumTBBotoes = crEnumTBBotoes.crTBEdita
         Public Const crTBEditar As crEnumTBBotoes = crEnumTBBotoes.crTBEdita
         Public Const CRTBTNDEL As crEnumTBBotoes = crEnumTBBotoes.crTBExclui

@@ -235,7 +235,8 @@ Public Class MenuArquivoCadastrosTests
     Public Sub Cadastros_RubricasFixas_MostraAsDoColaboradorEIncluiUmaPorMatricula()
         Dim linhas = Pessoa.Concat({
             "INSERT INTO RUBRICA (rubCodEmpresa, rubCodigoRubrica, rubDenominacao, rubTipo, rubComposicao) VALUES ('001', 30, 'Vale refeição', 'D', 'F'), ('001', 31, 'Adicional fixo', 'P', 'F')",
-            "INSERT INTO RUBRICA_FIXA (rfxCodEmpresa, rfxCodigoRubrica, rfxNroRubSequencial, rfxDtInicioVigencia, rfxCriCodEmpresa, rfxCriNroFilial, rfxCriCodLotacao, rfxCriCodSindicato, rfxCriCodCargo, rfxCriCodPessoa, rfxValor, rfxHabilitado, rfxMatrizAcesso) VALUES ('001', 30, 1, '2024-01-01', '001', 1, '', '', '', 10, 150.00, '1', '010000')"}).ToArray()
+            "INSERT INTO RUBRICA_FIXA (rfxCodEmpresa, rfxCodigoRubrica, rfxNroRubSequencial, rfxDtInicioVigencia, rfxCriCodEmpresa, rfxCriNroFilial, rfxCriCodLotacao, rfxCriCodSindicato, rfxCriCodCargo, rfxCriCodPessoa, rfxValor, rfxHabilitado, rfxMatrizAcesso) VALUES ('001', 30, 1, '2024-01-01', '001', 1, '', '', '', 10, 150.00, '1', '010000')",
+            "UPDATE MATRICULA_EXTERNA SET mteCodAgrupMatr = '01' WHERE mteCodPessoa = 10"}).ToArray()
         Programa.Entra(linhas)
         Dim m = Programa.AbreMDIComEmpresa()
         m.mnuCadOpc_002.PerformClick()
@@ -265,6 +266,20 @@ Public Class MenuArquivoCadastrosTests
         f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
         Assert.Equal(80.5D, CDec(TestDb.Valor("SELECT rfxValor FROM RUBRICA_FIXA WHERE rfxCodigoRubrica = 31 AND rfxCriCodPessoa = 10 AND rfxDtInicioVigencia = '2024-02-01'")))
         Assert.Equal("010001", TestDb.Valor("SELECT rfxMatrizAcesso FROM RUBRICA_FIXA WHERE rfxCodigoRubrica = 31"))
+
+        ' The old screen (module option 37 = 2), whose branch box is disabled, lists them too.
+        Programa.Entra(linhas.Concat({"INSERT INTO SIS_OPCAO_MODULO (opmNroModulo, opmNroOpcao, opmDenominacao, opmValor) VALUES (6, 37, 'Estrutura das rubricas fixas', '2')",
+            "INSERT INTO RUBRICA_FIXA (rfxCodEmpresa, rfxCodigoRubrica, rfxNroRubSequencial, rfxDtInicioVigencia, rfxCriCodEmpresa, rfxCriNroFilial, rfxCriCodLotacao, rfxCriCodSindicato, rfxCriCodCargo, rfxCriCodPessoa, rfxValor, rfxHabilitado, rfxMatrizAcesso) VALUES ('001', 31, 1, '2024-01-01', '001', 0, '0', '0', '0', 10, 80.50, '1', '010001')"}).ToArray())
+        m = Programa.AbreMDIComEmpresa()
+        m.mnuCadOpc_002.PerformClick()
+        Dim g = Aberta(Of f76RubFixGuia)()
+        Assert.StartsWith("0001 - ", g.cbFilial.Text)
+        g.txCodRub.Text = "31"
+        g.txOrdem.Text = "1"
+        g.txeDtIniVig.Text = "01/01/2024"
+        g.cmdBusca.PerformClick()
+        Assert.Contains(Nos(CType(g.TWRFix, TreeView).Nodes.Cast(Of TreeNode)()), Function(n) n.Text = "Colab: 123 - Ana Souza")
+        Assert.Empty(Programa.Mensagens)
     End Sub
 
     <Fact>
@@ -285,7 +300,7 @@ Public Class MenuArquivoCadastrosTests
 
     <Fact>
     Public Sub Cadastros_FolhasEProcedimentos_IncluiTipoDeFolhaEMostraNaArvore()
-        Programa.Entra()
+        Programa.Entra(Pessoa)
         Dim m = Programa.AbreMDIComEmpresa()
         m.mnuCadOpc_006.PerformClick()
         Dim f = Aberta(Of f76FolhasCadastro)()
@@ -298,6 +313,15 @@ Public Class MenuArquivoCadastrosTests
         Assert.Equal("Folha mensal", TestDb.Valor("SELECT tflDenominFolha FROM TIPOFOLHA WHERE tflCodEmpresa = '001' AND tflCodFolha = '0101'"))
         Assert.Equal(1, CInt(TestDb.Valor("SELECT tflTipoFolha FROM TIPOFOLHA WHERE tflCodFolha = '0101'")))
         Assert.Contains(Nos(CType(f.TWFolhas, TreeView).Nodes.Cast(Of TreeNode)()), Function(n) n.Text.Contains("Folha mensal"))
+
+        ' Its links: a situation picked in Vínculos is saved.
+        f.cmdVinculo.PerformClick()
+        Dim v = Aberta(Of f76FolhasVinculos)()
+        v.cbVinculos.ListIndex = 3                      ' Situação
+        Escolhe("05")
+        v.cmdPlst.PerformClick()
+        Todos(v.CRTBAR1).OfType(Of ToolStrip)().First().Items("tbSALVA").PerformClick()
+        Assert.Equal("05", TestDb.Valor("SELECT tttTipoSituacao FROM TIPOFOLHA_SITUACAO WHERE tttCodEmpresa = '001' AND tttTipoFolha = '0101'"))
     End Sub
 
     <Fact>

@@ -129,6 +129,10 @@ Public Class MenuFolhaTests
         Assert.StartsWith("2 matrícula(s)", CStr(Controle("ProgProcesso")))
         Assert.True(d.cmdCalcula.Visible)
         Assert.False(d.cmdCancelaOperacao.Visible)
+        ' A second operation in the same dialog: the run left the registration range at "0".
+        Programa.Mensagens.Clear()
+        Calcula(Function(x) x.cmdVerifTotal, "Operação concluída com sucesso!")
+        Assert.Equal(2, CInt(Controle("Operacao")))
     End Sub
 
     <Fact>

@@ -123,7 +123,7 @@ Public Class MenuRelatoriosTests
         Clica(f.cmdBuscaFolhas)
         Assert.Equal("01.01|2024/03|01/03/2024", f.grCot.TextMatrix(1, 0) & "|" & f.grCot.TextMatrix(1, 3) & "|" & f.grCot.TextMatrix(1, 4))
         ClicaCelula(f.grCot, 1, 2)
-        f.cbFilial.ListIndex = 0
+        ' The branch option and branch the form opens with are kept.
         EscolheNaLista(0)
         f.SSTab1.Tab = 0
         Clica(f.cmdPLst(2))

@@ -99,6 +99,8 @@ Public Class MenuRescisaoTests
             Assert.Equal(202405, CInt(TestDb.Valor("SELECT rscCompetRescisao FROM SELECAO_RESCISAO WHERE rscCodPessoa = 101")))
             Assert.Equal("SJ2", TestDb.Valor("SELECT rscCausaRescisao FROM SELECAO_RESCISAO WHERE rscCodPessoa = 101"))
             Assert.Equal(30, CInt(TestDb.Valor("SELECT rscNroDiasAviso FROM SELECAO_RESCISAO WHERE rscCodPessoa = 101")))
+            ' No leave in the year: the 13th-salary months are all counted.
+            Assert.Equal(5, CInt(TestDb.Valor("SELECT rscAvos13Salario FROM SELECAO_RESCISAO WHERE rscCodPessoa = 101")))
             ' The list shows the new selection under the root; chosen and edited, it is read back.
             Assert.Equal(2, g.TWSRsc.Nodes.Count)
             Dim no = g.TWSRsc.Nodes(2)
