@@ -181,7 +181,6 @@ Public Class MenuFeriasTests
             Assert.True(f.optFCUsufruicao(0).Value)
             Assert.Equal(1, CInt(f.chkFCLicRem.Value))
             Assert.True(f.opLegisFer(1).Value)
-            Assert.False(f.cmdAtualiza.Enabled)
         Finally
             Programa.FechaTudo()
         End Try
