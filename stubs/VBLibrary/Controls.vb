@@ -426,7 +426,8 @@ Namespace VBLibrary
         End Function
 
         ''' <summary>Text: what was typed, with the mask's literals ("05/01/2023") when the designer's
-        ''' TextMaskFormat includes them, without ("05012023") when not; empty when nothing was typed.</summary>
+        ''' TextMaskFormat includes them, without ("05012023") when not; empty when nothing was typed.
+        ''' Nothing (a VB6 Empty) sets an empty field.</summary>
         Public Shadows Property Text As String
             Get
                 If String.IsNullOrEmpty(MyBase.Mask) Then Return MyBase.Text
@@ -436,7 +437,7 @@ Namespace VBLibrary
                 Return mtp.ToString(False, (TextMaskFormat And MaskFormat.IncludeLiterals) <> 0)
             End Get
             Set(value As String)
-                MyBase.Text = value
+                MyBase.Text = If(value, "")
             End Set
         End Property
 

@@ -291,7 +291,20 @@ Public Class MenuArquivoCadastrosTests
         g.txeDtIniVig.Text = "01/01/2024"
         g.cmdBusca.PerformClick()
         Assert.Contains(Nos(CType(g.TWRFix, TreeView).Nodes.Cast(Of TreeNode)()), Function(n) n.Text = "Colab: 123 - Ana Souza")
+        ' Its occurrence, with no discount date, opens for edit, is changed and then deleted.
+        Programa.ClicaNo(g.TWRFix, "Ocorr")
+        Programa.QuandoAbrir(Of f76RubFixEdita)(
+            Sub(e)
+                e.txValor.Text = "175,00"
+                e.CRTBAR1.CR_ClicaBotao(6)              ' SALVA
+                e.CRTBAR1.CR_ClicaBotao(1)              ' SAI
+            End Sub)
+        g.CRTBAR1.CR_ClicaBotao(4)                      ' EDITA
         Assert.Empty(Programa.Mensagens)
+        Assert.Equal(175D, CDec(TestDb.Valor("SELECT rfxValor FROM RUBRICA_FIXA WHERE rfxCodigoRubrica = 31 AND rfxCriCodPessoa = 10")))
+        Programa.ClicaNo(g.TWRFix, "Ocorr")
+        g.CRTBAR1.CR_ClicaBotao(5)                      ' EXCLUI
+        Assert.Equal(0L, CLng(TestDb.Valor("SELECT COUNT(*) FROM RUBRICA_FIXA WHERE rfxCodigoRubrica = 31")))
     End Sub
 
     <Fact>

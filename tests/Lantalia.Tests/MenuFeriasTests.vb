@@ -132,23 +132,6 @@ Public Class MenuFeriasTests
         "UPDATE PESSOA_FIS_FUNC SET pffPerAquisitivoLP = '2015-03-01' WHERE pffCodPessoa = 7",
         "INSERT INTO PARAMETRO_INSTALACAO (parInsNroSequencial, parInsNomeParametro, parInsConteudoParam) VALUES (69, 'Afastamento por licença prêmio', '15')"}
 
-    ''' <summary>Clicks the first node of a tree whose text starts with inicio, as the user does.</summary>
-    Private Shared Sub ClicaNo(arvore As TreeView, inicio As String)
-        Dim achado As TreeNode = Nothing
-        Dim pilha As New Stack(Of TreeNode)(arvore.Nodes.Cast(Of TreeNode)())
-        While pilha.Count > 0 AndAlso achado Is Nothing
-            Dim n = pilha.Pop()
-            If n.Text.StartsWith(inicio) Then achado = n
-            For Each f As TreeNode In n.Nodes
-                pilha.Push(f)
-            Next
-        End While
-        Assert.True(achado IsNot Nothing, inicio & " não está na árvore")
-        GetType(TreeView).GetMethod("OnNodeMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
-            Invoke(arvore, {New TreeNodeMouseClickEventArgs(achado, MouseButtons.Left, 1, 0, 0)})
-        Application.DoEvents()
-    End Sub
-
     Private Shared Function Par(nro As Integer) As String
         Return CStr(TestDb.Valor("SELECT parFerValor FROM PARAMETRO_FERIAS WHERE parFerNroParametro = " & nro & " AND parFerNroOcorPar = 1"))
     End Function
@@ -238,7 +221,7 @@ Public Class MenuFeriasTests
                     relido = e.txDtIniAqs.Text & " " & e.txeDtIniUsu.FormattedText & "-" & e.txeDtFimUsu.FormattedText & " " & e.txDias.Text & "+" & e.txDiasAbono.Text & " " & e.chkAbono.Value
                     e.Close()
                 End Sub)
-            ClicaNo(cad.TWPFer, "Período: 1 - 2023/06")
+            Programa.ClicaNo(cad.TWPFer, "Período: 1 - 2023/06")
             Clica(cad.CRTBAR1, "EDITA")
             Assert.Equal("01/03/2022 05/06/2023-24/06/2023 20.00+10.00 1", relido.Replace(",", "."))
         Finally

@@ -156,4 +156,21 @@ Friend Module Programa
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Clicks the first node of a tree whose text starts with inicio, as the user does.</summary>
+    Public Sub ClicaNo(arvore As TreeView, inicio As String)
+        Dim achado As TreeNode = Nothing
+        Dim pilha As New Stack(Of TreeNode)(arvore.Nodes.Cast(Of TreeNode)())
+        While pilha.Count > 0 AndAlso achado Is Nothing
+            Dim n = pilha.Pop()
+            If n.Text.StartsWith(inicio) Then achado = n
+            For Each f As TreeNode In n.Nodes
+                pilha.Push(f)
+            Next
+        End While
+        Assert.True(achado IsNot Nothing, inicio & " não está na árvore")
+        GetType(TreeView).GetMethod("OnNodeMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+            Invoke(arvore, {New TreeNodeMouseClickEventArgs(achado, MouseButtons.Left, 1, 0, 0)})
+        Application.DoEvents()
+    End Sub
+
 End Module
