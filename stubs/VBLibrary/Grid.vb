@@ -87,7 +87,7 @@ Namespace VBLibrary
                 .SelectionMode = DataGridViewSelectionMode.CellSelect
                 .BackgroundColor = SystemColors.AppWorkspace
                 .AutoGenerateColumns = False
-                .RowTemplate.Height = 16
+                .RowTemplate.Height = Font.Height + 5
                 .ScrollBars = System.Windows.Forms.ScrollBars.Both
             End With
             AddHandler mDgv.CellFormatting, AddressOf GridCellFormatting
@@ -426,11 +426,8 @@ Namespace VBLibrary
             Set(value As Boolean)
                 mRedraw = value
                 If value Then
-                    mDgv.ResumeLayout()
                     mDgv.Invalidate()
                     ShowSelection()
-                Else
-                    mDgv.SuspendLayout()
                 End If
             End Set
         End Property
@@ -465,7 +462,7 @@ Namespace VBLibrary
                 Return mDgv.DefaultCellStyle.SelectionBackColor
             End Get
             Set(value As Color)
-                mDgv.DefaultCellStyle.SelectionBackColor = value
+                mDgv.DefaultCellStyle.SelectionBackColor = If(value.IsEmpty, SystemColors.Highlight, value)
             End Set
         End Property
 
@@ -474,7 +471,7 @@ Namespace VBLibrary
                 Return mDgv.DefaultCellStyle.SelectionForeColor
             End Get
             Set(value As Color)
-                mDgv.DefaultCellStyle.SelectionForeColor = value
+                mDgv.DefaultCellStyle.SelectionForeColor = If(value.IsEmpty, SystemColors.HighlightText, value)
             End Set
         End Property
 
@@ -537,7 +534,11 @@ Namespace VBLibrary
         Protected Overrides Sub OnFontChanged(e As EventArgs)
             MyBase.OnFontChanged(e)
             mDgv.Font = Font
-            mDgv.RowTemplate.Height = Font.Height + 3
+            ' Mono draws a cell's text only when its row is some 5 px taller than the font.
+            mDgv.RowTemplate.Height = Font.Height + 5
+            For Each r As DataGridViewRow In mDgv.Rows
+                r.Height = mDgv.RowTemplate.Height
+            Next
         End Sub
 
         ' ---- drawing and mouse
@@ -584,8 +585,8 @@ Namespace VBLibrary
                 e.CellStyle.Alignment = ToContent(9, e.Value)
             End If
             If isFixed Then
-                If c.Style.BackColor.IsEmpty Then e.CellStyle.BackColor = BackColorFixed
-                If c.Style.ForeColor.IsEmpty Then e.CellStyle.ForeColor = ForeColorFixed
+                If c.Style.BackColor.IsEmpty Then e.CellStyle.BackColor = If(BackColorFixed.IsEmpty, SystemColors.Control, BackColorFixed)
+                If c.Style.ForeColor.IsEmpty Then e.CellStyle.ForeColor = If(ForeColorFixed.IsEmpty, SystemColors.ControlText, ForeColorFixed)
                 e.CellStyle.SelectionBackColor = e.CellStyle.BackColor
                 e.CellStyle.SelectionForeColor = e.CellStyle.ForeColor
             ElseIf HighLight = HighLightSettings.flexHighlightNever Then
