@@ -46,14 +46,6 @@ Public Class MenuArquivoCadastrosTests
         CRPLst80.PL.EscolhaHook = Function(pl, t) t.Rows.Cast(Of System.Data.DataRow)().ToList().FindIndex(Function(r) CStr(r(0)).Trim() = codigo)
     End Sub
 
-    ''' <summary>A user's click on a cell of a grid (row and column from 0, the fixed row included).</summary>
-    Private Shared Sub ClicaCelula(g As VBLibrary.VB6MSFlexGrid, linha As Integer, coluna As Integer)
-        Dim dgv = Todos(g).OfType(Of DataGridView)().First()
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
-            Invoke(dgv, {New DataGridViewCellEventArgs(coluna, linha)})
-        Application.DoEvents()
-    End Sub
-
     Private Shared Function Nos(l As IEnumerable(Of TreeNode)) As IEnumerable(Of TreeNode)
         Return l.SelectMany(Function(n) {n}.Concat(Nos(n.Nodes.Cast(Of TreeNode)())))
     End Function
@@ -427,7 +419,7 @@ Public Class MenuArquivoCadastrosTests
         f.grGrid.Row = 1 : f.grGrid.Col = 1
         Assert.Equal("Fechar movimento", f.grGrid.Text)
 
-        ClicaCelula(f.grGrid, 1, 0)                     ' the activity, then EDITA: done today
+        Programa.ClicaCelula(f.grGrid, 1, 0)                     ' the activity, then EDITA: done today
         f.CRTBAR1.CR_ClicaBotao(4)
         f.ChkAtivRealizada.Value = 1
         f.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA, with a line in the history
@@ -454,7 +446,7 @@ Public Class MenuArquivoCadastrosTests
         Assert.Equal("001", TestDb.Valor("SELECT CodEmpresa FROM FIN_CALEND_HEADER WHERE CodCalend = 'C1'"))
         Assert.Equal(1, CInt(TestDb.Valor("SELECT Abrangencia FROM FIN_CALEND_HEADER WHERE CodCalend = 'C1'")))
 
-        ClicaCelula(f.grGrade, 1, 0)
+        Programa.ClicaCelula(f.grGrade, 1, 0)
         f.cmdCalendario.PerformClick()
         Dim d = Aberta(Of f77CalendDetalhe)()
         d.SSTab1.Tab = 1

@@ -113,14 +113,6 @@ Public Class MenuFeriasTests
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Clicks a cell of a flex grid as the user does.</summary>
-    Private Shared Sub ClicaCelula(grade As Control, linha As Integer, coluna As Integer)
-        Dim dgv = Todos(grade).OfType(Of DataGridView)().First()
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
-            Invoke(dgv, {New DataGridViewCellEventArgs(coluna, linha)})
-        Application.DoEvents()
-    End Sub
-
     ''' <summary>The main window of customer CST0139 (premium leave), as its Lantalia.ini names it.</summary>
     Private Shared Function AbreMDIComLicencaPremio() As MDILantalia
         HSIS.CustomID = "CST0139"
@@ -478,7 +470,7 @@ Public Class MenuFeriasTests
                         e.grCot.Row = 1
                         e.grCot.Col = 1 : lido("ini") = e.grCot.Text
                         e.grCot.Col = 4 : lido("status") = e.grCot.Text
-                        ClicaCelula(e.grCot, 1, 0)
+                        Programa.ClicaCelula(e.grCot, 1, 0)
                         Digita(e.txeDtIniUsu, "05/06/2023")
                         e.cmdVerifica.PerformClick()
                         lido("dias") = e.txDias.Text
@@ -696,7 +688,7 @@ Public Class MenuFeriasTests
                         DigitaMatricula(e.CRMATR1, 301)
                         editavel = e.fraEdicao.Enabled
                         DigitaMatricula(e.CRMATR1, 101)
-                        ClicaCelula(e.grCot, 1, 0)
+                        Programa.ClicaCelula(e.grCot, 1, 0)
                         Digita(e.txeDtIniUsu, "05/06/2023")
                         e.cmdVerifica.PerformClick()
                         ' Leaving without saving.

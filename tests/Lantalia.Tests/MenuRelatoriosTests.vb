@@ -58,14 +58,6 @@ Public Class MenuRelatoriosTests
         Assert.True(CRRelMgr80.CRGerenciadorRelatorios.UltimoArquivo <> antes, "nothing printed; messages: " & String.Join(" | ", Programa.Mensagens))
     End Sub
 
-    ''' <summary>A mouse click on a cell of a flex grid (row and column as the grid counts them).</summary>
-    Private Shared Sub ClicaCelula(grade As VBLibrary.VB6MSFlexGrid, linha As Integer, coluna As Integer)
-        Dim dgv = grade.DataGridView
-        Dim m = GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-        m.Invoke(dgv, {New DataGridViewCellEventArgs(coluna, linha)})
-        Application.DoEvents()
-    End Sub
-
     ''' <summary>Chooses row n of the next pick lists (-1 cancels).</summary>
     Private Shared Sub EscolheNaLista(ParamArray linhas() As Integer)
         Dim fila As New Queue(Of Integer)(linhas)
@@ -122,7 +114,7 @@ Public Class MenuRelatoriosTests
         Digita(f.txeCompet(0), "2024/03")
         Clica(f.cmdBuscaFolhas)
         Assert.Equal("01.01|2024/03|01/03/2024", f.grCot.TextMatrix(1, 0) & "|" & f.grCot.TextMatrix(1, 3) & "|" & f.grCot.TextMatrix(1, 4))
-        ClicaCelula(f.grCot, 1, 2)
+        Programa.ClicaCelula(f.grCot, 1, 2)
         ' The branch option and branch the form opens with are kept.
         EscolheNaLista(0)
         f.SSTab1.Tab = 0
@@ -130,7 +122,7 @@ Public Class MenuRelatoriosTests
         Assert.Equal("USD", f.txCodIndic.Text)
         Programa.QuandoAbrir(Of f76Cotacao)(Sub(c)
                                                 Clica(c.cmdMostra)
-                                                ClicaCelula(c.grCot, 2, 0)
+                                                Programa.ClicaCelula(c.grCot, 2, 0)
                                                 c.CRTBAR1.CR_ClicaBotao(1)
                                             End Sub)
         Clica(f.cmdCotacao)
@@ -152,7 +144,7 @@ Public Class MenuRelatoriosTests
         Dim f = Relatorio(Of f76RelRubricaColaborador2)("003", Rubricas)
         Digita(f.txeCompet, "2024/03")
         Clica(f.cmdBuscaFolhas)
-        ClicaCelula(f.grCot, 1, 2)
+        Programa.ClicaCelula(f.grCot, 1, 2)
         f.lstRubricas.Selected(1) = True
         f.opRes(0).Value = True
         f.opRelat(0).Value = True
@@ -169,7 +161,7 @@ Public Class MenuRelatoriosTests
         Dim f = Relatorio(Of f76RelSindicalImp)("004", Rubricas)
         Digita(f.txeCompet, "2024/03")
         Clica(f.cmdBuscaFolhas)
-        ClicaCelula(f.grCot, 1, 2)
+        Programa.ClicaCelula(f.grCot, 1, 2)
         EscolheNaLista(0, 3)
         Clica(f.cmdPLst(1))
         Clica(f.cmdPLst(4))
@@ -219,7 +211,7 @@ Public Class MenuRelatoriosTests
         Digita(f.txeCompet(0), "2024/03")
         Digita(f.txeCompet(1), "2024/03")
         Clica(f.cmdBuscaFolhas)
-        ClicaCelula(f.grCot, 1, 2)
+        Programa.ClicaCelula(f.grCot, 1, 2)
         EscolheNaLista(0)
         Clica(f.cmdPLst(4))
         Assert.Equal("Resumo geral", f.txDenomGrupo.Text)
@@ -252,7 +244,7 @@ Public Class MenuRelatoriosTests
         f.lstEmpresa.Selected(0) = True
         f.SSTab1.Tab = 6
         Digita(f.txeCompet2, "2024/03")
-        ClicaCelula(f.grCot, 1, 3)
+        Programa.ClicaCelula(f.grCot, 1, 3)
         Imprime(f.CRTBAR1)
         Assert.Equal(3450D, CDec(TestDb.Valor("SELECT SUM(Valor1) FROM FOLHA_RESUMO WHERE CodPessoa = 7 AND TipoSecao = 1 AND NroEstacao = 1")))
         Assert.Equal(2L, CLng(TestDb.Valor("SELECT COUNT(*) FROM FOLHA_RESUMO WHERE CodPessoa = 7 AND TipoSecao = 1")))
@@ -283,8 +275,8 @@ Public Class MenuRelatoriosTests
         Digita(f.txeCompet1, "2024/02")
         Digita(f.txeCompet2, "2024/03")
         Clica(f.cmdBuscaFolhas)
-        ClicaCelula(f.grCot, 1, 2)
-        ClicaCelula(f.grCot, 2, 2)
+        Programa.ClicaCelula(f.grCot, 1, 2)
+        Programa.ClicaCelula(f.grCot, 2, 2)
         f.lstRubricas.Selected(0) = True
         Imprime(f.CRTBAR1)
         Dim r = Requisicao()
@@ -330,7 +322,7 @@ Public Class MenuRelatoriosTests
         f.lstDados(2).Selected(1) = True
         f.TabStrip1.SelectedItem = f.TabStrip1.Tabs.Item(4)
         Digita(f.mskCompetencia, "2024/03")
-        ClicaCelula(f.msfFolha, 1, 6)
+        Programa.ClicaCelula(f.msfFolha, 1, 6)
         f.TabStrip1.SelectedItem = f.TabStrip1.Tabs.Item(5)
         Digita(f.txtCodGrupo(1), "40")
         Imprime(f.CRTBAR1)
@@ -411,7 +403,7 @@ Public Class MenuRelatoriosTests
         Clica(f.cmdPLst(2))
         f.TabStrip1.SelectedItem = f.TabStrip1.Tabs.Item(4)
         Digita(f.mskCompetencia, "2024/03")
-        ClicaCelula(f.msfFolha, 1, 3)
+        Programa.ClicaCelula(f.msfFolha, 1, 3)
         f.TabStrip1.SelectedItem = f.TabStrip1.Tabs.Item(5)
         Clica(f.cmdPLst(1))
         Imprime(f.CRTBAR1)
@@ -426,7 +418,7 @@ Public Class MenuRelatoriosTests
         Dim f = Relatorio(Of f77RelResumosColunavel)("022")
         Digita(f.mskCompetIni, "2024/03")
         Clica(f.cmdBuscaFolhas)
-        ClicaCelula(f.grCot, 1, 2)
+        Programa.ClicaCelula(f.grCot, 1, 2)
         f.cbFilial.ListIndex = 0
         Imprime(f.CRTBAR1)
         Dim r = Requisicao()
@@ -444,7 +436,7 @@ Public Class MenuRelatoriosTests
         f.lstEmpresa.Selected(0) = True
         f.SSTab1.Tab = 6
         Digita(f.mskCompet, "2024/03")
-        ClicaCelula(f.grCot, 1, 3)
+        Programa.ClicaCelula(f.grCot, 1, 3)
         Imprime(f.CRTBAR1)
         Dim r = Requisicao()
         Assert.Contains("Relatório: LantaliaFolhaPagamentoColunavel", r)
@@ -470,7 +462,7 @@ Public Class MenuRelatoriosTests
         Dim f = Relatorio(Of f76RelRubricaColaborador2)("003", Rubricas)
         Digita(f.txeCompet, "2024/03")
         Clica(f.cmdBuscaFolhas)
-        ClicaCelula(f.grCot, 1, 2)
+        Programa.ClicaCelula(f.grCot, 1, 2)
         f.lstRubricas.Selected(0) = True
         f.cbFilial.ListIndex = 0
         Dim antes = CRRelMgr80.CRGerenciadorRelatorios.UltimoArquivo
@@ -526,7 +518,7 @@ Public Class MenuRelatoriosTests
         Digita(g.txeCompet(0), "2024/03")
         Digita(g.txeCompet(1), "2024/03")
         Clica(g.cmdBuscaFolhas)
-        ClicaCelula(g.grCot, 1, 2)
+        Programa.ClicaCelula(g.grCot, 1, 2)
         EscolheNaLista(0)
         Clica(g.cmdPLst(4))
         Imprime(g.CRTBAR1)

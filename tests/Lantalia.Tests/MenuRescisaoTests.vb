@@ -288,12 +288,6 @@ Public Class MenuRescisaoTests
         End Try
     End Sub
 
-    ''' <summary>A click on a cell of a grid, as the user makes it.</summary>
-    Private Shared Sub ClicaCelula(grade As VBLibrary.VB6MSFlexGrid, linha As Integer, coluna As Integer)
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
-            Invoke(grade.DataGridView, {New DataGridViewCellEventArgs(coluna, linha)})
-    End Sub
-
     <Fact>
     Public Sub Solicitacao_GravaPedidoEEfetivaNaSelecaoDeRescisao()
         Programa.Entra(Linhas(Colaborador(100, 1000, "Chefe Geral"), Colaborador(101, 1001, "Ana Souza")))
@@ -322,7 +316,7 @@ Public Class MenuRescisaoTests
             Assert.Equal(0, CInt(TestDb.Valor("SELECT Situacao FROM REM_SOLICITACAO_RESCISAO")))
 
             ' The request listed is chosen and made effective: the editor opens filled from it.
-            ClicaCelula(s.grGrid, 1, 1)
+            Programa.ClicaCelula(s.grGrid, 1, 1)
             Assert.Equal("1", s.txCodSolicitacao.Text)
             QuandoAbrir(Of f76SelRescisaoEditaNew)(
                 Sub(e)
@@ -543,7 +537,7 @@ Public Class MenuRescisaoTests
             f.cmdBuscaFolhas.PerformClick()
             Assert.Equal("01.01", f.grCot.TextMatrix(1, 0).ToString().Trim())
             Assert.Equal("03.01", f.grCot.TextMatrix(2, 0).ToString().Trim())
-            ClicaCelula(f.grCot, 2, 2)
+            Programa.ClicaCelula(f.grCot, 2, 2)
             Assert.Equal("X", f.grCot.TextMatrix(2, 2))
             f.txeDtRec.Text = "07/06/2024"
             Dim dialogo As New Timer With {.Interval = 100}
