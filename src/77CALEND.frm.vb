@@ -725,7 +725,7 @@ L2:
 							CRCalendar1.MarcaCor(liLinha) = VBLibrary.VB6Support.ToOleColor6(lblCor(1).BackColor)
 						Case Else
 							grCot.Text = "JCP"
-							CRCalendar1.MarcaCor(liLinha) = VBLibrary.VB6Support.ToOleColor6(lblCor(3).BackColor)
+							CRCalendar1.MarcaCor(liLinha) = VBLibrary.VB6Support.ToOleColor6(lblCor(2).BackColor)
 					End Select
 					.LeProximo()
 					VBLibrary.VB6Methods.DoEvents6()
@@ -811,7 +811,7 @@ L1:
 
 		If KeyAscii = 13 Then
 			If VBLibrary.VB6Methods.IsNumeric6(txMes.Text) Then
-				PMonth = CShort(txAno.Text)
+				PMonth = CShort(txMes.Text)
 				CRCalendar1.Data = VBLibrary.VB6Methods.Format6(CStr(DiaCorr) & "/" & CStr(PMonth) & "/" & CStr(PYear), "dd/mm/yyyy", 0, 0)
 				CRCalendar1.Refresh()
 			Else
