@@ -94,8 +94,8 @@ Partial Class f77FolhaPagResumo
                 PL1.Campo1 = "eslLotacaoNroSeql"
                 PL1.Campo2 = "eslLotacaoDenominacao"
                 PL1.Sql = "ESTRUTURA_LOTACAO"
-                PL1.SqlOrdCod = "eslLotacaoNroSeql ASC"
-                PL1.SqlOrdAlfa = "eslLotacaoDenominacao ASC"
+                PL1.SqlOrdCod = "ORDER BY eslLotacaoNroSeql ASC"
+                PL1.SqlOrdAlfa = "ORDER BY eslLotacaoDenominacao ASC"
 
             Case 2
                 PL1.Tipo = CRPLst80.crEnumTipoPickList.crIndefinido
