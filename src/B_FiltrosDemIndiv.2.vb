@@ -144,7 +144,7 @@ Partial Module B_FiltrosDemIndiv
 									lEmp = "'"
 									vCar = "'"
 									lEmp = lEmp & Trim(Mid(pFrm.lstDados(k).List(indFld), 1, InStr(1, pFrm.lstDados(k).List(indFld), "-", CompareMethod.Binary) - 1)) & "'"
-									vCar = vCar & Trim(Mid(pFrm.lstDados(k).List(indFld), InStr(1, pFrm.lstDados(k).List(indFld), "-", CompareMethod.Binary) + 1, InStr(1, pFrm.lstDados(k).List(indFld), "-", CompareMethod.Binary) - 1)) & "'"
+									vCar = vCar & Trim(Mid(pFrm.lstDados(k).List(indFld), InStr(1, pFrm.lstDados(k).List(indFld), "-", CompareMethod.Binary) + 2, 8)) & "'"
 									If pFolha > 0 Then 
 										vSQL = vSQL & "(FICHAFINANC_HEADER.fihCodEmpresa = " & lEmp & " AND FICHAFINANC_HEADER.fihCodCargo = " & vCar & ")"
 									Else
@@ -377,8 +377,7 @@ Partial Module B_FiltrosDemIndiv
 L0: 
 		Exit Function
 L1: 
-		k = oErr.CR_TrataErros(Err.Number, ErrorToString, 0, "Func: fMontaFiltroNovo")
-		If k = 5 Then Resume Next
+		If oErr.CR_TrataErros(Err.Number, ErrorToString, 0, "Func: fMontaFiltroNovo") = 5 Then Resume Next
 		fMontaFiltroNovo = ""
 		Resume L0
 		Resume 
