@@ -77,7 +77,7 @@ Partial Module B_FiltrosDemIndiv
 				'-----------------------------------------------------------------------------------------------------------
 				'Filtrando matriculas da empresa de acordo com o cnpj logado
 				If vFiltros(1).Visivel = False Then
-					VComandoSQL = VComandoSQL & " AND MATRICULA_EXTERNA.mteCodEmpresa = '" & CR77LibLogin.HSIS.CodEmpresa & "'"
+					VComandoSQL = VComandoSQL & " AND {MATRICULA_EXTERNA.mteCodEmpresa} = '" & CR77LibLogin.HSIS.CodEmpresa & "'"
 				End If
 				'-----------------------------------------------------------------------------------------------------------
 			End If
@@ -226,7 +226,7 @@ Partial Module B_FiltrosDemIndiv
 									If pFrm.lstDados(vIdxDad).Selected(X) = True Then
 
 										vCodEmpresa = "'" & Trim(Mid(pFrm.lstDados(vIdxDad).List(X), 1, InStr(1, pFrm.lstDados(vIdxDad).List(X), "-", Microsoft.VisualBasic.CompareMethod.Binary) - 1)) & "'"
-										vCodCargo = "'" & Trim(Mid(pFrm.lstDados(vIdxDad).List(X), InStr(1, pFrm.lstDados(vIdxDad).List(X), "-", Microsoft.VisualBasic.CompareMethod.Binary) + 1, InStr(1, pFrm.lstDados(vIdxDad).List(X), "-", Microsoft.VisualBasic.CompareMethod.Binary) - 1)) & "'"
+										vCodCargo = "'" & Trim(Mid(pFrm.lstDados(vIdxDad).List(X), InStr(1, pFrm.lstDados(vIdxDad).List(X), "-", Microsoft.VisualBasic.CompareMethod.Binary) + 2, 8)) & "'"
 
 										If pFolha > 0 Then
 											VComandoSQL = VComandoSQL & "({FICHAFINANC_HEADER.fihCodEmpresa} = " & vCodEmpresa & " AND {FICHAFINANC_HEADER.fihCodCargo} = " & vCodCargo & ")"
@@ -545,8 +545,7 @@ Saida:
 TrataErro:
 		' If the handler returns 5, execution resumes at the next statement. Any other result
 		' makes the function return an empty string.
-		vIdxDad = CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString, 0, "Func: fMontaFiltroRelatNovo")
-		If vIdxDad = 5 Then
+		If CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString, 0, "Func: fMontaFiltroRelatNovo") = 5 Then
 			Resume Next
 		End If
 		fMontaFiltroRelatNovo = ""
