@@ -835,11 +835,9 @@ LR_Saida:
 		Exit Sub
 		
 ErrorHandler: 
-		' iEmp is reused to hold the handler's result. A result of 5 resumes at the statement
-		' after the failing one, and any other result goes to cleanup so the cursor and objects
-		' are reset.
-		iEmp = oErr.CR_TrataErros(Err.Number, ErrorToString, 0, "Sub: sCarregaDadosNovo")
-		If iEmp = 5 Then
+		' A handler result of 5 resumes at the statement after the failing one, and any other
+		' result goes to cleanup so the cursor and objects are reset.
+		If oErr.CR_TrataErros(Err.Number, ErrorToString, 0, "Sub: sCarregaDadosNovo") = 5 Then
 			Resume Next
 		End If
 		Resume LR_Saida
