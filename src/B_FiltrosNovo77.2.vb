@@ -200,7 +200,7 @@ Partial Module B_FiltrosNovo77
         vFiltros(19).Grupo = False
         vFiltros(19).Habilitado = False
         vFiltros(19).Guia = "Fornecedor"
-        vFiltros(19).Label = If(P_EmpPrest <> "000", "Empresa - Benefício - Denominação", "Benefício - Denominação")
+        vFiltros(19).Label = If(P_EmpPrest <> "000", "Empresa - Fornecedor - Denominação", "Fornecedor - Denominação")
         ReDim Preserve vFiltros(20)
         vFiltros(20).Empresa = (P_EmpBenef <> "000")
         vFiltros(20).Dados = 20
