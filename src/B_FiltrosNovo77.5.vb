@@ -25,6 +25,7 @@ Partial Module B_FiltrosNovo77
         Dim i As Short
         Dim k As Short
         Dim iNum As Short
+        Dim iResp As Short
 
         Dim iCodEmpresa As String
         Dim iCodCargo As String
@@ -306,7 +307,7 @@ Partial Module B_FiltrosNovo77
                         End If
                     End If
 
-                    iSqlStr = "SELECT DISTINCT CodEmpresa, CodCargo, Denominacao"
+                    iSqlStr = "SELECT DISTINCT CES_CARGO.CodEmpresa, CES_CARGO.CodCargo, CES_CARGO.Denominacao"
                     iSqlStr = iSqlStr & " FROM "
                     ' In "000" mode there is no join and no WHERE yet, so the conditions below
                     ' must open the WHERE themselves.
@@ -342,8 +343,8 @@ Partial Module B_FiltrosNovo77
                     End If
 
                     iSqlStr = iSqlStr & " ORDER BY "
-                    iSqlStr = iSqlStr & "CodEmpresa ASC" & _
-                                        ", CodCargo ASC"
+                    iSqlStr = iSqlStr & "CES_CARGO.CodEmpresa ASC" & _
+                                        ", CES_CARGO.CodCargo ASC"
 
                     rRecordset = HSIS.BDConexao.Execute(iSqlStr)
 
@@ -1366,6 +1367,7 @@ Partial Module B_FiltrosNovo77
 
                     rRecordset = HSIS.BDConexao.Execute(iSqlStr)
 
+                    pFrm.lstDados(iNum).Clear()
                     Do While Not rRecordset.EOF
                         pFrm.lstDados(iNum).AddItem(rRecordset.Fields("Denominacao").Value)
                         ' ItemData holds Tipo_Beneficio, while the text shows only the
@@ -1398,9 +1400,9 @@ L11:
         Exit Sub
 L13:
         ' CR_TrataErros decides how to continue: 5 resumes at the statement after the one that
-        ' failed, and any other value goes to cleanup. iNum is reused to hold that answer.
-        iNum = oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "sCarregaDados77 - Linha: " & Erl)
-        If iNum = 5 Then
+        ' failed, and any other value goes to cleanup. iResp holds that answer.
+        iResp = oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "sCarregaDados77 - Linha: " & Erl)
+        If iResp = 5 Then
             Resume Next
         End If
         Resume L11
