@@ -24,6 +24,7 @@ Partial Module B_FiltrosNovo77
 
         Dim wOrdem As Short
         Dim wOrdemDad As Short
+        Dim wRetErr As Short
 
         Dim wIdxLst As Short
 
@@ -264,7 +265,7 @@ Partial Module B_FiltrosNovo77
                     End If
                 End If
 
-                wSQL = "SELECT DISTINCT CodEmpresa, CodCargo, Denominacao"
+                wSQL = "SELECT DISTINCT CES_CARGO.CodEmpresa, CES_CARGO.CodCargo, CES_CARGO.Denominacao"
                 wSQL = wSQL & " FROM "
                 ' Without the restriction join there is no WHERE yet. The checks below pick "
                 ' WHERE " or " AND " by searching the text built so far, so no table or column
@@ -293,7 +294,7 @@ Partial Module B_FiltrosNovo77
                     wSQL = wSQL & ")"
                 End If
                 wSQL = wSQL & " ORDER BY "
-                wSQL = wSQL & "CodEmpresa ASC, CodCargo ASC"
+                wSQL = wSQL & "CES_CARGO.CodEmpresa ASC, CES_CARGO.CodCargo ASC"
 
                 If oSQL.CR_Traduz(wSQL, False) Then
                     rs = HSIS.BDConexao.Execute(oSQL.CR_SQLGerado, , 0)
@@ -1190,12 +1191,12 @@ L12:
         VisualBasic6_Support.Screen6.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 L13:
-        wOrdemDad = oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "sCarregaDadosCrSql77 - Linha: " & Erl())
+        wRetErr = oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "sCarregaDadosCrSql77 - Linha: " & Erl())
         ' CR_TrataErros decides recovery. A result of 5 resumes at the statement after the failing
         ' one, so a list may end up partly filled. Any other result jumps to L12, which still
-        ' closes rs and restores the mouse pointer. Nothing after L12 reads wOrdemDad, so reusing
-        ' it for the result does not affect the fill.
-        If wOrdemDad = 5 Then Resume Next
+        ' closes rs and restores the mouse pointer. The result is kept apart from wOrdemDad, so a
+        ' resumed fill still targets the filter's own list.
+        If wRetErr = 5 Then Resume Next
         Resume L12
 
 
