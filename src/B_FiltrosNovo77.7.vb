@@ -112,7 +112,7 @@ Partial Module B_FiltrosNovo77
 10180:                      sAux = sAux & " AND SIS_PERFIL_EMPRESA.CODEMPRESA = '" & Replace(CR77LibLogin.HSIS.CodEmpresa, "'", "''") & "'"
 10185:                  End If
 
-10190:                  vRecord = CR77LibLogin.HSIS.BDConexao.Execute(sAux, , ADODB.CursorTypeEnum.adOpenForwardOnly)
+10190:                  vRecord = CR77LibLogin.HSIS.BDConexao.Execute(sAux, , ADODB.CommandTypeEnum.adCmdText)
 
                         'vRecord é vazia?
 10195:                  If vRecord.EOF = False Then
@@ -162,7 +162,8 @@ Partial Module B_FiltrosNovo77
 10330:                      sAux = sAux & sFrom
 
                             'Recordset recebe a contagem de registro
-10335:                      vRecord = CR77LibLogin.HSIS.BDConexao.Execute(sAux, , ADODB.CursorTypeEnum.adOpenForwardOnly)
+10333:                      vRecord.Close()
+10335:                      vRecord = CR77LibLogin.HSIS.BDConexao.Execute(sAux, , ADODB.CommandTypeEnum.adCmdText)
 
                             'Testa se o Recordset tem registros
 10340:                      If vRecord.Fields("TotReg").Value > 0 Then
@@ -195,7 +196,8 @@ Partial Module B_FiltrosNovo77
 10445:                          sAux = sAux & " FROM "
 10450:                          sAux = sAux & sNomeTabelaEFL_Temp02
 
-10455:                          vRecord = CR77LibLogin.HSIS.BDConexao.Execute(sAux, , ADODB.CursorTypeEnum.adOpenForwardOnly)
+10453:                          vRecord.Close()
+10455:                          vRecord = CR77LibLogin.HSIS.BDConexao.Execute(sAux, , ADODB.CommandTypeEnum.adCmdText)
 
                                 'Contador de registros
 10460:                          iAux = 0
@@ -244,7 +246,7 @@ Partial Module B_FiltrosNovo77
 10590:              sAux = sAux & " WHERE FILIAL.filCodEmpresa = '" & Replace(CR77LibLogin.HSIS.CodEmpresa, "'", "''") & "'"
 10595:          End If
 
-10600:          vRecord = CR77LibLogin.HSIS.BDConexao.Execute(sAux, , ADODB.CursorTypeEnum.adOpenForwardOnly)
+10600:          vRecord = CR77LibLogin.HSIS.BDConexao.Execute(sAux, , ADODB.CommandTypeEnum.adCmdText)
                 '###############
                 '#FIM USO DE "COMANDOS SQL"
 
@@ -293,7 +295,8 @@ Partial Module B_FiltrosNovo77
 10755:                  sAux = sAux & " WHERE FILIAL.filCodEmpresa = '" & Replace(CR77LibLogin.HSIS.CodEmpresa, "'", "''") & "'"
 10760:              End If
 
-10765:              vRecord = CR77LibLogin.HSIS.BDConexao.Execute(sAux, , ADODB.CursorTypeEnum.adOpenForwardOnly)
+10763:              vRecord.Close()
+10765:              vRecord = CR77LibLogin.HSIS.BDConexao.Execute(sAux, , ADODB.CommandTypeEnum.adCmdText)
 
                     'Contador de registros
 10770:              iAux = 0
@@ -340,7 +343,7 @@ Partial Module B_FiltrosNovo77
 10895:          sAux = sAux & " WHERE FILIAL.filCodEmpresa = '" & Replace(CR77LibLogin.HSIS.CodEmpresa, "'", "''") & "'"
 10900:      End If
 
-10905:      vRecord = CR77LibLogin.HSIS.BDConexao.Execute(sAux, , ADODB.CursorTypeEnum.adOpenForwardOnly)
+10905:      vRecord = CR77LibLogin.HSIS.BDConexao.Execute(sAux, , ADODB.CommandTypeEnum.adCmdText)
             '###############
             '#FIM USO DE "COMANDOS SQL"
 
@@ -386,7 +389,8 @@ Partial Module B_FiltrosNovo77
 11060:              sAux = sAux & " WHERE FILIAL.filCodEmpresa = '" & Replace(CR77LibLogin.HSIS.CodEmpresa, "'", "''") & "'"
 11065:          End If
 
-11070:          vRecord = CR77LibLogin.HSIS.BDConexao.Execute(sAux, , ADODB.CursorTypeEnum.adOpenForwardOnly)
+11068:          vRecord.Close()
+11070:          vRecord = CR77LibLogin.HSIS.BDConexao.Execute(sAux, , ADODB.CommandTypeEnum.adCmdText)
 
                 'Contador de registros
 11075:          iAux = 0
@@ -420,7 +424,7 @@ Partial Module B_FiltrosNovo77
 ' before any work starts, with DoEvents6 letting it repaint, so the user cannot act on it while
 ' rows are written.
 TrataErro:
-11150:  If Not vRecord Is Nothing Then vRecord.Close()
+11150:  If Not vRecord Is Nothing AndAlso vRecord.State <> 0 Then vRecord.Close()
 11155:  vRecord = Nothing
 
 11160:  CR77Lib.oProgresso.CR_Termina()
