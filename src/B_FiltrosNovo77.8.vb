@@ -37,8 +37,8 @@ Partial Module B_FiltrosNovo77
 		Dim rc As ADODB.Recordset
 		
 		' sCodEmp and sNroFil hold the company and branch whose list is being collected. A DELETE
-		' is issued when a row differs from both held values. The last held group is deleted after
-		' the loop ends.
+		' is issued when a row leaves the held group (company and branch in the department pass,
+		' company in the branch pass). The last held group is deleted after the loop ends.
 		Dim sCodEmp As String
 		Dim sNroFil As String
 		
@@ -99,7 +99,8 @@ Partial Module B_FiltrosNovo77
 10230:					ssql = "SELECT DISTINCT SIS_USUARIO_PERFIL.CodUsuario, "
 10235:					ssql = ssql & "SIS_PERFIL_EMPRESA.CodEmpresa, SIS_PERFIL_FILIAL.NroFilial, SIS_PERFIL_LOTACAO.CodLotacao"
 10240:					ssql = ssql & sLotacao
-10245:					ssql = ssql & " AND SIS_PERFIL_LOTACAO.NroFilial <> NULL AND SIS_PERFIL_LOTACAO.CodLotacao <> NULL"
+10245:					ssql = ssql & " AND SIS_PERFIL_LOTACAO.NroFilial IS NOT NULL AND SIS_PERFIL_LOTACAO.CodLotacao IS NOT NULL"
+10246:					ssql = ssql & " ORDER BY SIS_PERFIL_EMPRESA.CodEmpresa, SIS_PERFIL_FILIAL.NroFilial"
 10250:					rc = CR77LibLogin.HSIS.BDConexao.Execute(ssql, , 0)
 10255:					fil = ""
 10260:					sCodEmp = ""
@@ -111,7 +112,7 @@ Partial Module B_FiltrosNovo77
 10280:						sNroFil = rc.Fields("NroFilial").Value
 							
 10285:						Do While Not rc.EOF '
-10290:							If sCodEmp <> rc.Fields("CodEmpresa").Value And sNroFil <> rc.Fields("NroFilial").Value Then
+10290:							If sCodEmp <> rc.Fields("CodEmpresa").Value Or sNroFil <> rc.Fields("NroFilial").Value Then
 10295:								fil = Left(fil, Len6(fil) - 1)
 10300:								ssql = "DELETE FROM SIS_RESTRICAO_EFL_USR"
 10305:								ssql = ssql & " WHERE "
@@ -128,6 +129,7 @@ Partial Module B_FiltrosNovo77
 									
 10360:								sCodEmp = rc.Fields("CodEmpresa").Value
 10365:								sNroFil = rc.Fields("NroFilial").Value
+10366:								fil = ""
 									
 10370:							End If
 10375:							fil = fil & "'" & Replace(rc.Fields("CodLotacao").Value & "", "'", "''") & "',"
@@ -152,7 +154,10 @@ Partial Module B_FiltrosNovo77
 10460:					ssql = "SELECT DISTINCT SIS_USUARIO_PERFIL.CodUsuario, "
 10465:					ssql = ssql & "SIS_PERFIL_EMPRESA.CodEmpresa, SIS_PERFIL_FILIAL.NroFilial"
 10470:					ssql = ssql & sLotacao
-10475:					ssql = ssql & " AND SIS_PERFIL_FILIAL.NroFilial <> NULL AND SIS_PERFIL_LOTACAO.CodLotacao IS NULL"
+10475:					ssql = ssql & " AND SIS_PERFIL_FILIAL.NroFilial IS NOT NULL AND SIS_PERFIL_LOTACAO.CodLotacao IS NULL"
+10476:					ssql = ssql & " ORDER BY SIS_PERFIL_EMPRESA.CodEmpresa"
+10477:					If Not rc Is Nothing Then rc.Close()
+10478:					rc = Nothing
 10480:					rc = CR77LibLogin.HSIS.BDConexao.Execute(ssql, , 0)
 10485:					fil = ""
 10490:					sCodEmp = ""
@@ -163,7 +168,7 @@ Partial Module B_FiltrosNovo77
 10510:						sNroFil = rc.Fields("NroFilial").Value
 							
 10515:						Do While Not rc.EOF '
-10520:							If sCodEmp <> rc.Fields("CodEmpresa").Value And sNroFil <> rc.Fields("NroFilial").Value Then
+10520:							If sCodEmp <> rc.Fields("CodEmpresa").Value Then
 10525:								fil = Left(fil, Len6(fil) - 1)
 10530:								ssql = "DELETE FROM SIS_RESTRICAO_EFL_USR"
 10535:								ssql = ssql & " WHERE "
@@ -178,6 +183,7 @@ Partial Module B_FiltrosNovo77
 									
 10580:								sCodEmp = rc.Fields("CodEmpresa").Value
 10585:								sNroFil = rc.Fields("NroFilial").Value
+10586:								fil = ""
 									
 10590:							End If
 10595:							fil = fil & rc.Fields("NroFilial").Value & ","
@@ -200,6 +206,8 @@ Partial Module B_FiltrosNovo77
 10670:					ssql = "SELECT DISTINCT SIS_USUARIO_PERFIL.CodUsuario, SIS_PERFIL_EMPRESA.CodEmpresa"
 10675:					ssql = ssql & sLotacao
 						
+10677:					If Not rc Is Nothing Then rc.Close()
+10678:					rc = Nothing
 10680:					rc = CR77LibLogin.HSIS.BDConexao.Execute(ssql, , 0)
 10685:					fil = ""
 						
