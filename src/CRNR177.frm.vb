@@ -169,11 +169,13 @@ L1:
 
         s_VerStr = oModObj.CR_f76GetDBVersao()
         i_InStr = InStr(s_VerStr, "SP")
-        i_FimStr = InStr(i_InStr, s_VerStr, ")")
-        ' Reads the number between "SP" and the next ")" in the database version text. For text
-        ' ending in "SP4)", i_InStr points at "S", Mid starts two characters later and takes up to
-        ' the ")", so i_Versao is 4.
-        i_Versao = Val(Mid(s_VerStr, i_InStr + 2, i_FimStr - (i_InStr + 2)))
+        If i_InStr > 0 Then
+            i_FimStr = InStr(i_InStr, s_VerStr, ")")
+            ' Reads the number between "SP" and the next ")" in the database version text. For text
+            ' ending in "SP4)", i_InStr points at "S", Mid starts two characters later and takes up to
+            ' the ")", so i_Versao is 4.
+            i_Versao = Val(Mid(s_VerStr, i_InStr + 2, i_FimStr - (i_InStr + 2)))
+        End If
 
         ' This counter of open generation screens goes up here and down in Form_Unload. The two
         ' must stay paired, including when the form closes itself during load or activation.
