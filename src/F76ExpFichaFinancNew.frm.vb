@@ -373,6 +373,8 @@ L0:
 	Private Sub OptMod_Click(ByRef Index As Short)
 		If Index = 0 Then
 			Me.chkAlfa.Enabled = True
+			Me.chkDesprezaFilial.Enabled = True
+			Me.chkDesprezaLotacao.Enabled = True
 			Me.chkAlfa.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked
 
 			Me.chkQuebraEFL.Value = VBLibrary.VBRUN.CheckBoxConstants.vbUnchecked
