@@ -48,9 +48,9 @@ Partial Friend Class f76MovSeletivo
         If lfLoading Then Exit Sub
         Select Case Index
             Case 1
-                txCodLotac.SetFocus()
-            Case 2
                 txeDtLanc.SetFocus()
+            Case 2
+                txCodLotac.SetFocus()
             Case 3
                 txCodRub.SetFocus()
             Case 4
@@ -984,7 +984,11 @@ LFoco:
                     End If
                 Else
                     'GPS
-                    lblLotacao.Caption = oModObj.CR_fGetNomeGPS(HSIS.CodEmpresa, CLng(txCodLotac.Text))
+                    If VB6Methods.IsNumeric6(txCodLotac.Text) Then
+                        lblLotacao.Caption = oModObj.CR_fGetNomeGPS(HSIS.CodEmpresa, CLng(txCodLotac.Text))
+                    Else
+                        lblLotacao.Caption = ""
+                    End If
                     If lblLotacao.Caption = "" Then
                         VB6Methods.MsgBox6("GPS não cadastrada!", MsgBoxStyle.Critical, "Crítica")
                         txCodLotac.SetFocus()
