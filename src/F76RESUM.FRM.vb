@@ -158,6 +158,7 @@ Partial Class f76ResumosGrupoRubricasImp3
                 cbGrupo.AddItem(adoRS.Fields("parEmpConteudoParam").Value, -1)
                 adoRS.MoveNext()
             End While
+            adoRS.Close()
             cbGrupo.ListIndex = 0
         End If
 
@@ -460,6 +461,8 @@ Partial Class f76ResumosGrupoRubricasImp3
                 ChkDesprezaFilial.Enabled = False
                 ChkDesprezaFilial.Value = System.Windows.Forms.CheckState.Unchecked
             End If
+        Else
+            chkPagNova.Enabled = False
         End If
 
         ' This runs after the page-break block, so it decides the final state of
@@ -517,7 +520,7 @@ Partial Class f76ResumosGrupoRubricasImp3
                 opOrdem(3).Enabled = False
             Else
                 If opOrdem(2).Value Then
-                    ChkAgrupCPF.Enabled = True
+                    ChkAgrupCPF.Enabled = opCriQbr(2).Value
                     ChkAgrupCPF.Value = System.Windows.Forms.CheckState.Unchecked
                     opOrdem(2).Enabled = True
                     opOrdem(3).Enabled = True
