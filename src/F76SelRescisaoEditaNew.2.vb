@@ -97,7 +97,7 @@ Partial Friend Class f76SelRescisaoEditaNew
                         End If
                     End If
                 Else    'Usar DIAS de Ausente
-                    CodHorario = oModObj.CR_f76GetCodHorario(PP.lCodPess)
+                    CodHorario = oModObj.CR_f76GetCodHorario(DT.lCodPess)
                     If oQH.CR_Busca(CR77LibLogin.HSIS.BDConexao, CodHorario) Then
                         QHMensal = oQH.CR_QHMensal
                     Else
