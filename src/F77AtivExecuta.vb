@@ -249,6 +249,7 @@ Friend Class F77AtivExecuta
                 ' record's code alone.
                 oAtivExec = oCadAtivExecuta(1)
                 oCadAtivExecuta.Carrega(oAtivExec.CodAtividade, CR77LibLogin.HSIS.CodEmpresa, CInt(CRLib80.CRBiblioteca.GetTextBoxValue(txeCompet)), pTipoControle)
+                oCadAtiv.Carrega(oAtivExec.CodAtividade)
 
                 For Each Atividade In oCadAtiv.Atividade
                     With oAtivExec
