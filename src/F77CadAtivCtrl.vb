@@ -112,8 +112,8 @@ Friend Class F77CadAtivCtrl
                     TxDiaPrevistoAtiv.Text = CStr(.DiaPrevistoAtiv)
                     TxDenAtividade.Text = .DenAtividade
                     ' The ListIndex values follow the order of the AddItem calls in Form_Load, so
-                    ' both lists must change together. A code with no Case here, such as 2 or 3,
-                    ' leaves the combo selection as it was.
+                    ' both lists must change together. A code with no item here, such as 2 or 3,
+                    ' clears the combo selection.
                     Select Case .CodAtivMitadex
                         Case CStr(1)
                             cbCodAtivMitadex.ListIndex = 0
@@ -133,6 +133,8 @@ Friend Class F77CadAtivCtrl
                             cbCodAtivMitadex.ListIndex = 7
                         Case CStr(99)
                             cbCodAtivMitadex.ListIndex = 8
+                        Case Else
+                            cbCodAtivMitadex.ListIndex = -1
                     End Select
 
                     If .PesHabilitado Then
