@@ -373,6 +373,7 @@ L_FINALLY:
 
 L_ERROR:
         oErr.CR_TrataErros(Err.Number, ErrorToString(), TP_MATRIZ_ERRO.SQL, "Tipo de Pessoa")
+        Resume L_FINALLY
 
     End Sub
 
@@ -559,6 +560,8 @@ L_ERROR:
                 sSql = sSql & " AND prfInicPerAquisitivo = " & oLib.CR_FormatData(HPF.dtIniAqs, HSIS.BDClasse)
                 sSql = sSql & " ORDER BY prfInicPerAquisitivo DESC, prfInicUsoFruicao DESC"
 
+                Rs.Close()
+                Rs = Nothing
                 Rs = HSIS.BDConexao.Execute(sSql, , 0)
 
                 If Not Rs.EOF Then
@@ -570,7 +573,10 @@ L_ERROR:
                     sSql = "SELECT * FROM HIST_FERIAS_GOZO  "
                     sSql = sSql & " WHERE hfgCodPessoa=" & PP.lCodPess
                     sSql = sSql & " AND hfgNroPeriodoGozo = 1"
+                    sSql = sSql & " AND hfgInicPerAquisitivo = " & oLib.CR_FormatData(HPF.dtIniAqs, HSIS.BDClasse)
                     sSql = sSql & " ORDER BY hfgInicPerAquisitivo DESC, hfgInicUsofruicao DESC"
+                    Rs.Close()
+                    Rs = Nothing
                     Rs = HSIS.BDConexao.Execute(sSql, , 0)
                     If Not Rs.EOF Then
                         HPF.DGozo = HPF.DGozo + oLib.CR_fFormataValor(Rs.Fields("hfgDiasGozados").Value)
