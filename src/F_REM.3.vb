@@ -130,6 +130,8 @@ MsgErro:
             lSql = lSql & " WHERE prfCodPessoa=" & pCodPessoa
             lSql = lSql & " AND prfInicPerAquisitivo = " & oLib.CR_FormatData(pPerAqs, HSIS.BDClasse)
             lSql = lSql & " ORDER BY prfNroPeriodoGozo ASC"
+            rsSel.Close()
+            rsSel = Nothing
             rsSel = HSIS.BDConexao.Execute(lSql)
             If rsSel.EOF = False Then
                 Do Until rsSel.EOF = True
