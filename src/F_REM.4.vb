@@ -409,14 +409,16 @@ Partial Module F_REM
 							CType(CR77LibView.FMDI, VB6Form).Controls6("Toolbar").Buttons("SELFOLHA").Enabled = False
 						End If
 					Case "MOVIMENTO" 'Identificar recurso (M11) MENSALIDADES + Lançamentos
-						' MOVIMENTO's toolbar button is disabled only by its own denial. There is
-						' no Else branch for a denied parent.
+						' MOVIMENTO's toolbar button is disabled by its own denial or by a denied
+						' parent.
 						If F_fExibeMensalidades Then
 							F_Priv.Movimento = F_Rec(k).Privilegio
 							If Not CR77Lib.CR_f76ChecaUsrPriv(F_Priv.Movimento, CRSegMgr80.crEnumPrivilegios.crEnumPrivLeitura, 1) Then
 								CR77LibView.FMDI.mnuPagOpc_002.Enabled = False
 								CType(CR77LibView.FMDI, VB6Form).Controls6("Toolbar").Buttons("MOVIMENTO").Enabled = False
 							End If
+						Else
+							CType(CR77LibView.FMDI, VB6Form).Controls6("Toolbar").Buttons("MOVIMENTO").Enabled = False
 						End If
 
 					Case "IMPMOVIM" 'Identificar recurso (M11) MENSALIDADES + Importação
