@@ -202,6 +202,9 @@ L1:
         End If
 
 L2:
+        If Not oAdo Is Nothing Then
+            oAdo.Close()
+        End If
         'UPGRADE_NOTE: Object oAdo may not be destroyed until it is garbage collected. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6E35BFF6-CD74-4B09-9689-3E1A43DF8969"'
         oAdo = Nothing
         Exit Sub
@@ -252,6 +255,9 @@ L3:
         End If
 
 L0:
+        If Not oAdo Is Nothing Then
+            oAdo.Close()
+        End If
         'UPGRADE_NOTE: Object oAdo may not be destroyed until it is garbage collected. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6E35BFF6-CD74-4B09-9689-3E1A43DF8969"'
         oAdo = Nothing
         Exit Sub
