@@ -331,16 +331,19 @@ Partial Module F_REM
         vSQL &= " WHERE prfCodPessoa=" & CStr(pCodPessoa)
         vSQL &= " AND prfInicPerAquisitivo=" & CR77Lib.oLib.CR_FormatData(CStr(pDtInicAquis), CR77LibLogin.HSIS.BDClasse)
 
-        ' Periods 1 and 2 both match, but only the first row returned is read below.
+        ' Periods 1 and 2 both match, and every row returned is added below.
         vSQL &= " AND (prfNroPeriodoGozo=1 or prfNroPeriodoGozo=2)"
 
         rsTmp = CR77LibLogin.HSIS.BDConexao.Execute(vSQL)
 
         '-- verifica se existe o registro
         If Not rsTmp.EOF Then
-            ' The days taken and the abono days of that single row are added. Example: 20 taken
+            ' The days taken and the abono days of each row are added. Example: 20 taken
             ' plus 10 abono returns 30.
-            F_fBuscaProgrEspecif = CType(rsTmp.Fields("prfDiasGozados").Value + rsTmp.Fields("prfDiasAbono").Value, Double)
+            While Not rsTmp.EOF
+                F_fBuscaProgrEspecif += CType(rsTmp.Fields("prfDiasGozados").Value + rsTmp.Fields("prfDiasAbono").Value, Double)
+                rsTmp.MoveNext()
+            End While
 
         Else
             F_fBuscaProgrEspecif = 0
