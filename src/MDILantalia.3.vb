@@ -184,6 +184,7 @@ Partial Friend Class MDILantalia
                     Dim obj_Process_F76 As Process
                     obj_Process_F76 = System.Diagnostics.Process.Start(processInExecution)
                     Dim iHandle As Integer = CInt(obj_Process_F76.Handle)
+                    obj_Process_F76.Dispose()
                 End If
 
             Case 1 'Rubricas 
@@ -467,6 +468,7 @@ EH1:
             Case 0 'Cálculo da Folha
                 If Not F_REM.F_fFolhaSelec Then
                     oErr.CR_Msg(131, vbCritical, "Aviso")
+                    MousePointer = MousePointerConstants.vbDefault
                     Exit Sub
                 End If
 
