@@ -334,7 +334,7 @@ Erro_Cmd:
 
     Private Sub Timer1_Timer() Handles Timer1.Timer
 
-        Dim siBlqInat As Short 'Indica tempo corrido de inatividade
+        Dim siBlqInat As Integer 'Indica tempo corrido de inatividade
 
         Dim typLastInputInfo As New LASTINPUTINFO
         ' GetLastInputInfo requires cbSize set to the structure size before the call.
@@ -351,7 +351,7 @@ Erro_Cmd:
 
             ' I_TempoAnterior follows the idle time only while unlocked, so once locked it keeps
             ' the value seen at lock time.
-            I_TempoAnterior = siBlqInat
+            I_TempoAnterior = Math.Min(siBlqInat, Short.MaxValue)
             If I_RestricaoHorario = 1 And HSIS.UsrNivel <> 0 Then 'Rats - 16/10/2020
 
                 ' A True result means the current time is restricted, and that locks at once,
@@ -372,6 +372,8 @@ Erro_Cmd:
                             Exit Sub
                         End If
 
+                    Else
+                        Exit Sub
                     End If
 
                 Else
@@ -476,7 +478,7 @@ Erro_Cmd:
 
                 I_ModBloqInatRestAcesso = False '<<5.1>>
                 Timer1.Interval = 1000
-                I_TempoAnterior = siBlqInat
+                I_TempoAnterior = Math.Min(siBlqInat, Short.MaxValue)
                 oAudit.CR_Registra("Módulo desbloqueado")
 
             End If
