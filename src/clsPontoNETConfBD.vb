@@ -359,7 +359,7 @@ Friend Class o76RubricasBases
 
         ' Cleared first so a failed query leaves no earlier rows behind. LeProximo then
         ' reports 1 rather than moving through a stale set.
-        mvarDset = Nothing
+        Call sFechaSet()
 '        Cria o recordset que vai conter as rubricas cadastradas
         If pModo = 0 Then
             vSQl = "SELECT DISTINCT R.rubCodigoRubrica, R.rubDenominacao, B.* "
@@ -426,7 +426,7 @@ erro_Renamed:
             Exit Sub
         End If
 
-        mvarDset = Nothing
+        Call sFechaSet()
 
         vSQl = "SELECT R.rubCodigoRubrica, R.rubDenominacao"
         vSQl = vSQl & " FROM RUBRICA R, BASE B "
@@ -562,11 +562,9 @@ erro_Renamed:
             mrubDenominacao = mvarDset.Fields("rubDenominacao").Value
 
 
-            ' With no link row every BASE column is null, so company, factors, reference and
-            ' operation fall back to "" or 0.
-            If IsDBNull(mvarDset.Fields("basCodEmpresa").Value) Then
-                mbasCodEmpresa = ""
-            Else
+            ' With no link row every BASE column is null, so factors, reference and operation
+            ' fall back to 0, and the company keeps the code the query was run for.
+            If Not IsDBNull(mvarDset.Fields("basCodEmpresa").Value) Then
                 mbasCodEmpresa = mvarDset.Fields("basCodEmpresa").Value
             End If
             If IsDBNull(mvarDset.Fields("basFatorMultipl").Value) Then
@@ -660,11 +658,22 @@ erro_Renamed:
     Private Sub Class_Initialize_VB6()
     End Sub
     ''' <summary>
-    ''' This class only drops the recordset reference and does not close it.
+    ''' Closes the recordset before releasing it. Errors from a set that is already closed are
+    ''' ignored.
     ''' </summary>
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
 
+        Call sFechaSet()
+
+    End Sub
+
+    Private Sub sFechaSet()
+        On Error Resume Next
+
+        If Not mvarDset Is Nothing Then
+            mvarDset.Close()
+        End If
         mvarDset = Nothing
 
     End Sub
