@@ -370,6 +370,10 @@ ClicadoError:
             cmdPLst(2).SetFocus()
             fCriticaDados = 1
             Exit Function
+        ElseIf optOpc(3).Value And llCodPessoa = -1 Then
+            MsgBox6("Colaborador não selecionado!", MsgBoxStyle.Critical, "Crítica")
+            fCriticaDados = 1
+            Exit Function
         End If
     End Function
     Private Sub sImprime()
@@ -461,7 +465,7 @@ ClicadoError:
                 ' Both spellings are tested because InStr here is case sensitive. Reports with
                 ' either spelling in their name do not get the NomeGPS formula.
                 If InStr(sNomeTitulo, "Custom") = 0 And InStr(sNomeTitulo, "custom") = 0 Then
-                    Report1.SetFormula("NomeGPS= 'GPS: " & txCodGRPS.Text & "-" & lblGPS.Caption & "'", 3)
+                    Report1.SetFormula("NomeGPS= 'GPS: " & Replace(txCodGRPS.Text & "-" & lblGPS.Caption, "'", "''") & "'", 3)
                 End If
             End If
 
