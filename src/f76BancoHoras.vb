@@ -166,7 +166,7 @@ Partial Class f76BancoHoras
         End If
         ' The period is placed in the SQL as a bare number, in the year-then-month form checked
         ' above.
-        Sqln += " AND fihDataCompet = " & CRLib80.CRBiblioteca.GetTextBoxValue(mskCompet)
+        Sqln += " AND fihDataCompet = " & lsDtCompet
         Sqln += " AND grrCodGrupo = " & vrCodGrupo
         Sqln += " AND grrCodSubGrupo In (1,2,3,4)"
         ' Builds one OR group, with one clause per ticked sheet. The first clause opens "((" and
@@ -222,6 +222,8 @@ Partial Class f76BancoHoras
         ' The grouping below depends on this order. Each company's rows must be contiguous, and so
         ' must each person's rows within a branch and lotação.
         Sql += " ORDER BY fihCodEmpresa, fihNroFilial, fihCodLotacao, fihCodPessoa ASC"
+        dsettrb.Close()
+        dsettrb = Nothing
 
         dsettrb = CR77LibLogin.HSIS.BDConexao.Execute(Sql, , 0)
         Contador = 0
@@ -294,6 +296,7 @@ Partial Class f76BancoHoras
                 ' Retorno 2 stops the whole run at L1, so no report is printed.
                 .Salva(1)
                 If .Retorno = 2 Then
+                    CR77Lib.oProgresso.CR_Termina()
                     GoTo L1
                 End If
             End With
@@ -471,6 +474,7 @@ L2:
 
     Private Sub cmdPLst_Click(ByRef Index As Short)
         Dim sCodEmpresa As Object
+        sCodEmpresa = CR77LibLogin.HSIS.CodEmpresa
 
         Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
         PL1.DBClasse = CR77LibLogin.HSIS.BDClasse
