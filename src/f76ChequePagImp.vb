@@ -167,7 +167,7 @@ Partial Friend Class f76ChequePagImp
         If Trim(Me.txVlrDesdbr.Text) = "" Then
             ' An empty limit uses this ceiling, so in practice every net pay goes on one cheque.
             ValorDisp = 999999999999.99
-        ElseIf Val(Trim(Me.txVlrDesdbr.Text)) = 0 Or Not IsNumeric6(Trim(Me.txVlrDesdbr.Text)) Then
+        ElseIf Val(Trim(Me.txVlrDesdbr.Text)) <= 0 Or Not IsNumeric6(Trim(Me.txVlrDesdbr.Text)) Then
             oErr.CR_Msg(24, 64, "Crítica")
             Me.txVlrDesdbr.SetFocus()
             Exit Sub
@@ -314,6 +314,7 @@ Partial Friend Class f76ChequePagImp
             dsettrb = HSIS.BDConexao.Execute(.CR_SQLGerado, , 0)
         End With
         TotReg = CType(dsettrb.Fields("c").Value, Integer)
+        dsettrb.Close()
         If TotReg = 0 Then
             oErr.CR_ExibeErros(289, "", 16, "Crítica", 1)
             GoTo FIM
@@ -462,9 +463,15 @@ Partial Friend Class f76ChequePagImp
         Report1.SelectionFormula = Selecao
 
         ' Report1 is shared with the position test and the cheque list, which put their own values
-        ' in slots 0 and 1. These are blanked for the cheque print.
+        ' in slots 0 to 7. These are blanked for the cheque print.
         Report1.SetFormula("", 0)
         Report1.SetFormula("", 1)
+        Report1.SetFormula("", 2)
+        Report1.SetFormula("", 3)
+        Report1.SetFormula("", 4)
+        Report1.SetFormula("", 5)
+        Report1.SetFormula("", 6)
+        Report1.SetFormula("", 7)
 
         Report1.ReportFileName = Relatorio
         If Not Report1.Action(1) Then
@@ -652,6 +659,12 @@ CR_Trata_Erro:
 
         Report1.SetFormula("NomEmpr= '" & HSIS.NomeEmpresa & "'", 0)
         Report1.SetFormula("DtCompetAux= '" & PC_lCompetencia & "'", 1)
+        Report1.SetFormula("", 2)
+        Report1.SetFormula("", 3)
+        Report1.SetFormula("", 4)
+        Report1.SetFormula("", 5)
+        Report1.SetFormula("", 6)
+        Report1.SetFormula("", 7)
 
         Report1.ReportFileName = CR_f76MontaNomeExterno("rrrlch", False, 0)
         If Not Report1.Action(1) Then
@@ -979,6 +992,9 @@ Erro_CRBarr:
             DoEvents6()
         Loop
 FIM:
+        If Not dsetwork Is Nothing Then
+            If dsetwork.State = ADODB.ObjectStateEnum.adStateOpen Then dsetwork.Close()
+        End If
         dsetwork = Nothing
         Exit Sub
 
