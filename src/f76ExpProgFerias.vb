@@ -847,9 +847,9 @@ TrataErro:
                         End If
 
                         Sql = Sql & "(MATRICULA_EXTERNA.mteCodEmpresa = '" & Trim(Mid(lstCargo.List(i), 1, InStr(lstCargo.List(i), "-") - 1)) & "'"
-                        ' Same slicing as for lotação. With a three-character company code,
-                        ' characters 7 to 12 of the item are compared with pffCodCargo.
-                        Sql = Sql & " AND PESSOA_FIS_FUNC.pffCodCargo = '" & Mid(lstCargo.List(i), InStr(lstCargo.List(i), "-") + 2, InStr(lstCargo.List(i), "-") + 1) & "')"
+                        ' The cargo code is the 8 characters after the first " - " of the item,
+                        ' trimmed of the padding, and is compared with pffCodCargo.
+                        Sql = Sql & " AND PESSOA_FIS_FUNC.pffCodCargo = '" & Trim(Mid(lstCargo.List(i), InStr(lstCargo.List(i), "-") + 2, 8)) & "')"
 
                     End If
 
@@ -907,6 +907,8 @@ TrataErro:
                 sSQL = sSQL & " ORDER BY mteCodEmpresa, mteNroFilial, mteNroMatrExterno, mteCodPessoa ASC"
             End If
 
+            dset.Close()
+            dset = Nothing
             dset = HSIS.BDConexao.Execute(sSQL)
 
             'Abre Arquivo
