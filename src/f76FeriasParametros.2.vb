@@ -80,7 +80,8 @@ Partial Friend Class f76FeriasParametros
             ' field is visible.
             Me.SSTab1.Tab = 3
             Me.txJRMaxFaltas.SetFocus()
-            Exit Sub
+            Me.cmdAtualiza.Enabled = True
+            GoTo Sai
         End If
 
         ' A blank reduction percentage defaults to 50 before the numeric check.
@@ -92,7 +93,8 @@ Partial Friend Class f76FeriasParametros
             oErr.CR_Msg(168, 16, "Crítica")
             Me.SSTab1.Tab = 3
             Me.txJRRedDireito.SetFocus()
-            Exit Sub
+            Me.cmdAtualiza.Enabled = True
+            GoTo Sai
         End If
 
 
@@ -210,6 +212,7 @@ Partial Friend Class f76FeriasParametros
                             .Valor = lfFCLicRem
                             .Limite = 0
                             .Salva()
+                            If .Retorno <> 0 Then GoTo Sai
                         Else
                             GoTo Sai
                         End If
@@ -233,6 +236,7 @@ Partial Friend Class f76FeriasParametros
                             .Valor = txJRRedDireito.Text
                             .Limite = 0
                             .Salva()
+                            If .Retorno <> 0 Then GoTo Sai
 
 
                             .NroParametro = 18
@@ -247,6 +251,7 @@ Partial Friend Class f76FeriasParametros
                             End If
                             .Limite = 0
                             .Salva()
+                            If .Retorno <> 0 Then GoTo Sai
 
                             If HSIS.CustomID = "CST0139" Then
                                 'data base para filtro de admitidos
