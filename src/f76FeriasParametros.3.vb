@@ -295,10 +295,11 @@ L0:
 
                 lfLoading = True
 
+                .Col = 2
                 For l_i = 0 To cbFilial.ListCount - 1
 
-                    ' A combo entry matches when its first four characters equal the company code
-                    ' in column 1. Only the first match is selected.
+                    ' A combo entry matches when its first four characters equal the branch code
+                    ' in column 2. Only the first match is selected.
                     If Strings.Left(cbFilial.List(l_i), 4) = .Text Then
 
                         cbFilial.ListIndex = l_i
