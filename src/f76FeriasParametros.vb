@@ -58,6 +58,7 @@ Partial Friend Class f76FeriasParametros
             lstDados(2).AddItem(CStr(lrsPes.Fields("tppCodTipoPessoa").Value & " - " & lrsPes.Fields("tppDenominacao").Value), -1)
             lrsPes.MoveNext()
         Loop
+        lrsPes.Close()
 
     End Sub
 
