@@ -367,6 +367,8 @@ L1:
 
 		Sql = Sql & " ORDER BY mteCodPessoa ASC"
 
+		dsettrb.Close()
+		dsettrb = Nothing
 		dsettrb = HSIS.BDConexao.Execute(Sql)
 
 		' x2 records the last step reached. The error handler shows it with the registration
