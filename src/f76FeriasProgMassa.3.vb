@@ -111,14 +111,14 @@ Partial Friend Class f76FeriasProgMassa
                 txDtFimAqs = VBLibrary.VB6VariantMethods.DateAdd6("d", -1, txDtFimAqs)
                 Direito = fAvalDireito
                 ' A negative result returns 1 without writing a message. A zero result is logged
-                ' but leaves the return value at 0.
+                ' and returns 1.
                 If Direito < 0 Then
                     Return 1
                 ElseIf Direito = 0 Then
                     sMens = "Colaborador perdeu o direito de férias por excesso de faltas no período aquisitivo! (" & CStr(lNroMatric) & " - " & sNomeColab & ")"
                     FlagErro = True
                     VBLibrary.VB6FileMethods.FilePrintLine6(ArqMsg, sMens)
-                    Exit Function
+                    Return 1
                 Else
                     txDiasTotal.Text = VBLibrary.VB6Methods.Format6(Direito, "#0.00", 0, 0)
                 End If
@@ -196,7 +196,7 @@ Partial Friend Class f76FeriasProgMassa
                 End If
             End If
         Else
-            fBuscaDados = 2
+            Return 2
         End If
 
         ' Only paths that do not exit earlier reach this check. The returns at the history
