@@ -90,7 +90,7 @@ Partial Class f76FeriasProgMassa
     End If
 
     ' Enjoyed days plus sold-back days must equal the total.
-    If CSng(txDias.Text) + CSng(txDiasAbono.Text) <> txDiasTotal.Text Then
+    If CDbl(txDias.Text) + CDbl(txDiasAbono.Text) <> CDbl(txDiasTotal.Text) Then
       Call CR77Lib.oErr.CR_Msg(237, 64, "Crítica")
       Me.SSTab1.Tab = 1
       Exit Sub
@@ -146,7 +146,7 @@ Partial Class f76FeriasProgMassa
 
     ' Return is expected exactly one day after the end. Any other gap, including a return before
     ' the end, asks for confirmation.
-    If VB6Methods.Abs6(VB6VariantMethods.DateDiff6("d", txeDtFimUsu.FormattedText, txeDtRet.FormattedText, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)) <> 1 Then
+    If VB6VariantMethods.DateDiff6("d", txeDtFimUsu.FormattedText, txeDtRet.FormattedText, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) <> 1 Then
       If VB6Methods.MsgBox6("Confirma a data de Retorno?", MsgBoxStyle.Question + vbYesNo, "Alerta") <> vbYes Then
         Exit Sub
       End If
@@ -444,7 +444,7 @@ VBTrata_Err:
       If .Retorno Then
         Me.lnJRPercRed = 0.5
       Else
-        Me.lnJRPercRed = CShort(.Valor)
+        Me.lnJRPercRed = CSng(.Valor)
         ' Values above 1 are read as percentages: 50 becomes 0.5. A value of 0 is taken as 1.
         If Me.lnJRPercRed > 1 Then Me.lnJRPercRed /= 100
         If Me.lnJRPercRed = 0 Then Me.lnJRPercRed = 1
