@@ -139,7 +139,7 @@ Partial Friend Class f76FeriasProgMassa
                 Exit Sub
             End If
             ' Days taken plus days sold must equal the total exactly, or nothing is recalculated.
-            If CSng(txDias.Text) + CSng(txDiasAbono.Text) <> CDbl(txDiasTotal.Text) Then
+            If CDbl(txDias.Text) + CDbl(txDiasAbono.Text) <> CDbl(txDiasTotal.Text) Then
                 Call oErr.CR_Msg(237, MsgBoxStyle.Information, "Crítica")
                 SSTab1.Tab = 1
                 Exit Sub
