@@ -258,11 +258,20 @@ L_Erro:
         Call CR77LibLogin.SetaConexao(PL1.DBConexao)
         ' Atribui os valores 
         PL1.Indice = Index
+        ' CInt fails on an empty competence, so the identification picklists (2 and 3) ask for
+        ' the competence first.
+        If Index <> 0 And CRLib80.CRBiblioteca.GetTextBoxValue(txeDataCompet) = "" Then
+            Call CR77Lib.oErr.CR_Msg(130, 16, "Busca")
+            Me.MousePointer = 0
+            txeDataCompet.SetFocus()
+            Exit Sub
+        End If
         ' Ativa o modulo do Picklist
         Select Case Index
             Case 0
                 If F_REM.F_prfNroFilial = 0 Then
                     Call CR77Lib.oErr.CR_Msg(450, 16, "Crítica")
+                    Me.MousePointer = 0
                     cmdPLst(0).SetFocus()
                     Exit Sub
                 End If
@@ -296,8 +305,6 @@ L_Erro:
                     sSQL = sSQL & " AND mteNroFilial=" & CStr(F_REM.F_prfNroFilial)
                 End If
                 sSQL = sSQL & " AND mteCodPessoa=prfCodPessoa"
-                ' CInt fails on an empty competence, so the competence must be filled before
-                ' opening these picklists.
                 sSQL = sSQL & " AND prfCompetFerias=" & CStr(CInt(CRLib80.CRBiblioteca.GetTextBoxValue(txeDataCompet)))
                 PL1.Sql = sSQL
                 PL1.SqlOrdCod = "ORDER BY prfIdSelecao ASC"
@@ -552,6 +559,8 @@ L_Erro:
                             End If
                             F_REM.F_prfCodPessoa = 0
                             Call sMostraProgramacao()
+                            CRTBAR1.CR_SetBotao(crEnumTBBotoes.crTBBotaoEDITA, crEnumTBBotaoStatus.crTBBotaoStatusDesabilitado)
+                            CRTBAR1.CR_SetBotao(crEnumTBBotoes.crTBBotaoEXCLUI, crEnumTBBotaoStatus.crTBBotaoStatusDesabilitado)
                         End If
                     End With
 
