@@ -448,18 +448,22 @@ Tratar_Erro:
                 PL1.Sql = "SITUACAO"
 
             Case 39            'CS.005370 RES
+                PL1.Tipo = imTabelaPreDefinida
                 PL1.Sql = "CATTRAES"
                 PL1.Titulo = "Categoria do Trabalhador"
 
             Case 40            'CS.005370 RES
+                PL1.Tipo = imTabelaPreDefinida
                 PL1.Sql = "TABOCESO"
                 PL1.Titulo = "Graus de Exposição"
 
             Case 41            'CS.005370 RHU
+                PL1.Tipo = imTabelaPreDefinida
                 PL1.Sql = "CATTRAES"
                 PL1.Titulo = "Categoria do Trabalhador"
 
             Case 42            'CS.005370 RHU
+                PL1.Tipo = imTabelaPreDefinida
                 PL1.Sql = "TABOCESO"
                 PL1.Titulo = "Graus de Exposição"
 
