@@ -1266,9 +1266,6 @@ TrataErro:
             iMobra = 0
         End If
 
-        iCodRubBase = 0
-        iMobra = 0
-
         Grid1.Col = 3
         ' Reference and amount are copied as the grid shows them, formatted with FormatoFF.
         txRef.Text = Grid1.Text
