@@ -545,7 +545,7 @@ TrataErro:
         Else 'Quebra por codigo GPS selecionado
             optOpc(2).Value = False
             optOpc(2).Enabled = False
-            optOpc(5).Enabled = True
+            optOpc(5).Enabled = (oModObj.CR_TipoRestricao < 2)
 
             If optOpc(4).Value = True Then
                 optOpc(0).Value = True
