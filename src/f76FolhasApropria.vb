@@ -23,7 +23,8 @@ Friend Class f76FolhasApropria
         'verifica se o usuario tem privilegio de exclusao
         If Not CR_f76ChecaUsrPriv(F_REM.F_folUsrPriv, crEnumPrivilegios.crPrivDel, 0) Then Exit Sub
 
-        On Error Resume Next
+        On Error GoTo Erro_cmdDesvincula
+        If List1.ListIndex < 0 Then Exit Sub
         Me.MousePointer = 11
 
         With oFlApr
@@ -40,6 +41,11 @@ Friend Class f76FolhasApropria
         End With
         ' The button stays disabled until another entry is clicked.
         cmdDesvincula.Enabled = False
+        Me.MousePointer = 0
+        Exit Sub
+
+Erro_cmdDesvincula:
+        oErr.CR_TrataErros(Err.Number, ErrorToString(), vbOKOnly, "Desvinculação")
         Me.MousePointer = 0
     End Sub
     Private Sub cmdVincula_Click() Handles cmdVincula.Click
