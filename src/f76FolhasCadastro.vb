@@ -253,7 +253,7 @@ L0:
             Exit Sub
         End If
 
-        CRTBAR1.CR_SetBarra("200112")
+        CRTBAR1.CR_SetBarra("2001102")
 
     End Sub
 
