@@ -34,10 +34,12 @@ Friend Class f76FolhasRubricas
         lfModificou = True
         For wI = 1 To wNumItens
             Grid1.Row = wI
-            Grid1.Col = 2
-            If chkMarcaDesmarca.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked Then
+            Grid1.Col = 0
+            If chkMarcaDesmarca.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked AndAlso Grid1.Text <> "" Then
+                Grid1.Col = 2
                 Grid1.CellPicture = picOK.Picture
             Else
+                Grid1.Col = 2
                 Grid1.CellPicture = VBLibrary.VB6Methods.LoadPicture6(Nothing, Nothing, Nothing, Nothing, Nothing)
             End If
         Next wI
