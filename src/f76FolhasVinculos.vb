@@ -190,7 +190,7 @@ Err_Exibicao:
 			.txValor.Text = ""
 		End With 
 		
-        CRTBAR1.CR_SetBotao(CRTBTNDEL, crStatusENABLED)
+        If lsCdVinc <> "" Then CRTBAR1.CR_SetBotao(CRTBTNDEL, crStatusENABLED)
 		
 	End Sub
 	
@@ -288,7 +288,10 @@ Err_Exibicao:
                         ' liIndex and lsCdVinc come from the most recent leaf click in the tree.
                         .Exclui(liIndex, lsCdVinc)
 						
-						If .Retorno = 0 Then sMostraVinculos()
+						If .Retorno = 0 Then
+							lsCdVinc = ""
+							sMostraVinculos()
+						End If
 					End With 
 					
 				End If
@@ -399,12 +402,16 @@ Err_Rotina:
 			cbVinculos.Enabled = True
 			
 			' Only leaves, whose parent is a group, set the delete target. Clicking a group node
-			' leaves the earlier target in place.
+			' clears the target.
 			If Node.Parent.Text <> "Vínculos" Then
 				liIndex = Node.Parent.Tag
 				lsCdVinc = Node.Tag
                 CRTBAR1.CR_SetBotao(CRTBTNEDT, crStatusENABLED)
                 CRTBAR1.CR_SetBotao(CRTBTNDEL, crStatusENABLED)
+			Else
+				lsCdVinc = ""
+                CRTBAR1.CR_SetBotao(CRTBTNEDT, crStatusDISABLED)
+                CRTBAR1.CR_SetBotao(CRTBTNDEL, crStatusDISABLED)
 			End If
 		End If
 		
