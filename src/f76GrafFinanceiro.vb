@@ -1154,8 +1154,8 @@ Qbr9000:
                 .Campo1 = "eslLotacaoNroSeql"
                 .Campo2 = "eslLotacaoDenominacao"
                 .Sql = "ESTRUTURA_LOTACAO"
-                .SqlOrdCod = "eslLotacaoNroSeql ASC"
-                .SqlOrdAlfa = "eslLotacaoDenominacao ASC"
+                .SqlOrdCod = "ORDER BY eslLotacaoNroSeql ASC"
+                .SqlOrdAlfa = "ORDER BY eslLotacaoDenominacao ASC"
 
             ElseIf Index = 2 Then
                 .Tipo = 0
