@@ -105,6 +105,7 @@ Partial Friend Class f76Grupos
                         Grid1.Enabled = False
                         frEdicao.Enabled = True
                         frEdicao.Caption = "Edição"
+                        iModoEdicao = 2
                         txDenominacao.Text = .Denominacao
                         fLoading = False
                     End If
