@@ -38,20 +38,22 @@ Friend Class f76GruposGrupamRubricas
                 ' A blank or zero multiplier becomes 1 before the numeric check, so a zero factor
                 ' is never saved.
                 If Trim(Me.txMult.Text) = "" Then Me.txMult.Text = 1
-                If Me.txMult.Text = 0 Then Me.txMult.Text = 1
+                If VBLibrary.VB6Methods.IsNumeric6(Me.txMult.Text) AndAlso Me.txMult.Text = 0 Then Me.txMult.Text = 1
                 If Not VBLibrary.VB6Methods.IsNumeric6(Me.txMult.Text) Then
                     oErr.CR_Msg(168, 16, "Multiplicador")
                     Me.txMult.SetFocus()
+                    Me.MousePointer = 0
                     Exit Sub
                 End If
                 Me.txMult.Text = VBLibrary.VB6Methods.Format6(txMult.Text, "#,##0.0000", 0, 0)
 
                 ' A blank or zero divisor becomes 1 here too, so the stored divisor is never zero.
                 If Trim(Me.txDiv.Text) = "" Then Me.txDiv.Text = 1
-                If Me.txDiv.Text = 0 Then Me.txDiv.Text = 1
+                If VBLibrary.VB6Methods.IsNumeric6(Me.txDiv.Text) AndAlso Me.txDiv.Text = 0 Then Me.txDiv.Text = 1
                 If Not VBLibrary.VB6Methods.IsNumeric6(Me.txDiv.Text) Then
                     oErr.CR_Msg(168, 16, "Divisor")
                     Me.txDiv.SetFocus()
+                    Me.MousePointer = 0
                     Exit Sub
                 End If
                 ' The divisor is saved with two decimals while the multiplier keeps four, for
@@ -109,6 +111,7 @@ Friend Class f76GruposGrupamRubricas
         Exit Sub
 
 Err_cmdProcessa_Click:
+        Me.MousePointer = 0
         Select Case oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Processamento", 0)
             Case crVOLTAR
             Case crCONTINUAR
