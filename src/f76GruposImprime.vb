@@ -35,14 +35,14 @@ Friend Class f76GruposImprime
             Report1.SelectionFormula = "{GRUPAMENTO.gsgCodEmpresa} = '" & Replace(P_EmpRubrica, "'", "''") & "'"
         End If
 
-        ' This filter replaces the company filter set just above instead of adding to it, so a
-        ' single-group report is selected by group code alone. Val reads only the leading digits
+        ' This filter is combined with the company filter set just above, so a
+        ' single-group report is selected by company and group code. Val reads only the leading digits
         ' of F_sCodigo, so "12A" gives 12 and a non-numeric code gives 0.
         If optOpc(1).Value Then
             If OptRel(0).Value Then
-                Report1.SelectionFormula = "{GRUPO.grpCodGrupo} = " & Val(F_sCodigo)
+                Report1.SelectionFormula = "{GRUPO.grpCodEmpresa} = '" & Replace(P_EmpRubrica, "'", "''") & "' AND {GRUPO.grpCodGrupo} = " & Val(F_sCodigo)
             Else
-                Report1.SelectionFormula = "{GRUPAMENTO.gsgCodGrupo} = " & Val(F_sCodigo)
+                Report1.SelectionFormula = "{GRUPAMENTO.gsgCodEmpresa} = '" & Replace(P_EmpRubrica, "'", "''") & "' AND {GRUPAMENTO.gsgCodGrupo} = " & Val(F_sCodigo)
             End If
         End If
 
