@@ -217,6 +217,7 @@ Partial Friend Class f76HorasExtras
             ' step, and person must come before subgroup.
             Sql &= " ORDER BY fihCodEmpresa, fihNroFilial, fihCodLotacao, fihCodPessoa, grrCodSubGrupo ASC"
 
+            dsettrb.Close()
             dsettrb = HSIS.BDConexao.Execute(Sql)
             '------------------------------------------------------------------------------------
 
@@ -311,6 +312,7 @@ Partial Friend Class f76HorasExtras
                         ' A Retorno of 2 abandons the remaining rows and skips printing, going
                         ' straight to the shared cleanup at L1.
                         If .Retorno = 2 Then
+                            CR77Lib.oProgresso.CR_Termina()
                             GoTo L1
                         End If
                     End With
@@ -366,7 +368,7 @@ Partial Friend Class f76HorasExtras
             ' The GPS name is printed under the same condition that adds the GPS filter to the
             ' query.
             If chkGpsEsp.Value = 1 And Trim(txCodGRPS.Text) <> "" Then
-                Report1.SetFormula("NomeGPS= '" & "GPS: " & txCodGRPS.Text & "-" & lblGPS.Caption & "'", 6)
+                Report1.SetFormula("NomeGPS= '" & "GPS: " & Replace(txCodGRPS.Text & "-" & lblGPS.Caption, "'", "''") & "'", 6)
             End If
 
             Report1.ReportFileName = CR_f76MontaNomeExterno("rrhrex", False, 0)
@@ -442,6 +444,7 @@ L2:
                 PL1.Campo1 = "tabCodTabela"
                 PL1.Campo2 = "tabDenominacao"
 
+                Cod = HSIS.CodEmpresa
                 Sql = "TABELA_HEADER WHERE tabCodEmpresa='" & Cod & "'"
                 PL1.Sql = Sql
 
