@@ -178,9 +178,9 @@ Partial Friend Class f76MovAutonomos
             Exit Sub
         End If
 
-        ' Only the month numbers are compared, and the year is not. For example, 15/01 to 20/03
-        ' gives 3 - 1 = 2 and is rejected, while 15/12 to 20/01 gives 1 - 12 = -11 and passes.
-        If (Month(CDate(txeDtFimVig.FormattedText)) - Month(CDate(txeDtIniVig.FormattedText))) > 1 Then
+        ' The months are counted together with the year. For example, 15/01 to 20/03 gives 2 and
+        ' is rejected, while 15/12 to 20/01 gives 1 and passes.
+        If ((Year(CDate(txeDtFimVig.FormattedText)) * 12 + Month(CDate(txeDtFimVig.FormattedText))) - (Year(CDate(txeDtIniVig.FormattedText)) * 12 + Month(CDate(txeDtIniVig.FormattedText)))) > 1 Then
             oErr.CR_Msg(543, 16, "Intervalo de Dados")
             txeDtIniVig.SetFocus()
             Exit Sub
@@ -222,6 +222,10 @@ Partial Friend Class f76MovAutonomos
         cmdIncluir.Visible = True
 
         cmdPlst(2).Enabled = True
+        cmdPlst(3).Enabled = False
+        txeDtIniVig.Enabled = False
+        txeDtFimVig.Enabled = False
+        txeDtPag.Enabled = False
         cmdCancelar.Enabled = False
         Me.MousePointer = 0
     End Sub
