@@ -59,6 +59,7 @@ Partial Friend Class f76MovAutonomos
             End If
 
             ' Se insere a matricula
+            F_REM.F_movCodPessoa = -1
             F_REM.F_movCodPessoa = oModObj.CR_fGetMatrOuPessoa(CR77LibLogin.HSIS.CodEmpresa, CShort(If(CR77Lib.P_InsNumMatr <> 1, CR77Lib.I_iNroFilial, 0)), F_REM.F_movCodAgrupMatr, 0, CLng(txMatric.Text), 1, 2)
             If F_REM.F_movCodPessoa = -1 Then
                 iRet = oErr.CR_Msg(128, 16, "Crítica")
