@@ -355,7 +355,7 @@ L1:
 		End Select
 		If Me.chkCmp(1).Value = 0 Then
 			Me.txeDtLanc.Text = ""
-			iFoco = 0
+			iFoco = If(Me.chkCmp(0).Value = 0, 0, 1)
 		End If
 		If Me.chkCmp(4).Value = 0 Then
 			Me.txRef.Text = Format6(0, "#,##0.0000")
@@ -449,7 +449,7 @@ L7:
 						End If
 					End If
 				Else 
-					Me.lblLotacao.Caption = CR77Lib.oModObj.CR_fGetNomeGPS(CR77LibLogin.HSIS.CodEmpresa, CLng(Me.txCodLotac.Text))
+					Me.lblLotacao.Caption = If(IsNumeric6(Me.txCodLotac.Text), CR77Lib.oModObj.CR_fGetNomeGPS(CR77LibLogin.HSIS.CodEmpresa, CLng(Me.txCodLotac.Text)), "")
 					If Me.lblLotacao.Caption = "" Then 
 						MsgBox6("GPS não cadastrada!", 16, "Crítica")
 						Me.txCodLotac.SetFocus()
