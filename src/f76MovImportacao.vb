@@ -32,8 +32,8 @@ Partial Friend Class f76MovImportacao
 	Private iPosA, iPosB As Short
 	
 	''' <summary>
-	''' One answer flag per rubric code for the duplicate prompt. It is reallocated as 0 to 5000 at
-	''' the start of each run, so answers never carry over between runs.
+	''' One answer flag per rubric code for the duplicate prompt. It is reallocated as 0 to
+	''' Short.MaxValue at the start of each run, so answers never carry over between runs.
 	''' </summary>
 	Private vtRubImp() As Short
 	
@@ -101,8 +101,8 @@ Partial Friend Class f76MovImportacao
             If Not loMovTMP.EOF Then
 
                 ' Per-rubric answer: 0 asks about the entry and then whether to keep asking, 1
-                ' asks only about the entry, 2 never asks. Rubric codes above 5000 fall outside
-                ' the array sized in cmdProcessa_Click and raise an error.
+                ' asks only about the entry, 2 never asks. The array is sized in
+                ' cmdProcessa_Click.
                 If vtRubImp(pCodRubrica) <> 2 Then '2 - Já respondeu para não perguntar mais
 
                     If vtRubImp(pCodRubrica) = 1 Then
@@ -228,7 +228,7 @@ TrataErro:
 		End If
 		
 		'Redimensiona o Vetor de flags de duplicidades
-		ReDim vtRubImp(5000)
+		ReDim vtRubImp(Short.MaxValue)
 		
 		'cria objeto resumo com arquivo temporário
 		oResumo = New CRResMgr80.CRGerenciadorResumos
@@ -357,6 +357,7 @@ TrataErro:
                         ' A True result means the user declined the duplicate, so the row is not
                         ' saved.
                         If fExisteMovimento(oMovim.CodPessoa, oMovim.TipoFolhaSecund, ByVal6(oMovim.DataCompetencia), ByVal6(oMovim.CodRubrica)) Then
+                            Continue Do
                         Else
 
                             .Salva()
@@ -379,8 +380,8 @@ TrataErro:
 
                 End With
 
-				' Counts every row that passed fImportaMov, including one declined at the
-				' duplicate prompt.
+				' Counts every row that passed fImportaMov and was saved; a row declined at
+				' the duplicate prompt is not counted.
 				lRegTotInc = lRegTotInc + 1
 			End If
 			'============================================
