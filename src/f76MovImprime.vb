@@ -132,11 +132,11 @@ L1:
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         If oModObj.CR_fGetMascEdicao(10, "global", sMaskLot, sMaskLotExt) > 0 Then
             oErr.CR_Msg(36, 64, "Crítica") 'Não foi possível recuperar as informações de Máscara de Matrículas do Sistema LANTALIA.
-            Exit Sub
+            GoTo L0
         End If
         If oModObj.CR_fGetMascEdicao(9, "global", sMaskCC, sMaskCCExt) > 0 Then
             oErr.CR_Msg(33, 64, "Crítica") 'Não foi possível recuperar as informações de Máscara de Centro de Custo do Sistema LANTALIA.
-            Exit Sub
+            GoTo L0
         End If
         'Formata mascara de matrículas
         For i = 1 To 30
