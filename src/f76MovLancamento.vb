@@ -78,7 +78,7 @@ Partial Friend Class f76MovLancamento
                     Exit Sub
                 End If
             Else
-                If oModObj.CR_fGetNomeGPS(HSIS.CodEmpresa, CLng(Me.txCodLotac.Text)) = "" Then
+                If Not IsNumeric6(Me.txCodLotac.Text) OrElse oModObj.CR_fGetNomeGPS(HSIS.CodEmpresa, CLng(Me.txCodLotac.Text)) = "" Then
                     MsgBox6("GPS não cadastrada!", MsgBoxStyle.Critical, "Crítica")
                     Me.txCodLotac.SetFocus()
                     Exit Sub
@@ -254,12 +254,14 @@ Partial Friend Class f76MovLancamento
                     .Exclui()
                     If .Retorno = 0 Then
                         sMontaGrid()
+                        '--
+                        oAudit.CR_Registra("Exclusão Movimento: " & _
+                                            "Folha " & PC_sTpFolha & " / Rubrica " _
+                                            & Me.txRub.Text & " / Ref. " & Me.txRef.Text _
+                                            & " / Valor " & Me.txVal.Text & " / Matricula " & I_lNroMatricula)
+                    Else
+                        MsgBox6("Lançamento não excluído!", MsgBoxStyle.Critical, "Exclusão")
                     End If
-                    '--
-                    oAudit.CR_Registra("Exclusão Movimento: " & _
-                                        "Folha " & PC_sTpFolha & " / Rubrica " _
-                                        & Me.txRub.Text & " / Ref. " & Me.txRef.Text _
-                                        & " / Valor " & Me.txVal.Text & " / Matricula " & I_lNroMatricula)
                 End With
                 '------
                 MousePointer = VBRUN.MousePointerConstants.vbDefault
@@ -727,6 +729,7 @@ Erro_Rotina:
                 Me.txNome.Text = ""
                 Me.txMatric.SetFocus()
             Else
+                F_locCodPessoa = -1
                 F_locCodPessoa = oModObj.CR_fGetMatrOuPessoa(HSIS.CodEmpresa, CType(If(P_InsNumMatr <> 1, I_iNroFilial, 0), Short), F_movCodAgrupMatr, CType(0, Short), CLng(Me.txMatric.Text), CType(1, Short), 2)
                 ' -1 means no person was found for this matrícula.
                 If F_locCodPessoa = -1 Then
@@ -824,7 +827,7 @@ Erro_Rotina:
                 End If
             Else
                 If Trim(Me.txCodLotac.Text) <> "" Then
-                    If oModObj.CR_fGetNomeGPS(HSIS.CodEmpresa, CLng(Me.txCodLotac.Text)) = "" Then
+                    If Not IsNumeric6(Me.txCodLotac.Text) OrElse oModObj.CR_fGetNomeGPS(HSIS.CodEmpresa, CLng(Me.txCodLotac.Text)) = "" Then
                         MsgBox6("GPS não cadastrada!", MsgBoxStyle.Critical, "Crítica")
                         Me.txCodLotac.SetFocus()
                         Exit Sub
