@@ -314,8 +314,8 @@ L0:
         F_REM.F_sDenom = txeTpFol.Text & "-" & txNomeFol.Text
         F_REM.F_sCodLote = txCodLote.Text
         F_REM.F_sDenomLote = txDenomLote.Text
-        F_REM.F_lQtdeLanc = CInt(txQtdeLancamento.Text)
-        F_REM.F_TotalLote = CDbl(txTotalLote.Text)
+        F_REM.F_lQtdeLanc = If(Trim(txQtdeLancamento.Text) = "", 0, CInt(txQtdeLancamento.Text))
+        F_REM.F_TotalLote = If(Trim(txTotalLote.Text) = "", 0, CDbl(txTotalLote.Text))
         F_REM.F_dDtIniVig = txDtIniVig.Text
         F_REM.F_dDtFimVig = txDtFimVig.Text
 
@@ -392,6 +392,15 @@ L0:
             ' An empty name means the rubrica code was not found, so the code is cleared.
             If ((Label17.Caption) = "") Then
                 lResp = oErr.CR_Msg(93, 16, "Crítica")
+                txCodRub.Text = ""
+                fCritica = False
+                GoTo L0
+            End If
+
+            oModObj.CR_CodEmpTabela = P_EmpRubrica
+            ' analise de rubrica Desabilitada.
+            If oModObj.CR_fRubFixa(CShort(txCodRub.Text)) = 2 Then
+                MsgBox("Rubrica Desabilitada!", MsgBoxStyle.Critical, "Crítica")
                 txCodRub.Text = ""
                 fCritica = False
                 GoTo L0
@@ -841,8 +850,9 @@ L0:
             .DtFimVigencia = txDtFimVig.Text
             .CodLote = txCodLote.Text
             .DenomLote = txDenomLote.Text
-            ' Val turns the quantity text into a number before CInt.
-            .QtdeLancamento = CInt(Val(txQtdeLancamento.Text))
+            ' CInt reads the group separator that LostFocus and the batch load put in the
+            ' quantity, so "1.234" is saved as 1234.
+            .QtdeLancamento = CInt(txQtdeLancamento.Text)
             .TotalLote = CDbl(txTotalLote.Text)
 
             ' Retorno 45 and 15 show their messages and keep the screen in edit state. Only 1 or
@@ -986,6 +996,8 @@ L0:
         Label16.Caption = ""
         txCodRub.Text = ""
         Label17.Caption = ""
+        vM = 0
+        vR = 0
 
     End Sub
 
@@ -1213,12 +1225,14 @@ L5:
 
             End Select
         End With
+        lfLoading = False
 
         MousePointer = VBRUN.MousePointerConstants.vbDefault
 
         Exit Sub
 
 L0:
+        lfLoading = False
         oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Abertura de Lote")
         MousePointer = VBRUN.MousePointerConstants.vbDefault
 
@@ -1402,15 +1416,15 @@ L0:
                 Exit Sub
             End If
 
+            ' Set before the save or focus move, so the reset after a save (sSetFoco(0)) can
+            ' clear it again for the next rubrica.
+            vR = True
             ' gera set e perguntar prox campo
             If chkCmp(4).Value = VBRUN.CheckBoxConstants.vbChecked And chkCmp(5).Value = VBRUN.CheckBoxConstants.vbChecked Then
                 Call cmdGrava_Click()
             Else
                 Call sSetFoco(4)
             End If
-            ' Set only after the save or focus move. If that call saves straight away, fCritica
-            ' still checks the rubrica.
-            vR = True
         End If
 
     End Sub
@@ -1519,7 +1533,7 @@ L0:
 
             Else
 
-                Label10.Caption = oModObj.CR_fGetNomeGPS(HSIS.CodEmpresa, CLng(txLotac.Text))
+                Label10.Caption = If(IsNumeric6(txLotac.Text) = False, "", oModObj.CR_fGetNomeGPS(HSIS.CodEmpresa, CLng(txLotac.Text)))
 
                 If ((Label10.Caption) = "") Then
                     MsgBox6("GPS não cadastrada!", MsgBoxStyle.Critical, "Crítica")
@@ -1574,6 +1588,7 @@ L0:
 
         On Error GoTo L0
 
+        vM = 0
         If KeyAscii <> 13 Then Exit Sub ' <ENTER>
         KeyAscii = 0
 
