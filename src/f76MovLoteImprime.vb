@@ -37,12 +37,12 @@ Partial Friend Class f76MovLoteImprime
 
         If oModObj.CR_fGetMascEdicao(10, "global", sPadrCC, sFormCC) > 0 Then
             Call oErr.CR_Msg(36, 64, "Crítica")
-            Exit Sub
+            GoTo Sai_Impr
         End If
 
         If oModObj.CR_fGetMascEdicao(9, "global", sPadrLot, sFormLot) > 0 Then
             Call oErr.CR_Msg(33, 64, "Crítica")
-            Exit Sub
+            GoTo Sai_Impr
         End If
 
         ' Tratamento para o novo acesso a c?cu e lote. Essas mascaras nao podem
@@ -252,6 +252,7 @@ Erro_Impr:
 
                 oRset4.MoveNext()
             Loop
+            oRset4.Close()
 
             ' Only the ticked boxes count toward the batch total. For example, registrations 100
             ' and 200 with values 10.5 and 4.5 give 315 when those two boxes are ticked, and 0
@@ -301,6 +302,8 @@ Erro_Impr:
         fVerifLote = False
 
 Sai_Verif:
+        If Not oRset4 Is Nothing AndAlso oRset4.State = ADODB.ObjectStateEnum.adStateOpen Then oRset4.Close()
+        If Not oRset1 Is Nothing AndAlso oRset1.State = ADODB.ObjectStateEnum.adStateOpen Then oRset1.Close()
         oRset1 = Nothing
         oRset4 = Nothing
         Exit Function
