@@ -98,6 +98,24 @@ Partial Friend Class f76MovLoteLancamento
             txMatric.SetFocus()
             F_REM.F_mvlMatricula = 0
             Exit Sub
+        ElseIf Not CR_GetAcessoLotacao(HSIS.CodEmpresa, CStr(oModObj.CR_fGetFilialPessoa(F_REM.F_mvlCodPessoa)), oModObj.CR_fGetCodLotPessoa(F_REM.F_mvlCodPessoa), oModObj.CR_TipoRestricao) Then
+            oErr.CR_Msg(560, 16, "Crítica")
+            txMatric.Text = ""
+            txMatric.SetFocus()
+            F_REM.F_mvlMatricula = 0
+            Exit Sub
+        ElseIf Not CR_GetAcessoTipoPessoa(oModObj.CR_fGetTipoPessoa(F_REM.F_mvlCodPessoa), oModObj.CR_TipoRestricao) Then
+            MsgBox6("Tipo de pessoa não liberado para acesso! Contate o administrador do sistema.", 16, "Crítica")
+            txMatric.Text = ""
+            txMatric.SetFocus()
+            F_REM.F_mvlMatricula = 0
+            Exit Sub
+        ElseIf oModObj.CR_fVerifTpPessFolha(F_REM.F_mvlCodPessoa, P_EmpTpFolha, PC_sTpFolApr) = -1 Then
+            MsgBox6("O tipo de pessoa do colaborador não está associado a esta folha!", MsgBoxStyle.Critical, "Crítica")
+            txMatric.Text = ""
+            txMatric.SetFocus()
+            F_REM.F_mvlMatricula = 0
+            Exit Sub
         Else
             F_REM.F_mvlMatricula = CInt(txMatric.Text)
         End If
@@ -343,9 +361,9 @@ Partial Friend Class f76MovLoteLancamento
                     .Exclui()
                     If .Retorno = 0 Then
                         Call sMontaGrid()
+                        oAudit.CR_Registra("Exclusão Movimento: Folha " & PC_sTpFolha & " / Rubrica " & txRub.Text & " / Ref. " & txRef.Text & " / Valor " & txVal.Text & " / Matricula " & txMatric.Text)
                     End If
                 End With
-                oAudit.CR_Registra("Exclusão Movimento: Folha " & PC_sTpFolha & " / Rubrica " & txRub.Text & " / Ref. " & txRef.Text & " / Valor " & txVal.Text & " / Matricula " & txMatric.Text)
                 Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
                 Exit Sub
             Case Else
@@ -873,7 +891,7 @@ Err_sMontaGrid:
                         Exit Sub
                     End If
                 Else
-                    If oModObj.CR_fGetNomeGPS(HSIS.CodEmpresa, txCodLotac.Text) = "" Then
+                    If oModObj.CR_fGetNomeGPS(HSIS.CodEmpresa, "0" & txCodLotac.Text) = "" Then
                         MsgBox6("GPS não cadastrada!", MsgBoxStyle.Critical, "Crítica")
                         txCodLotac.SetFocus()
                         Exit Sub
