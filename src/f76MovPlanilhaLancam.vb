@@ -69,6 +69,7 @@ Partial Friend Class f76MovPlanilhaLancam
         End Select
 
         rsRHTpPess = HSIS.BDConexao.Execute(vSql)
+        If rsRHTpPess Is Nothing Then Exit Sub
         If Not rsRHTpPess.EOF Then
             If (pModo = 1) Or (pModo = 3) Or (pModo = 5) Then
                 pCbTpPess.AddItem("TODOS")
