@@ -93,7 +93,7 @@ Partial Friend Class f76MovUniversal
                             Return
                         End If
                     Else 'GPS
-                        If oModObj.CR_fGetNomeGPS(HSIS.CodEmpresa, CLng(F_sCodLotacao)) = "" Then
+                        If Not IsNumeric6(F_sCodLotacao) OrElse oModObj.CR_fGetNomeGPS(HSIS.CodEmpresa, CLng(F_sCodLotacao)) = "" Then
                             MsgBox6("GPS não cadastrada!", MsgBoxStyle.Critical, "Crítica")
                             txLotac.SetFocus()
                             Return
@@ -141,7 +141,7 @@ Partial Friend Class f76MovUniversal
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         ' The query form needs a matrícula. The globals below pass the current header and person
         ' to it.
-        If Len6(txMatric.Text) = 0 Then
+        If Len6(txMatric.Text) = 0 Or IsNumeric6(txMatric.Text) = False Then
             oErr.CR_Msg(313, 16, "Crítica")
             txMatric.SetFocus()
             Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
@@ -963,12 +963,12 @@ Fim:
                 End If
             End If
             ' With reference and value both fixed, Enter on the pay item saves at once.
+            vR = -1
             If chkCmp(4).Value = 1 And chkCmp(5).Value = 1 Then
                 Call cmdGrava_Click()
             Else
                 sSetFoco(4)
             End If
-            vR = -1
         End If
     End Sub
 
@@ -1030,7 +1030,7 @@ Fim:
                         Exit Sub
                     End If
                 Else
-                    Label10.Caption = oModObj.CR_fGetNomeGPS(HSIS.CodEmpresa, CLng(txLotac.Text))
+                    Label10.Caption = If(IsNumeric6(txLotac.Text) = False, "", oModObj.CR_fGetNomeGPS(HSIS.CodEmpresa, CLng(txLotac.Text)))
                     If Label10.Caption = "" Then
                         MsgBox6("GPS não cadastrada!", MsgBoxStyle.Critical, "Crítica")
                         txLotac.SetFocus()
@@ -1072,6 +1072,7 @@ Fim:
 
         'Enter - verifica limites
         On Error Resume Next
+        vM = 0
 
         If KeyAscii = System.Windows.Forms.Keys.Return Then
             KeyAscii = 0
