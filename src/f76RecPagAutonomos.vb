@@ -653,13 +653,15 @@ Trata_Erro:
       sSubreportName = Report1.GetNthSubreportName(J)
 
       ' Each subreport is logged on separately, and SubreportToChange chooses which one. After the
-      ' loop it still names the last subreport.
+      ' loop it is reset to the main report.
       Report1.SubreportToChange = sSubreportName
 
       '----- Execução do Logon no subreport selecionado
       Report1.LogOnServer(CR_oRegConexao.FonteDados, CR_oRegConexao.UserID, CR_oRegConexao.UserPWD)
 
     Next J
+
+    Report1.SubreportToChange = ""
 
     ' Only sMsgErro_2 reaches the report.
     Report1.SelectionFormula = sMsgErro_2
@@ -746,7 +748,7 @@ Passa_Fml:
 
   Private Sub txMatric_Change() Handles txMatric.Change
     ' Typing in the matrícula box switches to the per-worker option.
-    optOpcRel(1).Value = True
+    If txMatric.Text <> "" Then optOpcRel(1).Value = True
   End Sub
 
   Private Sub txMatric_Click() Handles txMatric.Click
@@ -857,6 +859,7 @@ Passa_Fml:
 
 
       '----- Checa a Integridade da Matrícula
+      F_movCodPessoa = -1
       F_movCodPessoa = oModObj.CR_fGetMatrOuPessoa(HSIS.CodEmpresa, CShort(If(P_InsNumMatr = 1, 0, I_iNroFilial)), F_movCodAgrupMatr, 0, CLng(txMatric.Text), 2, 2)
 
       ' -1 means no person matches this matrícula under the current grouping.
@@ -878,7 +881,7 @@ Passa_Fml:
 
       '----- Monta Sql
 
-      sSql = "FICHAFINANC_HEADER"
+      sSql = "SELECT fihCodPessoa FROM FICHAFINANC_HEADER"
       sSql = sSql & " WHERE fihCodEmpresa ='" & Replace(HSIS.CodEmpresa, "'", "''") & "'"
       ' A branch must be selected. ListIndex -1 makes ItemData fail.
       sSql = sSql & " AND fihNroFilial = " & cbFilial.ItemData(cbFilial.ListIndex)
@@ -903,9 +906,11 @@ Passa_Fml:
 
         Label16.Caption = oModObj.CR_fGetNomePessoa(CInt(txMatric.Text))
         F_movMatricula = CInt(txMatric.Text)
+        rsMatric.Close()
 
       Else
 
+        rsMatric.Close()
 
         oErr.CR_Msg(128, 16, "Crítica")
 
