@@ -752,6 +752,10 @@ errofGetInicPerAqs:
         End With
 
 Sair_Sub:
+        If Not (dset Is Nothing) Then
+            If dset.State = ADODB.ObjectStateEnum.adStateOpen Then dset.Close()
+        End If
+        dset = Nothing
         MousePointer = vbDefault
         Exit Sub
 Trata_Erro:
