@@ -332,11 +332,13 @@ Partial Friend Class f76RelBancImpNew
 				While Not dset.EOF
 					' A True result from fGrCompCed stops the whole print before the report runs.
 					If fGrCompCed(CR77Lib.oLib.CR_fFormataValor(dset.Fields("finValorMonetario").Value)) = True Then
+						dset.Close()
 						Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 						Exit Sub
 					End If
 					dset.MoveNext()
 				End While
+				dset.Close()
 			End If
 			
 			Report1.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
