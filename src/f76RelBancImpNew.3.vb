@@ -193,12 +193,12 @@ Partial Friend Class f76RelBancImpNew
             HSIS.BDConexao.Execute(sSql)
 
         End If
+        fGrCompCed = 0
 Sair:
         If Not rstComp Is Nothing Then
             rstComp.Close()
         End If
         rstComp = Nothing
-        fGrCompCed = 0
         sSql = ""
 
         Exit Function
@@ -261,7 +261,7 @@ TrataErro:
                     If oModObj.CR_fGetMascEdicao(3, rdcBanco.Fields("bcoCodBancoAgencia").Value, sReservaAgenc, sMascara) <> 0 Then
                         If oModObj.CR_fGetMascEdicao(3, "global", sReservaAgenc, sMascara) <> 0 Then
                             rser = oErr.CR_Msg(28, 64, "Crítica")
-                            Exit Sub
+                            GoTo Sair
                         End If
                     End If
                     'Agencia
@@ -283,13 +283,13 @@ TrataErro:
                                 sReservaAgenc = sReservaAgenc & Mid(sMascara, iCont, 1)
                         End Select
                     Next iCont
-                    sNroConta.Value = sReservaAgenc
+                    sAgencia.Value = sReservaAgenc
 
                     'Carrega a reserca Conta
                     If oModObj.CR_fGetMascEdicao(2, rdcBanco.Fields("bcoCodBancoAgencia").Value, sConta, sReservaConta) <> 0 Then
                         If oModObj.CR_fGetMascEdicao(2, "global", sConta, sReservaConta) <> 0 Then
                             rser = oErr.CR_Msg(28, 64, "Crítica")
-                            Exit Sub
+                            GoTo Sair
                         End If
                     End If
                     'Conta
@@ -308,7 +308,7 @@ TrataErro:
                                 sConta = sConta & Mid(sReservaConta, iCont, 1)
                         End Select
                     Next iCont
-                    sAgencia.Value = sConta
+                    sNroConta.Value = sConta
                     sBancoAtual = Trim("" & rdcBanco.Fields("bcoCodBanco").Value)
                 End If
 
@@ -330,7 +330,7 @@ Sair:
         Exit Sub
 
 TrataErro:
-        rser = oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Rel. Bancária " & rdcBanco.Fields("bcoCodBancoAgencia").Value & " Ag.: " & sAgencia.Value & " Cta.: " & sNroConta.Value)
+        rser = oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Rel. Bancária " & If(rdcBanco Is Nothing OrElse rdcBanco.EOF, "", rdcBanco.Fields("bcoCodBancoAgencia").Value) & " Ag.: " & sAgencia.Value & " Cta.: " & sNroConta.Value)
         If rser = 5 Then
             Resume Next
         End If
