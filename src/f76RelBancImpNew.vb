@@ -128,11 +128,11 @@ TrataErro:
                     j = j + 1
                     ReDim Preserve vLotacao(j)
                     ReDim Preserve vEmpLotacao(j)
-                    ' With P_EmpLotac "000", sListaLotacao lists only company "000" rows
-                    ' without a prefix. The company is therefore fixed and the code is the
-                    ' text before the first "-".
-                    If CR77Lib.P_EmpLotac = "000" Then
-                        vEmpLotacao(j) = "000"
+                    ' With general emission unchecked or P_EmpLotac "000", sListaLotacao lists
+                    ' only rows of company P_EmpLotac without a prefix. The company is therefore
+                    ' fixed and the code is the text before the first "-".
+                    If chkEmissaoGeral.Value = VBRUN.CheckBoxConstants.vbUnchecked Or CR77Lib.P_EmpLotac = "000" Then
+                        vEmpLotacao(j) = CR77Lib.P_EmpLotac & ""
                         vLotacao(j) = Trim(Mid((lstLotac.List(i)), 1, InStr(lstLotac.List(i), "-") - 1))
                     Else
                         ' Reads the prefixed layout "(EEE)  code": company at characters 2-4
