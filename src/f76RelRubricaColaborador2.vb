@@ -22,6 +22,7 @@ Partial Friend Class f76RelRubricaColaborador2
     ''' </summary>
     Private vtRubricas() As Short
     Private nroPrm As Short
+    Private nroPrmCC As Short
     Private sCCustAcm As String = ""
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -75,6 +76,8 @@ Partial Friend Class f76RelRubricaColaborador2
         End If
 
 L0:
+        On Error Resume Next
+        If Not Rst Is Nothing Then Rst.Close()
         Rst = Nothing
 
         Exit Sub
@@ -150,7 +153,7 @@ L1:
                 cmdPLst(4).SetFocus()
                 Exit Sub
             End If
-            nNroPosCC = oModObj.CR_f76LotacaoNroPosicoes(nroPrm)
+            nNroPosCC = oModObj.CR_fNroPosCCu(nroPrmCC)
         End If
 
         'Conta quantas folhas foram selecionadas...
@@ -356,7 +359,7 @@ L1:
             End If
             'GPS Específica...
             If chkGpsEsp.Value = 1 And Trim(txCodGRPS.Text) <> "" Then 'GPS Específica
-                Call Report1.SetFormula("NomeGPS= 'GPS: " & txCodGRPS.Text & "-" & lblGPS.Caption & "'", 3)
+                Call Report1.SetFormula("NomeGPS= 'GPS: " & Replace(txCodGRPS.Text & "-" & lblGPS.Caption, "'", "''") & "'", 3)
             End If
 
         ElseIf opRes(1).Value Then
@@ -382,7 +385,7 @@ L1:
 
                 'GPS Específica...
                 If chkGpsEsp.Value = 1 And Trim(txCodGRPS.Text) <> "" Then 'GPS Específica
-                    Call Report1.SetFormula("NomeGPS= 'GPS: " & txCodGRPS.Text & "-" & lblGPS.Caption & "'", 6)
+                    Call Report1.SetFormula("NomeGPS= 'GPS: " & Replace(txCodGRPS.Text & "-" & lblGPS.Caption, "'", "''") & "'", 6)
                 End If
             Else 'lotação...
                 If opRelat(1).Value Then
@@ -403,7 +406,7 @@ L1:
 
                 'GPS Específica...
                 If chkGpsEsp.Value = 1 And Trim(txCodGRPS.Text) <> "" Then 'GPS Específica
-                    Call Report1.SetFormula("NomeGPS= 'GPS: " & txCodGRPS.Text & "-" & lblGPS.Caption & "'", 6)
+                    Call Report1.SetFormula("NomeGPS= 'GPS: " & Replace(txCodGRPS.Text & "-" & lblGPS.Caption, "'", "''") & "'", 6)
                 End If
             End If
 
@@ -418,7 +421,7 @@ L1:
 
             'GPS Específica...
             If chkGpsEsp.Value = 1 And Trim(txCodGRPS.Text) <> "" Then 'GPS Específica
-                Call Report1.SetFormula("NomeGPS= 'GPS: " & txCodGRPS.Text & "-" & lblGPS.Caption & "'", 3)
+                Call Report1.SetFormula("NomeGPS= 'GPS: " & Replace(txCodGRPS.Text & "-" & lblGPS.Caption, "'", "''") & "'", 3)
             End If
         End If
 
@@ -745,7 +748,7 @@ L1:
                 txNomeCentroCusto.Text = ""
                 sCCustAcm = ""
             ElseIf Indice = 4 Then
-                nroPrm = 0
+                nroPrmCC = 0
                 txSubDvCC.Text = ""
             End If
         Else
@@ -768,8 +771,8 @@ L1:
                 sLotac = PL1.Retorno1
                 txNomeLotacao.Text = PL1.Retorno2
             ElseIf Indice = 2 Then 'Estrutura da Lotação
-                ' nroPrm is shared by the lotação and cost center structure picks. The last pick,
-                ' or clear, of either one decides the positions used for both.
+                ' nroPrm holds the lotação structure pick. The cost center structure pick is
+                ' kept separately in nroPrmCC.
                 nroPrm = PL1.Retorno1
                 txSubDvLot.Text = PL1.Retorno2
                 opEstrLot(1).Enabled = True
@@ -789,7 +792,7 @@ L1:
                 txNomeCentroCusto.Text = PL1.Retorno1
 
             ElseIf Indice = 4 Then  'Estrutura CCusto
-                nroPrm = PL1.Retorno1
+                nroPrmCC = PL1.Retorno1
                 txSubDvCC.Text = PL1.Retorno2
                 opEstrCC(1).Enabled = True
                 opEstrCC(1).Value = True
