@@ -417,7 +417,7 @@ TrataErro:
         Report1.SetFormula("rbbase= " & rbBaseCalc, 3)
         Report1.SetFormula("rbresul= " & rbResultado, 4)
         If chkGpsEsp.Value = 1 And Trim(txCodGRPS.Text) <> "" Then
-            Report1.SetFormula("NomeGPS= '" & "GPS: " & txCodGRPS.Text & "-" & lblGPS.Caption & "'", 5)
+            Report1.SetFormula("NomeGPS= '" & "GPS: " & Replace(txCodGRPS.Text & "-" & lblGPS.Caption, "'", "''") & "'", 5)
         End If
         If HSIS.CustomID = "CST0024" Then
             '*** Incluir a Filial do ParEmp
@@ -599,9 +599,8 @@ TrataErro:
     ''' </summary>
     Private Sub opRel_Click(ByRef Index As Short)
         Dim i As Short
-        ' Only pickers 1 to 6 are disabled here. The enabled state of 7 and 8 is set only in
-        ' the final branch.
-        For i = 1 To 6
+        ' Pickers 1 to 8 are all disabled here before the chosen pair is enabled.
+        For i = 1 To 8
             cmdPLst(i).Enabled = False
         Next i
 
