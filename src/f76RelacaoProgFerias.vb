@@ -362,6 +362,7 @@ ErrLista:
             p = 100 / dsettrb.Fields("Total").value
             liNroRegistro = 0
         End If
+        dsettrb.Close()
 
         Sql = "Select mteCodPessoa, mteNroMatrExterno, pffPerAquisitivo, prfInicPerAquisitivo, prfNroPeriodoGozo"
         Sql = Sql & Sqln
@@ -468,7 +469,7 @@ ErrLista:
         Report1.SetFormula("DataCompet= " & "'" & lsDtCompetAux & "'", 1)
         Report1.SetFormula("LimPAPost= " & chkLimPA.Value, 2)
         If chkGpsEsp.Value = 1 And Trim(txCodGRPS.Text) <> "" Then
-            Report1.SetFormula("NomeGPS= " & "'" & "GPS: " & txCodGRPS.Text & "-" & lblGPS.Caption & "'", 2)
+            Report1.SetFormula("NomeGPS= " & "'" & "GPS: " & Replace(txCodGRPS.Text & "-" & lblGPS.Caption, "'", "''") & "'", 4)
         End If
         Report1.SetFormula("DiasLimite= " & Val(txDiasLimite.Text), 3)
 
@@ -480,6 +481,10 @@ ErrLista:
         End If
 
 ErrTrata:
+        If Not dsettrb Is Nothing Then
+            If dsettrb.State = ADODB.ObjectStateEnum.adStateOpen Then dsettrb.Close()
+        End If
+        dsettrb = Nothing
         Call oProgresso.CR_Termina()
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub
@@ -700,10 +705,10 @@ Trata_Erro:
         '=================================================================================
 
         If KeyAscii <> 8 Then
-            ' Only digits and backspace (8) are accepted. Any other key is replaced before it
+            ' Only digits and backspace (8) are accepted. Any other key is cancelled before it
             ' reaches the box.
             If KeyAscii < 48 Or KeyAscii > 57 Then
-                KeyAscii = 2
+                KeyAscii = 0
             End If
         End If
     End Sub
@@ -725,7 +730,7 @@ Trata_Erro:
 
         If KeyAscii <> 8 Then
             If KeyAscii < 48 Or KeyAscii > 57 Then
-                KeyAscii = 2
+                KeyAscii = 0
             End If
         End If
     End Sub
