@@ -217,6 +217,8 @@ Partial Friend Class f76ReqSeguroDesImp
                 ' reaching the printer.
                 If CR77Lib.oModObj.CR_fGetMascEdicao(4, "global", CgcMask, CgcFormat) > 0 Then
                     CR77Lib.oErr.CR_Msg(30, 16, "Crítica")
+                    FileClose6(Arquivo)
+                    rLiNew.Close()
                     Exit Sub
                 End If
 
@@ -225,6 +227,8 @@ Partial Friend Class f76ReqSeguroDesImp
 
                 If CR77Lib.oModObj.CR_fGetMascEdicao(5, "global", CgcMask, CgcFormat) > 0 Then
                     CR77Lib.oErr.CR_Msg(30, 16, "Crítica")
+                    FileClose6(Arquivo)
+                    rLiNew.Close()
                     Exit Sub
                 End If
 
@@ -349,14 +353,14 @@ Partial Friend Class f76ReqSeguroDesImp
             wRetExec = fImpLinha("", 2)
 
             ' The flag prints 1 only when it equals 1. Every other value prints 2.
-            wRetExec = fImpLinha(Space(10) & Space(18) & fEspaceja(rLiNew.Fields("sdeUl6Meses")) & Space(25) & If(rLiNew.Fields("pffAvisoIndenizado").Value = 1, 1, 2), 1)
+            wRetExec = fImpLinha(Space(10) & Space(18) & fEspaceja(rLiNew.Fields("sdeUl6Meses").Value) & Space(25) & If(rLiNew.Fields("pffAvisoIndenizado").Value = 1, 1, 2), 1)
 
 
             ' The checked branch advances 8+1 and the unchecked branch 9, keeping the following
             ' rows aligned.
             If ChkSelCmp(2).Value = VBRUN.CheckBoxConstants.vbChecked Then
                 wRetExec = fImpLinha("", 8)
-                wRetExec = fImpLinha(Space(66) & Chr(15) & fCentraliza(CR77Lib.oLib.CR_fEliminaAcentos(wRazEmpr, False) & Chr(18)), 1)
+                wRetExec = fImpLinha(Space(66) & Chr(15) & fCentraliza(CR77Lib.oLib.CR_fEliminaAcentos(wRazEmpr, False)) & Chr(18), 1)
             Else
                 wRetExec = fImpLinha("", 9)
             End If
@@ -373,6 +377,7 @@ Partial Friend Class f76ReqSeguroDesImp
 
             rLiNew.MoveNext()
         Loop
+        rLiNew.Close()
 
         ' The file must be closed before the batch script runs so that every line has been written
         ' when it reads the file.
@@ -380,7 +385,7 @@ Partial Friend Class f76ReqSeguroDesImp
 
         ' Shell does not wait for the script, so this routine returns while printing may still be
         ' in progress.
-        wRetShell = Shell("imprime.bat " & wRetArquivo, AppWinStyle.NormalFocus)
+        wRetShell = Shell("imprime.bat """ & wRetArquivo & """", AppWinStyle.NormalFocus)
 Trata_Fim:
 		Exit Sub
 Trata_Erro: 
@@ -391,6 +396,10 @@ Trata_Erro:
 		Else
 			CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString, 0, "Impressão DOS")
 		End If
+		If Not rLiNew Is Nothing Then
+			If rLiNew.State = ADODB.ObjectStateEnum.adStateOpen Then rLiNew.Close()
+		End If
+		FileClose6(Arquivo)
 		' Resuming at the exit label ends the routine after any error is reported.
 		Resume Trata_Fim
 	End Sub
