@@ -65,7 +65,7 @@ Partial Friend Class f76ReqSeguroDesImp
         On Error GoTo L1
 
         Dim x As String
-        Dim Rst As ADODB.Recordset
+        Dim Rst As ADODB.Recordset = Nothing
         Dim iIndice As Short
 
         Dim sRetArquivo As String = ""
@@ -114,7 +114,7 @@ Partial Friend Class f76ReqSeguroDesImp
 
         ' With CancelError set, cancelling raises an error that goes to L1. This check only
         ' handles an empty file name.
-        If sRetArquivo = "" Then Exit Sub
+        If sRetArquivo = "" Then GoTo L0
 
         iIndice = FreeFile6()
 
@@ -146,6 +146,11 @@ Partial Friend Class f76ReqSeguroDesImp
         FileClose6(CInt(iIndice))
 
 L0:
+        On Error Resume Next
+        FileClose6(CInt(iIndice))
+        If Not Rst Is Nothing Then
+            If Rst.State = ADODB.ObjectStateEnum.adStateOpen Then Rst.Close()
+        End If
         Exit Sub
 L1:
         ' Error 53 gets the printer message. All other errors go to CR_TrataErros.
