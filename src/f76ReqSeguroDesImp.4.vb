@@ -116,10 +116,10 @@ Partial Class f76ReqSeguroDesImp
 		LayoutR01.C005.Value = "" & lpesEndNumero
 		LayoutR01.C006.Value = "" & pRs.Fields("pesEndCEP").Value
 		LayoutR01.C007.Value = "" & pRs.Fields("pesEndEstado").Value
-		' The first two digits are the area code and the last nine the number: 11987654321 gives
+		' The first two digits are the area code and the remaining digits the number: 11987654321 gives
 		' "11" and "987654321".
 		LayoutR01.C008.Value = "" & Strings.Left(lPesTelefone, 2)
-		LayoutR01.C009.Value = "" & Strings.Right(lPesTelefone, 9)
+		LayoutR01.C009.Value = "" & Strings.Mid(lPesTelefone, 3)
 		LayoutR01.C010.Value = "" & pRs.Fields("pfiNomeMae").Value
 		LayoutR01.C011.Value = "" & pRs.Fields("pfiPisNumeroDigito").Value
 		' Zeros are padded on the left and only the rightmost characters are kept: "1234" gives
