@@ -234,13 +234,13 @@ Partial Friend Class f76ReqSeguroDesImp
 			If RsLin.Fields("empTipoEmpresa").Value = 1 Then
 				If oModObj.CR_fGetMascEdicao(4, "global", CgcMask, CgcFormat) > 0 Then
 					oErr.CR_Msg(30, 16, "Crítica")
-					Exit Sub
+					GoTo FimImpressao
 				End If
 				sCgc = Format6(RsLin.Fields("filCGCCompleto").Value, CgcFormat, 0, 0)
 			Else
 				If oModObj.CR_fGetMascEdicao(5, "global", CgcMask, CgcFormat) > 0 Then
 					oErr.CR_Msg(30, 16, "Crítica")
-					Exit Sub
+					GoTo FimImpressao
 				End If
 				sCgc = Format6(RsLin.Fields("filCEINumero").Value, CgcFormat, 0, 0)
 			End If
@@ -421,7 +421,7 @@ Partial Friend Class f76ReqSeguroDesImp
 			
 			Variavel = Space(5)
 			Variavel = Variavel & Space(20)
-			Variavel = Variavel & fEspaceja(RsLin.Fields("sdeUl6Meses"))
+			Variavel = Variavel & fEspaceja(RsLin.Fields("sdeUl6Meses").Value)
 			Variavel = Variavel & Space(18)
 			' Prints 1 when the notice was indemnified and 2 for any other value.
 			Variavel = Variavel & If(RsLin.Fields("pffAvisoIndenizado").Value = 1, 1, 2)
@@ -431,7 +431,7 @@ Partial Friend Class f76ReqSeguroDesImp
 			' signature name is left off.
 			If ChkSelCmp(2).Value = 1 Then
 				iErro = fImpLinha("", 8)
-				sFirma = New String(" ", 58) & Chr(15) & fCentraliza(oLib.CR_fEliminaAcentos(razao_soc, False) & Chr(18))
+				sFirma = New String(" ", 58) & Chr(15) & fCentraliza(oLib.CR_fEliminaAcentos(razao_soc, False)) & Chr(18)
 				iErro = fImpLinha(sFirma, 1)
 			Else
 				iErro = fImpLinha("", 9)
@@ -462,8 +462,10 @@ Partial Friend Class f76ReqSeguroDesImp
 		'-----------------------------------------------------------------------------------
 		'Processo de impressão do Dos
 		'----------------------------------------------------------------------------------
-		Shell("imprime.bat " & sArquivo, 1)
+		Shell("imprime.bat """ & sArquivo & """", 1)
 FimImpressao: 
+		FileClose6(Arquivo)
+		If Not RsLin Is Nothing AndAlso RsLin.State = ADODB.ObjectStateEnum.adStateOpen Then RsLin.Close()
 		Exit Sub
 		
 TrataErro: 
