@@ -617,7 +617,7 @@ Partial Class f76ReqSeguroDesImp
                 End If
 
                 If chkGpsEsp.Value = VBRUN.CheckBoxConstants.vbChecked And Trim(txCodGRPS.Text) <> "" And OpEstilo(2).Value = True Then
-                    Report1.SetFormula("NomeGPS= 'GPS: " & txCodGRPS.Text & "-" & lblGPS.Caption & "'", 12)
+                    Report1.SetFormula("NomeGPS= 'GPS: " & Replace(txCodGRPS.Text & "-" & lblGPS.Caption, "'", "''") & "'", 12)
                 End If
 
                 If ChkSelCmp(5).Value = VBRUN.CheckBoxConstants.vbUnchecked Then
@@ -642,6 +642,9 @@ Partial Class f76ReqSeguroDesImp
         End If
 
 L1:
+        If Not dseti Is Nothing Then
+            If dseti.State = ObjectStateEnum.adStateOpen Then dseti.Close()
+        End If
         dseti = Nothing
 
         MousePointer = VBRUN.MousePointerConstants.vbDefault
