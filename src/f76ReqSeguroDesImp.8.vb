@@ -187,10 +187,13 @@ L1:
 
         oraVer = oModObj.CR_f76GetDBVersao()
         Pos1_OraSP = CShort(InStr(oraVer, "SP"))
-        Pos2_OraSP = CShort(InStr(Pos1_OraSP, oraVer, ")"))
-        ' Takes the digits between "SP" and the next ")" in the database version text. For
-        ' example, "(SP21)" gives 21. Val returns 0 when no number is there.
-        NroSP = CShort(Val(Mid(oraVer, Pos1_OraSP + 2, Pos2_OraSP - (Pos1_OraSP + 2))))
+        NroSP = 0
+        If Pos1_OraSP > 0 Then
+            Pos2_OraSP = CShort(InStr(Pos1_OraSP, oraVer, ")"))
+            ' Takes the digits between "SP" and the next ")" in the database version text. For
+            ' example, "(SP21)" gives 21. Val returns 0 when no number is there.
+            NroSP = CShort(Val(Mid(oraVer, Pos1_OraSP + 2, Pos2_OraSP - (Pos1_OraSP + 2))))
+        End If
 
         ' The active-generation counter goes up once per load and down once in Form_Unload. Every
         ' exit path, including the unloads in Form_Activate and below, must go through Form_Unload
