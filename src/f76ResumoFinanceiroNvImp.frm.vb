@@ -416,7 +416,7 @@ DbErro:
 
                 If Trim(txCodGRPS.Text) <> "" Then
                     'Nome do GPS
-                    Report1.SetFormula("NomeGPS= 'GPS: " & iCodGPRS & "-" & txCodGRPS.Text & "'", 4)
+                    Report1.SetFormula("NomeGPS= 'GPS: " & iCodGPRS & "-" & Replace(txCodGRPS.Text, "'", "''") & "'", 4)
                 End If
 
                 If chkExibRef.Value = VBRUN.CheckBoxConstants.vbChecked Then
@@ -466,7 +466,7 @@ DbErro:
 
                 If Trim(txCodGRPS.Text) <> "" Then
                     'Nome do GPS
-                    Report1.SetFormula("NomeGPS= 'GPS: " & iCodGPRS & "-" & txCodGRPS.Text & "'", 4)
+                    Report1.SetFormula("NomeGPS= 'GPS: " & iCodGPRS & "-" & Replace(txCodGRPS.Text, "'", "''") & "'", 4)
                 End If
 
                 If chkExibRef.Value = VBRUN.CheckBoxConstants.vbChecked Then
@@ -536,7 +536,7 @@ DbErro:
 
             'Nome do GPS
             If Trim(txCodGRPS.Text) <> "" Then
-                Report1.SetFormula("NomeGPS= 'GPS: " & iCodGPRS & "-" & txCodGRPS.Text & "'", 7)
+                Report1.SetFormula("NomeGPS= 'GPS: " & iCodGPRS & "-" & Replace(txCodGRPS.Text, "'", "''") & "'", 7)
             End If
             'Variavel para Exibição de Referência
             If chkExibRef.Value = VBRUN.CheckBoxConstants.vbChecked Then
@@ -926,6 +926,9 @@ ErroPrev:
                 Me.txCodGRPS.Text = ""
                 Me.iCodGPRS = 0
                 sGPSAcm = ""
+            ElseIf Indice = 4 Then
+                Me.wgCodGrupo = 0
+                Me.txDenomGrupo.Text = ""
             End If
         Else
             If Indice = 0 Then 'Lotação
