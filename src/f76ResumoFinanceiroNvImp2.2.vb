@@ -20,6 +20,9 @@ Partial Friend Class f76ResumoFinanceiroNvImp2
 				txCodGRPS.Text = ""
 				iCodGPRS = 0
 				sGPSAcm = ""
+			ElseIf Indice = 4 Then
+				wgCodGrupo = 0
+				txDenomGrupo.Text = ""
 			ElseIf Indice = 5 Then
 				txtCodUnidade.Text = ""
 			End If
@@ -163,6 +166,9 @@ Partial Friend Class f76ResumoFinanceiroNvImp2
 			Loop
 		End If
 L0:
+		If Not hRs Is Nothing Then
+			If hRs.State = ADODB.ObjectStateEnum.adStateOpen Then hRs.Close()
+		End If
 		hRs = Nothing
 		Exit Sub
 L1:
