@@ -124,8 +124,7 @@ Partial Friend Class f76ResumoFinanceiroNvImp2
     End Sub
     Private Sub CRTBAR1_Clicado(ByVal Button As VBLibrary.VB6Button) Handles CRTBAR1.Clicado
 
-        ' Any error raised while printing or closing is discarded with no message, and the click
-        ' simply ends.
+        ' Errors raised while closing are ignored. sImprime shows its own errors.
         On Error Resume Next
 
         Select Case Button.Key
@@ -183,7 +182,7 @@ Partial Friend Class f76ResumoFinanceiroNvImp2
     End Sub
     Private Sub Form_Unload(ByRef Cancel As Short) Handles Me.Unload
 
-        My.Forms.f76ResumoFinanceiroNvImp = Nothing
+        My.Forms.f76ResumoFinanceiroNvImp2 = Nothing
 
     End Sub
     Private Sub opCriQbr_Click(ByRef Index As Short)
