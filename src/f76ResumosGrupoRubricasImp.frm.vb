@@ -280,6 +280,7 @@ Partial Friend Class f76ResumosGrupoRubricasImp3
                     ' For example, "In ['01','02'," becomes "In ['01','02'] AND ".
                     wWhere = Mid(wWhere, 1, VB6Methods.Len6(wWhere) - 1) & "] AND "
                 End If
+                rsAux.Close()
             End If
         Else
             ' By default the report is limited to the logged-in company. The optOpc(3) and
@@ -396,7 +397,7 @@ Partial Friend Class f76ResumosGrupoRubricasImp3
         End If
         '
         If Trim(wWhere) <> "" And UCase(Microsoft.VisualBasic.Right(Trim(wWhere), 3)) = "AND" Then
-            wWhere = Mid(wWhere, 1, VB6Methods.Len6(wWhere) - 3)
+            wWhere = Mid(RTrim(wWhere), 1, VB6Methods.Len6(RTrim(wWhere)) - 3)
         End If
         If Trim(wWhere) <> "" Then
             wWhere = wWhere & " AND "
@@ -516,7 +517,7 @@ Partial Friend Class f76ResumosGrupoRubricasImp3
             ElseIf Me.opCriQbr(2).Value Then
                 If Me.opEstrCC(0).Value Then
                     Me.Report1.SetFormula("EstrLot= 1", 10)
-                    Me.Report1.SetFormula("", 10)
+                    Me.Report1.SetFormula("", 11)
                 Else
                     Me.Report1.SetFormula("EstrLot= 2", 10)
                     Me.Report1.SetFormula("NroPosLot= " & lintNroPosCCu, 11)
@@ -826,7 +827,7 @@ Partial Friend Class f76ResumosGrupoRubricasImp3
                     ' 19-column file receives OptExporta.
                     Me.Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("rrrgrrSch", False, 0)
                 Else
-                    Me.Report1.SetFormula("OptExporta = " & CStr(Me.ChkExpTxt.Value), 606)
+                    Me.Report1.SetFormula("OptExporta = " & CStr(Me.ChkExpTxt.Value), 706)
                     Me.Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("rrrgrb", False, 0)
                 End If
             ElseIf Me.opCriQbr(2).Value Then
