@@ -175,6 +175,7 @@ Partial Friend Class f76ResumosGrupoRubricasImp2
                 cbGrupo.AddItem(lRst.Fields("parEmpConteudoParam").Value)
                 lRst.MoveNext()
             End While
+            lRst.Close()
             cbGrupo.ListIndex = 0
         End If
         ' Option 3 is available only when CR_Restricao is 0.
@@ -335,7 +336,7 @@ Partial Friend Class f76ResumosGrupoRubricasImp2
             opRel(1).Enabled = True
         End If
 
-        ' This page-break block is repeated in opRel_Click, OptAb_Click and, in part, opRes_Click,
+        ' This page-break block is repeated in opRel_Click, OptAb_Click and opRes_Click,
         ' so keep them in step. Detail (opRel(1)) defaults the break on. Summary with OptAb(1)
         ' defaults it off and offers it only for Lotação or GPS.
         If opRes(2).Value And opRel(1).Value Then
@@ -510,6 +511,8 @@ Partial Friend Class f76ResumosGrupoRubricasImp2
                 ChkDesprezaFilial.Enabled = False
                 ChkDesprezaFilial.Value = 0
             End If
+        Else
+            chkPagNova.Enabled = False
         End If
         ' The branch-ignore option needs opRes(2), the summary report and a cost-center breakdown.
         ' In every case it is reset to unchecked.
@@ -548,7 +551,7 @@ Partial Friend Class f76ResumosGrupoRubricasImp2
                 opOrdem(2).Enabled = False
                 opOrdem(3).Enabled = False
             ElseIf opOrdem(2).Value = True Then
-                Me.ChkAgrupCPF.Enabled = True
+                Me.ChkAgrupCPF.Enabled = opCriQbr(2).Value
                 ChkAgrupCPF.Value = 0
                 opOrdem(2).Enabled = True
                 opOrdem(3).Enabled = True
