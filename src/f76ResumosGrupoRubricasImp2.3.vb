@@ -122,6 +122,10 @@ Partial Friend Class f76ResumosGrupoRubricasImp2
 			ElseIf Indice = 3 Then
 				txNomeCentroCusto.Text = ""
 				
+			ElseIf Indice = 4 Then
+				wgCodGrupo = 0
+				txDenomGrupo.Text = ""
+				
 			ElseIf Indice = 5 Then
 				nroPrmCC = 0
 				txSubDvCC.Text = ""
