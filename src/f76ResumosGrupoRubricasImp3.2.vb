@@ -43,6 +43,9 @@ Partial Friend Class f76ResumosGrupoRubricasImp3
                 txDivisCotac.Text = ""
             ElseIf Indice = 3 Then
                 txNomeCentroCusto.Text = ""
+            ElseIf Indice = 4 Then
+                wgCodGrupo = 0
+                txDenomGrupo.Text = ""
             ElseIf Indice = 5 Then
                 nroPrmCC = 0
                 txSubDvCC.Text = ""
