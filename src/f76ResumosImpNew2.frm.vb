@@ -331,14 +331,14 @@ Partial Friend Class f76ResumosImpNew2
 		If Index = 2 Then 
 			chkPaginaNova.Enabled = True
 			chkPaginaNova.Value = System.Windows.Forms.CheckState.Checked
-			If opCriQbr(2).Value = True Then
+			If opCriQbr(2).Value = True Or opCriQbr(3).Value = True Then
 				ChkDesprezaFilial.Enabled = True
 				ChkDesprezaFilial.Value = System.Windows.Forms.CheckState.Unchecked
 			End If
 		Else
 			chkPaginaNova.Value = System.Windows.Forms.CheckState.Unchecked
 			chkPaginaNova.Enabled = False
-			If opCriQbr(2).Value = True Then
+			If opCriQbr(2).Value = True Or opCriQbr(3).Value = True Then
 				ChkDesprezaFilial.Value = System.Windows.Forms.CheckState.Unchecked
 				ChkDesprezaFilial.Enabled = False
 			End If
@@ -430,7 +430,7 @@ Partial Friend Class f76ResumosImpNew2
 	Private Sub PL1_Change(ByVal Indice As Short, ByVal Status As Boolean) Handles PL1.Change
 		
 		' Status False means the pick was cleared. Each lookup's dependent fields are reset.
-		' Indices 3 and 6 have no clearing branch.
+		' Index 3 has no clearing branch.
 		If Status = False Then
 			
 			If Indice = 0 Then
@@ -457,6 +457,9 @@ Partial Friend Class f76ResumosImpNew2
 				txSubDvCC.Text = ""
 				opEstrCC(0).Value = True
 				opEstrCC(1).Enabled = False
+			ElseIf Indice = 6 Then
+				wgCodGrupo = 0
+				txDenomGrupo.Text = ""
 			End If
 			
 		Else
