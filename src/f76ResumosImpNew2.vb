@@ -131,7 +131,8 @@ Partial Friend Class f76ResumosImpNew2
 				
 			Else
 				
-				If vsCodEmpTmp = CR77LibLogin.HSIS.CodEmpresa Then
+				If vsCodEmpTmp = CR77LibLogin.HSIS.CodEmpresa And vsCodEmpTmp <> "000" Then
+					Call CR77Lib.CR_ReleaseObject(vRegTrab)
 					vsCodEmpTmp = "000"
 				Else
 					Exit Do
