@@ -96,8 +96,9 @@ Inicio:
                 Exit Do
             Else
                 ' A miss for the company's own code retries with the shared code "000". A miss for
-                ' any other code leaves the loop with NroFaixas at 0 and every PercFx at 0.
-                If sEmpresa = HSIS.CodEmpresa Then
+                ' "000" leaves the loop with NroFaixas at 0 and every PercFx at 0.
+                If sEmpresa = HSIS.CodEmpresa AndAlso sEmpresa <> "000" Then
+                    CR77Lib.CR_ReleaseObject(RdoTab)
                     sEmpresa = "000"
                 Else
                     Exit Do
