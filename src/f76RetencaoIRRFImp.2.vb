@@ -425,8 +425,8 @@ TrataBotao:
 				Report1.SetFormula("JurosEncargos= " & "0", 10)
 			End If
 
-			Report1.SetFormula("Telefone= " & "'" & txTelef.Text & "'", 11)
-			Report1.SetFormula("Observacao= " & "'" & txObservacao.Text & "'", 12)
+			Report1.SetFormula("Telefone= " & "'" & Replace(txTelef.Text, "'", "''") & "'", 11)
+			Report1.SetFormula("Observacao= " & "'" & Replace(txObservacao.Text, "'", "''") & "'", 12)
 			Report1.SetFormula("maskImpFilial= " & "'" & sMaskImpFilialAux & "'", 13)
 			Report1.SetFormula("maskImpCPF= " & "'" & sMaskImpCPFAux & "'", 14)
 			Report1.SetFormula("TpEmp= " & sTpEmp, 15)
