@@ -117,6 +117,7 @@ Friend Class f76RubFixEdita
 			.CriCodLotacao = F_REM.RF_sCodLotacao
 			If Not .AlteraPrioridade(CShort(txPrior.Text)) Then
 				HSIS.BDConexao.RollbackTrans()
+				txPrior.Text = liPriorAnt
 			Else
 				HSIS.BDConexao.CommitTrans()
 			End If
@@ -379,7 +380,7 @@ _Err:
 				End If
 				
 				
-				If F_REM.RF_fModoAbre = 0 Then 'somente na inclusao
+				If F_REM.RF_fModoAbre = 0 Or lfModoEdicao = 1 Then 'inclusao e edicao
 					If Not VB6.VB6Methods.IsNumeric6(txPrior.Text) Then
 						CR77Lib.oErr.CR_Msg((38), (16), "Crítica")
 						txPrior.SetFocus()
