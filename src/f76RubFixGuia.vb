@@ -207,6 +207,7 @@ erroMostra:
         If Val(Me.txMatric.Text) > 2147483647 Then
             oErr.CR_Msg(CRCritica0466, CRErrAviso16, "Crítica")
             Me.txMatric.SetFocus()
+            Exit Sub
         End If
         '
         ' Verifica qual botão do frame foi acionado
