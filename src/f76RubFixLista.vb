@@ -128,6 +128,7 @@ Partial Friend Class f76RubFixLista
 Trata_Erro:
         CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Lista de Rubricas Fixas")
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+        F_REM.F_sPLCodTab = ""
         VBLibrary.VB6Methods.Unload6(Me)
     End Sub
 
