@@ -59,8 +59,8 @@ Partial Friend Class f76RubricaBases
             txDiv.SetFocus()
             Exit Sub
         End If
-        If Val(txDiv.Text) = 0 Then txDiv.Text = 1
-        txDiv.Text = Format6(txDiv.Text, "#,##0.00", 0, 0)
+        If CDbl(Format6(txDiv.Text, "#,##0.0000", 0, 0)) = 0 Then txDiv.Text = 1
+        txDiv.Text = Format6(txDiv.Text, "#,##0.0000", 0, 0)
 
         grBase.Row = liLinha
         grBase.Col = 2
