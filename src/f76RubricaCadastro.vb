@@ -252,7 +252,7 @@ L1:
                     End With
                     ' The start code is stored only when the set is not empty. Form_Load reads it
                     ' back, with 1 as the default.
-                    fRegistro(False, Val(txRubInicial.Text))
+                    If liOpVisual = 0 Then fRegistro(False, Val(txRubInicial.Text))
                 End If
             End With
         End With
@@ -299,7 +299,6 @@ L1:
 
     Private Sub CRTBAR1_Clicado(ByVal Button As VB6.VB6Button) Handles CRTBAR1.Clicado
         On Error GoTo L6
-        Dim lsMsg As String = ""
         Select Case Button.Key
             Case "SAI"
                 VB6Methods.Unload6(Me)
@@ -318,26 +317,8 @@ L1:
             Case "EDITA"
                 F_rubModoAbre = 0
                 F_rubAltNome = False
+                ' The editor is modeless: Form_Activate shows a changed name once it is closed.
                 f76RubricaEditaESocial30.Show(0, Nothing)
-                If F_rubAltNome Then
-                    With oRub
-                        .CodEmpresa = P_EmpRubrica
-                        .CodigoRubrica = F_rubCodRubrica
-                        ' This value differs from the 0 to 3 filter modes used for listing.
-                        .OpcaoVisual = -1
-                        .MontaSet()
-                        If .Retorno = 0 Then
-                            If .CodigoRegra <> "" Then
-                                lsMsg = " (" & .CodigoRegra & ")"
-                            Else
-                                lsMsg = VB6Methods.String6(11, " ")
-                            End If
-                            ' Only the edited node's label is refreshed, using the index saved at
-                            ' the last NodeClick.
-                            TWRub.Nodes.Item(liIndRub).Text = CStr(.CodigoRubrica) & lsMsg & " - " & .Denominacao
-                        End If
-                    End With
-                End If
                 CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crtbExcluir)
             Case "CANCELA"
                 Call CRTBAR1.CR_SetBarra("1220201")
@@ -355,6 +336,32 @@ L5:
 L6:
         oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
         Resume L5
+    End Sub
+    ''' <summary>
+    ''' After the editor opened by EDITA is closed, a name changed there is shown here.
+    ''' </summary>
+    Private Sub Form_Activate() Handles MyBase.Activate
+        Dim lsMsg As String = ""
+        If F_rubModoAbre <> 0 Or Not F_rubAltNome Or F_EdicaoCadRubrAberto Then Exit Sub
+        F_rubAltNome = False
+        On Error Resume Next
+        With oRub
+            .CodEmpresa = P_EmpRubrica
+            .CodigoRubrica = F_rubCodRubrica
+            ' This value differs from the 0 to 3 filter modes used for listing.
+            .OpcaoVisual = -1
+            .MontaSet()
+            If .Retorno = 0 Then
+                If .CodigoRegra <> "" Then
+                    lsMsg = " (" & .CodigoRegra & ")"
+                Else
+                    lsMsg = VB6Methods.String6(11, " ")
+                End If
+                ' Only the edited node's label is refreshed, using the index saved at the last
+                ' NodeClick, and only while that node still holds the edited item.
+                If TWRub.Nodes.Item(liIndRub).Tag = .CodigoRubrica Then TWRub.Nodes.Item(liIndRub).Text = CStr(.CodigoRubrica) & lsMsg & " - " & .Denominacao
+            End If
+        End With
     End Sub
     Private Sub Form_Load() Handles MyBase.Load
         Call setaHelpContextID(Me)
