@@ -75,10 +75,13 @@ Partial Friend Class f76RubricaEdita
 	
 	''' <summary>
 	''' Option buttons cannot be unchecked by a single click, so a double click clears the choice.
-	''' This handler neither checks lfLoading nor calls CR_SetBarra.
+	''' Clearing the choice is treated as an edit, just like picking one.
 	''' </summary>
 	Private Sub opCompEvento_DblClick(ByRef Index As Short)
-		opCompEvento.Item(Index).Value = False
+		If Not lfLoading Then
+			Call CRTBAR1.CR_SetBarra("00011")
+			opCompEvento.Item(Index).Value = False
+		End If
 	End Sub
 	
 	''' <summary>
