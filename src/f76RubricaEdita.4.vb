@@ -108,9 +108,11 @@ Partial Friend Class f76RubricaEdita
                 cbESContrSind.ListIndex = 0
                 cbESContrCPRP.ListIndex = 0
 
-                ' Only the first ceiling option is cleared here; the load path always selects one
+                ' All three ceiling options are cleared here; the load path always selects one
                 ' of the three.
                 opTetoLantalia(0).Value = False
+                opTetoLantalia(1).Value = False
+                opTetoLantalia(2).Value = False
 
                 ' Process combos start with no selection (-1), unlike the incidence combos above,
                 ' which start at their first entry.
@@ -217,27 +219,35 @@ Partial Friend Class f76RubricaEdita
                 txESProcRPPS.Text = ""
                 opESProcRPPSContr(0).Value = False
                 opESProcRPPSContr(1).Value = False
+                opESProcRPPSContr(2).Value = False
                 txESProcRPPS1.Text = ""
                 opESProc1RPPSContr(0).Value = False
                 opESProc1RPPSContr(1).Value = False
+                opESProc1RPPSContr(2).Value = False
                 txESProcRPPS2.Text = ""
                 opESProc2RPPSContr(0).Value = False
                 opESProc2RPPSContr(1).Value = False
+                opESProc2RPPSContr(2).Value = False
                 txESProcRPPS3.Text = ""
                 opESProc3RPPSContr(0).Value = False
                 opESProc3RPPSContr(1).Value = False
+                opESProc3RPPSContr(2).Value = False
                 txESProcRPPS4.Text = ""
                 opESProc4RPPSContr(0).Value = False
                 opESProc4RPPSContr(1).Value = False
+                opESProc4RPPSContr(2).Value = False
                 txESProcRPPS5.Text = ""
                 opESProc5RPPSContr(0).Value = False
                 opESProc5RPPSContr(1).Value = False
+                opESProc5RPPSContr(2).Value = False
                 txESProcRPPS6.Text = ""
                 opESProc6RPPSContr(0).Value = False
                 opESProc6RPPSContr(1).Value = False
+                opESProc6RPPSContr(2).Value = False
                 txESProcRPPS7.Text = ""
                 opESProc7RPPSContr(0).Value = False
                 opESProc7RPPSContr(1).Value = False
+                opESProc7RPPSContr(2).Value = False
 
                 ' The tab with index 5 stays disabled for a new item.
                 SSTab1.TabEnabled(5) = False
@@ -247,7 +257,7 @@ Partial Friend Class f76RubricaEdita
                     ' The user's responsible branch is searched for in cbFilial. When found, it is
                     ' selected and the combo is locked. When it is not found, the combo stays at
                     ' index 0 and remains editable.
-                    For liLoop = 0 To cbFilial.ListCount
+                    For liLoop = 0 To cbFilial.ListCount - 1
                         If cbFilial.ItemData(liLoop) = iFilialResp Then
                             cbFilial.ListIndex = liLoop
                             cbFilial.Enabled = False
@@ -281,6 +291,7 @@ Partial Friend Class f76RubricaEdita
 
                     'trata erros
                     If .Retorno Then
+                        lfLoading = False
                         Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
                         Exit Sub
                     End If
@@ -1523,27 +1534,35 @@ Partial Friend Class f76RubricaEdita
                         txESProcRPPS.Text = ""
                         opESProcRPPSContr(0).Value = False
                         opESProcRPPSContr(1).Value = False
+                        opESProcRPPSContr(2).Value = False
                         txESProcRPPS1.Text = ""
                         opESProc1RPPSContr(0).Value = False
                         opESProc1RPPSContr(1).Value = False
+                        opESProc1RPPSContr(2).Value = False
                         txESProcRPPS2.Text = ""
                         opESProc2RPPSContr(0).Value = False
                         opESProc2RPPSContr(1).Value = False
+                        opESProc2RPPSContr(2).Value = False
                         txESProcRPPS3.Text = ""
                         opESProc3RPPSContr(0).Value = False
                         opESProc3RPPSContr(1).Value = False
+                        opESProc3RPPSContr(2).Value = False
                         txESProcRPPS4.Text = ""
                         opESProc4RPPSContr(0).Value = False
                         opESProc4RPPSContr(1).Value = False
+                        opESProc4RPPSContr(2).Value = False
                         txESProcRPPS5.Text = ""
                         opESProc5RPPSContr(0).Value = False
                         opESProc5RPPSContr(1).Value = False
+                        opESProc5RPPSContr(2).Value = False
                         txESProcRPPS6.Text = ""
                         opESProc6RPPSContr(0).Value = False
                         opESProc6RPPSContr(1).Value = False
+                        opESProc6RPPSContr(2).Value = False
                         txESProcRPPS7.Text = ""
                         opESProc7RPPSContr(0).Value = False
                         opESProc7RPPSContr(1).Value = False
+                        opESProc7RPPSContr(2).Value = False
                     End If
                 End With
 
@@ -1576,6 +1595,7 @@ TrataErro:
         ' The error is reported with Erl and the screen name, and the cursor is restored before
         ' leaving.
         oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Cadastro de Rubricas Linha: " & CStr(Erl))
+        lfLoading = False
         Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
         Resume
