@@ -46,6 +46,8 @@ Partial Friend Class f76RubricaEdita
 					txCodReg.Text = ""
 				Case 2
 					txVincul.Text = ""
+				Case 3
+					txTpRef.Text = ""
 				Case 4
 					txRubrBase.Text = ""
 				Case 5
@@ -175,48 +177,50 @@ Partial Friend Class f76RubricaEdita
 					txESProcContrSind7.Text = ""
 				Case 35
 					txESProcContrSind8.Text = ""
+				Case 36
+					txESProcContrSind9.Text = ""
 				Case 52
 					txESProcRPPS.Text = ""
-					' On cancel, all three RPPS contribution options are set to 1, while the INSS
-					' groups above set both of their options to 0.
-					opESProcRPPSContr(0).Value = 1
-					opESProcRPPSContr(1).Value = 1
-					opESProcRPPSContr(2).Value = 1
+					' On cancel, all three RPPS contribution options go back to 0, as in the INSS
+					' groups above.
+					opESProcRPPSContr(0).Value = 0
+					opESProcRPPSContr(1).Value = 0
+					opESProcRPPSContr(2).Value = 0
 				Case 53
 					txESProcRPPS1.Text = ""
-					opESProc1RPPSContr(0).Value = 1
-					opESProc1RPPSContr(1).Value = 1
-					opESProc1RPPSContr(2).Value = 1
+					opESProc1RPPSContr(0).Value = 0
+					opESProc1RPPSContr(1).Value = 0
+					opESProc1RPPSContr(2).Value = 0
 				Case 54
 					txESProcRPPS2.Text = ""
-					opESProc2RPPSContr(0).Value = 1
-					opESProc2RPPSContr(1).Value = 1
-					opESProc2RPPSContr(2).Value = 1
+					opESProc2RPPSContr(0).Value = 0
+					opESProc2RPPSContr(1).Value = 0
+					opESProc2RPPSContr(2).Value = 0
 				Case 55
 					txESProcRPPS3.Text = ""
-					opESProc3RPPSContr(0).Value = 1
-					opESProc3RPPSContr(1).Value = 1
-					opESProc3RPPSContr(2).Value = 1
+					opESProc3RPPSContr(0).Value = 0
+					opESProc3RPPSContr(1).Value = 0
+					opESProc3RPPSContr(2).Value = 0
 				Case 56
 					txESProcRPPS4.Text = ""
-					opESProc4RPPSContr(0).Value = 1
-					opESProc4RPPSContr(1).Value = 1
-					opESProc4RPPSContr(2).Value = 1
+					opESProc4RPPSContr(0).Value = 0
+					opESProc4RPPSContr(1).Value = 0
+					opESProc4RPPSContr(2).Value = 0
 				Case 57
 					txESProcRPPS5.Text = ""
-					opESProc5RPPSContr(0).Value = 1
-					opESProc5RPPSContr(1).Value = 1
-					opESProc5RPPSContr(2).Value = 1
+					opESProc5RPPSContr(0).Value = 0
+					opESProc5RPPSContr(1).Value = 0
+					opESProc5RPPSContr(2).Value = 0
 				Case 58
 					txESProcRPPS6.Text = ""
-					opESProc6RPPSContr(0).Value = 1
-					opESProc6RPPSContr(1).Value = 1
-					opESProc6RPPSContr(2).Value = 1
+					opESProc6RPPSContr(0).Value = 0
+					opESProc6RPPSContr(1).Value = 0
+					opESProc6RPPSContr(2).Value = 0
 				Case 59
 					txESProcRPPS7.Text = ""
-					opESProc7RPPSContr(0).Value = 1
-					opESProc7RPPSContr(1).Value = 1
-					opESProc7RPPSContr(2).Value = 1
+					opESProc7RPPSContr(0).Value = 0
+					opESProc7RPPSContr(1).Value = 0
+					opESProc7RPPSContr(2).Value = 0
 			End Select
 		Else
 			Select Case Indice
@@ -394,8 +398,12 @@ Partial Friend Class f76RubricaEdita
 				sLimpaCampos()
 				txCodRub.SetFocus()
 			ElseIf Not oModObj.CR_fExisteRubrica(P_EmpRubrica, CShort(txCodRub.Text)) Then 
-				oErr.CR_Msg(93, 16, "Crítica")
-				sLimpaCampos()
+				If Err.Number = 0 Then
+					oErr.CR_Msg(93, 16, "Crítica")
+					sLimpaCampos()
+				Else
+					oErr.CR_TrataErros(Err.Number, Err.Description, 16, "Crítica")
+				End If
 			Else
 				sMostraTela(0)
 			End If
