@@ -38,7 +38,7 @@ Partial Friend Class f76RubricaEdita
 			frDivCHDia.Enabled = True
 		Else
 			chkDivCHDia.Value = VBRUN.CheckBoxConstants.vbUnchecked
-			frDivCHDia.Enabled = True
+			frDivCHDia.Enabled = False
 		End If
 		' Every Change handler passes the same string to CR_SetBarra. A new editable field should
 		' do the same so the toolbar reacts alike.
