@@ -73,7 +73,10 @@ Partial Class f76RubricaEditaESocial30
 	''' leaves no option chosen in the group.
 	''' </summary>
 	Private Sub opCompEvento_DblClick(ByRef Index As Short)
-		opCompEvento(Index).Value = 0
+		If Not lfLoading Then
+			CRTBAR1.CR_SetBarra("00011")
+			opCompEvento(Index).Value = 0
+		End If
 	End Sub
 	
 	Private Sub opESInformativa_DblClick(ByRef Index As Short)
@@ -425,9 +428,8 @@ Partial Class f76RubricaEditaESocial30
 	Private Sub sLimpaVincBases(ByVal pCodRub As Object, ByVal pTipo As Object)
 		
 		Dim X$
-		' Errors from building or running the command are swallowed. The caller gets no sign of
-		' failure.
-		On Error Resume Next
+		' Errors from building or running the command are passed on to the caller.
+		On Error GoTo 0
 		
 		X$ = " basCodEmpresa ='" & P_EmpRubrica & "'"
 		If pTipo = "B" Then
@@ -450,7 +452,7 @@ Partial Class f76RubricaEditaESocial30
 		
 		Dim X$
 		
-		On Error Resume Next
+		On Error GoTo 0
 		
 		X$ = " ttrCodEmpresa ='" & P_EmpTpFolha & "'"
 		
