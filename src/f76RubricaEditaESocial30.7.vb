@@ -92,6 +92,8 @@ Partial Class f76RubricaEditaESocial30
                 cbESContrSind.ListIndex = 0
                 cbESContrCPRP.ListIndex = 0
                 opTetoLantalia.Item(0).Value = False
+                opTetoLantalia.Item(1).Value = False
+                opTetoLantalia.Item(2).Value = False
                 ' -1 leaves the process combos with no selection, the same state the load branch
                 ' gives to codes outside its tables.
                 cbESINSSProc.ListIndex = -1
@@ -198,27 +200,35 @@ Partial Class f76RubricaEditaESocial30
                 txESProcRPPS.Text = ""
                 opESProcRPPSContr.Item(0).Value = False
                 opESProcRPPSContr.Item(1).Value = False
+                opESProcRPPSContr.Item(2).Value = False
                 txESProcRPPS1.Text = ""
                 opESProc1RPPSContr.Item(0).Value = False
                 opESProc1RPPSContr.Item(1).Value = False
+                opESProc1RPPSContr.Item(2).Value = False
                 txESProcRPPS2.Text = ""
                 opESProc2RPPSContr.Item(0).Value = False
                 opESProc2RPPSContr.Item(1).Value = False
+                opESProc2RPPSContr.Item(2).Value = False
                 txESProcRPPS3.Text = ""
                 opESProc3RPPSContr.Item(0).Value = False
                 opESProc3RPPSContr.Item(1).Value = False
+                opESProc3RPPSContr.Item(2).Value = False
                 txESProcRPPS4.Text = ""
                 opESProc4RPPSContr.Item(0).Value = False
                 opESProc4RPPSContr.Item(1).Value = False
+                opESProc4RPPSContr.Item(2).Value = False
                 txESProcRPPS5.Text = ""
                 opESProc5RPPSContr.Item(0).Value = False
                 opESProc5RPPSContr.Item(1).Value = False
+                opESProc5RPPSContr.Item(2).Value = False
                 txESProcRPPS6.Text = ""
                 opESProc6RPPSContr.Item(0).Value = False
                 opESProc6RPPSContr.Item(1).Value = False
+                opESProc6RPPSContr.Item(2).Value = False
                 txESProcRPPS7.Text = ""
                 opESProc7RPPSContr.Item(0).Value = False
                 opESProc7RPPSContr.Item(1).Value = False
+                opESProc7RPPSContr.Item(2).Value = False
 
                 ' The branch-specific tab is disabled for a new item. After a load it is enabled
                 ' only when the user is tied to a branch.
@@ -228,7 +238,7 @@ Partial Class f76RubricaEditaESocial30
                 ' and the combo is locked. A new item is then created only for that branch. If no
                 ' ItemData matches, the combo keeps index 0 and stays enabled.
                 If iFilialResp > 0 Then
-                    For lLoop = 0 To cbFilial.ListCount
+                    For lLoop = 0 To cbFilial.ListCount - 1
                         If cbFilial.ItemData(lLoop) = iFilialResp Then
                             cbFilial.ListIndex = lLoop
                             cbFilial.Enabled = False
@@ -260,6 +270,7 @@ Partial Class f76RubricaEditaESocial30
                     .MontaSet()
                 End With
                 If oRub.Retorno <> 0 Then
+                    lfLoading = False
                     Me.MousePointer = 0
                     Exit Sub
                 End If
@@ -1401,27 +1412,35 @@ Partial Class f76RubricaEditaESocial30
                     txESProcRPPS.Text = ""
                     opESProcRPPSContr.Item(0).Value = False
                     opESProcRPPSContr.Item(1).Value = False
+                    opESProcRPPSContr.Item(2).Value = False
                     txESProcRPPS1.Text = ""
                     opESProc1RPPSContr.Item(0).Value = False
                     opESProc1RPPSContr.Item(1).Value = False
+                    opESProc1RPPSContr.Item(2).Value = False
                     txESProcRPPS2.Text = ""
                     opESProc2RPPSContr.Item(0).Value = False
                     opESProc2RPPSContr.Item(1).Value = False
+                    opESProc2RPPSContr.Item(2).Value = False
                     txESProcRPPS3.Text = ""
                     opESProc3RPPSContr.Item(0).Value = False
                     opESProc3RPPSContr.Item(1).Value = False
+                    opESProc3RPPSContr.Item(2).Value = False
                     txESProcRPPS4.Text = ""
                     opESProc4RPPSContr.Item(0).Value = False
                     opESProc4RPPSContr.Item(1).Value = False
+                    opESProc4RPPSContr.Item(2).Value = False
                     txESProcRPPS5.Text = ""
                     opESProc5RPPSContr.Item(0).Value = False
                     opESProc5RPPSContr.Item(1).Value = False
+                    opESProc5RPPSContr.Item(2).Value = False
                     txESProcRPPS6.Text = ""
                     opESProc6RPPSContr.Item(0).Value = False
                     opESProc6RPPSContr.Item(1).Value = False
+                    opESProc6RPPSContr.Item(2).Value = False
                     txESProcRPPS7.Text = ""
                     opESProc7RPPSContr.Item(0).Value = False
                     opESProc7RPPSContr.Item(1).Value = False
+                    opESProc7RPPSContr.Item(2).Value = False
                 End If
 
                 ' The branch-specific tab (index 5) is available only when the user is tied to a
@@ -1453,6 +1472,7 @@ Err_Rotina:
         ' The error is reported with the screen name and the Erl() value, and the mouse pointer is
         ' restored before leaving.
         oErr.CR_TrataErros(Microsoft.VisualBasic.Err.Number, ErrorToString(), 0, "Cadastro de Rubricas Linha: " & Erl())
+        lfLoading = False
         Me.MousePointer = 0
         Exit Sub
         Resume
