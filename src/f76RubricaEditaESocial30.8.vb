@@ -46,6 +46,8 @@ Partial Class f76RubricaEditaESocial30
                     txCodReg.Text = ""
                 Case 2 'Vinculo
                     txVincul.Text = ""
+                Case 3 'Tipo de Referencia (Pessoal/Sindicato)
+                    txTpRef.Text = ""
                 Case 4 'Rubrica Base (Ident de + de um evento)
                     txRubrBase.Text = ""
                 Case 5 'Rubrica
@@ -222,53 +224,56 @@ Partial Class f76RubricaEditaESocial30
                 Case 35
                     txESProcContrSind8.Text = ""
 
+                Case 36
+                    txESProcContrSind9.Text = ""
+
                 Case 52
                     txESProcRPPS.Text = ""
-                    opESProcRPPSContr(0).Value = True
-                    opESProcRPPSContr(1).Value = True
-                    opESProcRPPSContr(2).Value = True
+                    opESProcRPPSContr(0).Value = False
+                    opESProcRPPSContr(1).Value = False
+                    opESProcRPPSContr(2).Value = False
 
                 Case 53
                     txESProcRPPS1.Text = ""
-                    opESProc1RPPSContr(0).Value = True
-                    opESProc1RPPSContr(1).Value = True
-                    opESProc1RPPSContr(2).Value = True
+                    opESProc1RPPSContr(0).Value = False
+                    opESProc1RPPSContr(1).Value = False
+                    opESProc1RPPSContr(2).Value = False
 
                 Case 54
                     txESProcRPPS2.Text = ""
-                    opESProc2RPPSContr(0).Value = True
-                    opESProc2RPPSContr(1).Value = True
-                    opESProc2RPPSContr(2).Value = True
+                    opESProc2RPPSContr(0).Value = False
+                    opESProc2RPPSContr(1).Value = False
+                    opESProc2RPPSContr(2).Value = False
 
                 Case 55
                     txESProcRPPS3.Text = ""
-                    opESProc3RPPSContr(0).Value = True
-                    opESProc3RPPSContr(1).Value = True
-                    opESProc3RPPSContr(2).Value = True
+                    opESProc3RPPSContr(0).Value = False
+                    opESProc3RPPSContr(1).Value = False
+                    opESProc3RPPSContr(2).Value = False
 
                 Case 56
                     txESProcRPPS4.Text = ""
-                    opESProc4RPPSContr(0).Value = True
-                    opESProc4RPPSContr(1).Value = True
-                    opESProc4RPPSContr(2).Value = True
+                    opESProc4RPPSContr(0).Value = False
+                    opESProc4RPPSContr(1).Value = False
+                    opESProc4RPPSContr(2).Value = False
 
                 Case 57
                     txESProcRPPS5.Text = ""
-                    opESProc5RPPSContr(0).Value = True
-                    opESProc5RPPSContr(1).Value = True
-                    opESProc5RPPSContr(2).Value = True
+                    opESProc5RPPSContr(0).Value = False
+                    opESProc5RPPSContr(1).Value = False
+                    opESProc5RPPSContr(2).Value = False
 
                 Case 58
                     txESProcRPPS6.Text = ""
-                    opESProc6RPPSContr(0).Value = True
-                    opESProc6RPPSContr(1).Value = True
-                    opESProc6RPPSContr(2).Value = True
+                    opESProc6RPPSContr(0).Value = False
+                    opESProc6RPPSContr(1).Value = False
+                    opESProc6RPPSContr(2).Value = False
 
                 Case 59
                     txESProcRPPS7.Text = ""
-                    opESProc7RPPSContr(0).Value = True
-                    opESProc7RPPSContr(1).Value = True
-                    opESProc7RPPSContr(2).Value = True
+                    opESProc7RPPSContr(0).Value = False
+                    opESProc7RPPSContr(1).Value = False
+                    opESProc7RPPSContr(2).Value = False
 
             End Select
         Else
@@ -514,8 +519,12 @@ Partial Class f76RubricaEditaESocial30
                 ' message 93 is shown and the screen is cleared. Only an existing code is loaded
                 ' by sMostraTela(0).
                 If Not CR77Lib.oModObj.CR_fExisteRubrica(CR77Lib.P_EmpRubrica, txCodRub.Text) Then
-                    CR77Lib.oErr.CR_Msg(93, 16, "Crítica")
-                    sLimpaCampos()
+                    If Err.Number = 0 Then
+                        CR77Lib.oErr.CR_Msg(93, 16, "Crítica")
+                        sLimpaCampos()
+                    Else
+                        CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 16, "Crítica")
+                    End If
                 Else
                     sMostraTela(0)
                 End If
