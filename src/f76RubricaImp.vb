@@ -125,6 +125,7 @@ Partial Friend Class f76RubricaImp
         Exit Sub
 
 Trata_Erro:
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Dim tmpErro2 = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Impressão", 0)
     End Sub
 
