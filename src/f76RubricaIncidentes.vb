@@ -27,8 +27,8 @@ Friend Class f76RubricaIncidentes
         ElseIf CDbl(txMult.Text) = 0 Then
             txMult.Text = 1
         End If
-        ' For example, 1.5 shows as 1.5000 under a dot-decimal locale. The divisor below keeps 2
-        ' decimals, but both grid cells get 4.
+        ' For example, 1.5 shows as 1.5000 under a dot-decimal locale. The divisor below also keeps
+        ' 4 decimals, as both grid cells do.
         txMult.Text = VBLibrary.VB6Methods.Format6(txMult.Text, "#,##0.0000", 0, 0)
 
         If Trim(txDiv.Text) = "" Then txDiv.Text = 1
@@ -36,10 +36,10 @@ Friend Class f76RubricaIncidentes
             CR77Lib.oErr.CR_Msg(168, 16, "Divisor")
             txDiv.SetFocus()
             Exit Sub
-        ElseIf CDbl(txDiv.Text) = 0 Then
+        ElseIf CDbl(VBLibrary.VB6Methods.Format6(txDiv.Text, "#,##0.0000", 0, 0)) = 0 Then
             txDiv.Text = 1
         End If
-        txDiv.Text = VBLibrary.VB6Methods.Format6(txDiv.Text, "#,##0.00", 0, 0)
+        txDiv.Text = VBLibrary.VB6Methods.Format6(txDiv.Text, "#,##0.0000", 0, 0)
 
         grBase.Row = liLinha
         grBase.Col = 2
