@@ -52,6 +52,7 @@ Partial Friend Class f76RubricaMapaRegras
 		
 TrataErro: 
 		
+		Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 		ErrorCode = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical + vbOKOnly, "Operação", 0)
 		
 	End Sub
@@ -133,9 +134,9 @@ TrataErro:
 						sBKey = .CodigoRegra
 					End If
 					
-					' The key joins the rule and pay item codes: rule "A1" with pay item 105 gives
-					' "RA1105".
-					With TVRegra.Nodes.Add("G" & .CodigoRegra, VBLibrary.MSComctlLib.TreeRelationshipConstants.tvwChild, "R" & .CodigoRegra & CStr(.CodigoRubrica), CStr(.CodigoRubrica) & " - " & .Denominacao, 0, 0)
+					' The key joins the rule and pay item codes with a separator: rule "A1" with pay
+					' item 105 gives "RA1|105".
+					With TVRegra.Nodes.Add("G" & .CodigoRegra, VBLibrary.MSComctlLib.TreeRelationshipConstants.tvwChild, "R" & .CodigoRegra & "|" & CStr(.CodigoRubrica), CStr(.CodigoRubrica) & " - " & .Denominacao, 0, 0)
 						.Image = 23
 						.Tag = oRub.CodigoRubrica
 						.Expanded = True
