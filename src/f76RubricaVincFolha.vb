@@ -159,12 +159,12 @@ L1:
 
                 .CodEmpresa = P_EmpTpFolha
                 .CodigoRubrica = stBar_Panel1.Text
-                .LimpaTfr()
-
                 ' The transaction is used only when BDClasse is not 2; the rollback below checks
                 ' the same condition.
                 If HSIS.BDClasse <> 2 Then HSIS.BDConexao.BeginTrans()
                 ok = -1
+
+                .LimpaTfr()
 
                 Dim i As Short
                 For i = 1 To nFim
@@ -180,7 +180,7 @@ L1:
                         .SalvaVincFolha()
                         ' Collects the saved sheet codes for the audit entry.
                         msg = msg & cod_folha & " "
-                        If .Retorno Then GoTo L0
+                        If .Retorno Then GoTo L2
                     End If
                     oProgresso.CR_SetProgresso("Efetivando...", i * nPerc)
                 Next i
