@@ -241,8 +241,8 @@ ErrorHandler:
                     .Exclui()
                     ' The tree is reloaded only when the deletion reports Retorno = 0.
                     If .Retorno = 0 Then
-                        Call sMostraFolhas()
                         Call CR77Lib.oAudit.CR_Registra("Exclusão de folha Emp/Folha/Compet/Vigência/Carac: " & HSIS.CodEmpresa & "/" & SF.CodFolha & "/" & SF.Compet & "/" & SF.DtVigencia & "/" & SF.Carac)
+                        Call sMostraFolhas()
                     End If
                 End With
             End If
@@ -396,7 +396,7 @@ ErrorHandler:
         If iHblFlGr = 1 Then
             MDILantalia.Toolbar.Buttons.Item(15).Enabled = True
         End If
-        My.Forms.f76SelFolhaCadastro = Nothing
+        My.Forms.f76SelFolhaAutonomo = Nothing
     End Sub
     Private Sub TWFolhas_DblClick() Handles TWFolhas.DblClick
         F_REM.F_SelecaoDireta = True
