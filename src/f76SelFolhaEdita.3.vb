@@ -626,6 +626,7 @@ TrataErro:
 		Exit Sub
 
 TrataErro: 
+		lfLoading = False
 		oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Exibição da Tela", 0)
 		MyBase.MousePointer = VBRUN.MousePointerConstants.vbDefault
 
