@@ -489,6 +489,7 @@ Deu_Erro:
 
 Deu_Erro:
         Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Exibição da Tela", 0)
+        lfLoading = False
         Me.MousePointer = vbDefault
 
     End Sub
