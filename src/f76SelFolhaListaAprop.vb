@@ -60,10 +60,10 @@ Partial Friend Class f76SelFolhaListaAprop
 
         sSql = sSql & " AND P.pclValidFolha=0"
 
-		sSql = sSql & " AND P.pclCaracFolha=0"
-
 		If F_REM.F_pclTipoFolha = 4 Then
 			sSql = sSql & " AND P.pclCaracFolha=" & CStr(F_REM.F_pclCaracFolha)
+		Else
+			sSql = sSql & " AND P.pclCaracFolha=0"
 		End If
 
 		' The sheets with the newest validity start are listed first.
