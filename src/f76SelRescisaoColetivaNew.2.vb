@@ -469,6 +469,11 @@ Partial Class f76SelRescisaoColetivaNew
 ' result was logged, so those employees return 0 with no presets. Any runtime error lands here
 ' too, such as CShort overflowing past 32767 days.
 PROC_ERR:
+        If Err.Number <> 0 Then
+            sMens = "Erro no cálculo da rescisão: " & Err.Description & " (" & lNroMatric & " - " & sNomeColab & ")"
+            FlagErro = True
+            VB6FileMethods.FilePrintLine6(ArqMsg, sMens)
+        End If
         lfPresetDeRescisao = 0
     End Function
 
