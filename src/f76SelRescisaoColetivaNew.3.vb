@@ -457,6 +457,7 @@ Erro_Executa:
         Dim iArqMsg As Int16 = 0
         Dim sArqMsg As String = ""
         Dim li As Int32 = 0 ' INDICA파 DE LEITURA NO ARQ. TEMPORΡIO
+        Dim iMarcados As Int32 = 0
         Dim sLinha As String = "" ' LINHA LIDA
 
         Dim clsSemVinc As New o77SindicatoNew
@@ -674,6 +675,7 @@ Erro_Executa:
                 GoTo NextLI
 
             End If
+            iMarcados = iMarcados + 1
             sLinha = List1.List(li - 1) ' LINHA DE LEITURA
 
             ' C첿IGO DA PESSOA
@@ -700,10 +702,12 @@ Erro_Executa:
             ' set. Any match adds the employee to the pending summary. That summary is shown only
             ' once, after the loop, and only if at least one match was found.
             Dim sSql As String = String.Format("select * from web_aprovacao_status where CodPessoaAprov = {0} and DataAprov is null", DT.lCodPess)
-            If Not HSIS.BDConexao.Execute(sSql, , 0).EOF Then
+            Dim oRsAprov As Object = HSIS.BDConexao.Execute(sSql, , 0)
+            If Not oRsAprov.EOF Then
                 bExisteColaboradorSemAprovacao = True
                 oResumoSolicPendentes.CR_GravaTexto(lNroMatric & " - " & sNomeColab)
             End If
+            oRsAprov.Close()
 
 NextLI:
             iAtual = iAtual + 1
@@ -712,7 +716,7 @@ NextLI:
             CR_fSetProgresso("Procesando", 1, "Programação Coletiva de Rescisões...", "", CShort(iAtual * fPercentualAtualizar))
         Next li
 
-        If li = 0 Then
+        If iMarcados = 0 Then
             VB6Methods.MsgBox6("Nenhum Colaborador foi selecionado!", MsgBoxStyle.Critical, "Crítica")
         ElseIf bExisteColaboradorSemAprovacao Then
             oResumoSolicPendentes.CR_ExibeResumo(True)
