@@ -307,6 +307,7 @@ ErrorHandler:
 		Dim AuxPos2 As Short
 		Dim AuxQtdLinhas As Integer
 		Dim sgProgres As Single
+		Dim iQtdSelec As Integer
 		
 		sFname = ""
 		S = ""
@@ -371,6 +372,7 @@ ErrorHandler:
 				DT.lCodPess = List1.ItemData(i - 1)
 				
 				Call SalvaProgr()
+				iQtdSelec = iQtdSelec + 1
 			End If
 			
 			AuxQtdLinhas = AuxQtdLinhas + 1
@@ -380,7 +382,7 @@ ErrorHandler:
 		Next i
 		
 		
-		If i = 0 Then
+		If iQtdSelec = 0 Then
 			VB6Methods.MsgBox6("Nenhum Colaborador foi selecionado!", MsgBoxStyle.[OKOnly] + MsgBoxStyle.Critical, "Crítica")
 		End If
 		
