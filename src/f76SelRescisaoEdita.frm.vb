@@ -99,8 +99,8 @@ Partial Friend Class f76SelRescisaoEditaNew
         End Select
 
         ' Stays True until the whole record is on screen. This keeps the option Click handlers
-        ' from treating the values set here as user edits. It is cleared only at the end of the
-        ' normal path.
+        ' from treating the values set here as user edits. It is cleared on every exit once the
+        ' load ends.
         lfLoading = True
 
         Dim liRet As Int16
@@ -122,6 +122,7 @@ Partial Friend Class f76SelRescisaoEditaNew
 
             ' A nonzero Retorno leaves without loading this record.
             If .Retorno <> 0 Then
+                lfLoading = cFalse
                 MousePointer = vbDefault
                 Exit Sub
             End If
@@ -452,6 +453,7 @@ Trata_Erro:
             Resume Next
         End If
 
+        lfLoading = cFalse
         MousePointer = vbDefault
         Exit Sub
 
