@@ -373,6 +373,8 @@ Partial Friend Class f76SelRescisaoEditaNew
 		Else
 			lbFerPaga = False
 		End If
+		rsPHist.Close()
+		If Not rsEHist Is Nothing Then rsEHist.Close()
 
 		' - ANALISAR CASO DE PERDA DE PERIODO AQUISITIVO (PERCEBIDO RELATÓRIO DE HOLERITES)
 		If F_REM.F_Opcoes.DeducPAFeriasPerdido And (lbFerPaga = False) Then
@@ -692,6 +694,12 @@ NAORECALCULARFALTASEFERIAS:
 ' All failure paths and runtime errors end here: the function returns False, tab 1 is selected and
 ' lfLoading is cleared.
 FuncLeave: 
+		If Not rsPHist Is Nothing Then
+			If rsPHist.State = ADODB.ObjectStateEnum.adStateOpen Then rsPHist.Close()
+		End If
+		If Not rsEHist Is Nothing Then
+			If rsEHist.State = ADODB.ObjectStateEnum.adStateOpen Then rsEHist.Close()
+		End If
 		SSTab1.Tab = 1
 		lfPresetDeRescisao = False
 		lfLoading = False
@@ -777,6 +785,8 @@ USANDOSUBIUMENTO:
 			If F_REM.F_Opcoes.DeducPAFeriasPerdido Then
 				llPerdFV = 0
 				llPerdFP = 0
+				lnPerdFV = 0
+				lnPerdFP = 0
 
 				If nMesesPerFV <> 0 Then
 					If CR77Lib.oModObj.CR_f760047(DT.lCodPess, sIniPerAqs, sFimPerAqs, 1) > 180 Then
