@@ -63,6 +63,8 @@ Partial Friend Class f76SelRescisaoEditaNew
                             iRet = iRet + 1
                             lRsSup.MoveNext()
                         End While
+                        lRsSup.Close()
+                        lRsSup = Nothing
 
                         sSql = "UPDATE "
                         sSql = sSql & " PESSOA_FUNC "
@@ -105,6 +107,10 @@ L4:     Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 ' Resume L4 restores the pointer after the message.
 L5:     CR_sExibeMsg(Err.Number, "Operação")
+        If Not lRsSup Is Nothing Then
+            If lRsSup.State = ObjectStateEnum.adStateOpen Then lRsSup.Close()
+            lRsSup = Nothing
+        End If
         Resume L4
         Resume
 
@@ -293,9 +299,10 @@ L5:     CR_sExibeMsg(Err.Number, "Operação")
                 .NroOcorPar = 1
                 .TotalSet = False
                 .MontaSet()
-                ' Returns without a message and without setting Descarrega, so the form stays
-                ' open.
+                ' Shows a message and sets Descarrega, so the form is closed by Form_Activate.
                 If .Retorno <> 0 Then
+                    oErr.CR_Msg(154, 16, "Crítica")
+                    Descarrega = True
                     Exit Sub
                 End If
 
