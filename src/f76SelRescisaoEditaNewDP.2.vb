@@ -71,9 +71,7 @@ Partial Friend Class f76SelRescisaoEditaNewDP
                         End If
                     End If
                 Else
-                    ' This branch reads the person from CR77Lib.PP, not DT, to find the
-                    ' schedule.
-                    wCodPessoaHor = CR77Lib.oModObj.CR_f76GetCodHorario(CR77Lib.PP.lCodPess)
+                    wCodPessoaHor = CR77Lib.oModObj.CR_f76GetCodHorario(DT.lCodPess)
                     If oQH.CR_Busca(CR77LibLogin.HSIS.BDConexao, wCodPessoaHor) Then
                         wJor = oQH.CR_QHMensal
                     Else
@@ -566,7 +564,7 @@ CarregaSindicato:
         End If
         'marcar o tipo trab. urbano/rural
         wCodPess = CR77Lib.oModObj.CR_f76GetTpVincRais(F_REM.F_rscCodPessoa)
-        If wCodPess <> CStr(20) OrElse wCodPess = CStr(25) OrElse wCodPess = CStr(70) OrElse wCodPess = CStr(75) Then
+        If wCodPess = CStr(20) OrElse wCodPess = CStr(25) OrElse wCodPess = CStr(70) OrElse wCodPess = CStr(75) Then
             chkTipoTrabUrbanoRural.Value = CheckBoxConstants.vbChecked
         Else
             chkTipoTrabUrbanoRural.Value = CheckBoxConstants.vbUnchecked
