@@ -86,6 +86,7 @@ Partial Friend Class f76SelRescisaoEditaNewDP
                                 iRet = iRet + 1
                                 reg.MoveNext()
                             Loop
+                            reg.Close()
                             '--- Deve-se fazer isto em outra query pq o rds não trabalha com 
                             '--- union e Subselects...
                             oError = "UPDATE "
@@ -129,6 +130,9 @@ Trata_Fim:
 ' Any error shows a message and ends at Trata_Fim, which restores the default mouse pointer.
 Trata_Erro:
         CR77Lib.CR_sExibeMsg(Err.Number, "Operação")
+        If Not reg Is Nothing Then
+            If reg.State = ADODB.ObjectStateEnum.adStateOpen Then reg.Close()
+        End If
         Resume Trata_Fim
 
     End Sub
@@ -229,11 +233,12 @@ Trata_Erro:
                 'Início do período seguinte ao último período de aquisição
                 sInicio = "" & DateAdd6("d", 1, CDate6(reg.Fields("plpFimPerAquisitivo").Value))
             End If
+            If sInicio = "" Then sInicio = sInicioPerRef
         End If
         ' Whole years between the period start and the reference start, minus one when the start
-        ' month is earlier. For example, June 2015 to March 2020 gives 5.
+        ' month is later. For example, June 2015 to March 2020 gives 4.
         iAvos = Year(CDate6(sInicioPerRef)) - Year(CDate6(sInicio))
-        If Month(CDate6(sInicio)) < Month(CDate6(sInicioPerRef)) Then iAvos = iAvos - 1
+        If Month(CDate6(sInicio)) > Month(CDate6(sInicioPerRef)) Then iAvos = iAvos - 1
 
         ' Outside edit mode the start moves back to an earlier acquisition period. In edit mode
         ' the result is always the start from fBuscaInicioPerAqsLP, unchanged.
