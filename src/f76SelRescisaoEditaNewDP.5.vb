@@ -180,9 +180,10 @@ Partial Friend Class f76SelRescisaoEditaNewDP
 				
 				.TotalSet = False
 				.MontaSet()
-				' Failing to read the absence rubric ends the load with no message and without
-				' setting Descarrega.
+				' Shows a message and sets Descarrega, so the form is closed by Form_Activate.
 				If .Retorno <> 0 Then
+					oErr.CR_Msg(154, 16, "Crítica")
+					Descarrega = True
 					Exit Sub
 				End If
 				RubFalta = .Valor
@@ -246,9 +247,9 @@ Partial Friend Class f76SelRescisaoEditaNewDP
 				' Without parameter 12, the reduction factor defaults to 0.5.
 				lnJRPercRed = 0.5
 			Else
-				' CShort keeps a whole number, and a value above 1 is read as a percentage: 30
-				' becomes 0.3, while 1 stays 1. A stored zero is turned into 1.
-				lnJRPercRed = CShort(.Valor)
+				' A value above 1 is read as a percentage: 30 becomes 0.3, while 1 stays 1.
+				' A stored zero is turned into 1.
+				lnJRPercRed = CSng(.Valor)
 				If lnJRPercRed > 1 Then
 					lnJRPercRed = lnJRPercRed / 100
 				End If
@@ -321,7 +322,7 @@ TrataErro:
 	Private Sub Form_Unload(ByRef Cancel As Short) Handles Me.Unload
 		On Error Resume Next
 		Me.MousePointer = MousePointerConstants.vbHourglass
-		My.Forms.f76SelRescisaoEditaNew = Nothing
+		My.Forms.f76SelRescisaoEditaNewDP = Nothing
 		Me.MousePointer = MousePointerConstants.vbDefault
 	End Sub
 
