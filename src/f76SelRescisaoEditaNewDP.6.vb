@@ -435,6 +435,12 @@ lb_continua_1:
         Else
             flg_FimPerAquisitivo = False
         End If
+        If Not RegAux Is Nothing Then
+            If RegAux.State = ADODB.ObjectStateEnum.adStateOpen Then RegAux.Close()
+        End If
+        If Not RegTotal Is Nothing Then
+            If RegTotal.State = ADODB.ObjectStateEnum.adStateOpen Then RegTotal.Close()
+        End If
 
 
         'qdo. nao goza férias 
@@ -796,6 +802,12 @@ lb_retorno_zentatra:
 ' Every validation failure, and any runtime error via On Error, lands here. It switches back to
 ' tab 1, clears lfLoading and returns 0.
 Exit_PresetDeRescisao:
+        If Not RegAux Is Nothing Then
+            If RegAux.State = ADODB.ObjectStateEnum.adStateOpen Then RegAux.Close()
+        End If
+        If Not RegTotal Is Nothing Then
+            If RegTotal.State = ADODB.ObjectStateEnum.adStateOpen Then RegTotal.Close()
+        End If
         SSTab1.Tab = 1
         lfPresetDeRescisao = 0
         lfLoading = False
@@ -887,6 +899,8 @@ rotina_Zentatra:
             If F_REM.F_Opcoes.DeducPAFeriasPerdido Then
                 lFaltasAFixaFVNaoGozados = 0
                 lFaltasAFixaFPNaoGozados = 0
+                llFaltasFVGozados = 0
+                llFaltasFPGozados = 0
 
                 If llAvosFVGozados <> 0 Then
                     If CR77Lib.oModObj.CR_f760047(DT.lCodPess, InicAFixo, FimAFixo, 1) > 180 Then
