@@ -142,6 +142,7 @@ Partial Friend Class f76SelRescisaoEditaNewDP
             .MontaSet(HSIS.CodEmpresa)
             ' A True Retorno stops the load before any record field is filled.
             If .Retorno Then
+                lfLoading = False
                 Me.MousePointer = MousePointerConstants.vbDefault
                 Exit Sub
             End If
@@ -498,6 +499,7 @@ pErro:
             Resume Next
         End If
 
+        lfLoading = False
         Me.MousePointer = MousePointerConstants.vbDefault
         Exit Sub
         Resume
