@@ -892,7 +892,7 @@ Partial Friend Class f76SelRescisaoEditaNewDP
       ChefeTemp = oEstrChefia.BuscaSupervisor(ChefeTemp)
       ' When the 20th level is reached the walk is forced to stop, so the chain never holds more
       ' than 20 codes. This also keeps the padding below from going negative.
-      If J = 20 Then
+      If J = 20 AndAlso ChefeTemp <> 0 Then
         ChefeTemp = 0
         VB6Methods.MsgBox6("Níveis de hierarquia passou de 20! Revise a estrutura.", MsgBoxStyle.Critical, "Seleção")
       End If
