@@ -394,6 +394,8 @@ Err_Exibe_Programacao:
                 End If
 
                 F_REM.F_rscCodPessoa = 0
+                CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.crTBExclui, CRToolBar80.crEnumTBBotaoStatus.crTBDesabilitado)
+                CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.crTBEdita, CRToolBar80.crEnumTBBotaoStatus.crTBDesabilitado)
                 VBLibrary.VB6Methods.DoEvents6()
                 MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 
