@@ -408,12 +408,12 @@ L1:
     End Sub
 
     ''' <summary>
-    ''' Any key other than a digit or backspace is replaced, so it never reaches the box.
+    ''' Any key other than a digit or backspace is cancelled, so it never reaches the box.
     ''' </summary>
     Private Sub txDiasLimite_KeyPress(ByRef KeyAscii As Short) Handles txDiasLimite.KeyPress
         If KeyAscii <> 8 Then
             If KeyAscii < 48 Or KeyAscii > 57 Then
-                KeyAscii = 2
+                KeyAscii = 0
             End If
         End If
     End Sub
