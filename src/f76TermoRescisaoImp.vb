@@ -348,6 +348,11 @@ Erro_Pesquisa:
             fQtdeLinhasQuadro1 = 0
             fQtdeLinhasQuadro2 = 0
             fQtdeLinhasQuadro = 0
+            eTotProv = 0
+            eTotDesc = 0
+            eLiquido = 0
+            eMaiorRem = 0
+            eREMCAGED = 0
             ' 
             With oTRD
                 .CodPessoa = oTRH.CodPessoa
@@ -468,7 +473,7 @@ Erro_Pesquisa:
                 oTRD.LeProximo()
             Loop
             'Completa as linhas restantes dos quadros.
-            If fQtdeLinhasQuadro1 > fQtdeLinhasQuadro2 Then
+            If iEMD > iUltimaPagDet Or (iEMD = iUltimaPagDet And fQtdeLinhasQuadro1 > fQtdeLinhasQuadro2) Then
                 fQtdeLinhasQuadro = fQtdeLinhasQuadro1
             Else
                 fQtdeLinhasQuadro = fQtdeLinhasQuadro2
@@ -862,7 +867,7 @@ Erro_Click:
 		Else
 			Select Case Indice
 				Case 3 'GRPS
-					txIdProc.Text = ""
+					txCodGRPS.Text = ""
 			End Select
 		End If
 		Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
