@@ -118,6 +118,8 @@ End If
     sql = sql & " AND ttsTipoSalario=cadCodDetAssunto"
     If optOpc(1).Value = True Then sql = sql & " AND ttsTipoFolha='" & SqlTexto(codFolha) & "'"
     sql = sql & " ORDER BY ttsTipoSalario ASC"
+    R1.Close()
+    R1 = Nothing
     R1 = HSIS.BDConexao.Execute(sql, , 0)
     qtde = 0
     Do While Not R1.EOF
@@ -142,6 +144,8 @@ End If
     sql = sql & " AND ttcCodrecebimento=cadCodDetAssunto"
     If optOpc(1).Value = True Then sql = sql & " AND ttcTipoFolha='" & SqlTexto(codFolha) & "'"
     sql = sql & " ORDER BY ttcCodRecebimento ASC"
+    R1.Close()
+    R1 = Nothing
     R1 = HSIS.BDConexao.Execute(sql, , 0)
     qtde = 0
     Do While Not R1.EOF
@@ -166,6 +170,8 @@ End If
     sql = sql & " AND tttTipoSituacao=cadCodDetAssunto"
     If optOpc(1).Value = True Then sql = sql & " AND tttTipoFolha='" & SqlTexto(codFolha) & "'"
     sql = sql & " ORDER BY tttTipoSituacao ASC"
+    R1.Close()
+    R1 = Nothing
     R1 = HSIS.BDConexao.Execute(sql, , 0)
     qtde = 0
     Do While Not R1.EOF
@@ -184,22 +190,24 @@ End If
     Loop
   End If
   
-  sSelection = "{TIPOFOLHA.tflCodEmpresa} = '" & P_EmpTpFolha & "'"
+  sSelection = "{TIPOFOLHA.tflCodEmpresa} = '" & SqlTexto(P_EmpTpFolha) & "'"
   If opRel(0).Value = True Then
     Report1.ReportFileName = CR_f76MontaNomeExterno("rrtpfv", False, 0)
   Else
-    sSelection = sSelection & " AND {RUBRICA.rubcodempresa} in ['', '" & P_EmpRubrica & "']"
+    sSelection = sSelection & " AND {RUBRICA.rubcodempresa} in ['', '" & SqlTexto(P_EmpRubrica) & "']"
     Report1.ReportFileName = CR_f76MontaNomeExterno("rrtpfr", False, 0)
   End If
   ' The same sheet filter is applied to the report, so it matches the rows inserted above.
   If optOpc(1).Value = True Then sSelection = sSelection & " AND {TIPOFOLHA.tflCodFolha} = '" & codFolha & "'"
   Report1.SelectionFormula = sSelection
-  Report1.SetFormula("NomEmpr= '" & HSIS.NomeEmpresa & "'", 1)
+  Report1.SetFormula("NomEmpr= '" & SqlTexto(HSIS.NomeEmpresa) & "'", 1)
   ' A failed print shows the report's own error code and message instead of going to TrataErro.
   If Report1.Action(1) = False Then
       lErrNum = oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
   End If
 
+If R1 IsNot Nothing Then R1.Close()
+R1 = Nothing
 MousePointer = VBRUN.MousePointerConstants.vbDefault
 Exit Sub
 
