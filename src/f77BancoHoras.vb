@@ -221,6 +221,7 @@ Friend Class f77BancoHoras
                 ' under two branches or lotações is saved once for each.
                 Ordem = Ordem & " ORDER BY fihCodEmpresa, fihNroFilial, fihCodLotacao, fihCodPessoa ASC"
 
+                rsB.Close()
                 rsB = HSIS.BDConexao.Execute(Ordem, , 0)
 
                 Dim Dif As Double
@@ -368,6 +369,10 @@ Trata_Sai:
 
         oProgresso.CR_Termina()
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+        If Not rsB Is Nothing Then
+            If rsB.State = ADODB.ObjectStateEnum.adStateOpen Then rsB.Close()
+            rsB = Nothing
+        End If
         BancoH = Nothing
         Exit Sub
 
