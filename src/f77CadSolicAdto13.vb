@@ -286,7 +286,7 @@ Partial Friend Class f77CadSolicAdto13
             lCodPessoaAdto13 = 0
             CRLibMatric.MATRIC.Candidato = 0
 
-            Dim CR_Status As Short = CRLibMatric.CR_fStartMATRIC(CRMATR1)
+            Dim CR_Status As Short = CRLibMatric.CR_fStartMATRIC(CRMATR2)
 
             Me.MousePointer = 0
         End If
