@@ -630,7 +630,7 @@ Partial Friend Class f77CadSolicRescisao
                         .ObservacaoSolic2 = Mid(txObservacaoSolic1.Text, 251, 250)
                         .ObservacaoSolic3 = Mid(txObservacaoSolic1.Text, 501, 250)
                         .ObservacaoSolic4 = Mid(txObservacaoSolic1.Text, 751, 250)
-                        .CodAprovador = 0
+                        .CodAprovador = lCodPessoaAprovador
 
                         If VB6Methods.IsDate6(txeDataAcaoAprovador.FormattedText) Then
                             .DataAprovacao = txeDataAcaoAprovador.FormattedText
