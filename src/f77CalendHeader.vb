@@ -346,6 +346,7 @@ L1:
         ElseIf Index = 1 Then
             cmdPList(1).Enabled = True
             cmdPList(2).Enabled = False
+            vrCodEmpresa = ""
             txEmpresa.Text = ""
             txFilial.Text = ""
             lblFilial.Caption = ""
@@ -356,6 +357,7 @@ L1:
         ElseIf Index = 2 Then
             cmdPList(1).Enabled = True
             cmdPList(2).Enabled = True
+            vrCodEmpresa = ""
             txEmpresa.Text = ""
             txFilial.Text = ""
             lblFilial.Caption = ""
