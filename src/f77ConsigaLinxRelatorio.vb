@@ -347,7 +347,7 @@ Partial Friend Class f77ConsigaLinxRelatorio
     End Function
 
     Private Function GridFilialGetCodFilialSelecionadas() As List(Of Integer)
-        ' Branch numbers are converted to Integer because they go unquoted into the SQL IN list.
+        ' Branch numbers are converted to Integer because they go unquoted into the SQL branch filter.
         Return GridFilial.Rows.Cast(Of DataGridViewRow).Where(Function(x) x.Cells("Selecionado").Value Is picOk.Picture).Select(Function(s) CInt(s.Cells("CodFilial").Value)).ToList()
     End Function
 
@@ -430,7 +430,7 @@ Partial Friend Class f77ConsigaLinxRelatorio
     ''' Runs a query built from the three filter grids and maps each row into a Colaborador. An
     ''' empty selection in a grid adds no condition for that grid. The result is then narrowed to
     ''' people in _Colaboradores, keeping the ORDER BY sequence. If an error occurs, the message is
-    ''' shown and any rows read before the failure are still returned.
+    ''' shown and an empty list is returned.
     ''' </summary>
     Private Function BuscaColaboradores() As List(Of Colaborador)
         Dim result As New List(Of Colaborador)
@@ -448,7 +448,7 @@ Partial Friend Class f77ConsigaLinxRelatorio
             Dim FiltroEmpresas As String = IIf(_ResultEmpresas.Count > 0, String.Format(" AND MATRICULA_EXTERNA.mteCodEmpresa IN ({0}) ", String.Join(",", _ResultEmpresas.Select(Function(x) String.Format("'{0}'", x.Replace("'", "''"))).ToArray())), "")
 
             ' Filtro Filial
-            Dim FiltroFilial As String = IIf(GridFilialGetCodFilialSelecionadas().Count > 0, String.Format(" AND MATRICULA_EXTERNA.mteNroFilial IN ({0})  ", String.Join(",", GridFilialGetCodFilialSelecionadas().Select(Function(x) String.Format("{0}", x)).ToArray())), "")
+            Dim FiltroFilial As String = IIf(GridFilialGetCodFilialSelecionadas().Count > 0, String.Format(" AND ({0})  ", String.Join(" OR ", GridFilialGetCodEmpresaSelecionadas().Zip(GridFilialGetCodFilialSelecionadas(), Function(emp, fil) String.Format("(MATRICULA_EXTERNA.mteCodEmpresa = '{0}' AND MATRICULA_EXTERNA.mteNroFilial = {1})", emp.Replace("'", "''"), fil)).ToArray())), "")
 
             'Filtro Tipo Pessoa
             Dim FiltroTipoPessoa As String = IIf(GridTipoPessoaGetCodTipoPessoaSelecionadas().Count > 0, String.Format(" AND PESSOA_PESS.pesTipoPessoa IN ({0})  ", String.Join(",", GridTipoPessoaGetCodTipoPessoaSelecionadas().Select(Function(x) String.Format("'{0}'", x.Replace("'", "''"))).ToArray())), "")
@@ -604,6 +604,7 @@ Partial Friend Class f77ConsigaLinxRelatorio
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
+            result.Clear()
         Finally
             ' The recordset is closed only if it was created and is still open, so a failed
             ' Execute does not raise a second error here.
