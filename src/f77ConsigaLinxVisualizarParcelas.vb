@@ -106,7 +106,7 @@ Partial Class f77ConsigaLinxVisualizarParcelas
                     CR_s77SetRPreviewDim(objRel, "Parcelas Consiga Linx")
                     objRel.LogOnServer(CR_oRegConexao.FonteDados, CR_oRegConexao.UserID, CR_oRegConexao.UserPWD)
                     objRel.SelectionFormula = "{CONSIGALINX_INFORME_HEADER.IPHCODEMPRESA} = '" & CR77LibLogin.HSIS.CodEmpresa & "'"
-                    objRel.SelectionFormula = "{CONSIGALINX_INFORME_HEADER.IPHCOMPETENCIA} = " + CRLib80.CRBiblioteca.GetTextBoxValue(txeCompet)
+                    objRel.SelectionFormula = objRel.SelectionFormula & " And {CONSIGALINX_INFORME_HEADER.IPHCOMPETENCIA} = " + CRLib80.CRBiblioteca.GetTextBoxValue(txeCompet)
                     objRel.ReportFileName = CR_f76MontaNomeExterno("rrclParcelas.rpt", True, 0)
 
                     If Not objRel.Action(1) Then
@@ -405,9 +405,10 @@ Partial Class f77ConsigaLinxVisualizarParcelas
             End If
 
             Dim listaNotificacoes As List(Of InformeNotificacaoModel)
-            ' The list is fetched by company and the period currently typed in txeCompet. The
-            ' pending check above uses the lot shown in lblIdLote.
+            ' The list is fetched by company and the period typed in txeCompet, then narrowed to
+            ' the lot shown in lblIdLote, the one the pending check above used.
             listaNotificacoes = informePagamentoBLL.BuscarParcelasParaRepasseConsigaLinx(HSIS.CodEmpresa, CRLib80.CRBiblioteca.GetTextBoxValue(txeCompet))
+            listaNotificacoes = listaNotificacoes.Where(Function(x) x.IdLote.ToString() = lblIdLote.Text).ToList()
             If listaNotificacoes.Count = 0 Then
                 MsgBox("Não existem parcelas pendentes para repassar ao Consiga Linx.", MsgBoxStyle.Information, "Aviso")
                 Exit Sub

@@ -483,7 +483,7 @@ Public Class MenuFolhaTests
         Assert.Contains("Serviço ConsigaLinx não pode ser acessado", Programa.Mensagens.Last())
         Dim r = Imprime(f)
         Assert.Contains("Relatório: rrclParcelas", r)
-        Assert.Contains("Fórmula de seleção: {CONSIGALINX_INFORME_HEADER.IPHCOMPETENCIA} = 202403", r)
+        Assert.Contains("Fórmula de seleção: {CONSIGALINX_INFORME_HEADER.IPHCODEMPRESA} = '001' And {CONSIGALINX_INFORME_HEADER.IPHCOMPETENCIA} = 202403", r)
     End Sub
 
     <Fact>
