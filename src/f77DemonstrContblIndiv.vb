@@ -224,9 +224,9 @@ Partial Friend Class f77DemonstrContblIndiv
                             End If
                         Next lIdx
                         If optRel2(1).Value = False Or optQbr(4).Value = False Then
-                            Call Report1.SetFormula("Titulo = 'Relatório Contabil - " & If(lIdx = 0, "Analítico por Colaborador", "Sintético") & "'", 4)
+                            Call Report1.SetFormula("Titulo = 'Relatório Contabil - " & If(optRel(0).Value, "Analítico por Colaborador", "Sintético") & "'", 4)
                         Else
-                            Call Report1.SetFormula("Titulo = 'Relatório Contabil - " & If(lIdx = 0, "Analítico por Conta Contábil", " ") & "'", 4)
+                            Call Report1.SetFormula("Titulo = 'Relatório Contabil - " & If(optRel(0).Value, "Analítico por Conta Contábil", " ") & "'", 4)
                         End If
                         ' The checkbox value (0 or 1) tells the report whether it is being
                         ' exported.
