@@ -146,6 +146,12 @@ Partial Class f77DialogoCalculoSelEmp
 				Exit Function
 			End If
 			
+			If DateDiff6("d", txeDataIniFer.Text, txeDataFimFer.Text, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) < 0 Then
+				MsgBox6("A data de início do intervalo deve ser inferior à data final!", vbCritical, "Critica")
+				txeDataFimFer.SetFocus()
+				Exit Function
+			End If
+			
 			SEL.DtInicioIntervalo = txeDataIniFer.Text & ""
 			SEL.DtFinalIntervalo = txeDataFimFer.Text & ""
 		End If
@@ -177,6 +183,12 @@ Partial Class f77DialogoCalculoSelEmp
 			
 			If DateDiff6("d", txeDataFimRsc.Text, PC_dDtFimVigOrig, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) < 0 Or DateDiff6("d", PC_dDtIniVigOrig, txeDataFimRsc.Text, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) < 0 Then
 				MsgBox6("Data argumento não pode estar fora dos limites de vigência da Folha", vbCritical, "Critica")
+				txeDataFimRsc.SetFocus()
+				Exit Function
+			End If
+			
+			If DateDiff6("d", txeDataIniRsc.Text, txeDataFimRsc.Text, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) < 0 Then
+				MsgBox6("A data de início do intervalo deve ser inferior à data final!", vbCritical, "Critica")
 				txeDataFimRsc.SetFocus()
 				Exit Function
 			End If
@@ -464,10 +476,12 @@ Partial Class f77DialogoCalculoSelEmp
 		
 		lsPathExe = "BIN\CtrPdr80.exe"
 		
-		Dim hwnd As Integer = System.Diagnostics.Process.Start(New System.Diagnostics.ProcessStartInfo(HSIS.DiretorioRoot & lsPathExe) With {
+		Dim loProc As System.Diagnostics.Process = System.Diagnostics.Process.Start(New System.Diagnostics.ProcessStartInfo(HSIS.DiretorioRoot & lsPathExe) With {
 			.WindowStyle = System.Diagnostics.ProcessWindowStyle.Normal,
 			.UseShellExecute = False,
-			.Arguments = lsComando}).Handle
+			.Arguments = lsComando})
+		Dim hwnd As Integer = loProc.Handle
+		loProc.Dispose()
 		
 10035:	sControleTela(False)
 		
