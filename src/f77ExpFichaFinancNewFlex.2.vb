@@ -313,6 +313,7 @@ Partial Friend Class f77ExpFichaFinancNewFlex
 						If bLoteLimpa AndAlso P_EmpLotac <> "000" Then
 							Call sListaLotacao()
 						End If
+						bLoteLimpa = False
 						If Val(.CodClausula) < 40 Then
 							For iConta = 0 To lstLotac.ListCount - 1
 								If .TextoSegmento = VB.Left(lstLotac.List(iConta), Len6(.TextoSegmento)) And Val(.CodClausula) = 6 Then
