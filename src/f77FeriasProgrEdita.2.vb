@@ -465,6 +465,10 @@ Partial Friend Class f77FeriasProgrEdita
         End If
 		
 FimFunc: 
+        If Not oRST Is Nothing Then
+            If oRST.State = ADODB.ObjectStateEnum.adStateOpen Then oRST.Close()
+        End If
+        oRST = Nothing
         oMatr = Nothing
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Function
