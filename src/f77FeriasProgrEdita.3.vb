@@ -115,6 +115,7 @@ Partial Friend Class f77FeriasProgrEdita
                             dtUltContr = PP.dtIniAqsLP
                         End If
                     End If
+                    oRs.Close()
 
                     ' Entitlement needs five full calendar years, compared by year, then month,
                     ' then day. For example, with a start of 15/03/2019 the employee qualifies
@@ -353,6 +354,7 @@ Registro:
                         dtUltContr = PP.dtIniAqsLP
                     End If
                 End If
+                oRs.Close()
 
                 If VB.Year(Today()) - VB.Year(dtUltContr) > 5 Then
                     bNaoPosseLP = False
@@ -483,7 +485,7 @@ Registro:
                 ' becomes 1.
                 lnJRPercRed = 0.5
             Else
-                lnJRPercRed = CShort(.Valor)
+                lnJRPercRed = CDbl(.Valor)
                 If lnJRPercRed > 1 Then
                     lnJRPercRed /= 100
                 End If
