@@ -212,7 +212,7 @@ Partial Friend Class f77FeriasProgrEdita
 		End If
 		
 		'Caso dias de férias mais o abono pecuniário for diferente do direito
-		If CSng(txDias.Text) + CSng(txDiasAbono.Text) <> CDbl(txDiasTotal.Text) Then
+		If CDbl(txDias.Text) + CDbl(txDiasAbono.Text) <> CDbl(txDiasTotal.Text) Then
 			i = oErr.CR_Msg(237, vbInformation, "Dias de Férias Concedidos")
 			GoTo Fim_lfPresetDeFerias
 		End If
@@ -302,6 +302,8 @@ Partial Friend Class f77FeriasProgrEdita
 						End If
 					Next 
 				End If
+			Else
+				mskDataFimEstabilidade.Text = txeDtFimUsu.FormattedText
 			End If
 			' Return is set here, so the default-return block below is skipped for OIT people.
 			txeDtRet.Text = DateAdd6("d", 1, mskDataFimEstabilidade.FormattedText)
@@ -536,7 +538,7 @@ Seq_3:
 		End If
 		
 		'Geração de alerta caso não seja gerado o retorno conforme DSR cadastrado
-		If Abs6(DateDiff6("d", txeDtFimUsu.FormattedText, txeDtRet.FormattedText)) <> 1 Then
+		If DateDiff6("d", txeDtFimUsu.FormattedText, txeDtRet.FormattedText) <> 1 Then
 			If MsgBox6("Confirma a data de Retorno?", vbQuestion + vbYesNo, "Alerta") <> vbYes Then
 				GoTo Fim_lfPresetDeFerias
 			End If
