@@ -116,10 +116,10 @@ Partial Friend Class f77FeriasProgrEdita
                     ' 10/04 gives 3, then 2.
                     liMeses = DateDiff6("m", CDate6(lsIniPerAqs), Today, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
                     If DateAndTime.Day(CDate6(lsIniPerAqs)) > DateAndTime.Day(Today) Then liMeses = liMeses - 1
-                    If liMeses < 0 Then liMeses = 0
                     If liDiasAfastadosAnoBiss > 0 Then
                         liMeses = liMeses - liDiasAfastadosAnoBiss
                     End If
+                    If liMeses < 0 Then liMeses = 0
                     If liMeses > 12 Then liMeses = 12
                 End If
                 'Atualiza a Linha e Coluna Atual.
@@ -158,7 +158,7 @@ Partial Friend Class f77FeriasProgrEdita
             End While
             ' With no stored periods, the grid holds only computed periods, and the
             ' database-driven pass below is never reached.
-            Exit Sub
+            GoTo Saida
         Else
             ' Stored periods exist, so the grid starts from the period that fits the competence
             ' date.
@@ -172,6 +172,7 @@ Partial Friend Class f77FeriasProgrEdita
         ' later steps pair each grid row with the current record by position.
         lsSql = lsSql & " AND plpInicPerAquisitivo >= " & oLib.CR_fFormatData(CStr(CDate6(lsIniPerAqs)), HSIS.BDClasse)
         lsSql = lsSql & " ORDER BY plpInicPerAquisitivo ASC"
+        lrLoc.Close()
         lrLoc = HSIS.BDConexao.Execute(lsSql, , 0)
 
         If Not lrLoc.EOF Then
@@ -204,7 +205,7 @@ Partial Friend Class f77FeriasProgrEdita
             ' The rows already written stay.
             If (IsDate6(lrcAf_NR.DataAfastamento)) Then
                 If (lrcAf_NR.DataRetorno = "") Then
-                    Exit Sub
+                    GoTo Saida
                 End If
             End If
 
@@ -300,7 +301,7 @@ Partial Friend Class f77FeriasProgrEdita
                     lrcAf_NR = fRetornaAfastNaoRemuneradoLP(CDbl(PP.lCodPess), CStr(lsIniPerAqs), CStr(lsFimPerAqs))
                     If (IsDate6(lrcAf_NR.DataAfastamento)) Then
                         If (lrcAf_NR.DataRetorno = "") Then
-                            Exit Sub
+                            GoTo Saida
                         End If
                     End If
                     liVerifAnoBiss = 0
@@ -331,11 +332,11 @@ Partial Friend Class f77FeriasProgrEdita
                     If DateDiff6("yyyy", CDate6(lsFimPerAqs), lsUltimoDia, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) <= 0 Then
                         liMeses = DateDiff6("m", CDate6(lsIniPerAqs), lsUltimoDia, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
                         If DateAndTime.Day(CDate6(lsIniPerAqs)) > DateAndTime.Day(CDate(lsUltimoDia)) Then liMeses = liMeses - 1
-                        If liMeses < 0 Then liMeses = 0
-                        If liMeses > 12 Then liMeses = 12
                         If liDiasAfastadosAnoBiss > 0 Then
                             liMeses = liMeses - liDiasAfastadosAnoBiss
                         End If
+                        If liMeses < 0 Then liMeses = 0
+                        If liMeses > 12 Then liMeses = 12
                     Else
                         liMeses = 12
                     End If
@@ -415,6 +416,7 @@ Partial Friend Class f77FeriasProgrEdita
         End While
 
 Saida:
+        If Not lrLoc Is Nothing AndAlso lrLoc.State = ADODB.ObjectStateEnum.adStateOpen Then lrLoc.Close()
         Exit Sub
 
 TrataErro:
