@@ -115,11 +115,11 @@ L1:
         End If
 
         ' Whole years between the period found and the current acquisition start, minus one when
-        ' the found month falls earlier in the year. For example, a current start of 2012-03-01
-        ' against 2005-02-01 gives 7, then 6.
+        ' the found month falls later in the year. For example, a current start of 2012-03-01
+        ' against 2005-04-01 gives 7, then 6.
         iCont = Year(CDate6(InicioPeriodoAquisitivo)) - Year(CDate6(strDiasTrabalhador))
 
-        If Month(CDate6(strDiasTrabalhador)) < Month(CDate6(InicioPeriodoAquisitivo)) Then
+        If Month(CDate6(strDiasTrabalhador)) > Month(CDate6(InicioPeriodoAquisitivo)) Then
             iCont = iCont - 1
         End If
 
