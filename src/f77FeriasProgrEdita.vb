@@ -260,15 +260,14 @@ L2:
                         End If
                     End If
                     ' The person's premium-leave acquisition start is moved to one day after this
-                    ' record's FimPerAquisitivo. This runs before Retorno is checked, so it
-                    ' happens whatever the save reported.
-                    If i = 5 Then  'quinta parcela atualiza o período aquisitivo da pessoa
+                    ' record's FimPerAquisitivo. This runs only when the save reported Retorno 0.
+                    If i = 5 And .Retorno = 0 Then  'quinta parcela atualiza o período aquisitivo da pessoa
                         lsSql = "UPDATE PESSOA_FIS_FUNC SET "
                         lsSql = lsSql & " pffPerAquisitivoLP = " & oLib.CR_fFormatDataEdit(DateAdd6("d", 1, CDate6(.FimPerAquisitivo)), HSIS.BDClasse, "dd/mm/yyyy")
                         lsSql = lsSql & " WHERE pffCodPessoa = " & PP.lCodPess
                         HSIS.BDConexao.Execute(lsSql)
                     End If
-                    ' Every branch leaves the loop, so only the first selected row is saved.
+                    ' Every branch leaves the loop; grCot_Click lets only one row be marked.
                     ' Retorno above 2 shows that message code, 0 audits and writes history, and 1
                     ' or 2 stop without a message.
                     If .Retorno > 2 Then
