@@ -138,9 +138,6 @@ TrataErro:
         grCot.Rows = grCot.Height / 235
 
         lNroFols = 0
-        ReDim vEmpresa(0)
-        ReDim Preserve vEmpresa(1)
-        vEmpresa(1) = HSIS.CodEmpresa
         ' The loop starts at 1 because slot 0 of vEmpresa holds no company.
         For IA = 1 To VB6ArrayMethods.UBound6(vEmpresa, 1)
 
@@ -195,7 +192,7 @@ TrataErro:
             End With
 
         Next
-        If lNroFols = 1 Then
+        If lNroFols = 0 Then
             grCot.Row = 1
             grCot.Col = 1
             grCot.Text = "<tabela vazia>"
