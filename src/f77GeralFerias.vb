@@ -332,6 +332,8 @@ Trata_Erro:
         ' validity period.
         If PC_iTipoFlCalc <> 2 And PC_iTipoFlCalc <> 3 Then
             frDatas.Enabled = False
+            txeDataInicio.Text = PC_dDtIniVig
+            txeDataFinal.Text = PC_dDtFimVig
         Else
             frDatas.Enabled = True
             txeDataInicio.Text = PC_dDtIniVig
@@ -505,7 +507,7 @@ Trata_Erro:
         If chkGpsEsp.Value = 1 And Trim(txCodGRPS.Text) <> "" Then
             ' NomeGPS is set only for layouts whose file name has no "Custom" or "custom" in it.
             If InStr(sNomeRpt, "Custom") = 0 And InStr(sNomeRpt, "custom") = 0 Then
-                Report1.SetFormula("NomeGPS= 'GPS: " & txCodGRPS.Text & "-" & lblGPS.Caption & "'", 3)
+                Report1.SetFormula("NomeGPS= 'GPS: " & Replace(txCodGRPS.Text & "-" & lblGPS.Caption, "'", "''") & "'", 3)
             End If
         End If
 
