@@ -37,6 +37,7 @@ Partial Friend Class f77GeralRescisao
 		Dim lCargo As String
 		Dim sRazaoSocialEmpresa As String
 		Dim RSDocto As Recordset
+		Dim bArqAberto As Boolean
 		
 		Arquivo = FreeFile6(0)
 		
@@ -46,6 +47,7 @@ Partial Friend Class f77GeralRescisao
 		' run on that station overwrites it.
 		sNomeArq = CR77LibLogin.HSIS.DiretorioTemp & "SgD" & Format6(CR77LibLogin.HSIS.NroEstacao, "0000#") & ".prn"
 		FileOpen6(Arquivo, sNomeArq, OpenMode.Output)
+		bArqAberto = True
 		
 		
 		'Select com os dados da Rescisao
@@ -335,7 +337,7 @@ Partial Friend Class f77GeralRescisao
 			' 5).
 			If ChkSelCmp(2).Value = System.Windows.Forms.CheckState.Checked Then
 				If fImpLinha("", 8) Then Exit Do
-				If fImpLinha(Space(66) & Chr(15) & fCentraliza(oLib.CR_fEliminaAcentos(sRazaoSocialEmpresa, False) & Chr(18)), 1) Then Exit Do
+				If fImpLinha(Space(66) & Chr(15) & fCentraliza(oLib.CR_fEliminaAcentos(sRazaoSocialEmpresa, False)) & Chr(18), 1) Then Exit Do
 			Else
 				If fImpLinha("", 9) Then Exit Do
 			End If
@@ -355,12 +357,15 @@ next_record:
             RSDocto.MoveNext()
 		Loop 
 		
+		bArqAberto = False
 		FileClose6(Arquivo)
 		
 		' Shell returns without waiting for the batch to finish.
-		Shell("imprime.bat " & sNomeArq, AppWinStyle.NormalFocus)
+		Shell("imprime.bat """ & sNomeArq & """", AppWinStyle.NormalFocus)
 		
 L0: 
+		If bArqAberto Then bArqAberto = False : FileClose6(Arquivo)
+		If Not RSDocto Is Nothing AndAlso RSDocto.State = ObjectStateEnum.adStateOpen Then RSDocto.Close()
 		Exit Sub
 		
 L1: 
