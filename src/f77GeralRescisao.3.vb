@@ -135,7 +135,7 @@ Partial Friend Class f77GeralRescisao
 		End With
 		
         If sNome = "" Then
-            Exit Sub
+            GoTo L0
         End If
 		
 		Arquivo = FreeFile6(0)
@@ -173,6 +173,9 @@ Partial Friend Class f77GeralRescisao
         FileClose6(Arquivo)
 		
 L0: 
+		On Error Resume Next
+		If Arquivo <> 0 Then FileClose6(Arquivo)
+		If Not PRr Is Nothing Then PRr.Close()
 		Exit Sub
 L1: 
         ' Error 53 gets the printer message, and every other error goes to CR_TrataErros. Both
@@ -349,7 +352,7 @@ L1:
 		'UPGRADE_WARNING: Couldn't resolve default property of object pRs(pfiPisNumeroDigito).Value. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 		LayoutR01.C011.Value = "" & pRs.Fields("pfiPisNumeroDigito").Value
 		'UPGRADE_WARNING: Couldn't resolve default property of object pRs(pfiCTPSNumero).Value. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-		LayoutR01.C012.Value = VB.Right("00000000" & VB.Trim(pRs.Fields("pfiCTPSNumero").Value), 8)
+		LayoutR01.C012.Value = VB.Right("00000000" & VB.Trim("" & pRs.Fields("pfiCTPSNumero").Value), 8)
 		'UPGRADE_WARNING: Couldn't resolve default property of object pRs(pfiCTPSSerie).Value. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 		LayoutR01.C013.Value = "" & pRs.Fields("pfiCTPSSerie").Value
 		'UPGRADE_WARNING: Couldn't resolve default property of object pRs(pfiCTPSEstado).Value. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
@@ -369,9 +372,9 @@ L1:
 		LayoutR01.C021.Value = "" & pRs.Fields("CHSemanal").Value
 		' Salaries are left-padded with zeros to 10 characters. A longer value keeps only its last
 		' 10 characters, and any separator in the stored text is kept.
-		LayoutR01.C022.Value = VB.Right("0000000000" & VB.Trim(pRs.Fields("sdeApSal").Value), 10)
-		LayoutR01.C023.Value = VB.Right("0000000000" & VB.Trim(pRs.Fields("sdePeSal").Value), 10)
-		LayoutR01.C024.Value = VB.Right("0000000000" & VB.Trim(pRs.Fields("sdeUlSal").Value), 10)
+		LayoutR01.C022.Value = VB.Right("0000000000" & VB.Trim("" & pRs.Fields("sdeApSal").Value), 10)
+		LayoutR01.C023.Value = VB.Right("0000000000" & VB.Trim("" & pRs.Fields("sdePeSal").Value), 10)
+		LayoutR01.C024.Value = VB.Right("0000000000" & VB.Trim("" & pRs.Fields("sdeUlSal").Value), 10)
 		'UPGRADE_WARNING: Couldn't resolve default property of object pRs(sdeUl36Meses).Value. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 		LayoutR01.C025.Value = "" & pRs.Fields("sdeUl36Meses").Value
 		'UPGRADE_WARNING: Couldn't resolve default property of object pRs(sdeul6Meses).Value. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
