@@ -178,12 +178,16 @@ Partial Friend Class f77GeralRescisao
             If RSSQL.Fields("empTipoEmpresa").Value = 1 Then
                 If CR77Lib.oModObj.CR_fGetMascEdicao(4, "global", CgcMask, CgcFormat) > 0 Then
                     CR77Lib.oErr.CR_Msg(30, 16, "Crítica")
+                    VB6FileMethods.FileClose6(Arquivo)
+                    RSSQL.Close()
                     Exit Sub
                 End If
                 sCGC = VB6Methods.Format6(RSSQL.Fields("filCGCCompleto").Value, CgcFormat, 0, 0)
             Else
                 If CR77Lib.oModObj.CR_fGetMascEdicao(5, "global", CgcMask, CgcFormat) > 0 Then
                     CR77Lib.oErr.CR_Msg(30, 16, "Crítica")
+                    VB6FileMethods.FileClose6(Arquivo)
+                    RSSQL.Close()
                     Exit Sub
                 End If
                 sCGC = VB6Methods.Format6(RSSQL.Fields("filCEINumero").Value, CgcFormat, 0, 0)
@@ -283,7 +287,7 @@ Partial Friend Class f77GeralRescisao
             ' 8+1 against 9 lines keeps the footer rows aligned either way.
             If ChkSelCmp(2).Value = VBRUN.CheckBoxConstants.vbChecked Then
                 s = fImpLinha("", 8)
-                s = fImpLinha(Space(58) & Chr(15) & fCentraliza(CR77Lib.oLib.CR_fEliminaAcentos(sRazaoSocial, False) & Chr(18)), 1)
+                s = fImpLinha(Space(58) & Chr(15) & fCentraliza(CR77Lib.oLib.CR_fEliminaAcentos(sRazaoSocial, False)) & Chr(18), 1)
             Else
                 s = fImpLinha("", 9)
             End If
@@ -301,7 +305,7 @@ Partial Friend Class f77GeralRescisao
         ' The file is closed before Shell so the batch script reads the complete output.
         VB6FileMethods.FileClose6(Arquivo)
         ' Shell returns without waiting for the print to finish.
-        Shell("imprime.bat " & sNomeArq, AppWinStyle.NormalFocus)
+        Shell("imprime.bat """ & sNomeArq & """", AppWinStyle.NormalFocus)
 L0: Exit Sub
 ' Error 53 is reported as the printer being offline; every other error goes to the shared handler.
 L1: If Err.Number <> 53 Then
@@ -309,6 +313,8 @@ L1: If Err.Number <> 53 Then
         Else
             VB6Methods.MsgBox6("Impressora não está on line ou não está conectada! Verifique-> " & VisualBasic6_Support.Printer6.Port, vbOKOnly + vbCritical, Nothing)
         End If
+        VB6FileMethods.FileClose6(Arquivo)
+        If Not RSSQL Is Nothing Then RSSQL.Close()
         ' Resuming at L0 clears the error state before leaving.
         Resume L0
     End Sub
