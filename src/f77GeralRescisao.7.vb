@@ -421,7 +421,7 @@ Partial Friend Class f77GeralRescisao
                             wstrFormula6 = wstrFormula6 & " AND {FICHAFINANC_HEADER.fihNroFilial} = " & iNroFilial
                         Else
                             If optOpc(1).Value = True Then
-                                wstrFormula6 = wstrFormula6 & " AND {FICHAFINANC_HEADER.fihNroFilial} = " & iNroFilial & " and {FICHAFINANC_HEADER.fihCodLotacao} = '" & txLotac.Text & "'"
+                                wstrFormula6 = wstrFormula6 & " AND {FICHAFINANC_HEADER.fihNroFilial} = " & iNroFilial & " and {FICHAFINANC_HEADER.fihCodLotacao} = '" & Replace(txLotac.Text, "'", "''") & "'"
                             Else
                                 If optOpc(2).Value = True Then
                                     wstrFormula6 = wstrFormula6 & " AND {FICHAFINANC_HEADER.fihCodPessoa} =" & lCodPessoa
@@ -433,7 +433,7 @@ Partial Friend Class f77GeralRescisao
                         End If
 
                         If ((chkGpsEsp.Value = 1) And (Trim(txCodGRPS.Text) <> "")) And OpEstilo(2).Value = True Then
-                            wstrFormula6 = wstrFormula6 & " AND {FICHAFINANC_HEADER.fihCodGRPS} =" & txCodGRPS.Text
+                            wstrFormula6 = wstrFormula6 & " AND {FICHAFINANC_HEADER.fihCodGRPS} =" & Val(txCodGRPS.Text)
                         End If
                         wPesqEmp = CR_GetSqlRelRestricao(CR77LibLogin.HSIS.CodEmpresa, "{FICHAFINANC_HEADER.fihNroFilial}", _
                             "{FICHAFINANC_HEADER.fihCodLotacao}", oModObj.CR_TipoRestricao)
@@ -495,7 +495,7 @@ Partial Friend Class f77GeralRescisao
                             End If
                             'Produção - 33195/2012
                             If (chkGpsEsp.Value = 1) And (Trim(txCodGRPS.Text) <> "") And OpEstilo(2).Value = True Then
-                                Report1.SetFormula("NomeGPS= '" & "GPS: " & txCodGRPS.Text & "-" & lblGPS.Caption & "'", 12)
+                                Report1.SetFormula("NomeGPS= '" & "GPS: " & Replace(txCodGRPS.Text & "-" & lblGPS.Caption, "'", "''") & "'", 12)
                             End If
                             'Produção 28037/2011 - Data 22/03/2011 - Adequações Req Seg Desemp
                             'Opção para imprimir uma testemunha.
@@ -520,6 +520,9 @@ Partial Friend Class f77GeralRescisao
 ' Every exit after the hourglass is set comes through here, so the recordset is released and the
 ' pointer restored.
 SaiRot:
+        If Not dseti Is Nothing Then
+            If dseti.State = ObjectStateEnum.adStateOpen Then dseti.Close()
+        End If
         dseti = Nothing
         MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
