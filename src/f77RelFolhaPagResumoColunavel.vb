@@ -136,8 +136,8 @@ Partial Friend Class f77RelFolhaPagResumoColunavel
 				PL1.Campo1 = "eslLotacaoNroSeql"
 				PL1.Campo2 = "eslLotacaoDenominacao"
 				PL1.Sql = "ESTRUTURA_LOTACAO"
-				PL1.SqlOrdCod = "eslLotacaoNroSeql ASC"
-				PL1.SqlOrdAlfa = "eslLotacaoDenominacao ASC"
+				PL1.SqlOrdCod = "ORDER BY eslLotacaoNroSeql ASC"
+				PL1.SqlOrdAlfa = "ORDER BY eslLotacaoDenominacao ASC"
 			Case 2
 				PL1.Tipo = 0 'Lista geral da tabela
 				PL1.Titulo = "Indic. Econômicos"
