@@ -240,8 +240,7 @@ Err_SubExit:
 Err_Sub:
       ' A handler result of 5 continues with the next statement. Any other result leaves the
       ' function without assigning a return value.
-      i = CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Func: fMontaEstruturaFiltros")
-      If i = 5 Then Resume Next
+      If CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Func: fMontaEstruturaFiltros") = 5 Then Resume Next
       Resume Err_SubExit
 
    End Function
