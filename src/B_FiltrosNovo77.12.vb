@@ -314,8 +314,7 @@ TrataErro:
         Exit Function
 
 TrataErro:
-        k = CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Func: fMontaFiltroVB77")
-        If k = 5 Then Resume Next
+        If CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Func: fMontaFiltroVB77") = 5 Then Resume Next
         fMontaFiltro77 = ""
     End Function
 
