@@ -1588,7 +1588,7 @@ Partial Class f77ExpFichaFinancNewFlex
                                 Sql = Sql & " OR "
                             End If
                             Sql = Sql & "({FICHAFINANC_HEADER.fihCodEmpresa} = '" & Trim(Mid(lstCargo.List(i), 1, InStr(lstCargo.List(i), "-", CompareMethod.Binary) - 1)) & "'"
-                            Sql = Sql & " AND {FICHAFINANC_HEADER.fihCodCargo} = '" & Trim(Mid(lstCargo.List(i), InStr(lstCargo.List(i), "-", CompareMethod.Binary) + 1, InStr(lstCargo.List(i), "-", CompareMethod.Binary) + 1)) & "')"
+                            Sql = Sql & " AND {FICHAFINANC_HEADER.fihCodCargo} = '" & Trim(Mid(lstCargo.List(i), InStr(lstCargo.List(i), "-", CompareMethod.Binary) + 2, 8)) & "')"
                         End If
                     Next i
                 End If
