@@ -489,7 +489,7 @@ Partial Friend Class f76ExpFichaFinancNew
                             Sql = Sql & " OR "
                         End If
                         Sql = Sql & "(FICHAFINANC_HEADER.fihCodEmpresa = '" & Trim(Mid(lstCargo.List(iTs), 1, InStr(lstCargo.List(iTs), "-") - 1)) & "'"
-                        Sql = Sql & " AND FICHAFINANC_HEADER.fihCodCargo = '" & Mid(lstCargo.List(iTs), InStr(lstCargo.List(iTs), "-") + 2, InStr(lstCargo.List(iTs), "-") + 1) & "')"
+                        Sql = Sql & " AND FICHAFINANC_HEADER.fihCodCargo = '" & Trim(Mid(lstCargo.List(iTs), InStr(lstCargo.List(iTs), "-") + 2, 8)) & "')"
                     End If
                 Next iTs
             End If
@@ -1353,7 +1353,7 @@ Partial Friend Class f76ExpFichaFinancNew
                             Sql = Sql & " OR "
                         End If
                         Sql = Sql & "({FICHAFINANC_HEADER.fihCodEmpresa} = '" & Trim(Mid(lstCargo.List(iTs), 1, InStr(lstCargo.List(iTs), "-") - 1)) & "'"
-                        Sql = Sql & " AND {FICHAFINANC_HEADER.fihCodCargo} = " & Val(Mid(lstCargo.List(iTs), InStr(lstCargo.List(iTs), "-") + 1, InStr(lstCargo.List(iTs), "-") + 1)) & ")"
+                        Sql = Sql & " AND {FICHAFINANC_HEADER.fihCodCargo} = '" & Trim(Mid(lstCargo.List(iTs), InStr(lstCargo.List(iTs), "-") + 2, 8)) & "')"
                     End If
                 Next iTs
             End If
