@@ -388,16 +388,18 @@ Partial Friend Class MDILantalia
 
         sBancoVersao = CR77Lib.oModObj.CR_f76GetDBVersao()
 
-        ' The version text must contain "SP" with a ")" after it. Otherwise InStr gets a start
-        ' of 0 or Mid gets a negative length, and the error sends loading to Err_Carga, which
+        ' Without "SP" in the version text the pack number stays 0. With "SP" but no ")" after
+        ' it, Mid gets a negative length, and the error sends loading to Err_Carga, which
         ' unloads the form.
         iPosMsg = InStr(sBancoVersao, "SP", CompareMethod.Binary)
-        iPosUltimo = InStr(iPosMsg, sBancoVersao, ")", CompareMethod.Binary)
+        If iPosMsg > 0 Then
+            iPosUltimo = InStr(iPosMsg, sBancoVersao, ")", CompareMethod.Binary)
 
-        ' This takes the digits between "SP" and ")", so "(SP20)" gives 20. Val returns 0 for
-        ' non-numeric text. The value decides at Case Else below whether reports 022 and 023
-        ' are shown.
-        fkNumSPAtual = Val(Mid(sBancoVersao, iPosMsg + 2, iPosUltimo - (iPosMsg + 2)))
+            ' This takes the digits between "SP" and ")", so "(SP20)" gives 20. Val returns 0 for
+            ' non-numeric text. The value decides at Case Else below whether reports 022 and 023
+            ' are shown.
+            fkNumSPAtual = Val(Mid(sBancoVersao, iPosMsg + 2, iPosUltimo - (iPosMsg + 2)))
+        End If
 
         'Limpa Flags
         F_fSelFolhaAberta = False
