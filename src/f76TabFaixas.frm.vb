@@ -555,13 +555,15 @@ Erro_Rotina:
 		
 		strTexto = oModObj.CR_f76GetDBVersao
 		
-		' The version text must contain "SP" followed later by ")". For example, "...SP23)" gives
-		' Pos2 - (Pos + 2) = 2 characters, "23", so Versao is 23.
+		' Without "SP" in the version text Versao is 0. Otherwise a ")" must follow later: for
+		' example, "...SP23)" gives Pos2 - (Pos + 2) = 2 characters, "23", so Versao is 23.
 		Pos = InStr(strTexto, "SP")
 		
-		Pos2 = InStr(Pos, strTexto, ")")
-		
-		Dim Versao As Short = CShort(Val(Mid(strTexto, Pos + 2, Pos2 - (Pos + 2))))
+		Dim Versao As Short = 0
+		If Pos > 0 Then
+			Pos2 = InStr(Pos, strTexto, ")")
+			Versao = CShort(Val(Mid(strTexto, Pos + 2, Pos2 - (Pos + 2))))
+		End If
 		
 		'prepara as variáveis para a leitura das tabelas de faixas
 		F_OrigemTabelaFaixas = True
