@@ -89,7 +89,7 @@ Partial Friend Class f76FeriasProgMassa
         End If
 
         ' The sum is checked against GrtxDiasTotal, not against txDiasTotal.
-        If CSng(txDias.Text) + CSng(txDiasAbono.Text) <> GrtxDiasTotal Then
+        If CDbl(txDias.Text) + CDbl(txDiasAbono.Text) <> GrtxDiasTotal Then
             sMens = "Dias de usofruição e de Abono não correspondem ao total de dias de férias concedidos! (" & lNroMatric & " - " & sNomeColab & ")"
             FlagErro = True
             VB6FileMethods.FilePrintLine6(ArqMsg, sMens)
