@@ -351,7 +351,7 @@ ErrorHandler:
 		On Error Resume Next
 		oMovim = Nothing
 		oParCalc = Nothing
-		My.Forms.f76MovSeletivo = Nothing
+		My.Forms.f76MovAutonomos = Nothing
 	End Sub
 
     Private Sub grLanc_Click() Handles grLanc.Click
