@@ -221,7 +221,7 @@ ImpErro:
 
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
 
-        My.Forms.f76SituacaoFeriasImp = Nothing
+        My.Forms.f77SituacaoLicPremioImp = Nothing
 
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
     End Sub
@@ -231,7 +231,7 @@ ImpErro:
             ' Keys.D0..D9 have the values 48..57, the same as the ASCII digits. Backspace (8) is
             ' let through.
             If (KeyAscii < System.Windows.Forms.Keys.D0 Or KeyAscii > System.Windows.Forms.Keys.D9) Then
-                KeyAscii = 2
+                KeyAscii = 0
             End If
         End If
     End Sub
