@@ -178,7 +178,7 @@ Partial Friend Class f76ReciboFerias
             If InStr(sRetPrtr, "Custom") = 0 And InStr(sRetPrtr, "custom") = 0 Then
                 ' Formula slot 3 is only set for a specific GPS, and only for report files whose
                 ' name does not contain "Custom" or "custom".
-                Report1.SetFormula("NomeGPS= '" & "GPS: " & txCodGRPS.Text & "-" & lblGPS.Caption & "'", 3)
+                Report1.SetFormula("NomeGPS= '" & "GPS: " & Replace(txCodGRPS.Text & "-" & lblGPS.Caption, "'", "''") & "'", 3)
             End If
         End If
 
