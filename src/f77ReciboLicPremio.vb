@@ -146,7 +146,7 @@ Partial Friend Class f77ReciboLicPremio
             ' InStr is case-sensitive, so both spellings are tested. Report files named "CUSTOM"
             ' would still receive NomeGPS.
             If InStr(sNomCrystal, "Custom") = 0 And InStr(sNomCrystal, "custom") = 0 Then
-                Report1.SetFormula("NomeGPS= " & "'GPS: " & txCodGRPS.Text & "-" & lblGPS.Caption & "'", 3)
+                Report1.SetFormula("NomeGPS= " & "'GPS: " & Replace(txCodGRPS.Text & "-" & lblGPS.Caption, "'", "''") & "'", 3)
             End If
         End If
 
