@@ -312,7 +312,7 @@ Partial Friend Class f76ResumoFinanceiroNvImp2
                 End If
                 If Trim(txCodGRPS.Text) <> "" Then
                     ' NomeGPS is set only when a GPS code text is present.
-                    Report1.SetFormula("NomeGPS= 'GPS: " & CStr(iCodGPRS) & "-" & txCodGRPS.Text & "'", 4)
+                    Report1.SetFormula("NomeGPS= 'GPS: " & CStr(iCodGPRS) & "-" & Replace(txCodGRPS.Text, "'", "''") & "'", 4)
                 End If
                 If chkExibRef.Value = VBRUN.CheckBoxConstants.vbChecked Then
                     Report1.SetFormula("ExibRef= 1", 5)
@@ -350,7 +350,7 @@ Partial Friend Class f76ResumoFinanceiroNvImp2
                     Report1.SetFormula("QbrPag= 1", 3)
                 End If
                 If Trim(txCodGRPS.Text) <> "" Then
-                    Report1.SetFormula("NomeGPS= 'GPS: " & CStr(iCodGPRS) & "-" & txCodGRPS.Text & "'", 4)
+                    Report1.SetFormula("NomeGPS= 'GPS: " & CStr(iCodGPRS) & "-" & Replace(txCodGRPS.Text, "'", "''") & "'", 4)
                 End If
                 If chkExibRef.Value = VBRUN.CheckBoxConstants.vbChecked Then 
 					Report1.SetFormula("ExibRef= 1", 5)
@@ -397,7 +397,7 @@ Partial Friend Class f76ResumoFinanceiroNvImp2
             End If
             Report1.SetFormula("NrCompet= " & wgContComp, 6)
             If Trim(txCodGRPS.Text) <> "" Then
-                Report1.SetFormula("NomeGPS= 'GPS: " & CStr(iCodGPRS) & "-" & txCodGRPS.Text & "'", 7)
+                Report1.SetFormula("NomeGPS= 'GPS: " & CStr(iCodGPRS) & "-" & Replace(txCodGRPS.Text, "'", "''") & "'", 7)
             End If
             If chkExibRef.Value = VBRUN.CheckBoxConstants.vbChecked Then
                 Report1.SetFormula("ExibRef= 1", 8)
