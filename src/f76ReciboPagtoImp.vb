@@ -373,6 +373,7 @@ L0:
                 Report1.SubreportToChange = sSubRel
                 Report1.LogOnServer(CR_oRegConexao.FonteDados, CR_oRegConexao.UserID, CR_oRegConexao.UserPWD)
             Next iSub
+            Report1.SubreportToChange = ""
 
             If ChkExpPDF.Value = vbChecked Then
 
