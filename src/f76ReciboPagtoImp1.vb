@@ -406,6 +406,7 @@ Imp:
             Me.Report1.SubreportToChange = sSubRel
             Me.Report1.LogOnServer(CR_oRegConexao.FonteDados, CR_oRegConexao.UserID, CR_oRegConexao.UserPWD())
         Next
+        Me.Report1.SubreportToChange = ""
 
         ' Only the folder of the chosen path is kept; each group writes its own file there. For
         ' competence 202403 the suggested name is REC_032024_Empresa_GPS.pdf.
