@@ -172,8 +172,7 @@ Partial Friend Class f76RetencaoIRRFImp
 	End Sub
 
     Private Sub PL1_Change(ByVal Indice As Short, ByVal Status As Boolean) Handles PL1.Change
-        ' Status False means the pick was cleared. Each case resets its id and field, and cases 4
-        ' and 6 have no reset, so wgCodGrupo and wgCodGrupoDarf keep their last value.
+        ' Status False means the pick was cleared. Each case resets its id and field.
         If Not Status Then
             Select Case Indice
                 Case 0
@@ -191,6 +190,9 @@ Partial Friend Class f76RetencaoIRRFImp
                 Case 3
                     vrNroFilialCentr = 0
                     txNomeFilialCentr.Text = ""
+                Case 4
+                    wgCodGrupo = 0
+                    txDenomGrupo.Text = ""
                 Case 5 ' gps selec - 12.11.03 - P_I00615486 - Emissao do relatorio
                     vrNroGPSSelec = 0
                     txNomeGpsSelec.Text = ""
@@ -198,6 +200,9 @@ Partial Friend Class f76RetencaoIRRFImp
                     txValorMulta.Enabled = False
                     txJurosEncargos.Text = ""
                     txJurosEncargos.Enabled = False
+                Case 6
+                    wgCodGrupoDarf = 0
+                    txDenomGrupoDarf.Text = ""
             End Select
             ' Both the clear path and the set path restore the default pointer before leaving.
             Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
