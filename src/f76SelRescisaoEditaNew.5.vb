@@ -743,7 +743,7 @@ Partial Friend Class f76SelRescisaoEditaNew
         ' person.
         Do While 1=1
             MNivCh = oEstrChefia.BuscaSupervisor(MPess)
-            If MNivel = 20 Then
+            If MNivel = 20 AndAlso MNivCh <> 0 Then
                 MNivCh = 0
                 MsgBox("Níveis de hierarquia passou de 20! Revise a estrutura.", MsgBoxStyle.Critical, "Seleção")
             End If
