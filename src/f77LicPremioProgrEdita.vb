@@ -2021,9 +2021,9 @@ TrataErro:
         ' - Anos entre o início do período aquisitivo e a última programação
         iAnos = CShort(Year(VB6Methods.CDate6(sInicPerAquis)) - Year(VB6Methods.CDate6(dFimPAQLP)))
         ' Whole years from the reference date to the base start, one less when the reference month
-        ' is before the base month. A base of 01/05/2020 and a reference of 01/03/2014 give 2020 -
-        ' 2014 = 6, and 3 < 5 makes it 5.
-        If Month(VB6Methods.CDate6(dFimPAQLP)) < Month(VB6Methods.CDate6(sInicPerAquis)) Then
+        ' is after the base month. A base of 01/05/2020 and a reference of 01/07/2014 give 2020 -
+        ' 2014 = 6, and 7 > 5 makes it 5.
+        If Month(VB6Methods.CDate6(dFimPAQLP)) > Month(VB6Methods.CDate6(sInicPerAquis)) Then
             iAnos = iAnos - 1
         End If
         ' This adjustment runs only in editing mode (lfModoEdicao 0).
