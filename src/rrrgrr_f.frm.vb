@@ -214,6 +214,7 @@ Partial Friend Class f76ResumosGrupoRubricasImp2
 					' "'01','02'".
 					resp = VB.Mid(resp, 1, VBLibrary.VB6Methods.Len6(resp) - 1) & "] AND "
 				End If
+				oRsD.Close()
 				
 				cc = resp
 			End If
@@ -285,7 +286,7 @@ Partial Friend Class f76ResumosGrupoRubricasImp2
 		
 		' A trailing "AND" is removed before exactly one " AND " is added ahead of the payroll
 		' clauses.
-		If VB.Trim(cc) <> "" And UCase(VB.Right(VB.Trim(cc), 3)) = "AND" Then cc = VB.Mid(cc, 1, VBLibrary.VB6Methods.Len6(cc) - 3)
+		If VB.Trim(cc) <> "" And UCase(VB.Right(VB.Trim(cc), 3)) = "AND" Then cc = VB.Mid(VB.RTrim(cc), 1, VBLibrary.VB6Methods.Len6(VB.RTrim(cc)) - 3)
 		If VB.Trim(cc) <> "" Then cc = cc & " AND "
 		' The first payroll opens "((" and each later one adds " OR (", so the whole OR group is
 		' closed by the single ")" appended after the loop. Validity dates are compared only when
