@@ -449,6 +449,10 @@ Public Class MenuArquivoCadastrosTests
         Programa.ClicaCelula(f.grGrade, 1, 0)
         f.cmdCalendario.PerformClick()
         Dim d = Aberta(Of f77CalendDetalhe)()
+        d.SSTab1.Tab = 0
+        d.txMes.Text = "3"
+        Programa.Tecla(d.txMes, Keys.Enter)             ' the month typed is shown
+        Assert.Equal("03", Mid(d.CRCalendar1.Data, 4, 2))
         d.SSTab1.Tab = 1
         d.txAnoInicial.Text = "2024"
         d.txAnoFinal.Text = "2024"

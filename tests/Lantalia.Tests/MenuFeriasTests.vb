@@ -60,13 +60,6 @@ Public Class MenuFeriasTests
     End Sub
 
     ''' <summary>Presses a key on a control as the user does (KeyDown, and KeyPress for Enter).</summary>
-    Private Shared Sub Tecla(c As Control, k As Keys)
-        Dim f = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
-        GetType(Control).GetMethod("OnKeyDown", f).Invoke(c, {New KeyEventArgs(k)})
-        If k = Keys.Enter Then GetType(Control).GetMethod("OnKeyPress", f).Invoke(c, {New KeyPressEventArgs(ChrW(13))})
-        Application.DoEvents()
-    End Sub
-
     Private Shared Sub Escolhe(cb As ComboBox, inicio As String)
         For i = 0 To cb.Items.Count - 1
             If cb.Items(i).ToString().StartsWith(inicio) Then cb.SelectedIndex = i : Exit Sub

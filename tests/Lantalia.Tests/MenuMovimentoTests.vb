@@ -195,6 +195,16 @@ Public Class MenuMovimentoTests
         Next
         Assert.True(2L = Movimentos("movIdentProces = 'L01' AND movCodRubrica = 101"), Msgs())
         Assert.Equal(300D, CDec(TestDb.Valor("SELECT SUM(movValor) FROM MOVIMENTO WHERE movIdentProces = 'L01'")))
+
+        ' A quantity shown with its thousands separator is stored whole.
+        f.cmdEncLote.PerformClick()
+        f.cmdIncLote.PerformClick()
+        f.txCodLote.Text = "L02"
+        f.txDenomLote.Text = "Horas de abril"
+        f.txQtdeLancamento.Text = "1.234"
+        f.txTotalLote.Text = "300"
+        f.cmdSalva.PerformClick()
+        Assert.True(1234 = CInt(TestDb.Valor("SELECT mvlQtdeLancamento FROM MOVIM_LOTE WHERE mvlCodLote = 'L02'")), Msgs())
     End Sub
 
     <Fact>

@@ -406,6 +406,7 @@ Public Class MenuRelatoriosTests
         Programa.ClicaCelula(f.msfFolha, 1, 3)
         f.TabStrip1.SelectedItem = f.TabStrip1.Tabs.Item(5)
         Clica(f.cmdPLst(1))
+        f.OptOrdem(1).Value = True                      ' by matrícula: the title stays analytic
         Imprime(f.CRTBAR1)
         Dim r = Requisicao()
         Assert.Contains("Relatório: rrdmct", r)

@@ -299,6 +299,7 @@ Public Class MenuRescisaoTests
             s.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBInclui)
             s.CRMATR1.CR_SetPessoa(100)
             s.CRMATR2.CR_SetPessoa(101)
+            s.CRMATR3.CR_SetPessoa(100)                 ' the approver
             s.opTipoAvisoPrevio(2).Value = True
             s.txeDataInicioAviso.Text = "02/05/2024"
             s.txeDataRescisao.Text = "31/05/2024"
@@ -310,6 +311,7 @@ Public Class MenuRescisaoTests
             Assert.Empty(Programa.Mensagens)
             Assert.Equal(101, CInt(TestDb.Valor("SELECT CodPessoaRescisao FROM REM_SOLICITACAO_RESCISAO WHERE CodEmpresa = '001' AND NroSolicitacao = 1")))
             Assert.Equal(100, CInt(TestDb.Valor("SELECT CodSolicitante FROM REM_SOLICITACAO_RESCISAO")))
+            Assert.Equal(100, CInt(TestDb.Valor("SELECT CodAprovador FROM REM_SOLICITACAO_RESCISAO")))
             Assert.Equal(2, CInt(TestDb.Valor("SELECT TipoAvisoPrevio FROM REM_SOLICITACAO_RESCISAO")))
             Assert.Equal(#5/2/2024#, CDate(TestDb.Valor("SELECT DataInicioAviso FROM REM_SOLICITACAO_RESCISAO")))
             Assert.Equal("Reestruturação da área", TestDb.Valor("SELECT Justificativa1 FROM REM_SOLICITACAO_RESCISAO"))

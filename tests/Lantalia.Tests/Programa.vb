@@ -156,6 +156,14 @@ Friend Module Programa
         Application.DoEvents()
     End Sub
 
+    ''' <summary>A key pressed in a control (Enter also as a key press), as the user does.</summary>
+    Public Sub Tecla(c As Control, k As Keys)
+        Dim f = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        GetType(Control).GetMethod("OnKeyDown", f).Invoke(c, {New KeyEventArgs(k)})
+        If k = Keys.Enter Then GetType(Control).GetMethod("OnKeyPress", f).Invoke(c, {New KeyPressEventArgs(ChrW(13))})
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>Clicks the first node of a tree whose text starts with inicio, as the user does.</summary>
     Public Sub ClicaNo(arvore As TreeView, inicio As String)
         Dim achado As TreeNode = Nothing
