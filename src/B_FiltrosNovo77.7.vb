@@ -424,7 +424,7 @@ Partial Module B_FiltrosNovo77
 ' before any work starts, with DoEvents6 letting it repaint, so the user cannot act on it while
 ' rows are written.
 TrataErro:
-11150:  If Not vRecord Is Nothing AndAlso vRecord.State <> 0 Then vRecord.Close()
+11150:  CR77Lib.CR_ReleaseObject(vRecord)
 11155:  vRecord = Nothing
 
 11160:  CR77Lib.oProgresso.CR_Termina()

@@ -992,9 +992,7 @@ Erro_CRBarr:
             DoEvents6()
         Loop
 FIM:
-        If Not dsetwork Is Nothing Then
-            If dsetwork.State = ADODB.ObjectStateEnum.adStateOpen Then dsetwork.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(dsetwork)
         dsetwork = Nothing
         Exit Sub
 

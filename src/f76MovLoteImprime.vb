@@ -302,8 +302,8 @@ Erro_Impr:
         fVerifLote = False
 
 Sai_Verif:
-        If Not oRset4 Is Nothing AndAlso oRset4.State = ADODB.ObjectStateEnum.adStateOpen Then oRset4.Close()
-        If Not oRset1 Is Nothing AndAlso oRset1.State = ADODB.ObjectStateEnum.adStateOpen Then oRset1.Close()
+        CR77Lib.CR_ReleaseObject(oRset4)
+        CR77Lib.CR_ReleaseObject(oRset1)
         oRset1 = Nothing
         oRset4 = Nothing
         Exit Function

@@ -752,10 +752,7 @@ errofGetInicPerAqs:
         End With
 
 Sair_Sub:
-        If Not (dset Is Nothing) Then
-            If dset.State = ADODB.ObjectStateEnum.adStateOpen Then dset.Close()
-        End If
-        dset = Nothing
+        CR77Lib.CR_ReleaseObject(dset)
         MousePointer = vbDefault
         Exit Sub
 Trata_Erro:

@@ -481,10 +481,7 @@ ErrLista:
         End If
 
 ErrTrata:
-        If Not dsettrb Is Nothing Then
-            If dsettrb.State = ADODB.ObjectStateEnum.adStateOpen Then dsettrb.Close()
-        End If
-        dsettrb = Nothing
+        CR77Lib.CR_ReleaseObject(dsettrb)
         Call oProgresso.CR_Termina()
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub

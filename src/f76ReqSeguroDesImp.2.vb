@@ -396,9 +396,7 @@ Trata_Erro:
 		Else
 			CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString, 0, "Impressão DOS")
 		End If
-		If Not rLiNew Is Nothing Then
-			If rLiNew.State = ADODB.ObjectStateEnum.adStateOpen Then rLiNew.Close()
-		End If
+		CR77Lib.CR_ReleaseObject(rLiNew)
 		FileClose6(Arquivo)
 		' Resuming at the exit label ends the routine after any error is reported.
 		Resume Trata_Fim

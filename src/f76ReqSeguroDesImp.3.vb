@@ -148,9 +148,7 @@ Partial Friend Class f76ReqSeguroDesImp
 L0:
         On Error Resume Next
         FileClose6(CInt(iIndice))
-        If Not Rst Is Nothing Then
-            If Rst.State = ADODB.ObjectStateEnum.adStateOpen Then Rst.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(Rst)
         Exit Sub
 L1:
         ' Error 53 gets the printer message. All other errors go to CR_TrataErros.

@@ -465,7 +465,7 @@ Partial Friend Class f76ReqSeguroDesImp
 		Shell("imprime.bat """ & sArquivo & """", 1)
 FimImpressao: 
 		FileClose6(Arquivo)
-		If Not RsLin Is Nothing AndAlso RsLin.State = ADODB.ObjectStateEnum.adStateOpen Then RsLin.Close()
+		CR77Lib.CR_ReleaseObject(RsLin)
 		Exit Sub
 		
 TrataErro: 

@@ -642,9 +642,7 @@ Partial Class f76ReqSeguroDesImp
         End If
 
 L1:
-        If Not dseti Is Nothing Then
-            If dseti.State = ObjectStateEnum.adStateOpen Then dseti.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(dseti)
         dseti = Nothing
 
         MousePointer = VBRUN.MousePointerConstants.vbDefault

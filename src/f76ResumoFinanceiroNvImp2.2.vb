@@ -166,9 +166,7 @@ Partial Friend Class f76ResumoFinanceiroNvImp2
 			Loop
 		End If
 L0:
-		If Not hRs Is Nothing Then
-			If hRs.State = ADODB.ObjectStateEnum.adStateOpen Then hRs.Close()
-		End If
+		CR77Lib.CR_ReleaseObject(hRs)
 		hRs = Nothing
 		Exit Sub
 L1:

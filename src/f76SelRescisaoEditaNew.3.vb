@@ -694,12 +694,8 @@ NAORECALCULARFALTASEFERIAS:
 ' All failure paths and runtime errors end here: the function returns False, tab 1 is selected and
 ' lfLoading is cleared.
 FuncLeave: 
-		If Not rsPHist Is Nothing Then
-			If rsPHist.State = ADODB.ObjectStateEnum.adStateOpen Then rsPHist.Close()
-		End If
-		If Not rsEHist Is Nothing Then
-			If rsEHist.State = ADODB.ObjectStateEnum.adStateOpen Then rsEHist.Close()
-		End If
+		CR77Lib.CR_ReleaseObject(rsPHist)
+		CR77Lib.CR_ReleaseObject(rsEHist)
 		SSTab1.Tab = 1
 		lfPresetDeRescisao = False
 		lfLoading = False

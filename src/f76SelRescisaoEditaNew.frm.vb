@@ -107,10 +107,7 @@ L4:     Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 ' Resume L4 restores the pointer after the message.
 L5:     CR_sExibeMsg(Err.Number, "Operação")
-        If Not lRsSup Is Nothing Then
-            If lRsSup.State = ObjectStateEnum.adStateOpen Then lRsSup.Close()
-            lRsSup = Nothing
-        End If
+        CR77Lib.CR_ReleaseObject(lRsSup)
         Resume L4
         Resume
 

@@ -130,9 +130,7 @@ Trata_Fim:
 ' Any error shows a message and ends at Trata_Fim, which restores the default mouse pointer.
 Trata_Erro:
         CR77Lib.CR_sExibeMsg(Err.Number, "Operação")
-        If Not reg Is Nothing Then
-            If reg.State = ADODB.ObjectStateEnum.adStateOpen Then reg.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(reg)
         Resume Trata_Fim
 
     End Sub

@@ -435,12 +435,8 @@ lb_continua_1:
         Else
             flg_FimPerAquisitivo = False
         End If
-        If Not RegAux Is Nothing Then
-            If RegAux.State = ADODB.ObjectStateEnum.adStateOpen Then RegAux.Close()
-        End If
-        If Not RegTotal Is Nothing Then
-            If RegTotal.State = ADODB.ObjectStateEnum.adStateOpen Then RegTotal.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(RegAux)
+        CR77Lib.CR_ReleaseObject(RegTotal)
 
 
         'qdo. nao goza férias 
@@ -802,12 +798,8 @@ lb_retorno_zentatra:
 ' Every validation failure, and any runtime error via On Error, lands here. It switches back to
 ' tab 1, clears lfLoading and returns 0.
 Exit_PresetDeRescisao:
-        If Not RegAux Is Nothing Then
-            If RegAux.State = ADODB.ObjectStateEnum.adStateOpen Then RegAux.Close()
-        End If
-        If Not RegTotal Is Nothing Then
-            If RegTotal.State = ADODB.ObjectStateEnum.adStateOpen Then RegTotal.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(RegAux)
+        CR77Lib.CR_ReleaseObject(RegTotal)
         SSTab1.Tab = 1
         lfPresetDeRescisao = 0
         lfLoading = False

@@ -369,10 +369,7 @@ Trata_Sai:
 
         oProgresso.CR_Termina()
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
-        If Not rsB Is Nothing Then
-            If rsB.State = ADODB.ObjectStateEnum.adStateOpen Then rsB.Close()
-            rsB = Nothing
-        End If
+        CR77Lib.CR_ReleaseObject(rsB)
         BancoH = Nothing
         Exit Sub
 

@@ -465,10 +465,7 @@ Partial Friend Class f77FeriasProgrEdita
         End If
 		
 FimFunc: 
-        If Not oRST Is Nothing Then
-            If oRST.State = ADODB.ObjectStateEnum.adStateOpen Then oRST.Close()
-        End If
-        oRST = Nothing
+        CR77Lib.CR_ReleaseObject(oRST)
         oMatr = Nothing
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Function

@@ -416,7 +416,7 @@ Partial Friend Class f77FeriasProgrEdita
         End While
 
 Saida:
-        If Not lrLoc Is Nothing AndAlso lrLoc.State = ADODB.ObjectStateEnum.adStateOpen Then lrLoc.Close()
+        CR77Lib.CR_ReleaseObject(lrLoc)
         Exit Sub
 
 TrataErro:

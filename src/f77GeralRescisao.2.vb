@@ -365,7 +365,7 @@ next_record:
 		
 L0: 
 		If bArqAberto Then bArqAberto = False : FileClose6(Arquivo)
-		If Not RSDocto Is Nothing AndAlso RSDocto.State = ObjectStateEnum.adStateOpen Then RSDocto.Close()
+		CR77Lib.CR_ReleaseObject(RSDocto)
 		Exit Sub
 		
 L1: 

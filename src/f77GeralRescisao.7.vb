@@ -520,9 +520,7 @@ Partial Friend Class f77GeralRescisao
 ' Every exit after the hourglass is set comes through here, so the recordset is released and the
 ' pointer restored.
 SaiRot:
-        If Not dseti Is Nothing Then
-            If dseti.State = ObjectStateEnum.adStateOpen Then dseti.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(dseti)
         dseti = Nothing
         MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
