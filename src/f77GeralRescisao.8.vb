@@ -98,6 +98,7 @@ Inherits VBLibrary.VB6Form
 				Call cmdPLst(1).SetFocus()
 				Exit Sub
 			End If
+			s_NomeRpt = CR77Lib.oModObj.CR_f76GetNomeExtRel("TERMRESC", semdCodRelat)
 		End If
 
 		' The second group option requires a group denomination.
@@ -269,6 +270,8 @@ Inherits VBLibrary.VB6Form
 			iNroPagina = 1
 			iNroLinha = 0
 			iLinhaLast = 0
+			d_RemRes = 0
+			d_TempAux = 0
 
 			'   le os detalhes
 			oTRD.CodPessoa = oTRH.CodPessoa
@@ -453,7 +456,7 @@ Next_oTRD:
 						'   retira o campo com as faltas e DSR.
 						'
 						If vtRubGrv(i).ValorAux <> 0 Then
-							If UCase(vtRubGrv(i).TipoReferenciaAux) = "HS" Then
+							If UCase(vtRubGrv(i).TipoReferenciaAux) = "HS" And oTRH.HorasDia <> 0 Then
 								s_Aux = Format6(vtRubGrv(i).ReferAux / oTRH.HorasDia, "#,##0.00", 0, 0)
 							Else
 								s_Aux = Format6(vtRubGrv(i).ReferAux, "#,##0.00", 0, 0)
