@@ -208,6 +208,7 @@ Trata_Erro:
 		ReDim vtRubGrv(wgQtd)
 		fCarregaSubGrupo = True
 Trata_Erro_Fim: 
+		If Not rGrupamento Is Nothing Then rGrupamento.Close()
 		rGrupamento = Nothing
 		Exit Function
 Trata_Erro: 
@@ -250,6 +251,7 @@ Trata_Erro:
 		SelSubGrupo = "SELECT MAX(gsgCodSubGrupo) AS SbGrp"
 		SelSubGrupo = SelSubGrupo & " FROM GRUPAMENTO"
 		SelSubGrupo = SelSubGrupo & " WHERE gsgCodGrupo = " & pCodGrupo
+		rGrupamento.Close()
 		rGrupamento = CR77LibLogin.HSIS.BDConexao.Execute(SelSubGrupo, , 0)
 		If Not rGrupamento.EOF Then
 			If Not IsDBNull(rGrupamento.Fields("SbGrp").Value) Then
@@ -271,6 +273,7 @@ Trata_Erro:
 		SelSubGrupo = SelSubGrupo & " AND gsgCodGrupo=grrCodGrupo"
 		SelSubGrupo = SelSubGrupo & " AND gsgCodSubGrupo = grrCodSubGrupo"
 		SelSubGrupo = SelSubGrupo & " ORDER BY gsgCodSubGrupo, grrCodigoRubrica ASC"
+		rGrupamento.Close()
 		rGrupamento = CR77LibLogin.HSIS.BDConexao.Execute(SelSubGrupo, , 0)
 		Do While Not rGrupamento.EOF
 			With vtSubGrupoRubr(rGrupamento.Fields("gsgCodSubGrupo").Value, rGrupamento.Fields("grrCodigoRubrica").Value)
@@ -287,6 +290,7 @@ Trata_Erro:
 			rGrupamento.MoveNext()
 		Loop
 Trata_Erro_Fim: 
+		If Not rGrupamento Is Nothing AndAlso rGrupamento.State <> ADODB.ObjectStateEnum.adStateClosed Then rGrupamento.Close()
 		rGrupamento = Nothing
 		Exit Sub
 Trata_Erro: 
