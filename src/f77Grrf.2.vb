@@ -145,10 +145,20 @@ Partial Class f77Grrf
             ' Characters 1 to 250 go to Parte1 and 251 to 360 to Parte2.
             .Parte1 = Microsoft.VisualBasic.Left(Reg41Tx, 250)
             .Parte2 = Mid(Reg41Tx, 251, 110)
+SalvaReg:
             .Salva()
-            ' A true Retorno from Salva is handled like a runtime error, so a failed save reaches
-            ' the retry or ignore prompt.
-            If .Retorno Then GoTo errTrata
+            ' A true Retorno from Salva reaches the same retry or ignore prompt as a runtime
+            ' error. Retry saves again, ignore carries on, any other answer returns -1.
+            If .Retorno Then
+                Select Case oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "grrf-Reg41 - Matr: " & dsetgro.Fields("pesMatrExterna").Value)
+                    Case vbRetry
+                        GoTo SalvaReg
+                    Case vbIgnore
+                    Case Else
+                        fGeraReg41 = -1
+                        Exit Function
+                End Select
+            End If
         End With
         fGeraReg41 = 0
         Exit Function
