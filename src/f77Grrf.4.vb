@@ -359,6 +359,7 @@ TrataErro:
             ' is saved.
             If oAdoReg00.EOF Then
                 VB6Methods.MsgBox6("Parâmetros Global 77 inválido! Empresa/Filial inexistente (" & vMsgErr & ")", MsgBoxStyle.Critical, "Crítica")
+                oAdoReg00.Close()
                 fGeraReg00 = -1
                 Exit Function
             End If
@@ -374,6 +375,7 @@ TrataErro:
             cidadeFil = Trim("" & oAdoReg00.Fields("filEndCidade").Value)
             estadoFil = Trim("" & oAdoReg00.Fields("filEndEstado").Value)
             cepFil = Trim("" & oAdoReg00.Fields("filEndCEP").Value)
+            oAdoReg00.Close()
         End If
 
         With Reg00
@@ -474,6 +476,9 @@ TrataErro:
             Case 5
                 Resume Next
         End Select
+        If Not oAdoReg00 Is Nothing Then
+            If oAdoReg00.State <> ObjectStateEnum.adStateClosed Then oAdoReg00.Close()
+        End If
         fGeraReg00 = -1
 
     End Function
