@@ -279,6 +279,7 @@ L1:
             oRecordset.MoveNext()
         Loop
 
+        oRecordset.Close()
         oRecordset = oCommand.Execute()
         Do While Not oRecordset.EOF
             ' The company prefix is shown unless the lotation company is "000".
@@ -289,6 +290,8 @@ L1:
             End If
             oRecordset.MoveNext()
         Loop
+        oRecordset.Close()
+        oRecordset = Nothing
 
     End Sub
 
