@@ -131,7 +131,7 @@ Partial Friend Class f77Grrf
                 Case 28
                     SGrupo50V = SGrupo50V + vVlr
                 Case 50
-                    SGrupo50V = vVlr
+                    SGrupo50V = SGrupo50V + vVlr
                 Case 51
                     SGrupo51R = vRef
                     SGrupo51V = vVlr
