@@ -450,6 +450,7 @@ L1:
             .CR_SetProgresso("", 0)     'Atualiza o progresso e verifica se o usuário cancelou o processo
         End With
 
+        dsettrb.Close()
         dsettrb = CR77LibLogin.HSIS.BDConexao.Execute("SELECT  FICHAFINANC_HEADER.fihCodPessoa " & wStr, , 0)
         If dsettrb.EOF Then
             GoTo L2
@@ -604,6 +605,7 @@ L2:
 ' L4 is the common exit. It closes the progress window and restores the cursor on success, on
 ' failure and on errors.
 L4:
+        If Not dsettrb Is Nothing AndAlso dsettrb.State = ADODB.ObjectStateEnum.adStateOpen Then dsettrb.Close()
         CR77Lib.oProgresso.CR_Termina()
         MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub
@@ -786,12 +788,12 @@ L3:
     Private Sub optOpc_Click(ByRef Index As Short)
 
         ' Changing the scope clears any chosen lotação. The lotação picker is re-enabled only when
-        ' option 2 is selected.
+        ' option 1 is selected.
         cmdPLst(0).Enabled = False
         txLotac.Text = ""
         lblLotacao.Caption = ""
 
-        If optOpc(2).Value Then
+        If optOpc(1).Value Then
             cmdPLst(0).Enabled = True
         End If
 
