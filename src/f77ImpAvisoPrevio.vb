@@ -218,12 +218,14 @@ Desabilita:
 		' Candidates are excluded here. The report formula repeats the same condition.
 		SqlSelect = SqlSelect & " AND mteCandidato=0"
 
+		If dset IsNot Nothing AndAlso dset.State = ADODB.ObjectStateEnum.adStateOpen Then dset.Close()
 		dset = CR77LibLogin.HSIS.BDConexao.Execute(SqlSelect, , 0)
 
 		' An empty result shows a message and clears any earlier list.
 		If dset.EOF Then
 			oErr.CR_Msg(289, 16, "Crítica")
 			List1.Clear()
+			dset.Close()
 			Exit Sub
 		End If
 
@@ -259,6 +261,7 @@ Desabilita:
 
 			dset.MoveNext()
 		Loop
+		dset.Close()
 		iTipoTransferencia = 1
 		Exit Sub
 
@@ -269,6 +272,8 @@ Trata_Erro:
 	Private Sub cmdInicialFiltros_Click() Handles cmdInicialFiltros.Click
 		txeDataAdmissaoIni.Text = ""
 		txeDataAdmissaoFim.Text = ""
+		txeDataAvisoIni.Text = ""
+		txeDataAvisoFim.Text = ""
 		Me.txNmRel.Text = ""
 
 		List1.Clear()
@@ -301,6 +306,8 @@ Trata_Erro:
 			If P_dtaPesFisJur = 2 Then P_dtaPesFisCadastro = 2
 			List1.Clear()
 			Select Case Trim(CRMATR1.CR_oUltimaSituacao)
+				Case "3"
+					List1.AddItem(P_dtaMatricula & " - " & P_dtaNomePessoa & " - " & P_dtaTipoPessoa & "  -  (Desligado)", -1)
 				Case "4"
 					List1.AddItem(P_dtaMatricula & " - " & P_dtaNomePessoa & " - " & P_dtaTipoPessoa & "  -  (Serv.Militar)", -1)
 				Case "5"
