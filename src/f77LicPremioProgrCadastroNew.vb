@@ -236,7 +236,7 @@ Trata_Erro:
                 PL1.Tipo = crEnumTipoPickList.LotacaoPes
                 PL1.Titulo = "Lotação"
                 PL1.CodEmpresa = HSIS.CodEmpresa
-                PL1.NroFilial = I_iNroFilial
+                PL1.NroFilial = F_REM.F_plpNroFilial
                 PL1.Restricao = oModObj.CR_TipoRestricao
                 PL1.UserGrupo = HSIS.UsrNivel
                 PL1.UserID = HSIS.UsrNome
