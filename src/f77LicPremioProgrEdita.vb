@@ -17,6 +17,8 @@ Friend Class f77LicPremioProgrEdita
 	Private lfVerif As Short
 	' - Variável que controla o fluxo dos eventos de carga da tela
 	Private lfLoading As Boolean
+	' - Variável que diz: a última gravação foi concluída
+	Private lfSalvou As Boolean
     ' - Variável que guarda o número do período aquisitivo vigente
     Private liNroPer As Short
     ' - Variável que guarda o mês e ano de competência da Licença Prêmio
@@ -72,9 +74,9 @@ Friend Class f77LicPremioProgrEdita
 		lfVerif = 1
 		' - Filtra a barra de botões
 		CRTBAR1.CR_SetBarra("00011")
-		' Status code 5 (Judicial) forces ListIndex 8, which is the item "9 - Reintegração",
-		' because the types are added in code order.
-		If Trim(VB.Left(cbStatus.List(cbStatus.ListIndex), InStr(cbStatus.List(cbStatus.ListIndex), "-") - 1)) = 5 Then
+		' Status code 5 (Judicial) chosen outside a load forces ListIndex 8, which is the item
+		' "9 - Reintegração", because the types are added in code order.
+		If Not lfLoading AndAlso Trim(VB.Left(cbStatus.List(cbStatus.ListIndex), InStr(cbStatus.List(cbStatus.ListIndex), "-") - 1)) = 5 Then
 			cbTipoLicenca.ListIndex = 8
 		End If
 	End Sub
@@ -258,7 +260,7 @@ Friend Class f77LicPremioProgrEdita
             End If
 
             ' - Obtém datas de início e fim do período aquisitivo a partir dos PAQs selecionados
-            For iLinha = 1 To 5
+            For iLinha = 1 To grCot.Rows - 1
                 grCot.Row = iLinha
                 grCot.Col = 0
                 If grCot.CellPicture Is picOk.Picture Then
@@ -278,6 +280,11 @@ Friend Class f77LicPremioProgrEdita
                     i = iLinha
                 End If
             Next
+            ' - Nenhum PAQ marcado: limpa as datas do período aquisitivo
+            If i = 0 Then
+                txDtIniAqs.Text = ""
+                txDtFimAqs.Text = ""
+            End If
             grCot.Row = iLinhaSel
             grCot.Col = 0
         End If
@@ -355,6 +362,7 @@ sai_outro:
                     Call VB6Methods.Unload6(Me)
                 End If
             Case 4  ' - Salvar Edição / Inclusão
+                lfSalvou = False
                 ' Saving needs the insert privilege. Without it the screen reloads the stored
                 ' programação.
                 If Not CR77Lib.CR_f76ChecaUsrPriv(F_REM.F_Priv.LicProgr, CRSegMgr80.crEnumPrivilegios.crRDB_PrivInclui, 0) Then
@@ -385,6 +393,12 @@ sai_outro:
 
                     ' Apaga toda a programação atual do colaborador efetuando também a exclusão de histórico de afastamento para que posteriormente a tela possa ser reprogramada.
                     If lfModoEdicao = 0 Then
+                        ' - Verifica sobreposição de fruição antes de excluir a programação atual
+                        If CR77Lib.oModObj.CR_fPessoaComLicPremio(lfModoEdicao, CR77Lib.PP.lCodPess, txDtIniAqs.Text, txeDtIniUsu.FormattedText, txeDtFimUsu.FormattedText) Then
+                            VB6Methods.MsgBox6("Colaborador já possui licença prêmio programada para este período de fruição!", MsgBoxStyle.Critical, "Crítica")
+                            Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+                            Exit Sub
+                        End If
                         ' With InicPerAquisitivo blank, the competence and sequence from F_REM
                         ' pick the programação being edited. MontaSet loads its enjoyment start,
                         ' which is used below to find its absence record before Exclui removes it.
@@ -453,9 +467,9 @@ sai_outro:
                             End If
                             grCot.Row = i
                             ' The overlap check runs once, for the first marked row, with that
-                            ' row's start and the enjoyment dates. In editing mode a hit stops the
-                            ' save after the old programação and its absence were already deleted
-                            ' above.
+                            ' row's start and the enjoyment dates. In editing mode the same check
+                            ' also runs above, before the old programação and its absence are
+                            ' deleted.
                             If iCont = 1 Then
                                 bLPProgramada = CR77Lib.oModObj.CR_fPessoaComLicPremio(lfModoEdicao, CR77Lib.PP.lCodPess, grCot.Text, txeDtIniUsu.FormattedText, txeDtFimUsu.FormattedText)
                                 If bLPProgramada Then
@@ -498,11 +512,10 @@ sai_outro:
                                 Select Case TipoLicenca
                                     Case 4, 5, 6, 7, 11, 12
                                     Case Else
-                                        ' i is the grid row, not the count of saved periods. The
-                                        ' absence lookup and write below happen only while grid
-                                        ' row 1 is processed; other marked rows get only their
-                                        ' programação and history rows.
-                                        If i = 1 Then
+                                        ' iCont counts the saved periods. The absence lookup and
+                                        ' write below happen only for the first marked row; other
+                                        ' marked rows get only their programação and history rows.
+                                        If iCont = 1 Then
                                             ' - Verifica existência de Afastamento na HIST_AFASTAMENTO
                                             sSQL = "SELECT * FROM HIST_AFASTAMENTO "
                                             sSQL = sSQL & " WHERE hafCodPessoa = " & .CodPessoa
@@ -524,7 +537,7 @@ sai_outro:
                                         Select Case TipoLicenca
                                             Case 4, 5, 6, 7, 11, 12
                                             Case Else
-                                                If i = 1 Then
+                                                If iCont = 1 Then
                                                     ' Order matters here. The absence at the old
                                                     ' enjoyment start (sInicUsofruicaoEdita) and any
                                                     ' absence already at the new start are deleted
@@ -598,6 +611,7 @@ sai_outro:
 
                     ' Reloads the programação just saved; sMostraTela(0) leaves lfModoEdicao at 0.
                     Call sMostraTela(0)
+                    lfSalvou = True
                     ' - Hampulheta
                     Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
                 End If
@@ -737,8 +751,8 @@ TrataErro:
                 llCompetLP = F_REM.F_plpDataCompet
 
                 ' - OBTÉM COMPETÊNCIA EM DATA DE PAGAMENTO
-                If CRLib80.CRBiblioteca.GetTextBoxValue(txeDtPgto) <> "" Then
-                    llCompetLP = CRLib80.CRBiblioteca.GetTextBoxValue(txeDtPgto)
+                If VB6Methods.IsDate6(txeDtPgto.FormattedText) Then
+                    llCompetLP = Year(VB6Methods.CDate6(txeDtPgto.FormattedText)) * 100 + Month(VB6Methods.CDate6(txeDtPgto.FormattedText))
                 End If
 
                 ' - Verifica o limite de colaboradores afastados por filial
@@ -782,8 +796,8 @@ TrataErro:
 
                 llCompetLP = F_REM.F_plpDataCompet
                 ' - OBTÉM COMPETÊNCIA EM DATA DE PAGAMENTO
-                If CRLib80.CRBiblioteca.GetTextBoxValue(txeDtPgto) <> "" Then
-                    llCompetLP = CRLib80.CRBiblioteca.GetTextBoxValue(txeDtPgto)
+                If VB6Methods.IsDate6(txeDtPgto.FormattedText) Then
+                    llCompetLP = Year(VB6Methods.CDate6(txeDtPgto.FormattedText)) * 100 + Month(VB6Methods.CDate6(txeDtPgto.FormattedText))
                 End If
         End Select
         Select Case TipoLicenca
@@ -1035,10 +1049,9 @@ TrataErro:
                 Exit Sub
             Case "SALVA"
                 Call sOperacao(4)
-                ' The form is unloaded whether or not the save went through. After a successful
-                ' save lfModoEdicao is 0, so no prompt follows. If the save stopped in inclusion
-                ' mode with lfVerif still 1, Form_QueryUnload asks again.
-                Call VB6Methods.Unload6(Me)
+                ' The form is unloaded only when the save went through. After a successful
+                ' save lfModoEdicao is 0, so no prompt follows.
+                If lfSalvou Then Call VB6Methods.Unload6(Me)
                 Exit Sub
             Case "CANCELA"
                 ' Cancel rebuilds an empty grid and redisplays according to F_plpModoAbre.
@@ -1678,11 +1691,11 @@ TrataErro:
                     If DateAndTime.Day(VB6Methods.CDate6(dDtIniAqsReal)) > DateAndTime.Day(Today) Then
                         iAvos = iAvos - 1
                     End If
-                    If iAvos < 0 Then
-                        iAvos = 0
-                    End If
                     If iMesesAfast > 0 Then
                         iAvos = iAvos - iMesesAfast
+                    End If
+                    If iAvos < 0 Then
+                        iAvos = 0
                     End If
                     If iAvos > 12 Then
                         iAvos = 12
@@ -1879,14 +1892,14 @@ TrataErro:
                         If DateAndTime.Day(VB6Methods.CDate6(dDtIniAqsReal)) > DateAndTime.Day(CDate(sUltDiaCompet)) Then
                             iAvos = iAvos - 1
                         End If
+                        If iMesesAfast > 0 Then
+                            iAvos = iAvos - iMesesAfast
+                        End If
                         If iAvos < 0 Then
                             iAvos = 0
                         End If
                         If iAvos > 12 Then
                             iAvos = 12
-                        End If
-                        If iMesesAfast > 0 Then
-                            iAvos = iAvos - iMesesAfast
                         End If
                     Else
                         iAvos = 12
