@@ -374,7 +374,17 @@ ErrorHandler:
 
 10065:
         ' Drops the trailing comma from the company list.
-        sEmpresa = Strings.Left(sEmpresa, VBLibrary.VB6Methods.Len6(sEmpresa) - 1)
+        If sEmpresa = "" Then
+10066:
+            nsCont = CR77Lib.oErr.CR_Msg(816, 16, "Crítica")
+10067:
+            SSTab1.Tab = 0
+10068:
+            Exit Sub
+10069:
+        Else
+            sEmpresa = Strings.Left(sEmpresa, VBLibrary.VB6Methods.Len6(sEmpresa) - 1)
+        End If
 
 10070:
         lstGPS.Clear()
