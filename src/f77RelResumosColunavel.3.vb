@@ -487,7 +487,7 @@ Partial Class f77RelResumosColunavel
 		' Slot 9 follows the formulas set in slots 0 to 8. The report gets 1 only for the team
 		' breakdown, because OptQbr 7 shares the lotação subreports with OptQbr 3 and needs
 		' another way to tell them apart.
-		If opCriQbr(4).Value = False Then
+		If wQbr <> 7 Then
 			Report1.SetFormula("I_PacRelTime= 0", 9)
 		Else
 			Report1.SetFormula("I_PacRelTime= 1", 9)
