@@ -67,6 +67,7 @@ Partial Friend Class f77RubricaFixaImp
         End If
 
 L0:
+        If Not vRs Is Nothing AndAlso vRs.State = ADODB.ObjectStateEnum.adStateOpen Then vRs.Close()
         vRs = Nothing
         Exit Sub
 
