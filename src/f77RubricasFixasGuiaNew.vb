@@ -342,7 +342,7 @@ Partial Class f77RubricasFixasGuiaNew
         End If
         ' Reselects the row last clicked, so a refresh after an edit or delete returns to the same
         ' position.
-        If liLinha > 0 Then
+        If liLinha > 0 And liLinha < grRubFx.Rows Then
             grRubFx.Row = liLinha
         End If
         fMontaGrid = True
@@ -949,6 +949,7 @@ Trata_Erro:
         On Error Resume Next
         VB6Methods.Unload6(f76RelRubFixColabImp)
         VB6Methods.Unload6(f76RubFixImp)
+        VB6Methods.Unload6(f77RubricaFixaImp)
 
         ' Clears the shared faixas flags so the next opening of the form does not inherit them.
         F_OrigemTabelaFaixas = False
