@@ -115,12 +115,15 @@ Partial Friend Class f77TermoRescisaoNewImp
 		bOk = CR77Lib.oFAD.CR_fGetParametrosSistema(0, "", 0, 85, sParam)
 		StrAux = Trim(sParam)
 		
-		' System parameter 85 is a comma list of rubric codes. A list not ending in a comma gets a
-		' comma at each end, so later searches for ",code," match whole codes only. Example:
+		' System parameter 85 is a comma list of rubric codes. Each end that lacks a comma gets
+		' one, so later searches for ",code," match whole codes only. Example:
 		' "12,345" becomes ",12,345,".
 		If StrAux <> "" Then
+			If VB.Left(StrAux, 1) <> "," Then
+				StrAux = "," & StrAux
+			End If
 			If VB.Right(StrAux, 1) <> "," Then
-				StrAux = "," & StrAux & ","
+				StrAux = StrAux & ","
 			End If
 		End If
 		
@@ -356,6 +359,8 @@ Partial Friend Class f77TermoRescisaoNewImp
             linha = 0
             cont3 = 0
             linhaAux = 0
+            vlMaiorRem = 0
+            vlRemCaged = 0
 
             oTRD.CodPessoa = oTRH.CodPessoa
             oTRD.Competencia = CR77Lib.PC_lCompetencia
@@ -652,7 +657,7 @@ Partial Friend Class f77TermoRescisaoNewImp
                                     End If
                                     oTRD.DenRubrica1 = oTRD.DenRubrica1 & " (Líq. de "
                                     If vtRubGrv(Cont).ValorAux <> 0 Then
-                                        If UCase(vtRubGrv(Cont).TipoReferenciaAux) = "HS" Then
+                                        If UCase(vtRubGrv(Cont).TipoReferenciaAux) = "HS" And oTRH.HorasDia <> 0 Then
                                             aux_avoRefer = Format6(vtRubGrv(Cont).ReferAux / oTRH.HorasDia, "#,##0.00")
                                         Else
                                             aux_avoRefer = Format6(vtRubGrv(Cont).ReferAux, "#,##0.00")
@@ -852,7 +857,7 @@ Partial Friend Class f77TermoRescisaoNewImp
                                     End If
                                     oTRD.DenRubrica2 = oTRD.DenRubrica2 & " (Líq. de "
                                     If vtRubGrv(Cont).ValorAux <> 0 Then
-                                        If UCase(vtRubGrv(Cont).TipoReferenciaAux) = "HS" Then
+                                        If UCase(vtRubGrv(Cont).TipoReferenciaAux) = "HS" And oTRH.HorasDia <> 0 Then
                                             aux_avoRefer = Format6(vtRubGrv(Cont).ReferAux / oTRH.HorasDia, "#,##0.00")
                                         Else
                                             aux_avoRefer = Format6(vtRubGrv(Cont).ReferAux, "#,##0.00")
@@ -1040,7 +1045,7 @@ Partial Friend Class f77TermoRescisaoNewImp
                                         End If
                                         oTRD.DenRubrica3 = oTRD.DenRubrica3 & " (Líq. de "
                                         If vtRubGrv(Cont).ValorAux <> 0 Then
-                                            If UCase(vtRubGrv(Cont).TipoReferenciaAux) = "HS" Then
+                                            If UCase(vtRubGrv(Cont).TipoReferenciaAux) = "HS" And oTRH.HorasDia <> 0 Then
                                                 aux_avoRefer = Format6(vtRubGrv(Cont).ReferAux / oTRH.HorasDia, "#,##0.00")
                                             Else
                                                 aux_avoRefer = Format6(vtRubGrv(Cont).ReferAux, "#,##0.00")
@@ -2397,7 +2402,7 @@ Partial Friend Class f77TermoRescisaoNewImp
         Report1.SelectionFormula = strWhere
 
         ' The second argument is the formula slot.
-        Report1.SetFormula("NomEmpr= '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 0)
+        Report1.SetFormula("NomEmpr= '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'", 0)
         Report1.SetFormula("maskImpPIS= '" & maskpis & "'", 1)
         Report1.SetFormula("maskImpFilial= '" & maskfilial & "'", 2)
         Report1.SetFormula("maskImpCEI= '" & maskcei & "'", 3)
