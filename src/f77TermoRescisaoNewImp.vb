@@ -137,7 +137,8 @@ Trata_Erro:
                                 i = Val(VBLibrary.VB6Methods.Abs6(rc.Fields("gsgCodGrupamento").Value))
                                 If i = 0 Or i > 12000 Then
                                     VBLibrary.VB6Methods.MsgBox6("O código de agrupamento do subgrupo " & rc.Fields("gsgCodSubGrupo").Value & " é inválido(" & i & ")", MsgBoxStyle.Critical, "Crítica")
-                                    Return False
+                                    fCarregaSubGrupo = False
+                                    GoTo Trata_Retorno
                                 End If
                             End If
                         End If
@@ -165,6 +166,7 @@ Trata_Erro:
         fCarregaSubGrupo = True
 
 Trata_Retorno:
+        If Not rc Is Nothing Then rc.Close()
         rc = Nothing
         Exit Function
 
@@ -211,6 +213,7 @@ Trata_Erro:
         ReDim vtRubricaSubGrupo(MaiorCodRub)
 
         wh = "SELECT * FROM RUBRICA ORDER BY rubCodigoRubrica ASC"
+        rc.Close()
 
         rc = HSIS.BDConexao.Execute(wh)
         If Not rc.EOF Then
@@ -230,6 +233,7 @@ Trata_Erro:
         End If
 
 Trata_Retorno:
+        If Not rc Is Nothing AndAlso rc.State <> ADODB.ObjectStateEnum.adStateClosed Then rc.Close()
         rc = Nothing
         Exit Sub
 
@@ -277,6 +281,7 @@ Trata_Erro:
         wh = "SELECT MAX(gsgCodSubGrupo) AS SbGrp"
         wh = wh & " FROM GRUPAMENTO"
         wh = wh & " WHERE gsgCodGrupo = " & CStr(pCodGrupo)
+        rc.Close()
         rc = HSIS.BDConexao.Execute(wh)
 
         If Not rc.EOF Then
@@ -299,6 +304,7 @@ Trata_Erro:
         ' This order means that when an item belongs to several subgroups, the last one written,
         ' which is the highest subgroup code, wins in vtRubricaSubGrupo.
         wh = wh & " ORDER BY gsgCodSubGrupo, grrCodigoRubrica ASC"
+        rc.Close()
 
         rc = HSIS.BDConexao.Execute(wh)
         Do While Not rc.EOF
@@ -319,6 +325,7 @@ Trata_Erro:
 
 
 Trata_Retorno:
+        If Not rc Is Nothing AndAlso rc.State <> ADODB.ObjectStateEnum.adStateClosed Then rc.Close()
         rc = Nothing
         Exit Sub
 
