@@ -334,6 +334,8 @@ Partial Friend Class f77TermoRescisaoP2685Imp
             Next iIndRub
 
             iErrRubr = 16
+            dValMaiorRem_Renamed = 0
+            dValRemCagE_Renamed = 0
             Do While oTRD.Retorno = 0
 
                 If UCase(oTRD.Vinculacao) = "TOTPROV" Then
@@ -480,7 +482,7 @@ ProximoDet:
                         End If
                         aux2 = aux2 & "   (líquido de "
                         If vtRubGrv(iIndRub).ValorAux <> 0 Then
-                            If UCase(vtRubGrv(iIndRub).TipoReferenciaAux) = "HS" Then
+                            If UCase(vtRubGrv(iIndRub).TipoReferenciaAux) = "HS" And oTRH.HorasDia <> 0 Then
                                 sDescr = Format6(vtRubGrv(iIndRub).ReferAux / oTRH.HorasDia, "#,##0.00")
                             Else
                                 sDescr = Format6(vtRubGrv(iIndRub).ReferAux, "#,##0.00")
