@@ -203,6 +203,9 @@ proximoSubGrupo:
         fCarregaSubGrupo = True
 
 Emds:
+        If Not (rs Is Nothing) Then
+            rs.Close()
+        End If
         rs = Nothing
 
         Exit Function
@@ -250,6 +253,8 @@ Err_Renamed:
         vsSQL = vsSQL & " WHERE gsgCodGrupo = " & pCodGrupo
 
         'armazena SQL no formulário e abre o RecordSet
+        m_rs.Close()
+        m_rs = Nothing
         m_rs = HSIS.BDConexao.Execute(vsSQL)
         If Not m_rs.EOF Then
             If Not IsDBNull(m_rs.Fields("SbGrp").Value) Then
@@ -275,6 +280,8 @@ Err_Renamed:
         vsSQL = vsSQL & " ORDER BY gsgCodSubGrupo, grrCodigoRubrica ASC"
 
         'armazena SQL no formulário e abre o RecordSet
+        m_rs.Close()
+        m_rs = Nothing
         m_rs = HSIS.BDConexao.Execute(vsSQL)
 
         Do While Not m_rs.EOF
@@ -293,6 +300,9 @@ Err_Renamed:
         Loop
 
 Emds:
+        If Not (m_rs Is Nothing) Then
+            m_rs.Close()
+        End If
         m_rs = Nothing
 
         Exit Sub
