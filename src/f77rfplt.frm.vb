@@ -566,9 +566,9 @@ Partial Friend Class f77RelFolhaPagResumoColunavel
         ' Reads the option itself rather than iOptQbr, because iOptQbr was changed to 7 for this
         ' choice.
         If optQbr(6).Value Then
-            Call Report1.SetFormula("I_PacRelTime= 1", 9)
+            Call Report1.SetFormula("I_PacRelTime= 1", 10)
         Else
-            Call Report1.SetFormula("I_PacRelTime= 0", 9)
+            Call Report1.SetFormula("I_PacRelTime= 0", 10)
         End If
 11990:  If Report1.Action(1) = False Then
 11995:      oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
