@@ -146,6 +146,7 @@ Friend Class o76GrupamRubrica
             mvarRetorno = 2
             Exit Sub
         End If
+        If Not (mvarDset Is Nothing) AndAlso mvarDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mvarDset.Close()
         mvarDset = Nothing
         
         wSQL = "SELECT DISTINCT R.rubCodigoRubrica, R.rubDenominacao, GR.*"
@@ -214,6 +215,7 @@ Erro_MontaSet:
             mvarRetorno = 2
             Exit Sub
         End If
+        If Not (mvarDset Is Nothing) AndAlso mvarDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mvarDset.Close()
         mvarDset = Nothing
         
         ' Unlike MontaSet, the inner join returns only existing links, across all subgroups of the
@@ -271,7 +273,10 @@ Erro_MontaSet:
         wSQL = wSQL & " AND grrCodigoRubrica=" & mgrrCodigoRubrica
         ' There is no check for a missing connection here. Any failure jumps to Erro_Salva, which
         ' sets Retorno to 2.
-        If mvarCn.Execute(wSQL, , 0).EOF Then
+        Dim wRsExiste As ADODB.Recordset = mvarCn.Execute(wSQL, , 0)
+        Dim wNaoExiste As Boolean = wRsExiste.EOF
+        wRsExiste.Close()
+        If wNaoExiste Then
             wSQL = "INSERT INTO GRUPAMENTO_RUBRICA"
             wSQL = wSQL & "(grrCodEmpresa,grrCodGrupo,grrCodSubGrupo,grrCodigoRubrica,"
             wSQL = wSQL & "grrFatorMultipl,grrFatorDivisao,grrReferValor)"
