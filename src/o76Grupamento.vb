@@ -124,6 +124,7 @@ Friend Class o76Grupamento
 
         ' The old recordset is dropped before the query, so a failed Execute leaves no old rows
         ' for LeProximo to step through.
+        If Not mvarDset Is Nothing AndAlso mvarDset.State = ADODB.ObjectStateEnum.adStateOpen Then mvarDset.Close()
         mvarDset = Nothing
 
         ' ESTE MÉTODO OPERA POR CONTA PRÓPRIA, POR ISSO NÃO USA
@@ -190,7 +191,11 @@ MontaSet_Erro:
 
         ' The key is company, group and subgroup. The same three columns form the WHERE of the
         ' update.
-        If mvarCn.Execute(sSQL, , 0).EOF Then
+        Dim rsExiste As ADODB.Recordset
+        rsExiste = mvarCn.Execute(sSQL, , 0)
+        Dim bVazio As Boolean = rsExiste.EOF
+        rsExiste.Close()
+        If bVazio Then
             If pModo = 1 Then
                 bExiste = 1
             Else
@@ -228,7 +233,7 @@ MontaSet_Erro:
             sSQL = sSQL & "'" & CR77Lib.oLib.CR_fCheckTexto(mgsgReserva) & "')"
         Else
             sSQL = "UPDATE GRUPAMENTO SET "
-            sSQL = sSQL & "gsgDenomGrupamento ='" & CR77Lib.oLib.CR_fCheckTexto(mgsgDenomGrupamento) & " ',"
+            sSQL = sSQL & "gsgDenomGrupamento ='" & CR77Lib.oLib.CR_fCheckTexto(mgsgDenomGrupamento) & "',"
             sSQL = sSQL & "gsgCodGrupamento ='" & Replace(mgsgCodGrupamento, "'", "''") & "',"
             sSQL = sSQL & "gsgReserva ='" & CR77Lib.oLib.CR_fCheckTexto(mgsgReserva) & "'"
             sSQL = sSQL & " WHERE "
