@@ -150,6 +150,9 @@ Friend Class o76GrupoClasseCargo
             mvarRetorno = 2
             Exit Sub
         End If
+        If Not mvarDset Is Nothing Then
+            If (mvarDset.State And ObjectStateEnum.adStateOpen) <> 0 Then mvarDset.Close()
+        End If
         mvarDset = Nothing
         mvarDset = New Recordset
         SQL = "SELECT CC.*, C.PontosInferior,C.PontosSuperior, CG.Denominacao, CG.CodCBO"
@@ -221,6 +224,9 @@ L0:
             CargoUnico = 1
         End If
 L0:
+        If Not ObjADO Is Nothing Then
+            If (ObjADO.State And ObjectStateEnum.adStateOpen) <> 0 Then ObjADO.Close()
+        End If
         Exit Function
 L1:
         Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: CargoUnico", 0)
@@ -267,6 +273,9 @@ L1:
             mvarRetorno = 0
         End If
 L0:
+        If Not objADO Is Nothing Then
+            If (objADO.State And ObjectStateEnum.adStateOpen) <> 0 Then objADO.Close()
+        End If
         objADO = Nothing
         Exit Sub
 L1:
@@ -310,6 +319,9 @@ L1:
         End If
         mvarBuscaChave = True
 L0:
+        If Not objADO Is Nothing Then
+            If (objADO.State And ObjectStateEnum.adStateOpen) <> 0 Then objADO.Close()
+        End If
         Exit Function
 L1:
         Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: BuscaChave", 0)
@@ -358,7 +370,7 @@ L1:
             strSQL = strSQL & "'" & fSqlTexto(mCodClasse) & "',"
             strSQL = strSQL & "'" & fSqlTexto(mCodCargo) & "')"
         Else
-            strSQL = "UPDATE CES_CLASSE_CARGO SET "
+            strSQL = "UPDATE CES_CLASSE_CARGO SET CodCargo ='" & fSqlTexto(mCodCargo) & "'"
             strSQL = strSQL & " WHERE "
             strSQL = strSQL & " CodEmpresa ='" & fSqlTexto(mCodEmpresa) & "'"
             strSQL = strSQL & " AND CodGrupo ='" & fSqlTexto(mCodGrupo) & "'"
@@ -472,6 +484,9 @@ L0:
 
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
+        If Not mvarDset Is Nothing Then
+            If (mvarDset.State And ObjectStateEnum.adStateOpen) <> 0 Then mvarDset.Close()
+        End If
         mvarDset = Nothing
     End Sub
 
