@@ -106,6 +106,7 @@ Friend Class o76GruposRubricas
             Exit Sub
         End If
 
+		If Not mvarDset Is Nothing AndAlso mvarDset.State = ADODB.ObjectStateEnum.adStateOpen Then mvarDset.Close()
 		mvarDset = Nothing
 		
 		' ESTE MÉTODO OPERA POR CONTA PRÓPRIA, POR ISSO NÃO USA
@@ -157,7 +158,11 @@ MontaSet_Erro:
 		sSQL = sSQL & " WHERE grpCodEmpresa ='" & Replace(mgrpCodEmpresa, "'", "''") & "'"
 		sSQL = sSQL & " AND grpCodGrupo = " & CStr(mgrpCodGrupo)
 		
-		If mvarCn.Execute(sSQL, , 0).EOF Then
+		Dim rsExiste As ADODB.Recordset
+		rsExiste = mvarCn.Execute(sSQL, , 0)
+		Dim bVazio As Boolean = rsExiste.EOF
+		rsExiste.Close()
+		If bVazio Then
 			If pModo = 1 Then
 				bExiste = 1
 			Else
@@ -191,7 +196,7 @@ MontaSet_Erro:
             sSQL = sSQL & "'" & CR77Lib.oLib.CR_fCheckTexto(mgrpReserva) & "')"
         Else
 			sSQL = "UPDATE GRUPO SET "
-			sSQL = sSQL & "grpDenominacao ='" & CR77Lib.oLib.CR_fCheckTexto(mgrpDenominacao) & " ',"
+			sSQL = sSQL & "grpDenominacao ='" & CR77Lib.oLib.CR_fCheckTexto(mgrpDenominacao) & "',"
 			sSQL = sSQL & "grpReserva ='" & CR77Lib.oLib.CR_fCheckTexto(mgrpReserva) & "'"
 			sSQL = sSQL & " WHERE "
             sSQL = sSQL & " grpCodEmpresa ='" & Replace(mgrpCodEmpresa, "'", "''") & "'"
