@@ -191,6 +191,9 @@ Friend Class o76HorasExtras
 		
 		' Any earlier result set is dropped first, so later LeProximo calls walk only the rows of
 		' this query.
+		If Not mDset Is Nothing Then
+			If (mDset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then mDset.Close()
+		End If
 		mDset = Nothing
 		mDset = New ADODB.Recordset
 		vSQL = "SELECT * FROM HORAS_EXTRAS"
@@ -296,12 +299,15 @@ RotErro:
 		End If
 		
 		mBuscaChave = True
-		BuscaChave = True
+		BuscaChave = mChaveExiste
 		
 		
 Sair: 
 		' Reached on both the normal and the error path, so the temporary recordset reference is
 		' always dropped here.
+		If Not RegTmp Is Nothing Then
+			If (RegTmp.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then RegTmp.Close()
+		End If
 		RegTmp = Nothing
 		Exit Function
 		
@@ -353,6 +359,7 @@ Retenta:
 		With CR77Lib.oSQL
 			If Not .CR_Traduz(vSQL, False) Then
 				Call CR77Lib.oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, 16, "Método: Salva", 0)
+				mRetorno = 2
 				Exit Sub
 			End If
 			
@@ -530,6 +537,9 @@ RotErro:
 		
 		'  Fecha o Recordset
 		'----------------------------
+		If Not mDset Is Nothing Then
+			If (mDset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then mDset.Close()
+		End If
 		mDset = Nothing
 		mCnx = Nothing
 		
