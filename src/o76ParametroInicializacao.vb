@@ -120,6 +120,9 @@ VBRig_ErrorHandler:
 		
 		
 		' The recordset is kept so LeProximo can walk the same rows in parInsNroSequencial order.
+		If Not mvarDset Is Nothing Then
+			If mvarDset.State <> ObjectStateEnum.adStateClosed Then mvarDset.Close()
+		End If
 		mvarDset = CR77LibLogin.HSIS.BDConexao.Execute(mSQLExec)
 		
 		If mvarDset.EOF Then
@@ -131,7 +134,7 @@ VBRig_ErrorHandler:
 			mvarParNroSeq = mvarDset.Fields("parInsNroSequencial").Value
 			' "" & turns a Null column into an empty string.
 			mvarNomeParam = "" & mvarDset.Fields("parInsNomeParametro").Value
-			mvarParConteudo = Trim(mvarDset.Fields("parInsConteudoParam").Value)
+			mvarParConteudo = Trim("" & mvarDset.Fields("parInsConteudoParam").Value)
 			mvarRetorno = 0
 			
 		End If
@@ -192,6 +195,9 @@ VBRig_ErrorHandler:
 		On Error Resume Next
 		
 		
+		If Not mvarDset Is Nothing Then
+			If mvarDset.State <> ObjectStateEnum.adStateClosed Then mvarDset.Close()
+		End If
 		mvarDset = Nothing
 		
 	End Sub
