@@ -296,6 +296,7 @@ Friend Class o76PrgFerCons
 		End If
 		
 		' Instancia um novo Recordset
+		If Not mDset Is Nothing AndAlso mDset.State = ObjectStateEnum.adStateOpen Then mDset.Close()
 		mDset = Nothing
 		' The previous result is replaced, so LeProximo never walks rows of an earlier query.
 		mDset = New Recordset
@@ -412,6 +413,7 @@ VBRig_ExitHandler:
 		
 		' Reached on every exit, the error path included through Resume, so the lookup recordset
 		' is always released.
+		If Not mRsChave Is Nothing AndAlso mRsChave.State = ObjectStateEnum.adStateOpen Then mRsChave.Close()
 		mRsChave = Nothing
 		Exit Function
 VBRig_ErrorHandler: 
@@ -501,6 +503,7 @@ VBRig_ResumeHandler:
 				mCnx.Execute(.CR_SQLGerado)
 			Else
 				Call CR77Lib.oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, vbCritical + vbOKOnly, "Método: Salva", 0)
+				mRetorno = 2
 				Exit Sub
 			End If
 			
