@@ -710,7 +710,7 @@ TRATA_ERRO:
 
         '* WHERE
         If mvarOptArgum = 0 Then
-            ' No rubCodEmpresa condition is added, so matches come from every company. An empty
+            ' Only pay items of CodEmpresa are matched. An empty
             ' Denominacao gives "%%", which matches every non-null denomination. Doubling
             ' apostrophes keeps the text inside the SQL literal, for example D'AGUA becomes
             ' D''AGUA.
@@ -718,6 +718,7 @@ TRATA_ERRO:
         Else
             mvarSQL = mvarSQL & " WHERE rubDenominacao Like '%" & Replace(mrubDenominacao, "'", "''") & "%'"
         End If
+        mvarSQL = mvarSQL & " AND rubCodEmpresa='" & Replace(mrubCodEmpresa, "'", "''") & "'"
 
         '* ORDER BY
         mvarSQL = mvarSQL & " ORDER BY rubCodigoRubrica ASC"
@@ -1041,7 +1042,7 @@ TRATA_ERRO:
 TRATA_ERRO:
         CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, MSGBOX_ERRO_OKOPTION, MODULO_NOME & " - rotina " & "Método: MontaSet(Prior)")
         ' Unlike the other loaders, the error path here does not reset mvarModo.
-        mvarRetorno = ROTINA_COM_DADOS
+        mvarRetorno = ROTINA_COM_ERRO
 
     End Sub
 
@@ -1102,7 +1103,8 @@ TRATA_ERRO:
         Else
             '* erro na traducao do comando SQL
             CR77Lib.oErr.CR_TrataErros(ERR_TRADUZSQL, lSQLGerado.CR_MsgErro & vbNewLine & lSQLGerado.CR_SQLGerado, MSGBOX_ERRO_OKOPTION, MODULO_NOME & " - rotina " & "Método: MontaSet(tfr)")
-            ' This exit leaves mvarRetorno unchanged and mvarDaux holding its previous result.
+            ' This exit leaves mvarDaux holding its previous result.
+            mvarRetorno = ROTINA_COM_SQL_INVALIDO
             Exit Sub
         End If
         lSQLGerado = Nothing
@@ -1121,7 +1123,7 @@ TRATA_ERRO:
 TRATA_ERRO:
         CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MSGBOX_ERRO_OKOPTION, MODULO_NOME & " - rotina " & "Método: MontaSet(tfr)")
         ' The error path here does not reset mvarModo.
-        mvarRetorno = ROTINA_COM_DADOS
+        mvarRetorno = ROTINA_COM_ERRO
     End Sub
 
 End Class
