@@ -194,6 +194,8 @@ SalvaRubrica_Update0:
         xSQL = xSQL & " AND rubCodigoRubrica=" & CStr(mrubCodigoRubrica)
         xSQL = xSQL & " AND rubCodEmpLocal='" & VB.Replace(mrubCodEmpLocal, "'", "''") & "'"
         xSQL = xSQL & " AND rubNroFilLocal=" & CStr(mrubNroFilLocal)
+        xRs.Close()
+        xRs = Nothing
         xRs = mvarCn.Execute(xSQL, , 0)
         ' pModo is not checked here. Even when the item was just inserted, this row is inserted if
         ' the branch has none and updated otherwise. The xID values 1 and 0 keep the same meaning
@@ -520,6 +522,7 @@ SalvaRubrica_Update0:
             xSQL = xSQL & "rubESNroProcessoFGTS='" & VB.Replace(mrubESNroProcessoFGTS, "'", "''") & "',"
             xSQL = xSQL & "rubESTipoProcessoSIND=" & CStr(mrubESTipoProcessoSIND) & ","
             xSQL = xSQL & "rubESNroProcessoSIND='" & VB.Replace(mrubESNroProcessoSIND, "'", "''") & "',"
+            xSQL = xSQL & "rubESTipoProcesso1INSS=" & CStr(mrubESTipoProcesso1INSS) & ","
             xSQL = xSQL & "rubESNroProcesso1INSS='" & VB.Replace(mrubESNroProcesso1INSS, "'", "''") & "',"
             xSQL = xSQL & "rubESExtDecProcesso1INSS=" & CStr(mrubESExtDecProcesso1INSS) & ","
             xSQL = xSQL & "rubESTipoProcesso1IRRF=" & CStr(mrubESTipoProcesso1IRRF) & ","
@@ -528,6 +531,7 @@ SalvaRubrica_Update0:
             xSQL = xSQL & "rubESNroProcesso1FGTS='" & VB.Replace(mrubESNroProcesso1FGTS, "'", "''") & "',"
             xSQL = xSQL & "rubESTipoProcesso1SIND=" & CStr(mrubESTipoProcesso1SIND) & ","
             xSQL = xSQL & "rubESNroProcesso1SIND='" & VB.Replace(mrubESNroProcesso1SIND, "'", "''") & "',"
+            xSQL = xSQL & "rubESTipoProcesso2INSS=" & CStr(mrubESTipoProcesso2INSS) & ","
             xSQL = xSQL & "rubESNroProcesso2INSS='" & VB.Replace(mrubESNroProcesso2INSS, "'", "''") & "',"
             xSQL = xSQL & "rubESExtDecProcesso2INSS=" & CStr(mrubESExtDecProcesso2INSS) & ","
             xSQL = xSQL & "rubESTipoProcesso2IRRF=" & CStr(mrubESTipoProcesso2IRRF) & ","
@@ -536,6 +540,7 @@ SalvaRubrica_Update0:
             xSQL = xSQL & "rubESNroProcesso2FGTS='" & VB.Replace(mrubESNroProcesso2FGTS, "'", "''") & "',"
             xSQL = xSQL & "rubESTipoProcesso2SIND=" & CStr(mrubESTipoProcesso2SIND) & ","
             xSQL = xSQL & "rubESNroProcesso2SIND='" & VB.Replace(mrubESNroProcesso2SIND, "'", "''") & "',"
+            xSQL = xSQL & "rubESTipoProcesso3INSS=" & CStr(mrubESTipoProcesso3INSS) & ","
             xSQL = xSQL & "rubESNroProcesso3INSS='" & VB.Replace(mrubESNroProcesso3INSS, "'", "''") & "',"
             xSQL = xSQL & "rubESExtDecProcesso3INSS=" & CStr(mrubESExtDecProcesso3INSS) & ","
             xSQL = xSQL & "rubESTipoProcesso3IRRF=" & CStr(mrubESTipoProcesso3IRRF) & ","
@@ -544,6 +549,7 @@ SalvaRubrica_Update0:
             xSQL = xSQL & "rubESNroProcesso3FGTS='" & VB.Replace(mrubESNroProcesso3FGTS, "'", "''") & "',"
             xSQL = xSQL & "rubESTipoProcesso3SIND=" & CStr(mrubESTipoProcesso3SIND) & ","
             xSQL = xSQL & "rubESNroProcesso3SIND='" & VB.Replace(mrubESNroProcesso3SIND, "'", "''") & "',"
+            xSQL = xSQL & "rubESTipoProcesso4INSS=" & CStr(mrubESTipoProcesso4INSS) & ","
             xSQL = xSQL & "rubESNroProcesso4INSS='" & VB.Replace(mrubESNroProcesso4INSS, "'", "''") & "',"
             xSQL = xSQL & "rubESExtDecProcesso4INSS=" & CStr(mrubESExtDecProcesso4INSS) & ","
             xSQL = xSQL & "rubESTipoProcesso4IRRF=" & CStr(mrubESTipoProcesso4IRRF) & ","
@@ -552,6 +558,7 @@ SalvaRubrica_Update0:
             xSQL = xSQL & "rubESNroProcesso4FGTS='" & VB.Replace(mrubESNroProcesso4FGTS, "'", "''") & "',"
             xSQL = xSQL & "rubESTipoProcesso4SIND=" & CStr(mrubESTipoProcesso4SIND) & ","
             xSQL = xSQL & "rubESNroProcesso4SIND='" & VB.Replace(mrubESNroProcesso4SIND, "'", "''") & "',"
+            xSQL = xSQL & "rubESTipoProcesso5INSS=" & CStr(mrubESTipoProcesso5INSS) & ","
             xSQL = xSQL & "rubESNroProcesso5INSS='" & VB.Replace(mrubESNroProcesso5INSS, "'", "''") & "',"
             xSQL = xSQL & "rubESExtDecProcesso5INSS=" & CStr(mrubESExtDecProcesso5INSS) & ","
             xSQL = xSQL & "rubESTipoProcesso5IRRF=" & CStr(mrubESTipoProcesso5IRRF) & ","
@@ -560,6 +567,7 @@ SalvaRubrica_Update0:
             xSQL = xSQL & "rubESNroProcesso5FGTS='" & VB.Replace(mrubESNroProcesso5FGTS, "'", "''") & "',"
             xSQL = xSQL & "rubESTipoProcesso5SIND=" & CStr(mrubESTipoProcesso5SIND) & ","
             xSQL = xSQL & "rubESNroProcesso5SIND='" & VB.Replace(mrubESNroProcesso5SIND, "'", "''") & "',"
+            xSQL = xSQL & "rubESTipoProcesso6INSS=" & CStr(mrubESTipoProcesso6INSS) & ","
             xSQL = xSQL & "rubESNroProcesso6INSS='" & VB.Replace(mrubESNroProcesso6INSS, "'", "''") & "',"
             xSQL = xSQL & "rubESExtDecProcesso6INSS=" & CStr(mrubESExtDecProcesso6INSS) & ","
             xSQL = xSQL & "rubESTipoProcesso6IRRF=" & CStr(mrubESTipoProcesso6IRRF) & ","
@@ -568,6 +576,7 @@ SalvaRubrica_Update0:
             xSQL = xSQL & "rubESNroProcesso6FGTS='" & VB.Replace(mrubESNroProcesso6FGTS, "'", "''") & "',"
             xSQL = xSQL & "rubESTipoProcesso6SIND=" & CStr(mrubESTipoProcesso6SIND) & ","
             xSQL = xSQL & "rubESNroProcesso6SIND='" & VB.Replace(mrubESNroProcesso6SIND, "'", "''") & "',"
+            xSQL = xSQL & "rubESTipoProcesso7INSS=" & CStr(mrubESTipoProcesso7INSS) & ","
             xSQL = xSQL & "rubESNroProcesso7INSS='" & VB.Replace(mrubESNroProcesso7INSS, "'", "''") & "',"
             xSQL = xSQL & "rubESExtDecProcesso7INSS=" & CStr(mrubESExtDecProcesso7INSS) & ","
             xSQL = xSQL & "rubESTipoProcesso7IRRF=" & CStr(mrubESTipoProcesso7IRRF) & ","
@@ -576,6 +585,7 @@ SalvaRubrica_Update0:
             xSQL = xSQL & "rubESNroProcesso7FGTS='" & VB.Replace(mrubESNroProcesso7FGTS, "'", "''") & "',"
             xSQL = xSQL & "rubESTipoProcesso7SIND=" & CStr(mrubESTipoProcesso7SIND) & ","
             xSQL = xSQL & "rubESNroProcesso7SIND='" & VB.Replace(mrubESNroProcesso7SIND, "'", "''") & "',"
+            xSQL = xSQL & "rubESTipoProcesso8INSS=" & CStr(mrubESTipoProcesso8INSS) & ","
             xSQL = xSQL & "rubESNroProcesso8INSS='" & VB.Replace(mrubESNroProcesso8INSS, "'", "''") & "',"
             xSQL = xSQL & "rubESExtDecProcesso8INSS=" & CStr(mrubESExtDecProcesso8INSS) & ","
             xSQL = xSQL & "rubESTipoProcesso8IRRF=" & CStr(mrubESTipoProcesso8IRRF) & ","
@@ -584,6 +594,7 @@ SalvaRubrica_Update0:
             xSQL = xSQL & "rubESNroProcesso8FGTS='" & VB.Replace(mrubESNroProcesso8FGTS, "'", "''") & "',"
             xSQL = xSQL & "rubESTipoProcesso8SIND=" & CStr(mrubESTipoProcesso8SIND) & ","
             xSQL = xSQL & "rubESNroProcesso8SIND='" & VB.Replace(mrubESNroProcesso8SIND, "'", "''") & "',"
+            xSQL = xSQL & "rubESTipoProcesso9INSS=" & CStr(mrubESTipoProcesso9INSS) & ","
             xSQL = xSQL & "rubESNroProcesso9INSS='" & VB.Replace(mrubESNroProcesso9INSS, "'", "''") & "',"
             xSQL = xSQL & "rubESExtDecProcesso9INSS=" & CStr(mrubESExtDecProcesso9INSS) & ","
             xSQL = xSQL & "rubESTipoProcesso9IRRF=" & CStr(mrubESTipoProcesso9IRRF) & ","
@@ -598,16 +609,22 @@ SalvaRubrica_Update0:
                 xSQL = xSQL & "rubESNroProcesso9SIND='" & VB.Replace(mrubESNroProcesso9SIND, "'", "''") & "',"
             Else
                 xSQL = xSQL & "rubESNroProcesso9SIND='" & VB.Replace(mrubESNroProcesso9SIND, "'", "''") & "',"
+                xSQL = xSQL & "rubESTipoProcesso10INSS=" & CStr(mrubESTipoProcesso10INSS) & ","
                 xSQL = xSQL & "rubESNroProcesso10INSS='" & VB.Replace(mrubESNroProcesso10INSS, "'", "''") & "',"
                 xSQL = xSQL & "rubESExtDecProcesso10INSS=" & CStr(mrubESExtDecProcesso10INSS) & ","
+                xSQL = xSQL & "rubESTipoProcesso11INSS=" & CStr(mrubESTipoProcesso11INSS) & ","
                 xSQL = xSQL & "rubESNroProcesso11INSS='" & VB.Replace(mrubESNroProcesso11INSS, "'", "''") & "',"
                 xSQL = xSQL & "rubESExtDecProcesso11INSS=" & CStr(mrubESExtDecProcesso11INSS) & ","
+                xSQL = xSQL & "rubESTipoProcesso12INSS=" & CStr(mrubESTipoProcesso12INSS) & ","
                 xSQL = xSQL & "rubESNroProcesso12INSS='" & VB.Replace(mrubESNroProcesso12INSS, "'", "''") & "',"
                 xSQL = xSQL & "rubESExtDecProcesso12INSS=" & CStr(mrubESExtDecProcesso12INSS) & ","
+                xSQL = xSQL & "rubESTipoProcesso13INSS=" & CStr(mrubESTipoProcesso13INSS) & ","
                 xSQL = xSQL & "rubESNroProcesso13INSS='" & VB.Replace(mrubESNroProcesso13INSS, "'", "''") & "',"
                 xSQL = xSQL & "rubESExtDecProcesso13INSS=" & CStr(mrubESExtDecProcesso13INSS) & ","
+                xSQL = xSQL & "rubESTipoProcesso14INSS=" & CStr(mrubESTipoProcesso14INSS) & ","
                 xSQL = xSQL & "rubESNroProcesso14INSS='" & VB.Replace(mrubESNroProcesso14INSS, "'", "''") & "',"
                 xSQL = xSQL & "rubESExtDecProcesso14INSS=" & CStr(mrubESExtDecProcesso14INSS) & ","
+                xSQL = xSQL & "rubESTipoProcesso15INSS=" & CStr(mrubESTipoProcesso15INSS) & ","
                 xSQL = xSQL & "rubESNroProcesso15INSS='" & VB.Replace(mrubESNroProcesso15INSS, "'", "''") & "',"
                 xSQL = xSQL & "rubESExtDecProcesso15INSS=" & CStr(mrubESExtDecProcesso15INSS) & ","
             End If
