@@ -326,7 +326,7 @@ sMoveDadosPrior_Err:
 		
 sMoveDados_Err:
 		CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Busca Dados")
-		mvarRetorno = 1
+		mvarRetorno = 2
 		
 	End Sub
 End Class
