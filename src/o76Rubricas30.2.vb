@@ -591,17 +591,17 @@ Erro_Rotina:
 
         On Error GoTo Erro_Rotina
 
-        ' This search does not filter on rubCodEmpresa, so matching items of every company are
-        ' returned.
+        ' This search is limited to items of the company in rubCodEmpresa.
         vSQL = "SELECT * FROM RUBRICA "
+        vSQL = vSQL & " WHERE rubCodEmpresa='" & Replace(mrubCodEmpresa, "'", "''") & "'"
 
         ' Only quotes are escaped, so a % or _ typed in Denominacao acts as a LIKE wildcard. For
         ' example, "SAL" matches "SALARIO" with option 0, and also any name containing "SAL" with
         ' any other option.
         If mvarOptArgum = 0 Then
-            vSQL = vSQL & " WHERE rubDenominacao Like '" & Replace(mrubDenominacao, "'", "''") & "%'"
+            vSQL = vSQL & " AND rubDenominacao Like '" & Replace(mrubDenominacao, "'", "''") & "%'"
         Else
-            vSQL = vSQL & " WHERE rubDenominacao Like '%" & Replace(mrubDenominacao, "'", "''") & "%'"
+            vSQL = vSQL & " AND rubDenominacao Like '%" & Replace(mrubDenominacao, "'", "''") & "%'"
         End If
 
         vSQL = vSQL & " ORDER BY rubCodigoRubrica ASC"
@@ -748,8 +748,8 @@ Erro_Rotina:
         vSQL = vSQL & " p.rubESTipoProcesso9RPPS, p.rubESNroProcesso9RPPS, p.rubESExtDecProcesso9RPPS "
 
         ' The LEFT JOIN keeps every pay item, even one with no process row for this local company
-        ' and branch. For such an item all P columns come back null. There is no WHERE clause, so
-        ' rows of every company in RUBRICA are returned, ordered by code.
+        ' and branch. For such an item all P columns come back null. Only rows of the company in
+        ' CodEmpresa are returned, ordered by code.
         vSQL = vSQL & " FROM (RUBRICA R LEFT JOIN RUBRICA_ESOCIAL_PROCESSOS P "
         ' This text uses markers that are not plain SQL. It is only ever executed after CR_Traduz
         ' has rewritten it, and then as CR_SQLGerado.
@@ -757,6 +757,7 @@ Erro_Rotina:
         vSQL = vSQL & " AND R.rubCodEmpresa = P.rubCodEmpresa NULL"
         vSQL = vSQL & " AND P.rubCodEmpLocal NULL = $[" & pCodEmpLocal & "]"
         vSQL = vSQL & " AND P.rubNroFilLocal NULL = %" & pNroFilLocal & "))"
+        vSQL = vSQL & " WHERE R.rubCodEmpresa =$[" & mrubCodEmpresa & "]"
 
         vSQL = vSQL & " ORDER BY R.rubCodigoRubrica ASC"
 
@@ -907,6 +908,7 @@ Erro_Rotina:
 
         If Not vTraduz.CR_Traduz(vSQL, False) Then
             oErr.CR_ExibeErros(1013, vTraduz.CR_MsgErro & vbNewLine & vTraduz.CR_SQLGerado, 16, "Método: MontaSet(tfr)", 0)
+            mvarRetorno = 2
             Exit Sub
         End If
 
