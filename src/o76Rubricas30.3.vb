@@ -166,6 +166,8 @@ Partial Friend Class o76Rubricas30
             mSSQL = mSSQL & " AND rubCodigoRubrica=" & CStr(mrubCodigoRubrica)
             mSSQL = mSSQL & " AND rubCodEmpLocal='" & Replace(CStr(mrubCodEmpLocal), "'", "''") & "'"
             mSSQL = mSSQL & " AND rubNroFilLocal=" & CStr(mrubNroFilLocal)
+            It.Close()
+            It = Nothing
             With mvarCn
                 It = .Execute(mSSQL, , 0)
                 With It
@@ -476,6 +478,7 @@ Partial Friend Class o76Rubricas30
                 mSSQL = mSSQL & "rubESNroProcessoFGTS='" & Replace(mrubESNroProcessoFGTS, "'", "''") & "',"
                 mSSQL = mSSQL & "rubESTipoProcessoSIND=" & CStr(mrubESTipoProcessoSIND) & ","
                 mSSQL = mSSQL & "rubESNroProcessoSIND='" & Replace(mrubESNroProcessoSIND, "'", "''") & "',"
+                mSSQL = mSSQL & "rubESTipoProcesso1INSS=" & CStr(mrubESTipoProcesso1INSS) & ","
                 mSSQL = mSSQL & "rubESNroProcesso1INSS='" & Replace(mrubESNroProcesso1INSS, "'", "''") & "',"
                 mSSQL = mSSQL & "rubESExtDecProcesso1INSS=" & CStr(mrubESExtDecProcesso1INSS) & ","
                 mSSQL = mSSQL & "rubESTipoProcesso1IRRF=" & CStr(mrubESTipoProcesso1IRRF) & ","
@@ -484,6 +487,7 @@ Partial Friend Class o76Rubricas30
                 mSSQL = mSSQL & "rubESNroProcesso1FGTS='" & Replace(mrubESNroProcesso1FGTS, "'", "''") & "',"
                 mSSQL = mSSQL & "rubESTipoProcesso1SIND=" & CStr(mrubESTipoProcesso1SIND) & ","
                 mSSQL = mSSQL & "rubESNroProcesso1SIND='" & Replace(mrubESNroProcesso1SIND, "'", "''") & "',"
+                mSSQL = mSSQL & "rubESTipoProcesso2INSS=" & CStr(mrubESTipoProcesso2INSS) & ","
                 mSSQL = mSSQL & "rubESNroProcesso2INSS='" & Replace(mrubESNroProcesso2INSS, "'", "''") & "',"
                 mSSQL = mSSQL & "rubESExtDecProcesso2INSS=" & CStr(mrubESExtDecProcesso2INSS) & ","
                 mSSQL = mSSQL & "rubESTipoProcesso2IRRF=" & CStr(mrubESTipoProcesso2IRRF) & ","
@@ -492,6 +496,7 @@ Partial Friend Class o76Rubricas30
                 mSSQL = mSSQL & "rubESNroProcesso2FGTS='" & Replace(mrubESNroProcesso2FGTS, "'", "''") & "',"
                 mSSQL = mSSQL & "rubESTipoProcesso2SIND=" & CStr(mrubESTipoProcesso2SIND) & ","
                 mSSQL = mSSQL & "rubESNroProcesso2SIND='" & Replace(mrubESNroProcesso2SIND, "'", "''") & "',"
+                mSSQL = mSSQL & "rubESTipoProcesso3INSS=" & CStr(mrubESTipoProcesso3INSS) & ","
                 mSSQL = mSSQL & "rubESNroProcesso3INSS='" & Replace(mrubESNroProcesso3INSS, "'", "''") & "',"
                 mSSQL = mSSQL & "rubESExtDecProcesso3INSS=" & CStr(mrubESExtDecProcesso3INSS) & ","
                 mSSQL = mSSQL & "rubESTipoProcesso3IRRF=" & CStr(mrubESTipoProcesso3IRRF) & ","
@@ -500,6 +505,7 @@ Partial Friend Class o76Rubricas30
                 mSSQL = mSSQL & "rubESNroProcesso3FGTS='" & Replace(mrubESNroProcesso3FGTS, "'", "''") & "',"
                 mSSQL = mSSQL & "rubESTipoProcesso3SIND=" & CStr(mrubESTipoProcesso3SIND) & ","
                 mSSQL = mSSQL & "rubESNroProcesso3SIND='" & Replace(mrubESNroProcesso3SIND, "'", "''") & "',"
+                mSSQL = mSSQL & "rubESTipoProcesso4INSS=" & CStr(mrubESTipoProcesso4INSS) & ","
                 mSSQL = mSSQL & "rubESNroProcesso4INSS='" & Replace(mrubESNroProcesso4INSS, "'", "''") & "',"
                 mSSQL = mSSQL & "rubESExtDecProcesso4INSS=" & CStr(mrubESExtDecProcesso4INSS) & ","
                 mSSQL = mSSQL & "rubESTipoProcesso4IRRF=" & CStr(mrubESTipoProcesso4IRRF) & ","
@@ -508,6 +514,7 @@ Partial Friend Class o76Rubricas30
                 mSSQL = mSSQL & "rubESNroProcesso4FGTS='" & Replace(mrubESNroProcesso4FGTS, "'", "''") & "',"
                 mSSQL = mSSQL & "rubESTipoProcesso4SIND=" & CStr(mrubESTipoProcesso4SIND) & ","
                 mSSQL = mSSQL & "rubESNroProcesso4SIND='" & Replace(mrubESNroProcesso4SIND, "'", "''") & "',"
+                mSSQL = mSSQL & "rubESTipoProcesso5INSS=" & CStr(mrubESTipoProcesso5INSS) & ","
                 mSSQL = mSSQL & "rubESNroProcesso5INSS='" & Replace(mrubESNroProcesso5INSS, "'", "''") & "',"
                 mSSQL = mSSQL & "rubESExtDecProcesso5INSS=" & CStr(mrubESExtDecProcesso5INSS) & ","
                 mSSQL = mSSQL & "rubESTipoProcesso5IRRF=" & CStr(mrubESTipoProcesso5IRRF) & ","
@@ -516,6 +523,7 @@ Partial Friend Class o76Rubricas30
                 mSSQL = mSSQL & "rubESNroProcesso5FGTS='" & Replace(mrubESNroProcesso5FGTS, "'", "''") & "',"
                 mSSQL = mSSQL & "rubESTipoProcesso5SIND=" & CStr(mrubESTipoProcesso5SIND) & ","
                 mSSQL = mSSQL & "rubESNroProcesso5SIND='" & Replace(mrubESNroProcesso5SIND, "'", "''") & "',"
+                mSSQL = mSSQL & "rubESTipoProcesso6INSS=" & CStr(mrubESTipoProcesso6INSS) & ","
                 mSSQL = mSSQL & "rubESNroProcesso6INSS='" & Replace(mrubESNroProcesso6INSS, "'", "''") & "',"
                 mSSQL = mSSQL & "rubESExtDecProcesso6INSS=" & CStr(mrubESExtDecProcesso6INSS) & ","
                 mSSQL = mSSQL & "rubESTipoProcesso6IRRF=" & CStr(mrubESTipoProcesso6IRRF) & ","
@@ -524,6 +532,7 @@ Partial Friend Class o76Rubricas30
                 mSSQL = mSSQL & "rubESNroProcesso6FGTS='" & Replace(mrubESNroProcesso6FGTS, "'", "''") & "',"
                 mSSQL = mSSQL & "rubESTipoProcesso6SIND=" & CStr(mrubESTipoProcesso6SIND) & ","
                 mSSQL = mSSQL & "rubESNroProcesso6SIND='" & Replace(mrubESNroProcesso6SIND, "'", "''") & "',"
+                mSSQL = mSSQL & "rubESTipoProcesso7INSS=" & CStr(mrubESTipoProcesso7INSS) & ","
                 mSSQL = mSSQL & "rubESNroProcesso7INSS='" & Replace(mrubESNroProcesso7INSS, "'", "''") & "',"
                 mSSQL = mSSQL & "rubESExtDecProcesso7INSS=" & CStr(mrubESExtDecProcesso7INSS) & ","
                 mSSQL = mSSQL & "rubESTipoProcesso7IRRF=" & CStr(mrubESTipoProcesso7IRRF) & ","
@@ -532,6 +541,7 @@ Partial Friend Class o76Rubricas30
                 mSSQL = mSSQL & "rubESNroProcesso7FGTS='" & Replace(mrubESNroProcesso7FGTS, "'", "''") & "',"
                 mSSQL = mSSQL & "rubESTipoProcesso7SIND=" & CStr(mrubESTipoProcesso7SIND) & ","
                 mSSQL = mSSQL & "rubESNroProcesso7SIND='" & Replace(mrubESNroProcesso7SIND, "'", "''") & "',"
+                mSSQL = mSSQL & "rubESTipoProcesso8INSS=" & CStr(mrubESTipoProcesso8INSS) & ","
                 mSSQL = mSSQL & "rubESNroProcesso8INSS='" & Replace(mrubESNroProcesso8INSS, "'", "''") & "',"
                 mSSQL = mSSQL & "rubESExtDecProcesso8INSS=" & CStr(mrubESExtDecProcesso8INSS) & ","
                 mSSQL = mSSQL & "rubESTipoProcesso8IRRF=" & CStr(mrubESTipoProcesso8IRRF) & ","
@@ -540,6 +550,7 @@ Partial Friend Class o76Rubricas30
                 mSSQL = mSSQL & "rubESNroProcesso8FGTS='" & Replace(mrubESNroProcesso8FGTS, "'", "''") & "',"
                 mSSQL = mSSQL & "rubESTipoProcesso8SIND=" & CStr(mrubESTipoProcesso8SIND) & ","
                 mSSQL = mSSQL & "rubESNroProcesso8SIND='" & Replace(mrubESNroProcesso8SIND, "'", "''") & "',"
+                mSSQL = mSSQL & "rubESTipoProcesso9INSS=" & CStr(mrubESTipoProcesso9INSS) & ","
                 mSSQL = mSSQL & "rubESNroProcesso9INSS='" & Replace(mrubESNroProcesso9INSS, "'", "''") & "',"
                 mSSQL = mSSQL & "rubESExtDecProcesso9INSS=" & CStr(mrubESExtDecProcesso9INSS) & ","
                 mSSQL = mSSQL & "rubESTipoProcesso9IRRF=" & CStr(mrubESTipoProcesso9IRRF) & ","
@@ -551,16 +562,22 @@ Partial Friend Class o76Rubricas30
                     mSSQL = mSSQL & "rubESNroProcesso9SIND='" & Replace(mrubESNroProcesso9SIND, "'", "''") & "',"
                 Else
                     mSSQL = mSSQL & "rubESNroProcesso9SIND='" & Replace(mrubESNroProcesso9SIND, "'", "''") & "',"
+                    mSSQL = mSSQL & "rubESTipoProcesso10INSS=" & CStr(mrubESTipoProcesso10INSS) & ","
                     mSSQL = mSSQL & "rubESNroProcesso10INSS='" & Replace(mrubESNroProcesso10INSS, "'", "''") & "',"
                     mSSQL = mSSQL & "rubESExtDecProcesso10INSS=" & CStr(mrubESExtDecProcesso10INSS) & ","
+                    mSSQL = mSSQL & "rubESTipoProcesso11INSS=" & CStr(mrubESTipoProcesso11INSS) & ","
                     mSSQL = mSSQL & "rubESNroProcesso11INSS='" & Replace(mrubESNroProcesso11INSS, "'", "''") & "',"
                     mSSQL = mSSQL & "rubESExtDecProcesso11INSS=" & CStr(mrubESExtDecProcesso11INSS) & ","
+                    mSSQL = mSSQL & "rubESTipoProcesso12INSS=" & CStr(mrubESTipoProcesso12INSS) & ","
                     mSSQL = mSSQL & "rubESNroProcesso12INSS='" & Replace(mrubESNroProcesso12INSS, "'", "''") & "',"
                     mSSQL = mSSQL & "rubESExtDecProcesso12INSS=" & CStr(mrubESExtDecProcesso12INSS) & ","
+                    mSSQL = mSSQL & "rubESTipoProcesso13INSS=" & CStr(mrubESTipoProcesso13INSS) & ","
                     mSSQL = mSSQL & "rubESNroProcesso13INSS='" & Replace(mrubESNroProcesso13INSS, "'", "''") & "',"
                     mSSQL = mSSQL & "rubESExtDecProcesso13INSS=" & CStr(mrubESExtDecProcesso13INSS) & ","
+                    mSSQL = mSSQL & "rubESTipoProcesso14INSS=" & CStr(mrubESTipoProcesso14INSS) & ","
                     mSSQL = mSSQL & "rubESNroProcesso14INSS='" & Replace(mrubESNroProcesso14INSS, "'", "''") & "',"
                     mSSQL = mSSQL & "rubESExtDecProcesso14INSS=" & CStr(mrubESExtDecProcesso14INSS) & ","
+                    mSSQL = mSSQL & "rubESTipoProcesso15INSS=" & CStr(mrubESTipoProcesso15INSS) & ","
                     mSSQL = mSSQL & "rubESNroProcesso15INSS='" & Replace(mrubESNroProcesso15INSS, "'", "''") & "',"
                     mSSQL = mSSQL & "rubESExtDecProcesso15INSS=" & CStr(mrubESExtDecProcesso15INSS) & ","
                 End If
