@@ -333,9 +333,8 @@ ErrorHandler:
         Exit Sub
 ErrorHandler:
         CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Busca Dados")
-        ' A failure here reports 1, the same code as end of data, and mvarModo is left as it
-        ' was.
-        mvarRetorno = 1
+        ' A failure here reports 2, and mvarModo is left as it was.
+        mvarRetorno = 2
 
     End Sub
 
