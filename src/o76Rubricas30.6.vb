@@ -23,10 +23,10 @@ Partial Friend Class o76Rubricas30
       ' The recordset must already be open and on a row; on any read error mvarRetorno becomes 1.
       mrubCodigoRubrica = mvarDset.Fields("RubCodigoRubrica").Value
       mrubDenominacao = mvarDset.Fields("rubDenominacao").Value
-		' Prefixing "" turns a DBNull rule code into an empty string; the other fields have no
+		' Prefixing "" turns a DBNull rule code or rule name into an empty string; the other fields have no
 		' such guard, so a null in them raises an error and goes to Trata_erro.
 		mrubCodigoRegra = "" & mvarDset.Fields("rubCodigoRegra").Value
-      mvarNomeRegra = mvarDset.Fields("regDenominacao").Value
+      mvarNomeRegra = "" & mvarDset.Fields("regDenominacao").Value
 
       Exit Sub
 
