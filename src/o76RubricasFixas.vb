@@ -438,6 +438,7 @@ L0:
         End While
 
 L0:
+        If Not mDset Is Nothing Then mDset.Close()
         mDset = Nothing
 
         Exit Function
@@ -552,6 +553,7 @@ L0:
         End If
 
         ' A new Recordset is needed because MaxRecords only takes effect when set before Open.
+        If Not mvarDset Is Nothing AndAlso mvarDset.State <> ObjectStateEnum.adStateClosed Then mvarDset.Close()
         mvarDset = Nothing
         mvarDset = New ADODB.Recordset
 
@@ -675,6 +677,7 @@ L0:
             Exit Sub
         End If
 
+        If Not mvarDset Is Nothing AndAlso mvarDset.State <> ObjectStateEnum.adStateClosed Then mvarDset.Close()
         mvarDset = Nothing
 
 
@@ -740,6 +743,7 @@ L0:
             Exit Sub
         End If
 
+        If Not mvarDset Is Nothing AndAlso mvarDset.State <> ObjectStateEnum.adStateClosed Then mvarDset.Close()
         mvarDset = Nothing
 
         IGeraNao = 0
@@ -824,6 +828,7 @@ L0:
         Dim mSql As String = ""
         Dim mDset As Recordset
         Dim iModo As Short
+        Dim bTrans As Boolean = False
 
 
         On Error GoTo L2
@@ -854,7 +859,7 @@ L0:
             Else
                 mvarRetorno = 45
                 Call oErr.CR_ExibeErros(45, "", 16, "Salva", 1)
-                Exit Sub
+                GoTo L1
             End If
         Else
             If pModo <> 1 Then
@@ -862,14 +867,17 @@ L0:
             Else
                 mvarRetorno = 15
                 Call oErr.CR_ExibeErros(15, "", 16, "Salva", 1)
-                Exit Sub
+                GoTo L1
             End If
         End If
 
         ' The transaction is opened only after both existence checks pass. The early exits with 45
         ' or 15 therefore never need a rollback. When HSIS.BDClasse is 2, no transaction is used
         ' and each statement stands on its own.
-        If HSIS.BDClasse <> 2 Then mvarCn.BeginTrans()
+        If HSIS.BDClasse <> 2 Then
+            mvarCn.BeginTrans()
+            bTrans = True
+        End If
 
         If iModo = 1 Then
 
@@ -1015,7 +1023,7 @@ L1:
 
 L2:
         Call oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Método: Salva")
-        If HSIS.BDClasse <> 2 Then mvarCn.RollbackTrans()
+        If bTrans Then mvarCn.RollbackTrans()
         mvarRetorno = 2
         Resume L1
 
@@ -1235,10 +1243,14 @@ L0:
 
         If Not IsDBNull(mvarDset.Fields("rfxDataDesconto").Value) Then
             mrfxDataDesconto = "" & mvarDset.Fields("rfxDataDesconto").Value
+        Else
+            mrfxDataDesconto = ""
         End If
 
         If Not IsDBNull(mvarDset.Fields("rfxDataPagamento").Value) Then
             mrfxDataPagamento = "" & mvarDset.Fields("rfxDataPagamento").Value
+        Else
+            mrfxDataPagamento = ""
         End If
 
 
