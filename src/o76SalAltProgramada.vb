@@ -440,6 +440,7 @@ TrataErro:
 			.CR_iBDConexao = mCnx
 			.CR_iBDClasse = mTipoBanco
 			If Not (.CR_Inicializa) Then
+				mRetorno = CRErroRetorno.crFalha
 				GoTo LimpaMemoria
 			End If
 		End With
@@ -603,6 +604,7 @@ TrataErro:
                     ' marked, and the remaining ones stay pending.
                     If Not (oHstSal.CR_AtualizaCargoSalario) Then
                         oResumo.CR_GravaTexto("** Matrícula: (" & CStr(iMatricula) & ") - Erro na gravação do Histórico Salarial!")
+                        mRetorno = CRErroRetorno.crFalha
                         GoTo LimpaMemoria
                     Else
                         sAudit = "Alterações de Cargo/Salário Programadas Competência: " & VB6Methods.Format6(mCompetencia, "####/##", 0, 0)
@@ -642,13 +644,15 @@ LimpaMemoria:
 		
 TrataErro: 
 		CR77Lib.oErr.CR_ExibeErros(Err().Number, Err().Description, 16, "Método: ProcessaAlterações", 0)
-		oResumo.CR_GravaTexto("** Erro durante processamento: " & CStr(Err().Number) & "-" & Err().Description)
-		' A positive value means oDs is still on the row that failed, so its matricula can be
-		' written to the summary.
-		If iMatricula > 0 Then
-			oResumo.CR_GravaTexto("** Matrícula: (" & oDs.Fields("mteNroMatrExterno").Value & ")")
+		If Not oResumo Is Nothing Then
+			oResumo.CR_GravaTexto("** Erro durante processamento: " & CStr(Err().Number) & "-" & Err().Description)
+			' A positive value means oDs is still on the row that failed, so its matricula can be
+			' written to the summary.
+			If iMatricula > 0 Then
+				oResumo.CR_GravaTexto("** Matrícula: (" & oDs.Fields("mteNroMatrExterno").Value & ")")
+			End If
+			oResumo.CR_GravaTexto("*** Processo encerrado com erros! ***")
 		End If
-		oResumo.CR_GravaTexto("*** Processo encerrado com erros! ***")
 		mRetorno = CRErroRetorno.crFalha
 		' Resume clears the error state and still runs the cleanup, which shows the summary with
 		' the error lines.
@@ -693,7 +697,7 @@ TrataErro:
 			sSQL = sSQL & " AND Competencia = %" & CStr(mCompetencia)
             sSQL = sSQL & " AND CodServico = %" & CStr(mCodServico)
         Else
-            sSQL = sSQL & "ORDER BY Competencia DESC, CodServico ASC"
+            sSQL = sSQL & " ORDER BY Competencia DESC, CodServico ASC"
         End If
 
 		oSql = CR77Lib.oSQL
@@ -774,6 +778,7 @@ TrataErro:
 		
         On Error GoTo TrataErro
 
+		mRetorno = CRErroRetorno.crFalha
 		'------------------------------------------------------------------------------------
 		' DELETA VERSÃO ANTIGA DA ALTERAÇÃO
 		'------------------------------------------------------------------------------------
