@@ -161,6 +161,9 @@ Class o76TabelaSalarial
             Exit Sub
         End If
 
+        If Not mvarDset Is Nothing Then
+            If mvarDset.State = ADODB.ObjectStateEnum.adStateOpen Then mvarDset.Close()
+        End If
         mvarDset = Nothing
         mvarDset = New ADODB.Recordset
 
@@ -243,13 +246,15 @@ TrataErro:
         sSQL = sSQL & " AND CodGrupo ='" & fSQLTexto(mCodGrupo) & "'"
         sSQL = sSQL & " AND CodTabela ='" & fSQLTexto(mCodTabela) & "'"
 
-        If mvarCn.Execute(sSQL, , 0).EOF Then
+        Dim rs As ADODB.Recordset = mvarCn.Execute(sSQL, , 0)
+        If rs.EOF Then
             mvarChaveExiste = False
             BuscaChave = False
         Else
             mvarChaveExiste = True
             BuscaChave = True
         End If
+        rs.Close()
 
         mvarBuscaChave = True
 
@@ -324,7 +329,10 @@ TrataErro:
         lSQL = lSQL & " AND CodTabela='" & fSQLTexto(mCodTabela) & "'"
         lSQL = lSQL & " AND DataVigencia=" & CR77Lib.oLib.CR_FormatData(mDataVigencia, mvarTipoBanco)
 
-        If mvarCn.Execute(lSQL, , 0).EOF Then
+        Dim rsVig As ADODB.Recordset = mvarCn.Execute(lSQL, , 0)
+        Dim bVazio As Boolean = rsVig.EOF
+        rsVig.Close()
+        If bVazio Then
             Call CR77Lib.oErr.CR_Msg(45, 16, "Método: SetaVigencia")
             mvarRetorno = 2
             Exit Sub
@@ -346,6 +354,12 @@ TrataErro:
             lSQL = lSQL & " AND CodSindicato='" & fSQLTexto(mCodSindicato) & "')"
         End If
 
+        Dim bTrans As Boolean = False
+        If mvarTipoBanco <> 2 Then
+            mvarCn.BeginTrans()
+            bTrans = True
+        End If
+
         mvarCn.Execute(lSQL)
 
         lSQL = "UPDATE CES_TABSAL_VIGENCIA"
@@ -357,6 +371,11 @@ TrataErro:
 
         mvarCn.Execute(lSQL)
 
+        If bTrans Then
+            mvarCn.CommitTrans()
+            bTrans = False
+        End If
+
         mvarRetorno = 0
 
 TrataSaida:
@@ -364,6 +383,10 @@ TrataSaida:
 
 TrataErro:
         Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: SetaVigencia", 0)
+        If bTrans Then
+            bTrans = False
+            mvarCn.RollbackTrans()
+        End If
         mvarRetorno = 2
         Resume TrataSaida
 
@@ -408,6 +431,9 @@ TrataErro:
         End If
 
 TrataSaida:
+        If Not rs Is Nothing Then
+            If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
+        End If
         rs = Nothing
 
         Exit Sub
@@ -449,6 +475,9 @@ TrataErro:
         End If
 
 TrataSaida:
+        If Not rs Is Nothing Then
+            If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
+        End If
         rs = Nothing
 
         Exit Sub
@@ -663,7 +692,10 @@ TrataErro:
             mvarRetorno = 1
         Else
             mvarDset.MoveNext()
-            If mvarDset.EOF Then
+            If Err.Number <> 0 Then
+                Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: LeProximo", 0)
+                mvarRetorno = 2
+            ElseIf mvarDset.EOF Then
                 mvarRetorno = 1
             Else
                 sMoveDados(pModo)
@@ -676,6 +708,7 @@ TrataErro:
 
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
+        If Not mvarDset Is Nothing Then mvarDset.Close()
         mvarDset = Nothing
     End Sub
 
