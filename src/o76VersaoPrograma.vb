@@ -89,11 +89,12 @@ Class o76VersaoPrograma
 			mvarRetorno = CLASSE_ERRO.ERRO_SQL
 			Exit Sub
 		End If
+		If Not IsNothing(mvarDset) AndAlso mvarDset.State = 1 Then mvarDset.Close()
 		mvarDset = Nothing
 		mvarDset = New ADODB.Recordset
 		sSQL = "SELECT * FROM SIS_VERSAO_PROGRAMA"
-		' Matches the name in full, while Salva keys on its first 8 characters.
-		sSQL = sSQL & " WHERE vpgNomePrograma ='" & Replace(mvpgNomePrograma, "'", "''") & "'"
+		' Matches on the first 8 characters of the name, as Salva keys on them.
+		sSQL = sSQL & " WHERE vpgNomePrograma ='" & Replace(Left(mvpgNomePrograma, 8), "'", "''") & "'"
 		mvarDset = mvarCn.Execute(sSQL, , 0)
 		If mvarDset.EOF Then
 			mvarRetorno = CLASSE_ERRO.SEM_DADOS
@@ -214,5 +215,10 @@ Erro_MoveDados:
 	Public Sub New()
 		MyBase.New()
 		Class_Initialize_VB6()
+	End Sub
+
+	Protected Overrides Sub Finalize()
+		Class_Terminate_VB6()
+		MyBase.Finalize()
 	End Sub
 End Class
