@@ -18,7 +18,7 @@ Friend Class o76FichaFinHeader
     Private mvarCn As ADODB.Connection 'local variable to hold connection
     ''' <summary>
     ''' Holds the recordset opened by MontaSet. It stays open so LeProximo can walk the remaining
-    ''' rows, and it is closed only by Class_Terminate_VB6.
+    ''' rows, and it is closed when MontaSet runs again or by Class_Terminate_VB6.
     ''' </summary>
     Private mvarDset As ADODB.Recordset 'local variable to hold data
     ''' <summary>
@@ -741,6 +741,9 @@ Friend Class o76FichaFinHeader
 ' Shared exit for success, empty result, translation failure and error.
 L1:
         'Fecha Recordset.
+        If Not mRst Is Nothing Then
+            mRst.Close()
+        End If
         mRst = Nothing
         Exit Sub
 L2:
@@ -769,7 +772,10 @@ L2:
             Exit Sub
         End If
 
-        ' Drops the reference to any earlier result set before the new query replaces it.
+        ' Closes any earlier result set before the new query replaces it.
+        If Not mvarDset Is Nothing Then
+            mvarDset.Close()
+        End If
         mvarDset = Nothing
 
         sSQL = "SELECT * FROM FICHAFINANC_HEADER"
