@@ -98,7 +98,7 @@ Class o77CadAtiv
     Public ReadOnly Property Item2(ByVal pIndice As Short) As o77Atividade
         Get
             '--
-            Item2 = mAtividade.Item(pIndice)
+            Item2 = mAtividade2.Item(pIndice)
             '--
         End Get
     End Property
@@ -182,6 +182,7 @@ Class o77CadAtiv
             '--
         End If
         '--
+        m_rs.Close()
         m_rs = Nothing
         '--
     End Function
@@ -224,7 +225,7 @@ Class o77CadAtiv
         '--
         sSQL = "SELECT * FROM CAD_ATIV_CTRL"
         '--
-        If pCodAtividade > 0 Then
+        If Val(pCodAtividade) > 0 Then
             ' Single quotes are doubled so the code stays inside the literal, e.g. 1'2 becomes
             ' '1''2'.
             sSQL = sSQL & " WHERE CodAtividade = '" & Replace(pCodAtividade, "'", "''") & "'"
@@ -429,6 +430,7 @@ Class o77CadAtiv
             BuscaChave = True
         End If
         '--
+        m_rs.Close()
         m_rs = Nothing
         '--
     End Function
