@@ -78,7 +78,10 @@ Class o77CadAtivExecuta
                                   Left(pObjeto.Competencia, 4)
 
                         mSql = "SELECT CodAtividade FROM CAD_ATIV_EXEC"
-                        mSql = mSql & " WHERE CodAtividade = $[" & .CodAtividade & "]"
+                        mSql = mSql & " WHERE CodEmpresa = $[" & .CodEmpresa & "]"
+                        mSql = mSql & " AND Competencia =%" & CInt(.Competencia)
+                        mSql = mSql & " AND TipoControle = %" & CShort(.TipoControle)
+                        mSql = mSql & " AND CodAtividade = $[" & lAtiv.CodAtividade & "]"
 
                         With oSQL
                             If .CR_Traduz(mSql, False) Then
@@ -121,6 +124,7 @@ Class o77CadAtivExecuta
                                 End If
                             End With
                         End If
+                        mDset.Close()
                     End If
 
                 End If
@@ -343,6 +347,7 @@ Class o77CadAtivExecuta
             BuscaChave = True
         End If
         '
+        mDset.Close()
         mDset = Nothing
 
     End Function
