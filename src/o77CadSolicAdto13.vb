@@ -450,6 +450,7 @@ Friend Class o77CadSolicAdto13
         End If
 
         'Libera recordset
+        vDset.Close()
         vDset = Nothing
     End Function
 
@@ -552,6 +553,7 @@ Friend Class o77CadSolicAdto13
             End If
         End If
 
+        vDset.Close()
         vDset = Nothing
     End Function
 
