@@ -448,6 +448,7 @@ Class o77CadSolicRescisao
 		Else
 			BuscaChave = True
 		End If
+		mds.Close()
 		mds = Nothing
 	End Function
 	
@@ -526,6 +527,7 @@ Class o77CadSolicRescisao
 				Proximo = CShort(mDset.Fields.Item("M").Value + 1)
 			End If
 		End If
+		mDset.Close()
 		mDset = Nothing
 	End Function
 	
