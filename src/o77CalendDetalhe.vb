@@ -111,6 +111,9 @@ Public Sub MontaSet(pDataI as Object, pDataF as Object)
     End If 
 	
     'UPGRADE_NOTE: Object mDset may not be destroyed until it is garbage collected. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6E35BFF6-CD74-4B09-9689-3E1A43DF8969"'
+    If Not mDset Is Nothing Then
+        If mDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mDset.Close()
+    End If
     mDset = Nothing 
     mDset = New ADODB.RecordsetClass 
     sSQL = "SELECT * FROM FIN_CALEND_DETALHE" 
@@ -158,6 +161,7 @@ Public Sub Salva()
             rs = mCnx.Execute(.CR_SQLGerado) 
         Else
             Dim argIdEngine3 As Short = oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, CInt(16), "Método: BuscaChave", CInt(0))
+            mRetorno = 2
             Exit Sub 
         End If
     End With 
@@ -193,13 +197,17 @@ Public Sub Salva()
             mCnx.Execute(.CR_SQLGerado, Options:=ADODB.ExecuteOptionEnum.adExecuteNoRecords) 
         Else
             Dim argIdEngine1 As Short = oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, CInt(16), "Método: Salva", CInt(0))
-            Exit Sub 
+            mRetorno = 2
+            GoTo Finaliza
         End If
     End With 
 	'--------------------------------------------------------------------------------
 	mRetorno = 0
 	'--------------------------------------------------------------------------------
 Finaliza:
+    If Not rs Is Nothing Then
+        If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
+    End If
     rs = Nothing 
     Exit Sub 
 ErrorHandler: 
@@ -277,10 +285,14 @@ Public Function GetCorDia(pTipo as Short) As Integer
         GetCorDia = rs.Fields("CodigoDaCor").Value 
     End If 
 Finaliza:
+    If Not rs Is Nothing Then
+        If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
+    End If
     rs = Nothing 
     Exit Function 
 ErrorHandler: 
     Call oErr.CR_TrataErros(Err().Number, Err().Description, CInt(0), "Método: GetCorDia")
+    GetCorDia = 12632256
     Resume Finaliza 
 End Function 
 '------------------------------------------------------
@@ -319,6 +331,9 @@ Public Sub SetCorDia(pTipo as Short, pCor as Integer)
         End If
     End With 
 Finaliza:
+    If Not rs Is Nothing Then
+        If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
+    End If
     rs = Nothing 
     Exit Sub 
 ErrorHandler: 
@@ -398,6 +413,7 @@ Private Sub Class_Terminate_Renamed()
 	' Finalização
 	'------------------------------------------------------
 	'UPGRADE_NOTE: Object mDset may not be destroyed until it is garbage collected. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6E35BFF6-CD74-4B09-9689-3E1A43DF8969"'
+	If Not mDset Is Nothing Then mDset.Close()
 	mDset = Nothing
 	'------------------------------------------------------
 End Sub
