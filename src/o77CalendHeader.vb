@@ -143,6 +143,7 @@ Public Sub MontaSet()
 	
 	'--------------------------------------------------------------------------------
 	'UPGRADE_NOTE: Object mDset may not be destroyed until it is garbage collected. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6E35BFF6-CD74-4B09-9689-3E1A43DF8969"'
+	If Not mDset Is Nothing AndAlso mDset.State = ADODB.ObjectStateEnum.adStateOpen Then mDset.Close()
 	mDset = Nothing
     mDset = New ADODB.RecordsetClass
     '--------------------------------------------------------------------------------
@@ -220,12 +221,14 @@ Public Function BuscaChave() as Boolean
     End If 
     mBuscaChave = True
     BuscaChave = True
+    rs.Close()
     'UPGRADE_NOTE: Object rs may not be destroyed until it is garbage collected. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6E35BFF6-CD74-4B09-9689-3E1A43DF8969"'
     rs = Nothing 
     Exit Function 
 ErrorHandler: 
     Dim argIdEngine3 As Short = oErr.CR_ExibeErros(Err().Number, Err().Description, CInt(16), "Método: BuscaChave", CInt(0))
     ' mensagens da tabela de msg
+    If Not rs Is Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
     mBuscaChave = False
     BuscaChave = False
     Exit Function
@@ -300,6 +303,7 @@ Public Sub Salva(ByVal pModo As Short)
             mCnx.Execute(.CR_SQLGerado, Options:=ADODB.ExecuteOptionEnum.adExecuteNoRecords) 
         Else
             iRetorno = oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, CInt(16), "Método: Salva", CInt(0))
+            mRetorno = 2
             Exit Sub
         End If 
     End With 
@@ -453,6 +457,7 @@ Private Sub Class_Terminate_Renamed()
     ' Finalização
     '------------------------------------------------------
     'UPGRADE_NOTE: Object mDset may not be destroyed until it is garbage collected. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6E35BFF6-CD74-4B09-9689-3E1A43DF8969"'
+    If Not mDset Is Nothing AndAlso mDset.State = ADODB.ObjectStateEnum.adStateOpen Then mDset.Close()
     mDset = Nothing
     '------------------------------------------------------
 End Sub
