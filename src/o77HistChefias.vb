@@ -151,6 +151,9 @@ Friend Class o77HistChefias
 
             ' Each load replaces the recordset, so any position reached earlier with LeProximo is
             ' lost.
+            If Not mDset Is Nothing Then
+                If mDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mDset.Close()
+            End If
             mDset = Nothing
             mDset = New ADODB.Recordset
 
@@ -351,6 +354,7 @@ LeituraErro:
                 BuscaChave = True
             End If
 
+            xRs.Close()
             xRs = Nothing
 
         End Function
