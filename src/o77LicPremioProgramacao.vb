@@ -992,6 +992,7 @@ Trata_Erro_MoveDados:
         Dim sInicPerAqs As String = ""
         Dim iDif As Short
         Dim iTempo As Short
+        Dim sPerAqsInfo As String = ""
 
         Sql = ""
 
@@ -1049,23 +1050,32 @@ Trata_Erro_MoveDados:
 
                 Dset_Hist.MoveNext()
             End While
+            Dset_Hist.Close()
+            Dset_Hist = Nothing
             If Not Dset.EOF And sInicPerAqs = "" Then
                 sInicPerAqs = "" & Dset.Fields("plpInicPerAquisitivo").Value
             End If
 
-            ' Because the period is cleared here, the delete below always filters by plpCompetLP,
-            ' together with the person and plpNroSeq as currently set. plpNroSeq is part of that
-            ' filter even when it is 0.
+            ' Because the period is cleared here (and put back once the SQL is built, for the
+            ' fallback below and the caller), the delete always filters by plpCompetLP,
+            ' together with the person and plpNroSeq as currently set, or plpSituacao when NroSeq
+            ' is 0 and Situacao is set. Otherwise plpNroSeq is part of that filter even when it is 0.
+            sPerAqsInfo = mplpInicPerAquisitivo
             mplpInicPerAquisitivo = ""
             Sql = "DELETE FROM PROGRAMACAO_LIC_PREMIO"
             Sql = Sql & " WHERE plpCodPessoa=" & mplpCodPessoa
-            Sql = Sql & " AND plpNroSeq = " & mplpNroSeq
+            If mplpNroSeq > 0 Or mplpSituacao <= 0 Then
+                Sql = Sql & " AND plpNroSeq = " & mplpNroSeq
+            Else
+                Sql = Sql & " AND plpSituacao = " & mplpSituacao
+            End If
             If Trim(mplpInicPerAquisitivo) = "" Or mplpCompetLP > 0 Then
                 Sql = Sql & " AND plpCompetLP = " & mplpCompetLP
             Else
                 Sql = Sql & " AND plpInicPerAquisitivo >=" & oLib.CR_FormatData(mplpInicPerAquisitivo, mvarTipoBanco)
                 Sql = Sql & " AND plpInicPerAquisitivo <=" & oLib.CR_FormatData(sInicPerAqs, mvarTipoBanco)
             End If
+            mplpInicPerAquisitivo = sPerAqsInfo
             mvarCn.Execute(Sql)
 
             ' This reads the person's remaining leave history after the deletes, in ascending
@@ -1074,6 +1084,8 @@ Trata_Erro_MoveDados:
             Sql = "SELECT * FROM HIST_LIC_PREMIO_GOZO"
             Sql = Sql & " WHERE hlgCodPessoa=" & mplpCodPessoa
             Sql = Sql & " ORDER BY hlgInicPerAquisitivo ASC"
+            Dset.Close()
+            Dset = Nothing
             Dset = mvarCn.Execute(Sql, , 0)
             While Not Dset.EOF
 
@@ -1125,12 +1137,22 @@ Trata_Erro_MoveDados:
         End If
 
         mvarRetorno = 0
+
+Trata_Fim:
+        If Not Dset_Hist Is Nothing Then
+            Dset_Hist.Close()
+        End If
+        Dset_Hist = Nothing
+        If Not Dset Is Nothing Then
+            Dset.Close()
+        End If
+        Dset = Nothing
         Exit Sub
 
 Trata_Erro:
         Call oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Método: Exclui")
         mvarRetorno = 2
-        Exit Sub
+        Resume Trata_Fim
         Resume
 
     End Sub
