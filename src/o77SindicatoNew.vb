@@ -31,6 +31,7 @@ Class o77SindicatoNew
         ' most one open recordset.
         If Not mvarDset Is Nothing Then
             mvarDset.Close()
+            mvarDset = Nothing
         End If
 
         sSQL = "SELECT * FROM SINDICATO"
