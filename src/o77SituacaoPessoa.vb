@@ -188,7 +188,7 @@ L_Erro:
             sSQL = sSQL & "sitCodSituacao) VALUES ("
             sSQL = sSQL & msitCodPessoa & ","
             sSQL = sSQL & oLib.CR_FormatDataEdit(msitDataInicio, mvarTipoBanco, "") & "," '--> Data Inicio
-            If msitDataFim = "" Then
+            If CStr(msitDataFim) = "" Then
                 sSQL = sSQL & "NULL,"
             Else
                 sSQL = sSQL & oLib.CR_FormatDataEdit(msitDataFim, mvarTipoBanco, "") & "," '--> Data Fim
