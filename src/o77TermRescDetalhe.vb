@@ -12,8 +12,8 @@ Friend Class o77TermRescDetalhe
     Implements IDisposable
 
     ''' <summary>
-    ''' Set only by BuscaChave, and Salva reads both to choose between insert and update. They
-    ''' are never reset, so they describe the last BuscaChave call, not the current key values.
+    ''' Set by BuscaChave (a successful insert also sets mvarChaveExiste), and Salva reads both to
+    ''' choose between insert and update. They are never reset when the key values change.
     ''' </summary>
     Dim mvarChaveExiste As Boolean = False
     Dim mvarBuscaChave As Boolean = False
@@ -672,6 +672,7 @@ MontaSQL:
 
         'Executa sql de inclusao/atualizacao
         mvarCn.Execute(sSQL)
+        If Inclusao = 1 Then mvarChaveExiste = True
 
         'sucesso
         mvarRetorno = 0
@@ -795,8 +796,8 @@ TrataErro:
 
 #Region "Paginação"
     ''' <summary>
-    ''' Errors are ignored here. Retorno is 1 when there is no cursor or the cursor has passed
-    ''' the last row, and otherwise is set by sMoveDados.
+    ''' Errors are not raised here. Retorno is 1 when there is no cursor or the cursor has passed
+    ''' the last row, 2 when MoveNext fails, and otherwise is set by sMoveDados.
     ''' </summary>
     Public Sub LeProximo()
         On Error Resume Next
@@ -806,7 +807,12 @@ TrataErro:
             Exit Sub
         End If
 
+        Err.Clear()
         mvarDset.MoveNext()
+        If Err.Number <> 0 Then
+            mvarRetorno = 2
+            Exit Sub
+        End If
 
         If mvarDset.EOF Then
             mvarRetorno = 1
@@ -833,11 +839,14 @@ TrataErro:
 
 #Region "Destrutores"
     ''' <summary>
-    ''' Drops only the recordset reference. The connection is left untouched.
+    ''' Closes and drops the recordset. The connection is left untouched.
     ''' </summary>
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
 
+        If Not mvarDset Is Nothing Then
+            mvarDset.Close()
+        End If
         mvarDset = Nothing
 
     End Sub
