@@ -687,6 +687,7 @@ MontaSQL:
         End If
 
         mvarCn.Execute(sSQL)
+        If iModo = 1 Then mvarChaveExiste = True
 
         mvarRetorno = 0
 
@@ -821,8 +822,7 @@ TrataErro:
 	
 	Public Sub LeProximo()
 		
-		' Every error is ignored here, so after a failed MoveNext, Retorno can still hold the
-		' value from the previous row.
+		' Errors are not raised here; a failed MoveNext sets Retorno to 2.
 		On Error Resume Next
 		
 		If mvarDset Is Nothing Then
@@ -831,7 +831,12 @@ TrataErro:
 		End If
 		
 		' After the last row Retorno becomes 1. Callers loop while Retorno is 0.
+		Err.Clear()
 		mvarDset.MoveNext()
+		If Err.Number <> 0 Then
+			mvarRetorno = 2 '2=erro
+			Exit Sub
+		End If
 		
 		If mvarDset.EOF Then
 			mvarRetorno = 1 '1=EOF ou BOF
@@ -864,16 +869,19 @@ TrataErro:
     End Sub
 
     ''' <summary>
-    ''' Only drops the reference without closing the recordset. The connection set through BD is
+    ''' Closes the recordset and drops the reference. The connection set through BD is
     ''' left open for the caller.
     ''' </summary>
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
+        If Not mvarDset Is Nothing Then
+            mvarDset.Close()
+        End If
         mvarDset = Nothing
     End Sub
 
     ''' <summary>
-    ''' Dispose touches only the recordset reference; it never closes the connection.
+    ''' Dispose closes only the recordset; it never closes the connection.
     ''' </summary>
     Public Overloads Sub Dispose() Implements IDisposable.Dispose
         Dispose(True)
