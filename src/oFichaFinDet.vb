@@ -235,6 +235,7 @@ Friend Class oFichaFinDet
         
         ' A previous load is closed before the new query replaces it.
         If Not mvarDset Is Nothing Then mvarDset.Close()
+        mvarDset = Nothing
 		
         wcAux="SELECT FICHAFINANC_DETALHE.*, rubDenominacao, rubTipo, rubComposicao FROM FICHAFINANC_DETALHE, RUBRICA "
         wcAux = wcAux & " WHERE finCodPessoa = " & mfinCodPessoa
@@ -530,9 +531,9 @@ Erro_MoveDados:
 		wcAux = wcAux & " AND finDataCompet=" & mfinDataCompet
 		wcAux = wcAux & " AND finTipoFolhaSecund='" & Replace(mfinTipoFolhaSecund, "'", "''") & "'"
 		wcAux = wcAux & " AND finCaracFolha=" & mfinCaracFolha
-		' With >= on the start date, the line for this item at that start date is deleted, and so
-		' is every line with a later start date. finTipoFolha is not part of this filter.
-		wcAux = wcAux & " AND finDtInicVigencia >= " & oLib.CR_FormatData(CStr(mfinDtInicVigencia), mvarTipoBanco)
+		' The start date is matched exactly, so only the line for this item at that start date is
+		' deleted. finTipoFolha is not part of this filter, as in MontaSet: the form does not set it.
+		wcAux = wcAux & " AND finDtInicVigencia = " & oLib.CR_FormatData(CStr(mfinDtInicVigencia), mvarTipoBanco)
 		wcAux = wcAux & " AND finCodigoRubrica = " & mfinCodigoRubrica
 		mvarCn.Execute(wcAux, , -1)
 		mvarRetorno = 0
@@ -574,9 +575,9 @@ Erro_Exclui:
 		Class_Initialize_VB6()
 	End Sub
 	Private Sub Class_Terminate_VB6()
-		' Only the recordset reference is dropped here. The recordset is not closed, and the
-		' connection is untouched.
+		' The recordset is closed and its reference dropped here. The connection is untouched.
 		On Error Resume Next
+		If Not mvarDset Is Nothing Then mvarDset.Close()
 		mvarDset = Nothing
 	End Sub
     '-------------------------------------------------------------------------------------
