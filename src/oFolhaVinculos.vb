@@ -106,6 +106,7 @@ Friend Class oFolhaVinculos
 
         ' The previous set is closed before it is replaced.
         If Not mvarDset Is Nothing Then mvarDset.Close()
+        mvarDset = Nothing
 
         Select Case pTipo
             Case 0
