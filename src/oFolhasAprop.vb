@@ -89,6 +89,7 @@ Friend Class oFolhasAprop
 		
 		' The previous set is closed before it is replaced.
 		If Not mvarDset Is Nothing Then mvarDset.Close()
+		mvarDset = Nothing
 
 		sSql = "SELECT * FROM TIPOFOLHA_APROPR "
 		sSql = sSql & " WHERE " & "tpaCodEmpresa='" & fSqlTexto(mtpaCodEmpresa) & "'"
