@@ -230,6 +230,9 @@ Friend Class oGrrf
         '--------------------------------------------------------------------------
         ' Caso de uso do DataSet: Query
         '--------------------------------------------------------------------------
+        If Not (mvarDset Is Nothing) Then
+            If mvarDset.State = ADODB.ObjectStateEnum.adStateOpen Then mvarDset.Close()
+        End If
         mvarDset = Nothing
         mvarDset = New ADODB.Recordset
         '--------------------------------------------------------------------------
@@ -350,6 +353,7 @@ Err_Salva:
 
         dset = mvarCn.Execute(strSql, , 0)
         CalcNroRegs = dset.Fields("c").Value
+        dset.Close()
 L0:
         Exit Function
         '---------------------
@@ -467,6 +471,9 @@ Err_Exclui:
         'Elimina o DataSet
         '------------------------------------------------------------------------------
         On Error Resume Next
+        If Not (mvarDset Is Nothing) Then
+            If mvarDset.State = ADODB.ObjectStateEnum.adStateOpen Then mvarDset.Close()
+        End If
         mvarDset = Nothing
 
     End Sub
@@ -502,7 +509,7 @@ Err_Exclui:
         Class_Initialize_VB6()
     End Sub
     ''' <summary>
-    ''' Only the recordset reference is dropped. The connection passed through BD is not closed here
+    ''' Only the recordset is closed and dropped. The connection passed through BD is not closed here
     ''' and stays with the caller.
     ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
