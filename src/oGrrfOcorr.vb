@@ -184,6 +184,9 @@ Friend Class oGrrfOcorr
         '--------------------------------------------------------------------------
         ' Caso de uso do DataSet: Query
         '--------------------------------------------------------------------------
+        If Not (mvarDset Is Nothing) Then
+            If (mvarDset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then mvarDset.Close()
+        End If
         mvarDset = Nothing
         mvarDset = New ADODB.Recordset
         '--------------------------------------------------------------------------
@@ -397,6 +400,7 @@ Err_Exclui:
         'Elimina o DataSet
         '------------------------------------------------------------------------------
         On Error Resume Next
+        mvarDset.Close()
         mvarDset = Nothing
     End Sub
 
@@ -422,7 +426,7 @@ Err_Exclui:
         Class_Initialize_VB6()
     End Sub
     ''' <summary>
-    ''' Only the recordset reference is dropped. The connection passed through BD is not closed here
+    ''' Only the recordset is closed and dropped. The connection passed through BD is not closed here
     ''' and stays with the caller.
     ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
