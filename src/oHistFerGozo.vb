@@ -240,6 +240,7 @@ Friend Class oHistFerGozo
 
         ' Closes the previous result set so repeated calls do not leave it open.
         If Not mvarDset Is Nothing Then mvarDset.Close()
+        mvarDset = Nothing
 
         sSQL = "SELECT * FROM HIST_FERIAS_GOZO WHERE"
         sSQL = sSQL & " hfgCodPessoa = " & mhfgCodPessoa
