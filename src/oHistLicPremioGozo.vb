@@ -220,6 +220,7 @@ Friend Class oHistLicPremioGozo
         ' The previous recordset is closed before it is replaced, so an open cursor is not left
         ' behind.
         If Not mvarDset Is Nothing Then mvarDset.Close()
+        mvarDset = Nothing
 
         ' Rows come in order of acquisition start, so LeProximo walks the periods from oldest to
         ' newest.
@@ -263,6 +264,7 @@ MontaSet_error:
 
         On Error GoTo SincronizaHistorico_error
         If Not mvarDset Is Nothing Then mvarDset.Close()
+        mvarDset = Nothing
         
         vSQL = "SELECT hlgInicPerAquisitivo, hlgCodPessoa, hlgnroseq, plpInicPerAquisitivo "
         vSQL = vSQL & " from ("
@@ -307,7 +309,7 @@ MontaSet_error:
                     mvarCn.Execute(.CR_SQLGerado)
                 Else
                     vErro = CShort(CR77Lib.oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, CShort(16), "Método: SincronizaHistorico", CShort(0)))
-                    Exit Sub
+                    GoTo SincronizaHistorico_end
                 End If
             End With
 
@@ -316,6 +318,8 @@ MontaSet_error:
         End While
 
 SincronizaHistorico_end:
+        If Not rs Is Nothing Then rs.Close()
+        rs = Nothing
         Exit Sub
 
 SincronizaHistorico_error:
@@ -340,6 +344,7 @@ SincronizaHistorico_error:
     
         On Error GoTo Busca_error
         If Not mvarDset Is Nothing Then mvarDset.Close()
+        mvarDset = Nothing
 
         vSQL = "SELECT * FROM HIST_LIC_PREMIO_GOZO WHERE"
         vSQL = vSQL & (" hlgCodPessoa = " & CStr(mhlgCodPessoa))
