@@ -335,6 +335,7 @@ Friend Class oRelatAdicion
             Exit Sub
         End If
         ' Each call replaces the recordset, so a LeProximo walk over an earlier result is lost.
+        Call sFechaSet()
         mvarDset = Nothing
         mvarDset = New ADODB.Recordset
         'Monta instrucao SQL básica
@@ -692,10 +693,17 @@ Trata_Erro:
         GC.SuppressFinalize(Me)
     End Sub
     ''' <summary>
-    ''' Runs the same cleanup whether disposing is True or False.
+    ''' Closes the recordset only when disposing is True. The rest of the cleanup runs either way.
     ''' </summary>
     Protected Overridable Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then Call sFechaSet()
         Class_Terminate_VB6()
+    End Sub
+    Private Sub sFechaSet()
+        On Error Resume Next
+        If Not mvarDset Is Nothing Then
+            If mvarDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mvarDset.Close()
+        End If
     End Sub
 
 End Class
