@@ -233,6 +233,7 @@ TrataErro:
 
 		' The previous set is closed before it is replaced by the new query.
 		If Not mvarDset Is Nothing Then mvarDset.Close()
+		mvarDset = Nothing
 
 		sSql = "SELECT * FROM TABELA_FAIXA  "
 		sSql = sSql & " WHERE tbfCodEmpresa='" & fAspas(mtbfCodEmpresa) & "' "
@@ -325,7 +326,7 @@ TrataErro:
 
 		sSql = "SELECT * FROM TABELA_HEADER "
 		sSql = sSql & " WHERE tabCodEmpresa= '" & fAspas(mtbfCodEmpresa) & "'"
-		sSql = sSql & " AND tabCodTabela ='" & fAspas(UCase(mtbfCodTabela)) & "'"
+		sSql = sSql & " AND tabCodTabela ='" & fAspas(mtbfCodTabela) & "'"
 		Dim rs As ADODB.Recordset = mvarCn.Execute(sSql, , 0)
 		If rs.EOF Then
 			sSql = "INSERT INTO TABELA_HEADER "
@@ -410,7 +411,7 @@ TrataErro:
 			sSql = sSql & " tbfNomeFaixa)"
 			sSql = sSql & " VALUES ("
 			sSql = sSql & "'" & fAspas(mtbfCodEmpresa) & "',"
-			sSql = sSql & "'" & fAspas(UCase(mtbfCodTabela)) & "',"
+			sSql = sSql & "'" & fAspas(mtbfCodTabela) & "',"
 			' An empty start or end date is written as NULL, which is what sMoveDados produces
 			' from a NULL column.
 			If Trim(CStr(mtbfDtInicVigencia)) = "" Then
