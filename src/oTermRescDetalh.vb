@@ -533,6 +533,7 @@ Salva_Monta:
         End If
 
         mvarCn.Execute(SQL)
+        If intModo = 1 Then mvarChaveExiste = True
         mvarRetorno = 0
 
 Erro_Salva_Fim:
@@ -639,8 +640,8 @@ Erro_Exclui:
 
 
     ''' <summary>
-    ''' Errors are ignored here. Callers stop when Retorno is 1, which happens at the end of the set
-    ''' or when MontaSet never ran.
+    ''' Errors are not raised here. Callers stop when Retorno is 1, which happens at the end of the
+    ''' set or when MontaSet never ran, or 2 when MoveNext fails.
     ''' </summary>
     Public Sub LeProximo()
         'dção: Move para o proximo do Set
@@ -652,7 +653,12 @@ Erro_Exclui:
             Exit Sub
         End If
 
+        Err.Clear()
         mvarDset.MoveNext()
+        If Err.Number <> 0 Then
+            mvarRetorno = 2
+            Exit Sub
+        End If
 
         If mvarDset.EOF Then
             mvarRetorno = 1
@@ -679,6 +685,7 @@ Erro_Exclui:
 
         'libera set
         On Error Resume Next
+        If Not mvarDset Is Nothing Then mvarDset.Close()
         mvarDset = Nothing
 
     End Sub
