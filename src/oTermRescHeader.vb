@@ -4,8 +4,8 @@ Friend Class oTermRescHeader
     Implements IDisposable
 
     ''' <summary>
-    ''' mvarChaveExiste holds the last BuscaChave result. mvarBuscaChave records whether that check
-    ''' succeeded, and Salva refuses to run without it.
+    ''' mvarChaveExiste holds the last BuscaChave result, or True after an insert. mvarBuscaChave
+    ''' records whether that check succeeded, and Salva refuses to run without it.
     ''' </summary>
     Private mvarChaveExiste As Boolean = False : Private mvarBuscaChave As Boolean = False
 
@@ -526,6 +526,7 @@ LbMontaSql:
 
 
         mvarCn.Execute(sSql)
+        If iGerXI = 1 Then mvarChaveExiste = True
         mvarRetorno = 0
 
 LbFimSalva:
@@ -603,13 +604,16 @@ LbTrataErro:
     ''' means the row is loaded. Loop while Retorno is 0.
     ''' </summary>
     Public Sub LeProximo()
-        ' Errors while moving are ignored, so Retorno holds only what the checks below set.
+        ' Errors are not raised here; a failed MoveNext sets Retorno to 2.
         On Error Resume Next
         If mvarDset Is Nothing Then
             mvarRetorno = 1
         Else
+            Err.Clear()
             mvarDset.MoveNext()
-            If mvarDset.EOF Then
+            If Err.Number <> 0 Then
+                mvarRetorno = 2
+            ElseIf mvarDset.EOF Then
                 mvarRetorno = 1
             Else
                 sMoveDados()
@@ -623,6 +627,7 @@ LbTrataErro:
 
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
+        If Not mvarDset Is Nothing Then mvarDset.Close()
         mvarDset = Nothing
 
     End Sub
@@ -642,7 +647,7 @@ LbTrataErro:
     End Sub
 
     Protected Overridable Overloads Sub Dispose(ByVal disposing As Boolean)
-        ' Releases the reference to the result set opened by MontaSet.
+        ' Closes and releases the result set opened by MontaSet.
         Class_Terminate_VB6()
     End Sub
 #End Region
