@@ -425,7 +425,7 @@ Partial Friend Class f76ResumosGrupoRubricasImp2
 				Loop
 			Else
 				Do While oGrupam.Retorno = 0
-					If oGrupam.CodSubGrupo > 20 Then Exit Do
+					If oGrupam.CodSubGrupo > 19 Then Exit Do
 					' Wide layout uses two-digit names such as Cabec05, the full description, and
 					' a separate block of slots for each formula family.
 					Report1.SetFormula("Cabec" & VB.Right("00" & oGrupam.CodSubGrupo, 2) & "= '" & VB.Trim(oGrupam.DenomGrupamento) & "'", oGrupam.CodSubGrupo + 13)
@@ -461,7 +461,7 @@ Partial Friend Class f76ResumosGrupoRubricasImp2
 				Loop
 			Else
 				Do While oGrupam.Retorno = 0
-					If oGrupam.CodSubGrupo > 20 Then Exit Do
+					If oGrupam.CodSubGrupo > 19 Then Exit Do
 					If VB.Trim(oGrupam.Reserva) <> "" Then
 						If chkTotal.Value = 0 Then
 							Report1.SetFormula("TNValor" & VB.Right("00" & oGrupam.CodSubGrupo, 2) & "= " & fMontaFormula("TNValor", oGrupam.CodSubGrupo, oGrupam.Reserva), oGrupam.CodSubGrupo + 32)
@@ -496,7 +496,7 @@ Partial Friend Class f76ResumosGrupoRubricasImp2
 				Loop
 			Else
 				Do While oGrupam.Retorno = 0
-					If oGrupam.CodSubGrupo > 20 Then Exit Do
+					If oGrupam.CodSubGrupo > 19 Then Exit Do
 					If VB.Trim(oGrupam.Reserva) <> "" Then
 						If chkTotal.Value = 1 Then
 							Report1.SetFormula("TLValor" & VB.Right("00" & oGrupam.CodSubGrupo, 2) & "= " & fMontaFormulaEsp("TLValor", oGrupam.CodSubGrupo, oGrupam.Reserva), oGrupam.CodSubGrupo + 51)
@@ -528,7 +528,7 @@ Partial Friend Class f76ResumosGrupoRubricasImp2
 				Loop
 			Else
 				Do While oGrupam.Retorno = 0
-					If oGrupam.CodSubGrupo > 20 Then Exit Do
+					If oGrupam.CodSubGrupo > 19 Then Exit Do
 					If VB.Trim(oGrupam.Reserva) <> "" Then
 						If chkTotal.Value = 1 Then
 							Report1.SetFormula("TFValor" & VB.Right("00" & oGrupam.CodSubGrupo, 2) & "= " & fMontaFormulaEsp("TFValor", oGrupam.CodSubGrupo, oGrupam.Reserva), oGrupam.CodSubGrupo + 70)
@@ -560,7 +560,7 @@ Partial Friend Class f76ResumosGrupoRubricasImp2
 				Loop
 			Else
 				Do While oGrupam.Retorno = 0
-					If oGrupam.CodSubGrupo > 20 Then Exit Do
+					If oGrupam.CodSubGrupo > 19 Then Exit Do
 					If VB.Trim(oGrupam.Reserva) <> "" Then
 						If chkTotal.Value = 1 Then
 							Report1.SetFormula("TEValor" & VB.Right("00" & oGrupam.CodSubGrupo, 2) & "= " & fMontaFormulaEsp("TEValor", oGrupam.CodSubGrupo, oGrupam.Reserva), oGrupam.CodSubGrupo + 89)
