@@ -3351,14 +3351,15 @@ Namespace Global.CR77Lib
 
         ''' <summary>
         ''' True when the person has premium leave programmed for the accrual period starting at
-        ''' pIniPerAqs (PROGRAMACAO_LIC_PREMIO); when editing (pModo &lt;&gt; 0) its own row is not counted.
+        ''' pIniPerAqs (PROGRAMACAO_LIC_PREMIO); in inclusion (pModo 1, as both callers' screens number it)
+        ''' every row counts, and when editing (any other mode) its own row is not counted.
         ''' </summary>
         Public Function CR_fPessoaComLicPremio(ByVal pModo As Short, ByVal pCodPessoa As Object, ByVal pIniPerAqs As Object, ByVal pReserva1 As String, ByVal pReserva2 As String) As Boolean
             Dim d As Date? = Data(pIniPerAqs)
             If Not d.HasValue Then Return False
             Try
                 Dim n As Double = CRConsultaBD.Numero(CRConsultaBD.Primeiro("SELECT COUNT(*) FROM PROGRAMACAO_LIC_PREMIO WHERE plpCodPessoa = ? AND plpInicPerAquisitivo = ?", Cod(pCodPessoa), d.Value))
-                Return n > If(pModo <> 0, 1, 0)
+                Return n > If(pModo = 1, 0, 1)
             Catch ex As Exception
                 Erro(ex)
                 Return False
