@@ -91,10 +91,10 @@ Partial Friend Class o76Rubricas
 
         mrubCodigoRubrica = mvarDset.Fields("RubCodigoRubrica").Value
         mrubDenominacao = mvarDset.Fields("rubDenominacao").Value
-        ' Prefixing "" turns a null rule code into an empty string. The other three fields are
-        ' not guarded, so a null there goes to the handler.
+        ' Prefixing "" turns a null rule code or rule name into an empty string. The other two
+        ' fields are not guarded, so a null there goes to the handler.
         mrubCodigoRegra = "" & mvarDset.Fields("rubCodigoRegra").Value
-        mvarNomeRegra = mvarDset.Fields("regDenominacao").Value
+        mvarNomeRegra = "" & mvarDset.Fields("regDenominacao").Value
         Exit Sub
 
 erro_Renamed:
@@ -481,11 +481,13 @@ erro_Renamed:
 
         ' Company, base code and incidence code form the key. An existing row is updated and a
         ' missing one is inserted.
-        If mvarCn.Execute(vSQl, , 0).EOF Then
+        Dim rsExiste As ADODB.Recordset = mvarCn.Execute(vSQl, , 0)
+        If rsExiste.EOF Then
             vModo = 1
         Else
             vModo = 0
         End If
+        rsExiste.Close()
 
         If vModo = 1 Then
             vSQl = "INSERT INTO BASE("
