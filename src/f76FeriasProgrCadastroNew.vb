@@ -278,7 +278,7 @@ L_Erro:
                 PL1.Tipo = 3
                 PL1.Titulo = "Lotação"
                 PL1.CodEmpresa = CR77LibLogin.HSIS.CodEmpresa
-                PL1.NroFilial = CR77Lib.I_iNroFilial
+                PL1.NroFilial = F_REM.F_prfNroFilial
                 PL1.Restricao = CR77Lib.oModObj.CR_TipoRestricao
                 PL1.UserGrupo = CR77LibLogin.HSIS.UsrNivel
                 PL1.UserID = CR77LibLogin.HSIS.UsrNome
