@@ -125,8 +125,8 @@ Trata_Erro_Renamed:
         'Chama GPS
         Dim i, t As Short
 
-        ' Unlike the branch list, only ticked companies count here. With none ticked, EmpSel stays
-        ' empty, Left gets length -1, and the error goes to the handler.
+        ' Unlike the branch list, only ticked companies count here. With none ticked, message 816
+        ' is shown, the first tab is brought up and the list is left as it was.
         EmpSel = ""
         For i = 0 To lstEmpresa.ListCount - 1
             If lstEmpresa.Selected(i) Then
@@ -134,6 +134,11 @@ Trata_Erro_Renamed:
                 EmpSel = EmpSel & "'" & VB.Replace(VB.Trim(VB.Left(lstEmpresa.Text, InStr(1, lstEmpresa.Text, "-") - 1)), "'", "''") & "',"
             End If
         Next i
+        If EmpSel = "" Then
+            t = oErr.CR_Msg(816, 16, "Crítica")
+            Me.SSTab1.Tab = 0
+            Exit Sub
+        End If
         EmpSel = VB.Left(EmpSel, VB6Methods.Len6(EmpSel) - 1)
 
         lstGPS.Clear()
