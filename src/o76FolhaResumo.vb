@@ -571,11 +571,10 @@ Friend Class o76FolhaResumo
 			BuscaChave = True
 		End If
 		
-		' From here the function returns True whenever the query ran, whether or not a row
-		' matched. Whether the row exists is available only through mChaveExiste, which Salva
-		' reads.
+		' From here mBuscaChave records that the query ran; the function returns whether a row
+		' matched, as mChaveExiste, which Salva reads.
 		mBuscaChave = True
-		BuscaChave = True
+		BuscaChave = mChaveExiste
 		
 [Finally]: 
 		' UPGRADE_NOTE: Objeto rs não pode ser destruído até que tenha sido coletado como lixo. Clique aqui para obter mais informações: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6E35BFF6-CD74-4B09-9689-3E1A43DF8969"'
