@@ -121,7 +121,7 @@ Friend Class o77IndiceFator
             Exit Sub
         End If
 
-        mvarDset = Nothing
+        CR77Lib.CR_ReleaseObject(mvarDset)
 
         sSql = "SELECT ifaCodIndicEconomico, ifaDtInicVigencia, ifaValorIndice, ifaFatorMultiplicacao, ifaFatorDivisao"
         sSql = sSql & " FROM INDICE_FATOR INNER JOIN INDIC_ECONOMICO ON iecCodIndicEconomico = ifaCodIndicEconomico"
@@ -239,7 +239,7 @@ Err_MoveDados:
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        mvarDset = Nothing
+        CR77Lib.CR_ReleaseObject(mvarDset)
         GC.SuppressFinalize(Me)
     End Sub
 End Class

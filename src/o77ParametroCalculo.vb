@@ -167,7 +167,7 @@ Friend Class o77ParametroCalculo
             mvarRetorno = 2
             Exit Sub
         End If
-        mvarDset = Nothing
+        CR77Lib.CR_ReleaseObject(mvarDset)
 
         oCmd = New ADODB.Command
         oCmd.ActiveConnection = mvarCn
@@ -263,7 +263,7 @@ Err_MoveDados:
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        mvarDset = Nothing
+        CR77Lib.CR_ReleaseObject(mvarDset)
         GC.SuppressFinalize(Me)
     End Sub
 End Class

@@ -908,7 +908,7 @@ Friend Class o77SelecRescisaoNew
             Exit Sub
         End If
 
-        mvarDset = Nothing
+        CR77Lib.CR_ReleaseObject(mvarDset)
 
         sSql = "SELECT SELECAO_RESCISAO.*, mteNroFilial, mteCodAgrupMatr, mteNroMatrExterno, mteNomeExtenso, mteUltSituacao, pfuDtInicioContrato"
         sSql = sSql & " FROM (SELECAO_RESCISAO"
@@ -990,7 +990,7 @@ Err_Busca:
             Exit Sub
         End If
 
-        mvarDsetSel = Nothing
+        CR77Lib.CR_ReleaseObject(mvarDsetSel)
 
         sSql = "SELECT mteCodPessoa, mteNroFilial, mteNroMatrExterno, mteNomeExtenso, mteUltSituacao, pfuDtInicioContrato"
         sSql = sSql & " FROM (MATRICULA_EXTERNA"
@@ -1230,8 +1230,8 @@ Err_MoveDados:
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        mvarDset = Nothing
-        mvarDsetSel = Nothing
+        CR77Lib.CR_ReleaseObject(mvarDset)
+        CR77Lib.CR_ReleaseObject(mvarDsetSel)
         GC.SuppressFinalize(Me)
     End Sub
 End Class
