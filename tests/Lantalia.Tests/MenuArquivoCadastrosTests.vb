@@ -203,7 +203,9 @@ Public Class MenuArquivoCadastrosTests
     Public Sub Cadastros_Rubricas_MostraAsRubricasEOEditorSalvaUmaNova()
         Programa.Entra("INSERT INTO RUBRICA (rubCodEmpresa, rubCodigoRubrica, rubDenominacao, rubNomeReduzido, rubTipo, rubComposicao, rubTipoReferencia, rubOrdemEmissao, RUBINDIMPRESSAO, rubPrioridade, rubGravaFicha, rubParticipaRateio, rubRateioRubrBase, rubAutoComplem) VALUES ('001', 10, 'Salário base', 'Salário', 'P', 'I', 'V', 1, 1, 1, 1, 0, 0, 0)",
                        "INSERT INTO TIPOFOLHA (tflCodEmpresa, tflCodFolha, tflDenominRotina, tflTipoFolha, tflHabilitado) VALUES ('001', '0101', 'Mensal', 1, 1)",
-                       "INSERT INTO TIPOFOLHA_RUBRICA (ttrCodEmpresa, ttrCodigoRubrica, ttrTipoFolha) VALUES ('001', 10, '0101')")
+                       "INSERT INTO TIPOFOLHA_RUBRICA (ttrCodEmpresa, ttrCodigoRubrica, ttrTipoFolha) VALUES ('001', 10, '0101')",
+                       "INSERT INTO ESO_PROCESSO_ESOCIAL (eprCodEmpresa, eprHabilitado, eprNrProcesso, eprTpProcesso) VALUES ('001', 1, '123', 2)",
+                       "INSERT INTO RUBRICA_ESOCIAL_PROCESSOS (rubCodEmpresa, rubCodigoRubrica, rubCodEmpLocal, rubNroFilLocal, rubESTipoProcesso1INSS) VALUES ('001', 10, '001', 1, 0)")
         Dim m = Programa.AbreMDIComEmpresa()
         m.mnuCadOpc_001.PerformClick()
         Dim f = Aberta(Of f76RubricaCadastro)()
@@ -233,6 +235,17 @@ Public Class MenuArquivoCadastrosTests
         a.txPriNova.Text = "5"
         a.cmdAltera.PerformClick()
         Assert.Equal(5, CInt(TestDb.Valor("SELECT rubPrioridade FROM RUBRICA WHERE rubCodigoRubrica = 10")))
+
+        ' EDITA of rubric 10, whose branch 1 has a process row already: INSS process 123 in the
+        ' second slot keeps its type 2 from ESO_PROCESSO_ESOCIAL.
+        e.CRTBAR1.CR_ClicaBotao(1)                      ' SAI
+        Programa.ClicaNo(CType(f.TWRub, TreeView), "10")
+        f.CRTBAR1.CR_ClicaBotao(4)                      ' EDITA
+        e = Aberta(Of f76RubricaEditaESocial30)()
+        Assert.Equal("10", e.txCodRub.Text)
+        e.txESProcINSS1.Text = "123"
+        e.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA
+        Assert.Equal(2, CInt(TestDb.Valor("SELECT rubESTipoProcesso1INSS FROM RUBRICA_ESOCIAL_PROCESSOS WHERE rubCodigoRubrica = 10 AND rubNroFilLocal = 1")))
     End Sub
 
     <Fact>

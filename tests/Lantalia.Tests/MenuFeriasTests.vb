@@ -491,6 +491,30 @@ Public Class MenuFeriasTests
             ' The register's tree shows the competence, the collaborator and the acquisition period.
             Assert.Equal({"Programação de Licença Prêmio", "Programação de Licença Prêmio de 06/2023", "101 - Ana Souza", "01/03/2015 - 28/02/2016"},
                          Enumerable.Range(1, cad.TWPLP.Nodes.Count).Select(Function(i) cad.TWPLP.Nodes(i).Text).ToArray())
+            ' A second programação takes only the next period (row 1 is now taken). Its absence is
+            ' written too, and the payment date typed gives its competence.
+            Programa.QuandoAbrir(Of f77LicPremioProgrEdita)(
+                Sub(e)
+                    Try
+                        DigitaMatricula(e.CRMATR1, 101)
+                        e.grCot.Row = 1 : e.grCot.Col = 4 : lido("status1") = e.grCot.Text
+                        Programa.ClicaCelula(e.grCot, 2, 0)
+                        Digita(e.txeDtIniUsu, "17/07/2023")
+                        Digita(e.txeDtPgto, "15/07/2023")
+                        Clica(e.CRTBAR1, "SALVA")
+                    Catch ex As Exception
+                        erro = ex
+                    Finally
+                        If Not e.IsDisposed Then e.Close()
+                    End Try
+                End Sub)
+            Clica(cad.CRTBAR1, "INCLUI")
+            Assert.Null(erro)
+            Assert.Equal("", String.Join(" | ", Programa.Mensagens))
+            Assert.Equal("3 - Usufruido", lido("status1"))
+            Assert.Equal("2023-07-17|202307", CStr(TestDb.Valor(
+                "SELECT CONCAT(plpInicUsofruicao, '|', plpCompetLP) FROM PROGRAMACAO_LIC_PREMIO WHERE plpCodPessoa = 7 AND plpInicPerAquisitivo = '2016-02-29'")))
+            Assert.Equal("15|2023-07-22", CStr(TestDb.Valor("SELECT CONCAT(hafTipoAfastamento, '|', hafDataRetorno) FROM HIST_AFASTAMENTO WHERE hafCodPessoa = 7 AND hafDataInicioAfast = '2023-07-17'")))
         Finally
             HSIS.CustomID = ""
             Programa.FechaTudo()

@@ -381,7 +381,11 @@ Public Class MenuFolhaTests
 
     <Fact>
     Public Sub FichaFinanceira_ColaboradorEscolhido_GravaOcorrencia()
-        Programa.Entra(Juntas(Folha(), Ficha(), {"INSERT INTO RUBRICA (rubCodEmpresa, rubCodigoRubrica, rubDenominacao, rubNomeReduzido, rubTipo, rubHabilitada) VALUES ('001', 10, 'Salário', 'Salário', 'P', 0)"}))
+        ' Rubric 20 has two lines of the same item: from 01/03 (100,00) and from 16/03 (200,00). The form
+        ' takes the start date of the first line shown: rubric 1, from 01/03, comes first.
+        Programa.Entra(Juntas(Folha(), Ficha(), {"INSERT INTO RUBRICA (rubCodEmpresa, rubCodigoRubrica, rubDenominacao, rubNomeReduzido, rubTipo, rubHabilitada) VALUES ('001', 10, 'Salário', 'Salário', 'P', 0), ('001', 1, 'Dias Trabalhados', 'Dias', 'P', 0), ('001', 20, 'Horas Extras', 'H.Extras', 'P', 0)",
+            "INSERT INTO FICHAFINANC_DETALHE (finCodPessoa, finTipoFolha, finTipoFolhaSecund, finDataCompet, finDtInicVigencia, finDtFimVigencia, finCaracFolha, finCodigoRubrica, finValorReferencia, finValorMonetario) " &
+            "VALUES (1001, '0101', '0101', 202403, '2024-03-01', '2024-03-31', 0, 1, 30, 0), (1001, '0101', '0101', 202403, '2024-03-01', '2024-03-31', 0, 20, 0, 100), (1001, '0101', '0101', 202403, '2024-03-16', '2024-03-31', 0, 20, 0, 200)"}))
         Dim m = Programa.AbreMDIComEmpresa()
         m.mnuPagOpc_009.PerformClick()
         Dim f = Aberto(Of f76FichaFinanceira)()
@@ -395,6 +399,13 @@ Public Class MenuFolhaTests
         o.cmdGrava.PerformClick()
         Assert.Equal(3500D, CDec(TestDb.Valor("SELECT finValorMonetario FROM FICHAFINANC_DETALHE WHERE finCodPessoa = 1001 AND finCodigoRubrica = 10 AND finDataCompet = 202403 AND finTipoFolhaSecund = '0101'")))
         Assert.Equal(30D, CDec(TestDb.Valor("SELECT finValorReferencia FROM FICHAFINANC_DETALHE WHERE finCodPessoa = 1001 AND finCodigoRubrica = 10")))
+        ' Deleting the 01/03 line of rubric 20 (the row showing 100) keeps its 16/03 line.
+        ClicaCelula(o.Grid1, Enumerable.Range(1, 4).First(Function(r) o.Grid1.get_TextMatrix(r, 4).StartsWith("100,")), 0)
+        Assert.Equal("20", o.txRub.Text)
+        o.cmdExclui.PerformClick()
+        Assert.Contains("Mensagem nº 12.", Programa.Mensagens)
+        Assert.Equal(0L, CLng(TestDb.Valor("SELECT COUNT(*) FROM FICHAFINANC_DETALHE WHERE finCodigoRubrica = 20 AND finDtInicVigencia = '2024-03-01'")))
+        Assert.Equal(200D, CDec(TestDb.Valor("SELECT finValorMonetario FROM FICHAFINANC_DETALHE WHERE finCodigoRubrica = 20 AND finDtInicVigencia = '2024-03-16'")))
     End Sub
 
     <Fact>

@@ -441,10 +441,13 @@ Public Class MenuRescisaoTests
     <Fact>
     Public Sub TermoRescisao_MontaOTrctDoColaboradorEPedeTermoEQuitacao()
         ' Alimony is the user-defined register field 5 (global parameter 10).
-        Programa.Entra(Linhas(Folha("0301"), Colaborador(101, 1001, "Ana Souza"), FichaRescisao(101), GrupoSefip, GrupoTrct,
+        ' 101 has a rubric linked MaiorRem (5000); 102, in the same run, has none.
+        Programa.Entra(Linhas(Folha("0301"), Colaborador(101, 1001, "Ana Souza"), Colaborador(102, 1002, "Bruno Lima"), FichaRescisao(101), FichaRescisao(102), GrupoSefip, GrupoTrct,
             {"INSERT INTO PARAMETRO_INSTALACAO (parInsNroSequencial, parInsNomeParametro, parInsConteudoParam) VALUES (10, 'Campo de pensão alimentícia', '5')",
              "INSERT INTO ESTRUT_CAMPO_USUARIO (ecuUsuNroSeql, ecuUsuNomeCampo) VALUES (5, 'Pensão alimentícia')",
-             "INSERT INTO VALOR_CAMPO_USUARIO (vcuCodPessoa, vcuUsuNroSeql, vcuValorDbl) VALUES (101, 5, 450.00)"}))
+             "INSERT INTO VALOR_CAMPO_USUARIO (vcuCodPessoa, vcuUsuNroSeql, vcuValorDbl) VALUES (101, 5, 450.00)",
+             "INSERT INTO RUBRICA (rubCodEmpresa, rubCodigoRubrica, rubDenominacao, rubVinculacao, rubTipo) VALUES ('001', 951, 'Maior remuneração', 'MaiorRem', 'I')",
+             "INSERT INTO FICHAFINANC_DETALHE (finCodPessoa, finTipoFolha, finTipoFolhaSecund, finDataCompet, finDtInicVigencia, finCaracFolha, finCodigoRubrica, finValorMonetario) VALUES (101, '0301', '0301', 202405, '2024-05-01', 0, 951, 5000)"}))
         Try
             Dim m = Programa.AbreMDIComEmpresa()
             m.mnuPagOpcRes_004.PerformClick()
@@ -452,10 +455,14 @@ Public Class MenuRescisaoTests
             Dim f = Application.OpenForms.OfType(Of f77TermoRescisaoP2685Imp)().Single()
             f.cbFilial.ListIndex = 0
             f.txNomePreposto.Text = "Rui d'Ávila"
+            f.opAprRem(1).Value = True
             f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
             Assert.Empty(Programa.Mensagens)
             Assert.Equal(3000D, CDec(TestDb.Valor("SELECT trdValor1 FROM TERMO_RESC_DETALHE WHERE trdCodPessoa = 101 AND trdCodRubrica1 = 50")))
             Assert.Equal(450D, CDec(TestDb.Valor("SELECT trhPensaoAlim FROM TERMO_RESC_HEADER WHERE trhCodPessoa = 101")))
+            ' Remuneration for termination purposes from the MaiorRem rubric: 101's 5000 is not kept for 102.
+            Assert.Equal(5000D, CDec(TestDb.Valor("SELECT trhRemFinsResc FROM TERMO_RESC_HEADER WHERE trhCodPessoa = 101")))
+            Assert.Equal(0D, CDec(TestDb.Valor("SELECT trhRemFinsResc FROM TERMO_RESC_HEADER WHERE trhCodPessoa = 102")))
             Dim r = Requisicao()
             Assert.Contains("Relatório: rrteqh", r)
             Assert.Contains("{TERMO_RESC_HEADER.trhNroEstacao} = 1", r)
@@ -467,7 +474,10 @@ Public Class MenuRescisaoTests
 
     <Fact>
     Public Sub TermoRescisao2010_SemRubricasPreDeterminadasImprimeAsRubricasOriginais()
-        Programa.Entra(Linhas(Folha("0301"), Colaborador(101, 1001, "Ana Souza"), FichaRescisao(101), GrupoSefip, GrupoTrct))
+        ' 101 has a rubric linked MaiorRem (5000); 102, in the same run, has none.
+        Programa.Entra(Linhas(Folha("0301"), Colaborador(101, 1001, "Ana Souza"), Colaborador(102, 1002, "Bruno Lima"), FichaRescisao(101), FichaRescisao(102), GrupoSefip, GrupoTrct,
+            {"INSERT INTO RUBRICA (rubCodEmpresa, rubCodigoRubrica, rubDenominacao, rubVinculacao, rubTipo) VALUES ('001', 951, 'Maior remuneração', 'MaiorRem', 'I')",
+             "INSERT INTO FICHAFINANC_DETALHE (finCodPessoa, finTipoFolha, finTipoFolhaSecund, finDataCompet, finDtInicVigencia, finCaracFolha, finCodigoRubrica, finValorMonetario) VALUES (101, '0301', '0301', 202405, '2024-05-01', 0, 951, 5000)"}))
         Try
             Dim m = Programa.AbreMDIComEmpresa()
             m.mnuPagOpcRes_005.PerformClick()
@@ -475,9 +485,13 @@ Public Class MenuRescisaoTests
             Dim f = Application.OpenForms.OfType(Of f77TermoRescisaoNewImp)().Single()
             Assert.Equal(CheckState.Checked, CType(f.chkImpRubrOriginais, CheckBox).CheckState)
             f.cbFilial.ListIndex = 0
+            f.opAprRem(1).Value = True
             f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
             Assert.Empty(Programa.Mensagens)
             Assert.Equal(3000D, CDec(TestDb.Valor("SELECT trdValor1 FROM TERMO_RESC_DETALHE WHERE trdCodPessoa = 101 AND trdCodRubrica1 = 1")))
+            ' Remuneration for termination purposes from the MaiorRem rubric: 101's 5000 is not kept for 102.
+            Assert.Equal(5000D, CDec(TestDb.Valor("SELECT trhRemFinsResc FROM TERMO_RESC_HEADER WHERE trhCodPessoa = 101")))
+            Assert.Equal(0D, CDec(TestDb.Valor("SELECT trhRemFinsResc FROM TERMO_RESC_HEADER WHERE trhCodPessoa = 102")))
             Dim r = Requisicao()
             Assert.Contains("Relatório: rrrcro", r)
             Assert.Contains("[10] RubPreDeter = 0", r)
@@ -489,7 +503,8 @@ Public Class MenuRescisaoTests
     <Fact>
     Public Sub EmissaoIntegrada_PedeTrctTermoRequerimentoEMemoriaNumaVez()
         Programa.Entra(Linhas(Folha("0301"), Colaborador(101, 1001, "Ana Souza"), FichaRescisao(101), GrupoSefip, GrupoTrct,
-            {"INSERT INTO PARAMETRO_FILIAL (parFilCodEmpresa, parFilNroFilial, parFilNroSequencial, parFilConteudoParam) VALUES ('001', 1, 13, '4711-3')"}))
+            {"INSERT INTO PARAMETRO_FILIAL (parFilCodEmpresa, parFilNroFilial, parFilNroSequencial, parFilConteudoParam) VALUES ('001', 1, 13, '4711-3')",
+             "INSERT INTO RELDOC_DETAL (rldCodDetal, rldCodIdent, rldDenominacao, rldNomeArquivo) VALUES ('SIND1', 'TERMRESC', 'TRCT do sindicato', 'rrtrsind')"}))
         Try
             Dim m = Programa.AbreMDIComEmpresa()
             m.mnuPagOpcRes_012.PerformClick()
@@ -505,6 +520,18 @@ Public Class MenuRescisaoTests
             Assert.Equal({"Relatório: rrmemn", "Relatório: rrrcrt", "Relatório: rrsgde", "Relatório: rrteqh"}, pedidos.OrderBy(Function(x) x))
             Assert.Equal(3000D, CDec(TestDb.Valor("SELECT trdValor1 FROM TERMO_RESC_DETALHE WHERE trdCodPessoa = 101 AND trdCodRubrica1 = 50")))
             Assert.Equal("05", TestDb.Valor("SELECT sdeUlMes FROM SEG_DESEMPR WHERE sdeCodPessoa = 101"))
+
+            ' Printed again with the model chosen in the list: the TRCT request is that model's file.
+            f.SSTab1.SelectedTab = f.SSTab1_TabPage1
+            f.opTermResc(1).Value = True
+            Programa.Escolhe("SIND1")
+            f.cmdPLst(2).PerformClick()
+            Assert.Equal("TRCT do sindicato", f.txNmRel.Text)
+            Dim feitos = IO.Directory.GetFiles(pasta)
+            f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
+            Assert.Empty(Programa.Mensagens)
+            pedidos = IO.Directory.GetFiles(pasta).Except(feitos).Select(Function(a) IO.File.ReadAllLines(a)(0)).ToList()
+            Assert.Equal({"Relatório: rrmemn", "Relatório: rrsgde", "Relatório: rrteqh", "Relatório: rrtrsind"}, pedidos.OrderBy(Function(x) x))
         Finally
             Programa.FechaTudo()
         End Try
@@ -522,7 +549,10 @@ Public Class MenuRescisaoTests
                 "(101, '12345678909', '12345678900', '1234567', '001', '1990-04-10', 2, '07'), (102, '98765432100', '10987654321', '7654321', '002', '1985-01-20', 1, '07')",
              "INSERT INTO GPRS (grpCodEmpresa, grpCodGRPS, grpDenominacao, grpTipoRecolhimento, grpCodFPAS) VALUES ('001', 1, 'Comércio', 1, '515')",
              "INSERT INTO FICHAFINANC_DETALHE (finCodPessoa, finTipoFolha, finTipoFolhaSecund, finDataCompet, finDtInicVigencia, finCaracFolha, finCodigoRubrica, finValorMonetario) VALUES " &
-                "(101, '0301', '0301', 202405, '2024-05-01', 0, 1, 3000), (101, '0301', '0301', 202405, '2024-05-01', 0, 3, 240)"}))
+                "(101, '0301', '0301', 202405, '2024-05-01', 0, 1, 3000), (101, '0301', '0301', 202405, '2024-05-01', 0, 3, 240), " &
+                "(101, '0301', '0301', 202405, '2024-05-01', 0, 28, 100), (101, '0301', '0301', 202405, '2024-05-01', 0, 50, 50)",
+             "INSERT INTO RUBRICA (rubCodEmpresa, rubCodigoRubrica, rubDenominacao, rubTipo) VALUES ('001', 28, 'FGTS rescisório', 'I'), ('001', 50, 'Saldo FGTS', 'I')",
+             "INSERT INTO GRUPAMENTO_RUBRICA (grrCodEmpresa, grrCodGrupo, grrCodSubGrupo, grrCodigoRubrica, grrFatorMultipl, grrFatorDivisao) VALUES ('001', 12, 28, 28, 1, 1), ('001', 12, 50, 50, 1, 1)"}))
         Dim arquivo = IO.Path.Combine(IO.Path.GetTempPath(), "grrf-" & TestDb.Banco & ".re")
         If IO.File.Exists(arquivo) Then IO.File.Delete(arquivo)
         Try
@@ -565,6 +595,8 @@ Public Class MenuRescisaoTests
             Assert.Contains("12345678000195EMPRESA MODELO LTDA", linhas(0))
             Assert.Contains("12345678900", linhas(2))
             Assert.Contains("ANA SOUZA", linhas(2))
+            ' Saldo fins rescisórios (positions 306 to 320): sub-groups 28 and 50 together, 100.00 + 50.00.
+            Assert.Equal("000000000015000", linhas(2).Substring(305, 15))
             Assert.All(linhas, Sub(l) Assert.Equal(360, l.Length))
         Finally
             Programa.FechaTudo()
