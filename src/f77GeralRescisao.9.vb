@@ -208,7 +208,7 @@ Trata_Erro:
 		ReDim vtRubGrv(wgQtd)
 		fCarregaSubGrupo = True
 Trata_Erro_Fim: 
-		If Not rGrupamento Is Nothing Then rGrupamento.Close()
+		CR77Lib.CR_ReleaseObject(rGrupamento)
 		rGrupamento = Nothing
 		Exit Function
 Trata_Erro: 
@@ -290,7 +290,7 @@ Trata_Erro:
 			rGrupamento.MoveNext()
 		Loop
 Trata_Erro_Fim: 
-		If Not rGrupamento Is Nothing AndAlso rGrupamento.State <> ADODB.ObjectStateEnum.adStateClosed Then rGrupamento.Close()
+		CR77Lib.CR_ReleaseObject(rGrupamento)
 		rGrupamento = Nothing
 		Exit Sub
 Trata_Erro: 

@@ -476,9 +476,7 @@ TrataErro:
             Case 5
                 Resume Next
         End Select
-        If Not oAdoReg00 Is Nothing Then
-            If oAdoReg00.State <> ObjectStateEnum.adStateClosed Then oAdoReg00.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(oAdoReg00)
         fGeraReg00 = -1
 
     End Function

@@ -605,7 +605,7 @@ L2:
 ' L4 is the common exit. It closes the progress window and restores the cursor on success, on
 ' failure and on errors.
 L4:
-        If Not dsettrb Is Nothing AndAlso dsettrb.State = ADODB.ObjectStateEnum.adStateOpen Then dsettrb.Close()
+        CR77Lib.CR_ReleaseObject(dsettrb)
         CR77Lib.oProgresso.CR_Termina()
         MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub

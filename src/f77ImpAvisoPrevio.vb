@@ -218,7 +218,7 @@ Desabilita:
 		' Candidates are excluded here. The report formula repeats the same condition.
 		SqlSelect = SqlSelect & " AND mteCandidato=0"
 
-		If dset IsNot Nothing AndAlso dset.State = ADODB.ObjectStateEnum.adStateOpen Then dset.Close()
+		CR77Lib.CR_ReleaseObject(dset)
 		dset = CR77LibLogin.HSIS.BDConexao.Execute(SqlSelect, , 0)
 
 		' An empty result shows a message and clears any earlier list.

@@ -67,7 +67,7 @@ Partial Friend Class f77RubricaFixaImp
         End If
 
 L0:
-        If Not vRs Is Nothing AndAlso vRs.State = ADODB.ObjectStateEnum.adStateOpen Then vRs.Close()
+        CR77Lib.CR_ReleaseObject(vRs)
         vRs = Nothing
         Exit Sub
 

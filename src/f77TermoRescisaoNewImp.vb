@@ -166,7 +166,7 @@ Trata_Erro:
         fCarregaSubGrupo = True
 
 Trata_Retorno:
-        If Not rc Is Nothing Then rc.Close()
+        CR77Lib.CR_ReleaseObject(rc)
         rc = Nothing
         Exit Function
 
@@ -233,7 +233,7 @@ Trata_Erro:
         End If
 
 Trata_Retorno:
-        If Not rc Is Nothing AndAlso rc.State <> ADODB.ObjectStateEnum.adStateClosed Then rc.Close()
+        CR77Lib.CR_ReleaseObject(rc)
         rc = Nothing
         Exit Sub
 
@@ -325,7 +325,7 @@ Trata_Erro:
 
 
 Trata_Retorno:
-        If Not rc Is Nothing AndAlso rc.State <> ADODB.ObjectStateEnum.adStateClosed Then rc.Close()
+        CR77Lib.CR_ReleaseObject(rc)
         rc = Nothing
         Exit Sub
 

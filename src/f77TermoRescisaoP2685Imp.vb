@@ -203,9 +203,7 @@ proximoSubGrupo:
         fCarregaSubGrupo = True
 
 Emds:
-        If Not (rs Is Nothing) Then
-            rs.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(rs)
         rs = Nothing
 
         Exit Function
@@ -300,9 +298,7 @@ Err_Renamed:
         Loop
 
 Emds:
-        If Not (m_rs Is Nothing) Then
-            m_rs.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(m_rs)
         m_rs = Nothing
 
         Exit Sub

@@ -86,9 +86,7 @@ Friend Class o76CargaHoraria
             CR_Busca = True
         End If
 L0:
-        If Not ObjADO Is Nothing Then
-            If ObjADO.State = ADODB.ObjectStateEnum.adStateOpen Then ObjADO.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(ObjADO)
         ObjADO = Nothing
         Exit Function
 L1:

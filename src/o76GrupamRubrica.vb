@@ -146,7 +146,7 @@ Friend Class o76GrupamRubrica
             mvarRetorno = 2
             Exit Sub
         End If
-        If Not (mvarDset Is Nothing) AndAlso mvarDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mvarDset.Close()
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
         
         wSQL = "SELECT DISTINCT R.rubCodigoRubrica, R.rubDenominacao, GR.*"
@@ -215,7 +215,7 @@ Erro_MontaSet:
             mvarRetorno = 2
             Exit Sub
         End If
-        If Not (mvarDset Is Nothing) AndAlso mvarDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mvarDset.Close()
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
         
         ' Unlike MontaSet, the inner join returns only existing links, across all subgroups of the

@@ -124,7 +124,7 @@ Friend Class o76Grupamento
 
         ' The old recordset is dropped before the query, so a failed Execute leaves no old rows
         ' for LeProximo to step through.
-        If Not mvarDset Is Nothing AndAlso mvarDset.State = ADODB.ObjectStateEnum.adStateOpen Then mvarDset.Close()
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
 
         ' ESTE MÉTODO OPERA POR CONTA PRÓPRIA, POR ISSO NÃO USA

@@ -150,9 +150,7 @@ Friend Class o76GrupoClasseCargo
             mvarRetorno = 2
             Exit Sub
         End If
-        If Not mvarDset Is Nothing Then
-            If (mvarDset.State And ObjectStateEnum.adStateOpen) <> 0 Then mvarDset.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
         mvarDset = New Recordset
         SQL = "SELECT CC.*, C.PontosInferior,C.PontosSuperior, CG.Denominacao, CG.CodCBO"
@@ -224,9 +222,7 @@ L0:
             CargoUnico = 1
         End If
 L0:
-        If Not ObjADO Is Nothing Then
-            If (ObjADO.State And ObjectStateEnum.adStateOpen) <> 0 Then ObjADO.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(ObjADO)
         Exit Function
 L1:
         Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: CargoUnico", 0)
@@ -273,9 +269,7 @@ L1:
             mvarRetorno = 0
         End If
 L0:
-        If Not objADO Is Nothing Then
-            If (objADO.State And ObjectStateEnum.adStateOpen) <> 0 Then objADO.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(objADO)
         objADO = Nothing
         Exit Sub
 L1:
@@ -319,9 +313,7 @@ L1:
         End If
         mvarBuscaChave = True
 L0:
-        If Not objADO Is Nothing Then
-            If (objADO.State And ObjectStateEnum.adStateOpen) <> 0 Then objADO.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(objADO)
         Exit Function
 L1:
         Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: BuscaChave", 0)
@@ -484,9 +476,7 @@ L0:
 
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
-        If Not mvarDset Is Nothing Then
-            If (mvarDset.State And ObjectStateEnum.adStateOpen) <> 0 Then mvarDset.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
     End Sub
 

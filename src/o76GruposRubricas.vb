@@ -106,7 +106,7 @@ Friend Class o76GruposRubricas
             Exit Sub
         End If
 
-		If Not mvarDset Is Nothing AndAlso mvarDset.State = ADODB.ObjectStateEnum.adStateOpen Then mvarDset.Close()
+		CR77Lib.CR_ReleaseObject(mvarDset)
 		mvarDset = Nothing
 		
 		' ESTE MÉTODO OPERA POR CONTA PRÓPRIA, POR ISSO NÃO USA

@@ -191,9 +191,7 @@ Friend Class o76HorasExtras
 		
 		' Any earlier result set is dropped first, so later LeProximo calls walk only the rows of
 		' this query.
-		If Not mDset Is Nothing Then
-			If (mDset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then mDset.Close()
-		End If
+		CR77Lib.CR_ReleaseObject(mDset)
 		mDset = Nothing
 		mDset = New ADODB.Recordset
 		vSQL = "SELECT * FROM HORAS_EXTRAS"
@@ -305,9 +303,7 @@ RotErro:
 Sair: 
 		' Reached on both the normal and the error path, so the temporary recordset reference is
 		' always dropped here.
-		If Not RegTmp Is Nothing Then
-			If (RegTmp.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then RegTmp.Close()
-		End If
+		CR77Lib.CR_ReleaseObject(RegTmp)
 		RegTmp = Nothing
 		Exit Function
 		
@@ -537,9 +533,7 @@ RotErro:
 		
 		'  Fecha o Recordset
 		'----------------------------
-		If Not mDset Is Nothing Then
-			If (mDset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then mDset.Close()
-		End If
+		CR77Lib.CR_ReleaseObject(mDset)
 		mDset = Nothing
 		mCnx = Nothing
 		

@@ -120,9 +120,7 @@ VBRig_ErrorHandler:
 		
 		
 		' The recordset is kept so LeProximo can walk the same rows in parInsNroSequencial order.
-		If Not mvarDset Is Nothing Then
-			If mvarDset.State <> ObjectStateEnum.adStateClosed Then mvarDset.Close()
-		End If
+		CR77Lib.CR_ReleaseObject(mvarDset)
 		mvarDset = CR77LibLogin.HSIS.BDConexao.Execute(mSQLExec)
 		
 		If mvarDset.EOF Then
@@ -195,9 +193,7 @@ VBRig_ErrorHandler:
 		On Error Resume Next
 		
 		
-		If Not mvarDset Is Nothing Then
-			If mvarDset.State <> ObjectStateEnum.adStateClosed Then mvarDset.Close()
-		End If
+		CR77Lib.CR_ReleaseObject(mvarDset)
 		mvarDset = Nothing
 		
 	End Sub

@@ -296,7 +296,7 @@ Friend Class o76PrgFerCons
 		End If
 		
 		' Instancia um novo Recordset
-		If Not mDset Is Nothing AndAlso mDset.State = ObjectStateEnum.adStateOpen Then mDset.Close()
+		CR77Lib.CR_ReleaseObject(mDset)
 		mDset = Nothing
 		' The previous result is replaced, so LeProximo never walks rows of an earlier query.
 		mDset = New Recordset
@@ -413,7 +413,7 @@ VBRig_ExitHandler:
 		
 		' Reached on every exit, the error path included through Resume, so the lookup recordset
 		' is always released.
-		If Not mRsChave Is Nothing AndAlso mRsChave.State = ObjectStateEnum.adStateOpen Then mRsChave.Close()
+		CR77Lib.CR_ReleaseObject(mRsChave)
 		mRsChave = Nothing
 		Exit Function
 VBRig_ErrorHandler: 

@@ -438,7 +438,7 @@ L0:
         End While
 
 L0:
-        If Not mDset Is Nothing Then mDset.Close()
+        CR77Lib.CR_ReleaseObject(mDset)
         mDset = Nothing
 
         Exit Function
@@ -553,7 +553,7 @@ L0:
         End If
 
         ' A new Recordset is needed because MaxRecords only takes effect when set before Open.
-        If Not mvarDset Is Nothing AndAlso mvarDset.State <> ObjectStateEnum.adStateClosed Then mvarDset.Close()
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
         mvarDset = New ADODB.Recordset
 
@@ -677,7 +677,7 @@ L0:
             Exit Sub
         End If
 
-        If Not mvarDset Is Nothing AndAlso mvarDset.State <> ObjectStateEnum.adStateClosed Then mvarDset.Close()
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
 
 
@@ -743,7 +743,7 @@ L0:
             Exit Sub
         End If
 
-        If Not mvarDset Is Nothing AndAlso mvarDset.State <> ObjectStateEnum.adStateClosed Then mvarDset.Close()
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
 
         IGeraNao = 0

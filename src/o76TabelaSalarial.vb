@@ -161,9 +161,7 @@ Class o76TabelaSalarial
             Exit Sub
         End If
 
-        If Not mvarDset Is Nothing Then
-            If mvarDset.State = ADODB.ObjectStateEnum.adStateOpen Then mvarDset.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
         mvarDset = New ADODB.Recordset
 
@@ -431,9 +429,7 @@ TrataErro:
         End If
 
 TrataSaida:
-        If Not rs Is Nothing Then
-            If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(rs)
         rs = Nothing
 
         Exit Sub
@@ -475,9 +471,7 @@ TrataErro:
         End If
 
 TrataSaida:
-        If Not rs Is Nothing Then
-            If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(rs)
         rs = Nothing
 
         Exit Sub
@@ -708,7 +702,7 @@ TrataErro:
 
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
-        If Not mvarDset Is Nothing Then mvarDset.Close()
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
     End Sub
 

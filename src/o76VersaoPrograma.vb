@@ -89,7 +89,7 @@ Class o76VersaoPrograma
 			mvarRetorno = CLASSE_ERRO.ERRO_SQL
 			Exit Sub
 		End If
-		If Not IsNothing(mvarDset) AndAlso mvarDset.State = 1 Then mvarDset.Close()
+		CR77Lib.CR_ReleaseObject(mvarDset)
 		mvarDset = Nothing
 		mvarDset = New ADODB.Recordset
 		sSQL = "SELECT * FROM SIS_VERSAO_PROGRAMA"

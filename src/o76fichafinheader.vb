@@ -741,9 +741,7 @@ Friend Class o76FichaFinHeader
 ' Shared exit for success, empty result, translation failure and error.
 L1:
         'Fecha Recordset.
-        If Not mRst Is Nothing Then
-            mRst.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(mRst)
         mRst = Nothing
         Exit Sub
 L2:
@@ -773,9 +771,7 @@ L2:
         End If
 
         ' Closes any earlier result set before the new query replaces it.
-        If Not mvarDset Is Nothing Then
-            mvarDset.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
 
         sSQL = "SELECT * FROM FICHAFINANC_HEADER"

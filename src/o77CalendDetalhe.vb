@@ -111,9 +111,7 @@ Public Sub MontaSet(pDataI as Object, pDataF as Object)
     End If 
 	
     'UPGRADE_NOTE: Object mDset may not be destroyed until it is garbage collected. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6E35BFF6-CD74-4B09-9689-3E1A43DF8969"'
-    If Not mDset Is Nothing Then
-        If mDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mDset.Close()
-    End If
+    CR77Lib.CR_ReleaseObject(mDset)
     mDset = Nothing 
     mDset = New ADODB.RecordsetClass 
     sSQL = "SELECT * FROM FIN_CALEND_DETALHE" 
@@ -205,9 +203,7 @@ Public Sub Salva()
 	mRetorno = 0
 	'--------------------------------------------------------------------------------
 Finaliza:
-    If Not rs Is Nothing Then
-        If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
-    End If
+    CR77Lib.CR_ReleaseObject(rs)
     rs = Nothing 
     Exit Sub 
 ErrorHandler: 
@@ -285,9 +281,7 @@ Public Function GetCorDia(pTipo as Short) As Integer
         GetCorDia = rs.Fields("CodigoDaCor").Value 
     End If 
 Finaliza:
-    If Not rs Is Nothing Then
-        If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
-    End If
+    CR77Lib.CR_ReleaseObject(rs)
     rs = Nothing 
     Exit Function 
 ErrorHandler: 
@@ -331,9 +325,7 @@ Public Sub SetCorDia(pTipo as Short, pCor as Integer)
         End If
     End With 
 Finaliza:
-    If Not rs Is Nothing Then
-        If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
-    End If
+    CR77Lib.CR_ReleaseObject(rs)
     rs = Nothing 
     Exit Sub 
 ErrorHandler: 
@@ -413,7 +405,7 @@ Private Sub Class_Terminate_Renamed()
 	' Finalização
 	'------------------------------------------------------
 	'UPGRADE_NOTE: Object mDset may not be destroyed until it is garbage collected. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6E35BFF6-CD74-4B09-9689-3E1A43DF8969"'
-	If Not mDset Is Nothing Then mDset.Close()
+	CR77Lib.CR_ReleaseObject(mDset)
 	mDset = Nothing
 	'------------------------------------------------------
 End Sub

@@ -143,7 +143,7 @@ Public Sub MontaSet()
 	
 	'--------------------------------------------------------------------------------
 	'UPGRADE_NOTE: Object mDset may not be destroyed until it is garbage collected. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6E35BFF6-CD74-4B09-9689-3E1A43DF8969"'
-	If Not mDset Is Nothing AndAlso mDset.State = ADODB.ObjectStateEnum.adStateOpen Then mDset.Close()
+	CR77Lib.CR_ReleaseObject(mDset)
 	mDset = Nothing
     mDset = New ADODB.RecordsetClass
     '--------------------------------------------------------------------------------
@@ -228,7 +228,7 @@ Public Function BuscaChave() as Boolean
 ErrorHandler: 
     Dim argIdEngine3 As Short = oErr.CR_ExibeErros(Err().Number, Err().Description, CInt(16), "Método: BuscaChave", CInt(0))
     ' mensagens da tabela de msg
-    If Not rs Is Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
+    CR77Lib.CR_ReleaseObject(rs)
     mBuscaChave = False
     BuscaChave = False
     Exit Function
@@ -457,7 +457,7 @@ Private Sub Class_Terminate_Renamed()
     ' Finalização
     '------------------------------------------------------
     'UPGRADE_NOTE: Object mDset may not be destroyed until it is garbage collected. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6E35BFF6-CD74-4B09-9689-3E1A43DF8969"'
-    If Not mDset Is Nothing AndAlso mDset.State = ADODB.ObjectStateEnum.adStateOpen Then mDset.Close()
+    CR77Lib.CR_ReleaseObject(mDset)
     mDset = Nothing
     '------------------------------------------------------
 End Sub

@@ -151,9 +151,7 @@ Friend Class o77HistChefias
 
             ' Each load replaces the recordset, so any position reached earlier with LeProximo is
             ' lost.
-            If Not mDset Is Nothing Then
-                If mDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mDset.Close()
-            End If
+            CR77Lib.CR_ReleaseObject(mDset)
             mDset = Nothing
             mDset = New ADODB.Recordset
 

@@ -1139,14 +1139,8 @@ Trata_Erro_MoveDados:
         mvarRetorno = 0
 
 Trata_Fim:
-        If Not Dset_Hist Is Nothing Then
-            Dset_Hist.Close()
-        End If
-        Dset_Hist = Nothing
-        If Not Dset Is Nothing Then
-            Dset.Close()
-        End If
-        Dset = Nothing
+        CR77Lib.CR_ReleaseObject(Dset_Hist)
+        CR77Lib.CR_ReleaseObject(Dset)
         Exit Sub
 
 Trata_Erro:

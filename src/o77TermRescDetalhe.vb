@@ -844,9 +844,7 @@ TrataErro:
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
 
-        If Not mvarDset Is Nothing Then
-            mvarDset.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
 
     End Sub

@@ -874,9 +874,7 @@ TrataErro:
     ''' </summary>
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
-        If Not mvarDset Is Nothing Then
-            mvarDset.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
     End Sub
 

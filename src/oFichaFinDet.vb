@@ -577,7 +577,7 @@ Erro_Exclui:
 	Private Sub Class_Terminate_VB6()
 		' The recordset is closed and its reference dropped here. The connection is untouched.
 		On Error Resume Next
-		If Not mvarDset Is Nothing Then mvarDset.Close()
+		CR77Lib.CR_ReleaseObject(mvarDset)
 		mvarDset = Nothing
 	End Sub
     '-------------------------------------------------------------------------------------

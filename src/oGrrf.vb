@@ -230,9 +230,7 @@ Friend Class oGrrf
         '--------------------------------------------------------------------------
         ' Caso de uso do DataSet: Query
         '--------------------------------------------------------------------------
-        If Not (mvarDset Is Nothing) Then
-            If mvarDset.State = ADODB.ObjectStateEnum.adStateOpen Then mvarDset.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
         mvarDset = New ADODB.Recordset
         '--------------------------------------------------------------------------
@@ -471,9 +469,7 @@ Err_Exclui:
         'Elimina o DataSet
         '------------------------------------------------------------------------------
         On Error Resume Next
-        If Not (mvarDset Is Nothing) Then
-            If mvarDset.State = ADODB.ObjectStateEnum.adStateOpen Then mvarDset.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
 
     End Sub

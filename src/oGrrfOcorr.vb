@@ -184,9 +184,7 @@ Friend Class oGrrfOcorr
         '--------------------------------------------------------------------------
         ' Caso de uso do DataSet: Query
         '--------------------------------------------------------------------------
-        If Not (mvarDset Is Nothing) Then
-            If (mvarDset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then mvarDset.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
         mvarDset = New ADODB.Recordset
         '--------------------------------------------------------------------------

@@ -318,8 +318,7 @@ MontaSet_error:
         End While
 
 SincronizaHistorico_end:
-        If Not rs Is Nothing Then rs.Close()
-        rs = Nothing
+        CR77Lib.CR_ReleaseObject(rs)
         Exit Sub
 
 SincronizaHistorico_error:

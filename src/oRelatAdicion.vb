@@ -701,9 +701,7 @@ Trata_Erro:
     End Sub
     Private Sub sFechaSet()
         On Error Resume Next
-        If Not mvarDset Is Nothing Then
-            If mvarDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mvarDset.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(mvarDset)
     End Sub
 
 End Class

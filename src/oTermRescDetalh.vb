@@ -685,7 +685,7 @@ Erro_Exclui:
 
         'libera set
         On Error Resume Next
-        If Not mvarDset Is Nothing Then mvarDset.Close()
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
 
     End Sub

@@ -627,7 +627,7 @@ LbTrataErro:
 
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
-        If Not mvarDset Is Nothing Then mvarDset.Close()
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
 
     End Sub
