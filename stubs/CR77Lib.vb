@@ -865,7 +865,7 @@ Namespace Global.CR77Lib
 
         Friend Shared ReadOnly Property Conexao As ADODB.Connection
             Get
-                Return CType(CR77LibLogin.HSIS.BDConexao, ADODB.Connection)
+                Return CR77LibLogin.HSIS.BDConexao
             End Get
         End Property
 
@@ -1096,7 +1096,7 @@ Namespace Global.CR77Lib
                     Dim cn As ADODB.Connection = Nothing
                     If Not pReabre Then
                         Try
-                            cn = CType(CR77LibLogin.HSIS.BDConexao, ADODB.Connection)
+                            cn = CR77LibLogin.HSIS.BDConexao
                         Catch
                             cn = Nothing
                         End Try
@@ -3501,7 +3501,7 @@ Namespace Global.CR77Lib
                 If rs.EOF Then
                     r = 1
                 Else
-                    r = If(CRConsultaBD.Numero(rs.Fields("rubHabilitada").Value) <> 0, 2, 0)
+                    r = If(CRConsultaBD.Numero(rs.Fields("rubHabilitada").Value) <> 0, crEnumTipoRubrica.crTP_REPOUSO, 0)
                 End If
                 rs.Close()
                 Return r

@@ -61,7 +61,7 @@ Namespace Global.CR77LibLogin
 
         Public oLogin As New CRLgnMgr80.CRLogin
 
-        ''' <summary>The session under the name of the test code in f76SelRescisaoEditaNewDP.6.</summary>
+        ''' <summary>The session under the name that the test code in lfPresetDeRescisao of f76SelRescisaoEditaNewDP uses.</summary>
         Public ReadOnly Property ZENTATRA() As CRSessao
             Get
                 Return HSIS

@@ -129,9 +129,9 @@ Namespace Global.CRLibFAD80
                 Dim rs As ADODB.Recordset
                 Dim cn As ADODB.Connection = Conexao()
                 Select Case nNivel
-                    Case 1
+                    Case crEnumFAD_TipoGEF.EMPRESA
                         rs = CR77Lib.CRConsultaBD.AbreEm(cn, "SELECT parEmpConteudoParam FROM PARAMETRO_EMPRESA WHERE parEmpCodEmpresa = ? AND parEmpNroSequencial = ?", sEmp, pNroParametro)
-                    Case 2
+                    Case crEnumFAD_TipoGEF.FILIAL
                         rs = CR77Lib.CRConsultaBD.AbreEm(cn, "SELECT parFilConteudoParam FROM PARAMETRO_FILIAL WHERE parFilCodEmpresa = ? AND parFilNroFilial = ? AND parFilNroSequencial = ?", sEmp, pNroFilial, pNroParametro)
                     Case Else
                         rs = CR77Lib.CRConsultaBD.AbreEm(cn, "SELECT parInsConteudoParam FROM PARAMETRO_INSTALACAO WHERE parInsNroSequencial = ?", pNroParametro)
@@ -144,8 +144,8 @@ Namespace Global.CRLibFAD80
                 rs.Close()
                 If Not achou Then
                     Select Case nNivel
-                        Case 1 : SemDados("Parâmetro de empresa " & pNroParametro & " não cadastrado para a empresa " & sEmp & ".")
-                        Case 2 : SemDados("Parâmetro de filial " & pNroParametro & " não cadastrado para a filial " & pNroFilial & " da empresa " & sEmp & ".")
+                        Case crEnumFAD_TipoGEF.EMPRESA : SemDados("Parâmetro de empresa " & pNroParametro & " não cadastrado para a empresa " & sEmp & ".")
+                        Case crEnumFAD_TipoGEF.FILIAL : SemDados("Parâmetro de filial " & pNroParametro & " não cadastrado para a filial " & pNroFilial & " da empresa " & sEmp & ".")
                         Case Else : SemDados("Parâmetro global " & pNroParametro & " não cadastrado.")
                     End Select
                 End If

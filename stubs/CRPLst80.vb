@@ -360,7 +360,7 @@ Namespace Global.CRPLst80
         ''' <summary>The SELECT the list runs, for the kind and properties of this call.</summary>
         Private Function MontaConsulta() As ConsultaLista
             Dim c As New ConsultaLista
-            Dim empresa As String = If(CodEmpresa <> "", CodEmpresa, CStr(CR77LibLogin.HSIS.CodEmpresa))
+            Dim empresa As String = If(CodEmpresa <> "", CodEmpresa, CR77LibLogin.HSIS.CodEmpresa)
             Select Case CInt(Tipo)
                 Case TipoLotacao
                     c.Campos = "lotCodLotacao, lotDenominacao"
@@ -664,8 +664,8 @@ Namespace Global.CRPLst80
             If s = "" Then Return
             For i As Integer = 0 To lvLista.Items.Count - 1
                 Dim it As ListViewItem = lvLista.Items(i)
-                For Each sub1 As ListViewItem.ListViewSubItem In it.SubItems
-                    If sub1.Text.StartsWith(s, StringComparison.CurrentCultureIgnoreCase) Then Seleciona(i) : Return
+                For Each subItem As ListViewItem.ListViewSubItem In it.SubItems
+                    If subItem.Text.StartsWith(s, StringComparison.CurrentCultureIgnoreCase) Then Seleciona(i) : Return
                 Next
             Next
         End Sub

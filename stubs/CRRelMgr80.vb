@@ -338,7 +338,7 @@ Namespace Global.CRRelMgr80
             If mPrintFileName <> "" Then sb.AppendLine("Arquivo de saída: " & mPrintFileName)
             If mPrintFormatType <> 0 Then sb.AppendLine("Formato: " & NomeFormato(mPrintFormatType))
             If mPrintFileType <> 0 Then sb.AppendLine("Tipo de arquivo: " & mPrintFileType)
-            EscreveConfig(sb, Atual0(), "")
+            EscreveConfig(sb, ConfigPrincipal(), "")
             sb.AppendLine("Sub-relatórios:")
             If mSubRelatorios.Count = 0 AndAlso mConfig.Count <= 1 Then sb.AppendLine("  (nenhum)")
             For Each s In mSubRelatorios
@@ -354,7 +354,7 @@ Namespace Global.CRRelMgr80
             Return sb.ToString()
         End Function
 
-        Private Function Atual0() As Configuracao
+        Private Function ConfigPrincipal() As Configuracao
             Dim c As Configuracao = Nothing
             If mConfig.TryGetValue("", c) Then Return c
             Return New Configuracao

@@ -116,9 +116,8 @@ Namespace Global.CRSegMgr80
         ''' <summary>The letters of the privileges in value pPriv (a crEnumPrivilegios value).</summary>
         Friend Function CR_fLetrasPrivilegio(ByVal pPriv As Integer) As String
             Dim s As String = ""
-            Dim letras As String = "LIAERXS"
             For k As Integer = 0 To 6
-                If (pPriv And (1 << k)) <> 0 Then s &= letras(k)
+                If (pPriv And (1 << k)) <> 0 Then s &= CR_TODOS_PRIVILEGIOS(k)
             Next
             Return s
         End Function

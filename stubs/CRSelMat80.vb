@@ -333,7 +333,7 @@ Namespace Global.CRSelMat80
             mCandidato = oMatric.Candidato
             mPermiteSelecao = oMatric.PermiteSelecao
             fraQuadro.Text = If(String.IsNullOrEmpty(oMatric.TituloQuadro), "Colaborador", oMatric.TituloQuadro)
-            mCodEmpresa = CStr(CR77LibLogin.HSIS.CodEmpresa)
+            mCodEmpresa = CR77LibLogin.HSIS.CodEmpresa
             CR_Reset()
             Dim cn As ADODB.Connection = Conexao()
             If cn Is Nothing OrElse cn.State <> ADODB.ObjectStateEnum.adStateOpen Then
@@ -496,7 +496,7 @@ Namespace Global.CRSelMat80
 
         Private Function Empresa() As String
             If mCodEmpresa <> "" Then Return mCodEmpresa
-            Return CStr(CR77LibLogin.HSIS.CodEmpresa)
+            Return CR77LibLogin.HSIS.CodEmpresa
         End Function
 
         Private Shared Function Conexao() As ADODB.Connection

@@ -213,7 +213,7 @@ Namespace Global.CRSql80
 
     End Class
 
-    ''' <summary>CRNR177.frm.vb reads CRSql80.FMDI.Icon: the same main window as CR77LibView.FMDI.</summary>
+    ''' <summary>f77GeralRescisao's Form_Load reads CRSql80.FMDI.Icon: the same main window as CR77LibView.FMDI.</summary>
     Public Module CRSql80Globais
         Public ReadOnly Property FMDI() As Object
             Get

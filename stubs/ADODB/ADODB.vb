@@ -68,7 +68,7 @@ Namespace ADODB
         ' Maps a server error to the ADO number the program tests: a missing table or view
         ' (MariaDB 1051, 1146, 4092) is adErrObjectNotFound's 0x80040E37; the rest 0x80004005.
         Friend Shared Function FromServer(ex As MySqlException) As AdoException
-            Dim n As Integer = CInt(ex.Number)
+            Dim n As Integer = ex.Number
             Dim hr As Integer = &H80004005
             If n = 1051 OrElse n = 1146 OrElse n = 4092 Then hr = &H80040E37
             Return New AdoException(ex.Message, hr, ex)

@@ -54,7 +54,7 @@ Namespace VBLibrary
             End Get
             Set(value As VB6BackStyleConstants)
                 mBackStyle = value
-                If CInt(value) = 0 Then
+                If value = VB6BackStyleConstants.vbTransparent Then
                     If BackColor <> Color.Transparent Then mOpaqueColor = BackColor
                     BackColor = Color.Transparent
                 ElseIf BackColor = Color.Transparent Then
@@ -79,7 +79,7 @@ Namespace VBLibrary
             End Get
             Set(value As VB6AppearanceConstants)
                 mAppearance = value
-                If BorderStyle <> BorderStyle.None Then BorderStyle = If(CInt(value) = 0, BorderStyle.FixedSingle, BorderStyle.Fixed3D)
+                If BorderStyle <> BorderStyle.None Then BorderStyle = If(value = VB6AppearanceConstants.vbFlat, BorderStyle.FixedSingle, BorderStyle.Fixed3D)
             End Set
         End Property
         Private mAppearance As VB6AppearanceConstants = VB6AppearanceConstants.vb3D
@@ -99,7 +99,7 @@ Namespace VBLibrary
             End Get
             Set(value As VB6AppearanceConstants)
                 mAppearance = value
-                If BorderStyle <> BorderStyle.None Then BorderStyle = If(CInt(value) = 0, BorderStyle.FixedSingle, BorderStyle.Fixed3D)
+                If BorderStyle <> BorderStyle.None Then BorderStyle = If(value = VB6AppearanceConstants.vbFlat, BorderStyle.FixedSingle, BorderStyle.Fixed3D)
             End Set
         End Property
 

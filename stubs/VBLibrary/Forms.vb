@@ -151,7 +151,7 @@ Namespace VBLibrary
         End Property
 
         Private Function ScaleFactor() As Integer
-            Return If(ScaleMode = CType(1, ScaleModeConstants), 15, 1)
+            Return If(ScaleMode = ScaleModeConstants.vbTwips, 15, 1)
         End Function
 
         Public ReadOnly Property hWnd As Integer
@@ -168,7 +168,7 @@ Namespace VBLibrary
             Set(value As MousePointerConstants)
                 mMousePointer = value
                 Cursor = VB6Cursor(CInt(value))
-                If CInt(value) = 0 Then UseWaitCursor = False
+                If value = MousePointerConstants.vbDefault Then UseWaitCursor = False
             End Set
         End Property
 
@@ -200,7 +200,7 @@ Namespace VBLibrary
         ''' into the MDI form).</summary>
         Public Overloads Sub Show(Modal As Integer, Optional OwnerForm As Object = Nothing)
             If IsDisposed Then Return
-            If Modal = 1 Then
+            If Modal = FormShowConstants.vbModal Then
                 If Visible Then Throw New InvalidOperationException("Form already displayed; can't show modally")
                 mShowingModal = True
                 mHidingModal = False
@@ -321,7 +321,7 @@ Namespace VBLibrary
             If e.Cancel OrElse mUnloaded OrElse mHidingModal Then Return
             Dim mode As Short = 0
             If mUnloadByCode Then
-                mode = 1
+                mode = QueryUnloadConstants.vbFormCode
             ElseIf e.CloseReason = CloseReason.MdiFormClosing Then
                 mode = 4
             ElseIf e.CloseReason = CloseReason.FormOwnerClosing Then
@@ -360,7 +360,7 @@ Namespace VBLibrary
                     Close()
                 End If
                 mUnloadByCode = False
-            ElseIf RaiseUnloadEvents(1) Then
+            ElseIf RaiseUnloadEvents(QueryUnloadConstants.vbFormCode) Then
                 mUnloaded = True
                 If Not (Modal OrElse mShowingModal) Then Dispose()
             End If

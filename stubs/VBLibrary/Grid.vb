@@ -545,15 +545,15 @@ Namespace VBLibrary
 
         Private Shared Function ToContent(a As Integer, text As Object) As DataGridViewContentAlignment
             Select Case a
-                Case 0 : Return DataGridViewContentAlignment.TopLeft
-                Case 1 : Return DataGridViewContentAlignment.MiddleLeft
-                Case 2 : Return DataGridViewContentAlignment.BottomLeft
-                Case 3 : Return DataGridViewContentAlignment.TopCenter
-                Case 4 : Return DataGridViewContentAlignment.MiddleCenter
-                Case 5 : Return DataGridViewContentAlignment.BottomCenter
-                Case 6 : Return DataGridViewContentAlignment.TopRight
-                Case 7 : Return DataGridViewContentAlignment.MiddleRight
-                Case 8 : Return DataGridViewContentAlignment.BottomRight
+                Case AlignmentSettings.flexAlignLeftTop : Return DataGridViewContentAlignment.TopLeft
+                Case AlignmentSettings.flexAlignLeftCenter : Return DataGridViewContentAlignment.MiddleLeft
+                Case AlignmentSettings.flexAlignLeftBottom : Return DataGridViewContentAlignment.BottomLeft
+                Case AlignmentSettings.flexAlignCenterTop : Return DataGridViewContentAlignment.TopCenter
+                Case AlignmentSettings.flexAlignCenterCenter : Return DataGridViewContentAlignment.MiddleCenter
+                Case AlignmentSettings.flexAlignCenterBottom : Return DataGridViewContentAlignment.BottomCenter
+                Case AlignmentSettings.flexAlignRightTop : Return DataGridViewContentAlignment.TopRight
+                Case AlignmentSettings.flexAlignRightCenter : Return DataGridViewContentAlignment.MiddleRight
+                Case AlignmentSettings.flexAlignRightBottom : Return DataGridViewContentAlignment.BottomRight
                 Case Else
                     Dim s As String = If(text Is Nothing, "", text.ToString())
                     Return If(s <> "" AndAlso VB6Methods.IsNumeric6(s), DataGridViewContentAlignment.MiddleRight, DataGridViewContentAlignment.MiddleLeft)
@@ -582,7 +582,7 @@ Namespace VBLibrary
             ElseIf e.RowIndex < mFixedRows AndAlso hdr <> DataGridViewContentAlignment.NotSet AndAlso hdr <> DataGridViewContentAlignment.MiddleLeft Then
                 e.CellStyle.Alignment = hdr
             ElseIf colOwn = DataGridViewContentAlignment.NotSet AndAlso (mDgv.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft OrElse mDgv.DefaultCellStyle.Alignment = DataGridViewContentAlignment.NotSet) Then
-                e.CellStyle.Alignment = ToContent(9, e.Value)
+                e.CellStyle.Alignment = ToContent(AlignmentSettings.flexAlignGeneral, e.Value)
             End If
             If isFixed Then
                 If c.Style.BackColor.IsEmpty Then e.CellStyle.BackColor = If(BackColorFixed.IsEmpty, SystemColors.Control, BackColorFixed)
