@@ -5,8 +5,8 @@
 -- and factors DECIMAL(15,4), codes compared unquoted INT, flags SMALLINT. Primary keys are the
 -- columns the code's UPDATE/DELETE statements use to find one row.
 -- The temporary views VIEW_TMP01_<emp>_<est>/VIEW_TMP02_... are created by the program itself.
--- After the tables of the program's SQL come the tables of the stand-ins and own classes (marked with
--- the note file they came from), then the rows the program needs to start.
+-- After the tables of the program's SQL come the tables of the maker's libraries, of the outside
+-- programs and services, and of the program's own classes, then the rows the program needs to start.
 
 CREATE TABLE BANCO_AGENCIA (
   bcoCodBanco VARCHAR(60),
@@ -1990,7 +1990,8 @@ CREATE TABLE WEB_PROGRAMACAO_FERIAS (
   prfNroPeriodoGozo INT
 );
 
--- (maker1.sql)
+-- Tables of the maker's libraries (the stand-ins in stubs/)
+
 -- Users (CR77LibLogin.CR_f77Login, oLogin). Senha = SHA-256 of the password, lower-case hex;
 -- NULL or '' = no password. Nivel 0 = administrator (every privilege, no restriction).
 CREATE TABLE SIS_USUARIO (
@@ -2006,7 +2007,6 @@ CREATE TABLE SIS_USUARIO (
   PRIMARY KEY (CodUsuario)
 );
 
--- (maker1.sql)
 -- Resources of each module (CRSegMgr80.RecursoSistema, CR77Lib.CR_f76BuscaPrivilegios).
 CREATE TABLE SIS_RECURSO (
   NroModulo  INT          NOT NULL,
@@ -2015,7 +2015,6 @@ CREATE TABLE SIS_RECURSO (
   PRIMARY KEY (NroModulo, CodRecurso)
 );
 
--- (maker1.sql)
 -- Privileges of a profile on a resource: letters L read, I insert, A alter, E delete,
 -- R reports/printing, X execute, S supervisor (e.g. 'LIAER').
 CREATE TABLE SIS_PERFIL_RECURSO (
@@ -2026,7 +2025,6 @@ CREATE TABLE SIS_PERFIL_RECURSO (
   PRIMARY KEY (CodPerfil, NroModulo, CodRecurso)
 );
 
--- (maker1.sql)
 -- Audit trail (CR77Lib.oAudit.CR_Registra).
 CREATE TABLE SIS_TRILHA_AUDITORIA (
   trlId          INT          NOT NULL AUTO_INCREMENT,
@@ -2040,7 +2038,6 @@ CREATE TABLE SIS_TRILHA_AUDITORIA (
   PRIMARY KEY (trlId)
 );
 
--- (maker2.sql)
 -- Module table (CR77Lib.CR_vModulo: CR_vModulo(n).Nome).
 CREATE TABLE SIS_MODULO (
   modNroModulo INT NOT NULL,
@@ -2049,7 +2046,6 @@ CREATE TABLE SIS_MODULO (
   PRIMARY KEY (modNroModulo)
 );
 
--- (maker2.sql)
 -- Module options (CROpcMgr80.CRGerenciadorOpcoes, oFAD.CR_fGetOpcaoModulo, the Opções dialog).
 CREATE TABLE SIS_OPCAO_MODULO (
   opmNroModulo   INT NOT NULL,
@@ -2059,7 +2055,6 @@ CREATE TABLE SIS_OPCAO_MODULO (
   PRIMARY KEY (opmNroModulo, opmNroOpcao)
 );
 
--- (maker2.sql)
 -- The payroll each user last selected in each company (CR_sSetIniParamCalc / CR_sGetIniParamCalc);
 -- the payroll itself is read back from PARAMCALC.
 CREATE TABLE SIS_PARAMCALC_USUARIO (
@@ -2074,7 +2069,6 @@ CREATE TABLE SIS_PARAMCALC_USUARIO (
   PRIMARY KEY (pcuCodUsuario, pcuCodEmpresa)
 );
 
--- (maker2.sql)
 -- Customisations shown in the Customização menu (CR_f77CarregaCustomizacoes / CR_s77ExecutaCustomizacao):
 -- cusCustomID '' = every customer; cusComando = program (and arguments) in the installation folder.
 CREATE TABLE SIS_CUSTOMIZACAO (
@@ -2086,7 +2080,6 @@ CREATE TABLE SIS_CUSTOMIZACAO (
   PRIMARY KEY (cusNroModulo, cusNroOpcao)
 );
 
--- (maker2.sql)
 -- Edit masks of fields (oModObj.CR_fGetMascEdicao): field 2 bank account, 3 agency, 4 CNPJ, 5 CEI,
 -- 6 CPF, 9 cost centre, 10 department, 14 PIS; key 'global' or a bank/agency code.
 CREATE TABLE SIS_MASCARA_EDICAO (
@@ -2097,7 +2090,6 @@ CREATE TABLE SIS_MASCARA_EDICAO (
   PRIMARY KEY (mscNroCampo, mscChave)
 );
 
--- (maker2.sql)
 -- Database version and service pack (oModObj.CR_f76GetDBVersao, fGetNroPackAtual).
 CREATE TABLE SIS_VERSAO_BD (
   vbdVersao      VARCHAR(20) NOT NULL,
@@ -2106,7 +2098,6 @@ CREATE TABLE SIS_VERSAO_BD (
   PRIMARY KEY (vbdVersao, vbdServicePack)
 );
 
--- (maker2.sql)
 -- eSocial parameters (oModObj.CR_fGetParamGlobalESocial: level 0; CR_f77GetParamEmpESocial: level 1).
 CREATE TABLE ESO_PARAMETRO (
   epaNivel        SMALLINT     NOT NULL,
@@ -2116,7 +2107,6 @@ CREATE TABLE ESO_PARAMETRO (
   PRIMARY KEY (epaNivel, epaCodEmpresa, epaNroParametro)
 );
 
--- (maker2.sql)
 -- GPS values per workstation for the summaries (oModObj.CR_f76InicializaValoresGPS / CR_f76AtualizaValoresGPS).
 CREATE TABLE REL_VALORES_GPS (
   rvgNroEstacao   VARCHAR(10) NOT NULL,
@@ -2128,7 +2118,6 @@ CREATE TABLE REL_VALORES_GPS (
   rvgValor        DECIMAL(15,2) NULL
 );
 
--- (maker2.sql)
 -- Values of the user-defined person fields of ESTRUT_CAMPO_USUARIO (oModObj.CR_fGetCampoUsuario).
 CREATE TABLE CAMPO_USUARIO_PESSOA (
   cupCodPessoa INT          NOT NULL,
@@ -2137,7 +2126,6 @@ CREATE TABLE CAMPO_USUARIO_PESSOA (
   PRIMARY KEY (cupCodPessoa, cupNroSeql)
 );
 
--- (maker2.sql)
 -- Access hours of users with a time-of-day restriction (oModObj.CR_f77VerificaRestrHorario):
 -- uhrDiaSemana 0 = every day, 1 = Sunday .. 7 = Saturday; hours as 'HH:MM'.
 CREATE TABLE SIS_USUARIO_HORARIO (
@@ -2147,7 +2135,8 @@ CREATE TABLE SIS_USUARIO_HORARIO (
   uhrHoraFim    VARCHAR(5)  NOT NULL
 );
 
--- (outside.sql)
+-- Tables of the outside programs and services (the calculation engine, ConsigaLinx)
+
 -- One row per station: the request the calculation dialog writes (SetControle) and the progress /
 -- end state the engine writes (Status: 0 waiting, 1 EmProcesso, 2 cancel requested by the
 -- dialog, 3 ConcluidoSucesso, 4 ConcluidoErro, 5 ConcluidoCancel). f77DialogoCalculoSelEmp shows its
@@ -2194,7 +2183,6 @@ CREATE TABLE REM_CONTROLE_CALCULO (
   PRIMARY KEY (NroEstacao)
 );
 
--- (outside.sql)
 -- ConsigaLinx: what the (absent) service knows of each employee.
 CREATE TABLE CONSIGALINX_COLABORADOR (
   clbCodPessoa INT NOT NULL,
@@ -2204,7 +2192,6 @@ CREATE TABLE CONSIGALINX_COLABORADOR (
   PRIMARY KEY (clbCodPessoa)
 );
 
--- (outside.sql)
 CREATE TABLE CONSIGALINX_INFORME_PARCELA (
   ipdIdLote VARCHAR(60) NOT NULL,
   ipdIdParcela VARCHAR(60) NOT NULL,
@@ -2219,7 +2206,8 @@ CREATE TABLE CONSIGALINX_INFORME_PARCELA (
   PRIMARY KEY (ipdIdLote, ipdIdParcela)
 );
 
--- (own1.sql)
+-- Tables of the program's own classes
+
 -- Scheduled benefit changes (o76BenefAltProgramada), the counterpart of CES_SALARIO_ALTPROG.
 CREATE TABLE BNF_BENEFICIO_ALTPROG (
   CodEmpresa VARCHAR(10) NOT NULL,
@@ -2233,7 +2221,6 @@ CREATE TABLE BNF_BENEFICIO_ALTPROG (
   PRIMARY KEY (CodEmpresa, CodPessoa, CodBeneficio, CompetVigencia)
 );
 
--- (own2.sql)
 -- Numbered vacation parameters (oParamFerias): parameter number + occurrence, text value, limit.
 CREATE TABLE PARAMETRO_FERIAS (
   parFerNroParametro SMALLINT NOT NULL,
@@ -2244,7 +2231,6 @@ CREATE TABLE PARAMETRO_FERIAS (
   PRIMARY KEY (parFerNroParametro, parFerNroOcorPar)
 );
 
--- (own2.sql)
 -- Queue of e-mail notices (o77EmlControleAviso); EML_AVISO keeps one "last sent" row per notice
 -- and person and cannot hold several pending notices of one kind.
 CREATE TABLE EML_CONTROLE_AVISO (
@@ -2258,7 +2244,6 @@ CREATE TABLE EML_CONTROLE_AVISO (
   PRIMARY KEY (ecaNroAviso)
 );
 
--- (own2.sql)
 -- Management hierarchy per person (o77EstrutChefias): chain of supervisors, 20 slots of 12 digits.
 CREATE TABLE ESTRUTURA_CHEFIAS (
   CodPessoa INT NOT NULL,
@@ -2272,7 +2257,6 @@ CREATE TABLE ESTRUTURA_CHEFIAS (
   PRIMARY KEY (CodPessoa)
 );
 
--- (own2.sql)
 -- Values of the user-defined register fields (ESTRUT_CAMPO_USUARIO) per person
 -- (oEstrCmpUsr, o76EstrutExtCadastro; the same values CR_fGetCampoUsuario reads).
 CREATE TABLE VALOR_CAMPO_USUARIO (
@@ -2284,7 +2268,6 @@ CREATE TABLE VALOR_CAMPO_USUARIO (
   PRIMARY KEY (vcuCodPessoa, vcuUsuNroSeql)
 );
 
--- (own2.sql)
 -- GRRF workers (oGrrfTrab; the grt* columns f77Grrf reads)
 CREATE TABLE GRRF_TRAB (
   grtCodEmpresa VARCHAR(3),
@@ -2294,7 +2277,6 @@ CREATE TABLE GRRF_TRAB (
   grtInscrTom VARCHAR(14)
 );
 
--- (own2.sql)
 -- Values and conversion factors of the economic indexes of INDIC_ECONOMICO (o77IndiceFator)
 CREATE TABLE INDICE_FATOR (
   ifaCodIndicEconomico VARCHAR(8) NOT NULL,
@@ -2305,7 +2287,6 @@ CREATE TABLE INDICE_FATOR (
   PRIMARY KEY (ifaCodIndicEconomico, ifaDtInicVigencia)
 );
 
--- (own2.sql)
 CREATE TABLE GRL_INFOR_ALVO_CLAUS_N (
   grcTipoBanco INT NOT NULL,
   grcCodInfAlvo VARCHAR(60) NOT NULL,
@@ -2318,13 +2299,11 @@ CREATE TABLE GRL_INFOR_ALVO_CLAUS_N (
 
 -- Rows the program needs to start
 
--- (maker1.sql)
 -- Seed: the administrator (level 0, no password) and the resources of module 6 (REM) that
 -- F_REM.F_fVerificaAcesso and f76SelFolhaEdita ask for.
 INSERT INTO SIS_USUARIO (CodUsuario, NomeUsuario, Senha, Nivel, NomeNivel, PrivilegioNivel, Habilitado, TempoMaxInatividade, RestricaoHorario)
 VALUES ('ADMIN', 'Administrador', NULL, 0, 'Administrador', 'LIAERXS', 1, 0, 0);
 
--- (maker1.sql)
 INSERT INTO SIS_RECURSO (NroModulo, CodRecurso, Descricao) VALUES
 (6, 'ALTSITCOL', 'Alteração de situação de colaborador'),
 (6, 'CADASTRO', 'Cadastros'),
@@ -2384,39 +2363,31 @@ INSERT INTO SIS_RECURSO (NroModulo, CodRecurso, Descricao) VALUES
 (6, 'LICPRELAT', 'Licença prêmio - Relatórios'),
 (6, 'M06.02.005.005', 'Seleção de folha - autorização do processo');
 
--- (maker2-seed.sql)
 -- The module (CR_vModulo(6).Nome, shown in the options dialog and messages).
 INSERT INTO SIS_MODULO (modNroModulo, modNome, modSigla) VALUES
 (6, 'Remuneração', 'REM');
 
--- (maker2-seed.sql)
 -- A company with one enabled branch (filHabilitado 0 = enabled), and the companies whose tables it
 -- uses (all its own).
 INSERT INTO EMPRESA (empCodEmpresa, empRazaoSocial, empTipoEmpresa) VALUES
 ('001', 'Empresa Modelo Ltda', 1);
 
--- (maker2-seed.sql)
 INSERT INTO FILIAL (filCodEmpresa, filNroFilial, filNomeFilial, filHabilitado, filCGCCompleto, filCEINumero,
   filCodTipoLogradouro, filEndRua, filEndNumero, filEndComplem, filEndBairro, filEndCidade, filEndEstado, filEndCEP) VALUES
 ('001', 1, 'Matriz', 0, '12345678000195', '', '1', 'Central', '100', '', 'Centro', 'São Paulo', 'SP', '01000000');
 
--- (maker2-seed.sql)
 INSERT INTO EMPRESA_DESCRITOR (dcrCodEmpresa, dcrCodEmpRubrica, dcrCodEmpTpFolha, dcrCodEmpLotac, dcrCodEmpCargo,
   dcrCodEmpBenef, dcrCodEmpPrest, dcrCodEmpPlnContbl, dcrCodEmpHorar, dcrCodEmpCCusto, dcrCodEmpTabSalar,
   dcrCodEmpEquip, dcrCodEmpExMed) VALUES
 ('001', '001', '001', '001', '001', '001', '001', '001', '001', '001', '001', '001', '001');
 
--- (maker2-seed.sql)
 -- The administrator's profile and its company (CR_f76CarregaEmpresasUsuario, CR_f77IniciaEmpresa).
 INSERT INTO SIS_USUARIO_PERFIL (CodUsuario, CodPerfil) VALUES ('ADMIN', 'ADMIN');
 
--- (maker2-seed.sql)
 INSERT INTO SIS_PERFIL_EMPRESA (CodPerfil, CodEmpresa) VALUES ('ADMIN', '001');
 
--- (maker2-seed.sql)
 INSERT INTO SIS_PERFIL_FILIAL (CodPerfil, CodEmpresa, NroFilial) VALUES ('ADMIN', '001', 1);
 
--- (maker2-seed.sql)
 -- Parameters read at start: installation 1 (registration numbers unique per company: 1 = yes),
 -- installation 3 (minute fractions, used when company parameter 29 is blank), company 1 (as
 -- installation 1), company 29 (minute fractions of the company; blank = use installation 3).
@@ -2424,16 +2395,13 @@ INSERT INTO PARAMETRO_INSTALACAO (parInsNroSequencial, parInsNomeParametro, parI
 (1, 'Numeração de matrícula única por empresa', '1'),
 (3, 'Tratamento de frações de minuto', '0');
 
--- (maker2-seed.sql)
 INSERT INTO PARAMETRO_EMPRESA (parEmpCodEmpresa, parEmpNroSequencial, parEmpConteudoParam) VALUES
 ('001', 1, '1'),
 ('001', 29, '');
 
--- (maker2-seed.sql)
 -- Database version: the main window shows reports 022/023 from service pack 20 on.
 INSERT INTO SIS_VERSAO_BD (vbdVersao, vbdServicePack, vbdDataHora) VALUES ('8.0', 24, '2024-01-01 00:00:00');
 
--- (maker2-seed.sql)
 -- Options of module 6 read by F_REM.F_sCarregaOpcoes (0..16); a blank value of options 0-3, 7, 9
 -- and 10 would mean "on", so each has its value.
 INSERT INTO SIS_OPCAO_MODULO (opmNroModulo, opmNroOpcao, opmDenominacao, opmValor) VALUES
@@ -2455,7 +2423,6 @@ INSERT INTO SIS_OPCAO_MODULO (opmNroModulo, opmNroOpcao, opmDenominacao, opmValo
 (6, 15, 'Utilizar rubricas pré-determinadas no processamento de férias (1 = sim)', '0'),
 (6, 16, 'Grupo de rubricas pré-determinadas no processamento de férias', '0');
 
--- (maker2-seed.sql)
 -- Edit masks the reports ask for with the key 'global'.
 INSERT INTO SIS_MASCARA_EDICAO (mscNroCampo, mscChave, mscMascara, mscFormato) VALUES
 (2, 'global', '##########-#', '@@@@@@@@@@-@'),

@@ -4,7 +4,7 @@ Option Explicit On
 Imports CR77LibLogin
 
 ''' <summary>
-''' The jobs of the Arquivo, Cadastros (with Atividades), Opções and Ajuda menus and of the toolbar
+''' The tasks of the Arquivo, Cadastros (with Atividades), Opções and Ajuda menus and of the toolbar
 ''' buttons that are not menu duplicates, run from the main window as the user does, then the
 ''' rules they rest on (privileges, pick lists, toolbar clicks).
 ''' </summary>
@@ -71,13 +71,13 @@ Public Class MenuArquivoCadastrosTests
         Assert.Equal("01", f.txUltSituacao.Text)
         Assert.Equal("Ativo", f.lblSituacao.Caption)
 
-        f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBInclui)
         Assert.True(f.txeDataIni.Enabled)
         f.txeDataIni.Text = "01/03/2024"
         Escolhe("05")
         f.cmdPlist(0).PerformClick()
         Assert.Equal("05", f.txCodSit.Text)
-        f.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTbSalva)
         Assert.Equal("05", TestDb.Valor("SELECT sitCodSituacao FROM SITUACAO_PESSOA WHERE sitCodPessoa = 10 AND sitDataInicio = '2024-03-01'"))
         f.grCot.Row = 1 : f.grCot.Col = 0
         Assert.Equal("01/03/2024", f.grCot.Text)
@@ -211,7 +211,7 @@ Public Class MenuArquivoCadastrosTests
         Dim f = Aberta(Of f76RubricaCadastro)()
         Assert.Contains(Nos(CType(f.TWRub, TreeView).Nodes.Cast(Of TreeNode)()), Function(n) n.Text.StartsWith("10") AndAlso n.Text.EndsWith("- Salário base"))
 
-        f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBInclui)
         Dim e = Aberta(Of f76RubricaEditaESocial30)()
         Assert.True(e.txCodRub.Enabled AndAlso e.txDenom.Enabled)
         e.txCodRub.Text = "20"
@@ -221,7 +221,7 @@ Public Class MenuArquivoCadastrosTests
         e.cbTpRub.ListIndex = 0
         e.cbNatRub.ListIndex = 1
         If e.cbFilial.ListIndex < 0 Then e.cbFilial.ListIndex = 0
-        e.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA
+        e.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTbSalva)
         Assert.Equal("Horas extras", TestDb.Valor("SELECT rubDenominacao FROM RUBRICA WHERE rubCodEmpresa = '001' AND rubCodigoRubrica = 20"))
         Assert.Equal("P", TestDb.Valor("SELECT rubTipo FROM RUBRICA WHERE rubCodigoRubrica = 20"))
         Assert.Equal("I", TestDb.Valor("SELECT rubComposicao FROM RUBRICA WHERE rubCodigoRubrica = 20"))
@@ -240,11 +240,11 @@ Public Class MenuArquivoCadastrosTests
         ' second slot keeps its type 2 from ESO_PROCESSO_ESOCIAL.
         e.CRTBAR1.CR_ClicaBotao(1)                      ' SAI
         Programa.ClicaNo(CType(f.TWRub, TreeView), "10")
-        f.CRTBAR1.CR_ClicaBotao(4)                      ' EDITA
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBEdita)
         e = Aberta(Of f76RubricaEditaESocial30)()
         Assert.Equal("10", e.txCodRub.Text)
         e.txESProcINSS1.Text = "123"
-        e.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA
+        e.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTbSalva)
         Assert.Equal(2, CInt(TestDb.Valor("SELECT rubESTipoProcesso1INSS FROM RUBRICA_ESOCIAL_PROCESSOS WHERE rubCodigoRubrica = 10 AND rubNroFilLocal = 1")))
     End Sub
 
@@ -277,10 +277,10 @@ Public Class MenuArquivoCadastrosTests
                 e.text1(1).Text = "123"
                 e.txNroVzs.Text = "0"
                 e.txValor.Text = "80,50"
-                e.CRTBAR1.CR_ClicaBotao(6)              ' SALVA
+                e.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTbSalva)
                 e.CRTBAR1.CR_ClicaBotao(1)              ' SAI
             End Sub)
-        f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBInclui)
         Assert.Equal(80.5D, CDec(TestDb.Valor("SELECT rfxValor FROM RUBRICA_FIXA WHERE rfxCodigoRubrica = 31 AND rfxCriCodPessoa = 10 AND rfxDtInicioVigencia = '2024-02-01'")))
         Assert.Equal("010001", TestDb.Valor("SELECT rfxMatrizAcesso FROM RUBRICA_FIXA WHERE rfxCodigoRubrica = 31"))
 
@@ -301,14 +301,14 @@ Public Class MenuArquivoCadastrosTests
         Programa.QuandoAbrir(Of f76RubFixEdita)(
             Sub(e)
                 e.txValor.Text = "175,00"
-                e.CRTBAR1.CR_ClicaBotao(6)              ' SALVA
+                e.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTbSalva)
                 e.CRTBAR1.CR_ClicaBotao(1)              ' SAI
             End Sub)
-        g.CRTBAR1.CR_ClicaBotao(4)                      ' EDITA
+        g.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBEdita)
         Assert.Empty(Programa.Mensagens)
         Assert.Equal(175D, CDec(TestDb.Valor("SELECT rfxValor FROM RUBRICA_FIXA WHERE rfxCodigoRubrica = 31 AND rfxCriCodPessoa = 10")))
         Programa.ClicaNo(g.TWRFix, "Ocorr")
-        g.CRTBAR1.CR_ClicaBotao(5)                      ' EXCLUI
+        g.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBBotaoEXCLUI)
         Assert.Equal(0L, CLng(TestDb.Valor("SELECT COUNT(*) FROM RUBRICA_FIXA WHERE rfxCodigoRubrica = 31")))
     End Sub
 
@@ -318,13 +318,13 @@ Public Class MenuArquivoCadastrosTests
         Dim m = Programa.AbreMDIComEmpresa()
         m.mnuCadOpc_004.PerformClick()
         Dim f = Aberta(Of f76Grupos)()
-        f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBInclui)
         Assert.True(f.txCodigo.Enabled AndAlso f.txDenominacao.Enabled)
         f.txCodigo.Text = "7"
         f.txDenominacao.Text = "Proventos fixos"
-        f.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTbSalva)
         Assert.Equal("Proventos fixos", TestDb.Valor("SELECT grpDenominacao FROM GRUPO WHERE grpCodEmpresa = '001' AND grpCodGrupo = 7"))
-        f.CRTBAR1.CR_ClicaBotao(7)                      ' CANCELA reloads the grid
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTbCancela) ' reloads the grid
         Assert.Contains("Proventos fixos", Enumerable.Range(0, f.Grid1.Cols).Select(Function(c) CStr(f.Grid1.TextMatrix(1, c))))
     End Sub
 
@@ -334,12 +334,12 @@ Public Class MenuArquivoCadastrosTests
         Dim m = Programa.AbreMDIComEmpresa()
         m.mnuCadOpc_006.PerformClick()
         Dim f = Aberta(Of f76FolhasCadastro)()
-        f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBInclui)
         Assert.True(f.txeTpFolha.Enabled AndAlso f.txDenom.Enabled AndAlso f.cbTpFol.Enabled)
         f.txeTpFolha.Text = "01.01"
         f.txDenom.Text = "Folha mensal"
         f.cbTpFol.ListIndex = 0
-        f.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTbSalva)
         Assert.Equal("Folha mensal", TestDb.Valor("SELECT tflDenominFolha FROM TIPOFOLHA WHERE tflCodEmpresa = '001' AND tflCodFolha = '0101'"))
         Assert.Equal(1, CInt(TestDb.Valor("SELECT tflTipoFolha FROM TIPOFOLHA WHERE tflCodFolha = '0101'")))
         Assert.Contains(Nos(CType(f.TWFolhas, TreeView).Nodes.Cast(Of TreeNode)()), Function(n) n.Text.Contains("Folha mensal"))
@@ -376,9 +376,9 @@ Public Class MenuArquivoCadastrosTests
         Assert.Equal(1000D, CDec(TestDb.Valor("SELECT tbfValorLimiteSup FROM TABELA_FAIXA WHERE tbfCodTabela = 'T01' AND tbfNroFaixa = 1 AND tbfDtInicVigencia = '2024-01-01'")))
         Assert.Equal(50D, CDec(TestDb.Valor("SELECT tbfValorDeduzir FROM TABELA_FAIXA WHERE tbfCodTabela = 'T01' AND tbfDtInicVigencia = '2024-01-01'")))
 
-        f.CRTBAR1.CR_ClicaBotao(9)                      ' IMPRIME
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
         Dim imp = Aberta(Of f76TabFaixaImprime)()
-        imp.CRTBAR1.CR_ClicaBotao(9)
+        imp.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
         Assert.Contains("rrtbfx", Relatorio())
         Assert.Contains("{TABELA_HEADER.tabCodTabela} = 'T01'", Relatorio())
 
@@ -407,13 +407,13 @@ Public Class MenuArquivoCadastrosTests
         Dim m = Programa.AbreMDIComEmpresa()
         m.mnuativ_000.PerformClick()
         Dim f = Aberta(Of F77CadAtivCtrl)()
-        f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBInclui)
         Assert.Equal("1", f.TxCodAtividade.Text)
         Assert.True(f.TxDenAtividade.Enabled AndAlso f.cbCodAtivMitadex.Enabled)
         f.TxDenAtividade.Text = "Fechar movimento"
         f.TxDiaPrevistoAtiv.Text = "5"
         f.cbCodAtivMitadex.ListIndex = 0
-        f.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTbSalva)
         Assert.Equal("Fechar movimento", TestDb.Valor("SELECT DenAtividade FROM CAD_ATIV_CTRL WHERE CodAtividade = '1'"))
         Assert.Equal("1", CStr(TestDb.Valor("SELECT CodAtivMitadex FROM CAD_ATIV_CTRL WHERE CodAtividade = '1'")))
         f.grGrid.Row = 1 : f.grGrid.Col = 1
@@ -433,9 +433,9 @@ Public Class MenuArquivoCadastrosTests
         Assert.Equal("Fechar movimento", f.grGrid.Text)
 
         Programa.ClicaCelula(f.grGrid, 1, 0)                     ' the activity, then EDITA: done today
-        f.CRTBAR1.CR_ClicaBotao(4)
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBEdita)
         f.ChkAtivRealizada.Value = 1
-        f.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA, with a line in the history
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTbSalva) ' with a line in the history
         Assert.Equal(1, CInt(TestDb.Valor("SELECT AtivRealizada FROM CAD_ATIV_EXEC WHERE CodAtividade = '1' AND Competencia = " & compet)))
         Assert.Equal(Today, CDate(TestDb.Valor("SELECT DataRealizacao FROM CAD_ATIV_EXEC WHERE CodAtividade = '1'")))
         Assert.Equal("ADMIN", TestDb.Valor("SELECT CodUsuario FROM CAD_ATIV_EXEC_LOG WHERE CodAtividade = '1' AND AtivRealizada = 1"))
@@ -447,7 +447,7 @@ Public Class MenuArquivoCadastrosTests
         Dim m = Programa.AbreMDIComEmpresa()
         m.mnuCadOpc_010.PerformClick()
         Dim f = Aberta(Of f77CalendHeader)()
-        f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBInclui)
         Assert.True(f.txCodGrupo.Enabled AndAlso f.txDenom.Visible)
         f.txCodGrupo.Text = "C1"
         f.txDenom.Text = "Calendário da matriz"
@@ -455,7 +455,7 @@ Public Class MenuArquivoCadastrosTests
         Escolhe("001")
         f.cmdPList(1).PerformClick()
         Assert.Equal("Empresa Modelo Ltda", f.txEmpresa.Text)
-        f.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTbSalva)
         Assert.Equal("001", TestDb.Valor("SELECT CodEmpresa FROM FIN_CALEND_HEADER WHERE CodCalend = 'C1'"))
         Assert.Equal(1, CInt(TestDb.Valor("SELECT Abrangencia FROM FIN_CALEND_HEADER WHERE CodCalend = 'C1'")))
 
@@ -475,9 +475,9 @@ Public Class MenuArquivoCadastrosTests
         d.cmdGeraCalendario.PerformClick()
         Assert.Equal(2, CInt(TestDb.Valor("SELECT TipoOcorrencia FROM FIN_CALEND_DETALHE WHERE CodCalend = 'C1' AND Dia = '2024-12-25'")))
 
-        d.CRTBAR1.CR_ClicaBotao(9)                      ' IMPRIME
+        d.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
         Dim imp = Aberta(Of f77CalendImp)()
-        imp.CRTBAR1.CR_ClicaBotao(9)
+        imp.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
         Assert.Contains("rrcldr", Relatorio())
         Assert.Contains("{FIN_CALEND_DETALHE.CodCalend} = 'C1'", Relatorio())
     End Sub
@@ -537,7 +537,7 @@ Public Class MenuArquivoCadastrosTests
         calc.Close()
     End Sub
 
-    '--- Rules the jobs rest on -------------------------------------------------------------
+    '--- Rules the tasks rest on ------------------------------------------------------------
 
     <Fact>
     Public Sub Regra_UsuarioSemPrivilegio_MenuDesligadoEInclusaoRecusada()
@@ -556,12 +556,12 @@ Public Class MenuArquivoCadastrosTests
 
         m.mnuCadOpc_004.PerformClick()                  ' GRUPO: read only
         Dim f = Aberta(Of f76Grupos)()
-        f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBInclui)
         Assert.Contains(Programa.Mensagens, Function(s) s.Contains("OPER não tem privilégio de inclusão"))
         Assert.False(f.frEdicao.Enabled)
         f.txCodigo.Text = "8"
         f.txDenominacao.Text = "Sem direito"
-        f.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA is refused as well
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTbSalva) ' refused as well
         Assert.Equal(0L, CLng(TestDb.Valor("SELECT COUNT(*) FROM GRUPO")))
     End Sub
 
@@ -571,7 +571,7 @@ Public Class MenuArquivoCadastrosTests
         Dim m = Programa.AbreMDIComEmpresa()
         m.Toolbar_Button11.PerformClick()               ' FOLHAS
         Dim f = Aberta(Of f76FolhasCadastro)()
-        f.CRTBAR1.CR_ClicaBotao(3)                      ' INCLUI
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBInclui)
         f.cbRegPrev.ListIndex = 1                       ' RGPS: no benefit type
         Assert.False(f.cmdPLst(0).Enabled)
         f.cbRegPrev.ListIndex = 3                       ' benefits: the "..." list applies
@@ -586,7 +586,7 @@ Public Class MenuArquivoCadastrosTests
         f.txeTpFolha.Text = "09.01"
         f.txDenom.Text = "Benefícios"
         f.cbTpFol.ListIndex = 3
-        f.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTbSalva)
         Assert.Equal("02", TestDb.Valor("SELECT tflTipoBenPrev FROM TIPOFOLHA WHERE tflCodFolha = '0901'"))
         Assert.Equal(3, CInt(TestDb.Valor("SELECT tflTipoRegPrev FROM TIPOFOLHA WHERE tflCodFolha = '0901'")))
     End Sub

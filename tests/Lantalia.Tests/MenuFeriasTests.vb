@@ -59,7 +59,7 @@ Public Class MenuFeriasTests
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Presses a key on a control as the user does (KeyDown, and KeyPress for Enter).</summary>
+    ''' <summary>Chooses the first item of the combo box that starts with inicio.</summary>
     Private Shared Sub Escolhe(cb As ComboBox, inicio As String)
         For i = 0 To cb.Items.Count - 1
             If cb.Items(i).ToString().StartsWith(inicio) Then cb.SelectedIndex = i : Exit Sub
@@ -356,7 +356,7 @@ Public Class MenuFeriasTests
             Assert.Contains("{MEMORIA_CALCULO.memDataCompet} =202306 and{MEMORIA_CALCULO.memTipoFolhaSecund} = '0200'", Item(r, "Fórmula de seleção"))
             f2.Close()
 
-            ' The integrated issue asks for the receipts and then the calculation memory.
+            ' The integrated printing (Emissão Integrada) asks for the receipts and then the calculation memory.
             Dim f3 = Abre(Of f77GeralFerias)(Sub() m.mnuPagOpcFer_012.PerformClick())
             Dim rs = Requisicoes(Sub() Clica(f3.CRTBAR1, "IMPRIME"))
             Assert.Equal({"rrrcfr", "rrmemn"}, rs.Select(Function(x) Item(x, "Relatório")).ToArray())

@@ -82,7 +82,7 @@ Public Class MenuFolhaTests
     ''' <summary>Presses IMPRIME on the form's toolbar; a new request must be written.</summary>
     Private Shared Function Imprime(f As Object) As String
         Dim antes = CRRelMgr80.CRGerenciadorRelatorios.UltimoArquivo
-        f.CRTBAR1.CR_ClicaBotao(9)
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
         Application.DoEvents()
         Assert.True(CRRelMgr80.CRGerenciadorRelatorios.UltimoArquivo <> antes, "nothing printed; messages: " & Msgs())
         Return Requisicao()

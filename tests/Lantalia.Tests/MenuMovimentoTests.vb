@@ -84,11 +84,11 @@ Public Class MenuMovimentoTests
                 e.txeDtIniVig.Text = "01/03/2024"
                 e.txeDtFimVig.Text = "31/03/2024"
                 e.txeDtPag.Text = "05/04/2024"
-                e.CRTBAR1.CR_ClicaBotao(6)
+                e.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTbSalva)
                 e.cmdSetaParam.PerformClick()
                 e.CRTBAR1.CR_ClicaBotao(1)
             End Sub)
-        c.CRTBAR1.CR_ClicaBotao(3)
+        c.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBInclui)
 
         Assert.Equal(1L, CLng(TestDb.Valor("SELECT COUNT(*) FROM PARAMCALC WHERE pclCodEmpresa = '001' AND pclCodFolha = '0101' AND pclDataCompetencia = 202403 AND pclDtInicVigencia = '2024-03-01' AND pclDataPagto = '2024-04-05'")))
         Assert.True(F_REM.F_fFolhaSelec, Msgs())
@@ -162,12 +162,12 @@ Public Class MenuMovimentoTests
         f.txCodRub.Text = "102"
         f.txRef.Text = "2"
         f.txVal.Text = "75"
-        f.CRTBAR1.CR_ClicaBotao(6)                      ' SALVA
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTbSalva)
         Assert.True(1L = Movimentos("movCodPessoa = 1001 AND movCodRubrica = 102 AND movValor = 75 AND movReferencia = 2"), Msgs())
         Assert.Equal("102", f.grLanc.TextMatrix(1, 1))
 
         ClicaCelula(f.grLanc, 1, 1)
-        f.CRTBAR1.CR_ClicaBotao(5)                      ' EXCLUI (confirmed)
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBBotaoEXCLUI) ' confirmed
         Assert.Equal(0L, Movimentos())
         Assert.Equal("", f.grLanc.TextMatrix(1, 1))
     End Sub
@@ -217,7 +217,7 @@ Public Class MenuMovimentoTests
         Dim antes = CRRelMgr80.CRGerenciadorRelatorios.UltimoArquivo
         f.lstTpPes.Selected(0) = True
         f.cbFilial.ListIndex = 0                        ' 0001 - Matriz
-        f.CRTBAR1.CR_ClicaBotao(9)                      ' IMPRIME
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
         Dim arq = CRRelMgr80.CRGerenciadorRelatorios.UltimoArquivo
         Assert.True(arq <> antes, Msgs())
         Dim req = IO.File.ReadAllText(arq)
@@ -412,10 +412,10 @@ Public Class MenuMovimentoTests
                         ClicaCelula(l.Grid1, 2, 0)
                     End Sub)
                 e.cmdAprop.PerformClick()
-                e.CRTBAR1.CR_ClicaBotao(6)
+                e.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTbSalva)
                 e.CRTBAR1.CR_ClicaBotao(1)
             End Sub)
-        c.CRTBAR1.CR_ClicaBotao(3)
+        c.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBInclui)
         Assert.Equal({"0101 01/03/2024", "0101 01/02/2024"}, lista)
         Assert.True(1L = CLng(TestDb.Valor("SELECT COUNT(*) FROM PARAMCALC WHERE pclCodFolha = '0103' AND pclCodFolhaAprop = '0101' AND pclDataCompetencia = 202403 AND pclDtInicVigencia = '2024-02-01' AND pclDtFimVigencia = '2024-02-29'")), Msgs())
     End Sub

@@ -53,7 +53,7 @@ Public Class MenuRelatoriosTests
     ''' <summary>Presses IMPRIME on the form's toolbar; something must be printed.</summary>
     Private Shared Sub Imprime(barra As CRToolBar80.CRTBAR)
         Dim antes = CRRelMgr80.CRGerenciadorRelatorios.UltimoArquivo
-        barra.CR_ClicaBotao(9)
+        barra.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
         Application.DoEvents()
         Assert.True(CRRelMgr80.CRGerenciadorRelatorios.UltimoArquivo <> antes, "nothing printed; messages: " & String.Join(" | ", Programa.Mensagens))
     End Sub
@@ -341,9 +341,9 @@ Public Class MenuRelatoriosTests
         f.lstCampos(0).Selected(0) = True
         Clica(f.cmdAdicionaOuRemove(0))
         Clica(f.cmdSalvaCons)
-        f.CRTBAR2.CR_ClicaBotao(3)
+        f.CRTBAR2.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBInclui)
         Digita(f.TxNome, "Horas do mês")
-        f.CRTBAR2.CR_ClicaBotao(6)
+        f.CRTBAR2.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTbSalva)
         Dim cod = CStr(TestDb.Valor("SELECT griCodInfAlvo FROM GRL_INFOR_ALVO_N WHERE griTipoBanco = 50 AND griDenominacao = 'Horas do mês'"))
         Assert.Equal("01.01", CStr(TestDb.Valor("SELECT TRIM(grcTextoSegmento) FROM GRL_INFOR_ALVO_CLAUS_N WHERE grcCodInfAlvo = '" & cod & "' AND grcCodClausula = '08'")))
         ' Filters cleared, then the saved query chosen from the list brings them back.
@@ -469,11 +469,11 @@ Public Class MenuRelatoriosTests
         Dim antes = CRRelMgr80.CRGerenciadorRelatorios.UltimoArquivo
         ' Settings without [Relatorios] Pasta.
         CR77Lib.CR_oRegConexao.PastaRelatorios = ""
-        f.CRTBAR1.CR_ClicaBotao(9)
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
         Assert.Contains(Programa.Mensagens, Function(m) m.Contains("nº 2") AndAlso m.Contains("Pasta de relatórios não configurada"))
         ' A reports folder that cannot be created.
         CR77Lib.CR_oRegConexao.PastaRelatorios = "/proc/lantalia-relatorios"
-        f.CRTBAR1.CR_ClicaBotao(9)
+        f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
         Assert.Contains(Programa.Mensagens, Function(m) m.Contains("nº 3") AndAlso m.Contains("Não foi possível gravar a requisição do relatório em '/proc/lantalia-relatorios'"))
         Assert.Equal(antes, CRRelMgr80.CRGerenciadorRelatorios.UltimoArquivo)
     End Sub
