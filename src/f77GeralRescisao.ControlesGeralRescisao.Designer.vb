@@ -61,7 +61,7 @@ Partial Class f77GeralRescisao
 	Public WithEvents opAprRem_005 As VBLibrary.VB6OptionButton
 	Public WithEvents Label7 As VBLibrary.VB6Label
 	Public WithEvents SSTab1_TabPage2 As System.Windows.Forms.TabPage
-	Public WithEvents dfsafsd As VBLibrary.VB6Frame
+	Public WithEvents frSelCmp As VBLibrary.VB6Frame
 	Public WithEvents ChkSelCmp_001 As VBLibrary.VB6CheckBox
 	Public WithEvents ChkSelCmp_002 As VBLibrary.VB6CheckBox
 	Public WithEvents ChkSelCmp_003 As VBLibrary.VB6CheckBox

@@ -68,7 +68,7 @@ Partial Class f77GeralRescisao
         Me.opAprRem_005 = New VBLibrary.VB6OptionButton
         Me.Label7 = New VBLibrary.VB6Label
         Me.SSTab1_TabPage2 = New System.Windows.Forms.TabPage
-        Me.dfsafsd = New VBLibrary.VB6Frame
+        Me.frSelCmp = New VBLibrary.VB6Frame
         Me.ChkSelCmp_001 = New VBLibrary.VB6CheckBox
         Me.ChkSelCmp_002 = New VBLibrary.VB6CheckBox
         Me.ChkSelCmp_003 = New VBLibrary.VB6CheckBox
@@ -126,7 +126,7 @@ Partial Class f77GeralRescisao
         Me.Frame10.SuspendLayout()
         Me.Frame6.SuspendLayout()
         Me.SSTab1_TabPage2.SuspendLayout()
-        Me.dfsafsd.SuspendLayout()
+        Me.frSelCmp.SuspendLayout()
         Me.frRelatorio.SuspendLayout()
         Me.Frame3.SuspendLayout()
         Me.Frame9.SuspendLayout()
@@ -937,7 +937,7 @@ Partial Class f77GeralRescisao
         'SSTab1_TabPage2
         '
         Me.SSTab1_TabPage2.BackColor = System.Drawing.SystemColors.Control
-        Me.SSTab1_TabPage2.Controls.Add(Me.dfsafsd)
+        Me.SSTab1_TabPage2.Controls.Add(Me.frSelCmp)
         Me.SSTab1_TabPage2.Controls.Add(Me.frRelatorio)
         Me.SSTab1_TabPage2.Controls.Add(Me.Frame3)
         Me.SSTab1_TabPage2.Controls.Add(Me.Frame9)
@@ -950,23 +950,23 @@ Partial Class f77GeralRescisao
         Me.SSTab1_TabPage2.TabIndex = 2
         Me.SSTab1_TabPage2.Text = "Req. Seguro-Desemprego"
         '
-        'dfsafsd
+        'frSelCmp
         '
-        Me.dfsafsd.BackColor = System.Drawing.SystemColors.Control
-        Me.dfsafsd.Controls.Add(Me.ChkSelCmp_001)
-        Me.dfsafsd.Controls.Add(Me.ChkSelCmp_002)
-        Me.dfsafsd.Controls.Add(Me.ChkSelCmp_003)
-        Me.dfsafsd.Controls.Add(Me.ChkSelCmp_000)
-        Me.dfsafsd.Controls.Add(Me.ChkSelCmp_004)
-        Me.dfsafsd.Controls.Add(Me.ChkSelCmp_005)
-        Me.dfsafsd.Controls.Add(Me.Label8)
-        Me.dfsafsd.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.dfsafsd.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.dfsafsd.Location = New System.Drawing.Point(12, 212)
-        Me.dfsafsd.Name = "dfsafsd"
-        Me.dfsafsd.Size = New System.Drawing.Size(406, 177)
-        Me.dfsafsd.TabIndex = 80
-        Me.dfsafsd.TabStop = False
+        Me.frSelCmp.BackColor = System.Drawing.SystemColors.Control
+        Me.frSelCmp.Controls.Add(Me.ChkSelCmp_001)
+        Me.frSelCmp.Controls.Add(Me.ChkSelCmp_002)
+        Me.frSelCmp.Controls.Add(Me.ChkSelCmp_003)
+        Me.frSelCmp.Controls.Add(Me.ChkSelCmp_000)
+        Me.frSelCmp.Controls.Add(Me.ChkSelCmp_004)
+        Me.frSelCmp.Controls.Add(Me.ChkSelCmp_005)
+        Me.frSelCmp.Controls.Add(Me.Label8)
+        Me.frSelCmp.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.frSelCmp.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.frSelCmp.Location = New System.Drawing.Point(12, 212)
+        Me.frSelCmp.Name = "frSelCmp"
+        Me.frSelCmp.Size = New System.Drawing.Size(406, 177)
+        Me.frSelCmp.TabIndex = 80
+        Me.frSelCmp.TabStop = False
         '
         'ChkSelCmp_001
         '
@@ -1522,7 +1522,7 @@ Partial Class f77GeralRescisao
         Me.Frame6.PerformLayout()
         Me.SSTab1_TabPage2.ResumeLayout(False)
         Me.SSTab1_TabPage2.PerformLayout()
-        Me.dfsafsd.ResumeLayout(False)
+        Me.frSelCmp.ResumeLayout(False)
         Me.frRelatorio.ResumeLayout(False)
         Me.Frame3.ResumeLayout(False)
         Me.Frame9.ResumeLayout(False)
