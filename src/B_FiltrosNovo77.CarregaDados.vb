@@ -25,7 +25,6 @@ Partial Module B_FiltrosNovo77
         Dim i As Short
         Dim k As Short
         Dim iNum As Short
-        Dim iResp As Short
 
         Dim iCodEmpresa As String
         Dim iCodCargo As String
@@ -1400,9 +1399,8 @@ L11:
         Exit Sub
 L13:
         ' CR_TrataErros decides how to continue: 5 resumes at the statement after the one that
-        ' failed, and any other value goes to cleanup. iResp holds that answer.
-        iResp = oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "sCarregaDados77 - Linha: " & Erl)
-        If iResp = 5 Then
+        ' failed, and any other value goes to cleanup.
+        If oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "sCarregaDados77 - Linha: " & Erl) = 5 Then
             Resume Next
         End If
         Resume L11

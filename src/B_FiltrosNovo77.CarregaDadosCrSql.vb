@@ -24,7 +24,6 @@ Partial Module B_FiltrosNovo77
 
         Dim wOrdem As Short
         Dim wOrdemDad As Short
-        Dim wRetErr As Short
 
         Dim wIdxLst As Short
 
@@ -1191,12 +1190,10 @@ L12:
         VisualBasic6_Support.Screen6.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 L13:
-        wRetErr = oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "sCarregaDadosCrSql77 - Linha: " & Erl())
         ' CR_TrataErros decides recovery. A result of 5 resumes at the statement after the failing
         ' one, so a list may end up partly filled. Any other result jumps to L12, which still
-        ' closes rs and restores the mouse pointer. The result is kept apart from wOrdemDad, so a
-        ' resumed fill still targets the filter's own list.
-        If wRetErr = 5 Then Resume Next
+        ' closes rs and restores the mouse pointer.
+        If oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "sCarregaDadosCrSql77 - Linha: " & Erl()) = 5 Then Resume Next
         Resume L12
 
 

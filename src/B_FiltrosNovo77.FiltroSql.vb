@@ -123,8 +123,7 @@ TrataErro:
         Exit Sub
 
 TrataErro:
-        j = CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Sub: sCarregaVetorFolha77")
-        If j = 5 Then Resume Next
+        If CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Sub: sCarregaVetorFolha77") = 5 Then Resume Next
     End Sub
 
     '--------------------------------------------------------------------------------

@@ -14,17 +14,16 @@ Partial Friend Class f76ComparativoMensal
         Dim o As o77ParametroCalculo
         Dim k As Short
         Dim c As Short
-        Dim iRes As Short
         Dim TipoFolha As Short
         Dim lCompet(1) As Integer
 
         If oLib.CR_fValidaCompetencia(CRLib80.CRBiblioteca.GetTextBoxValue(txeCompet1)) <> 0 Then
-            iRes = oErr.CR_Msg(535, 16, "Crítica")
+            oErr.CR_Msg(535, 16, "Crítica")
             txeCompet1.SetFocus()
             Exit Sub
         End If
         If oLib.CR_fValidaCompetencia(CRLib80.CRBiblioteca.GetTextBoxValue(txeCompet2)) <> 0 Then
-            iRes = oErr.CR_Msg(535, 16, "Crítica")
+            oErr.CR_Msg(535, 16, "Crítica")
             txeCompet2.SetFocus()
             Exit Sub
         End If
@@ -98,8 +97,7 @@ fim:
         Exit Sub
 
 TrataErro:
-        iRes = oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Exibição da Tela")
-        If iRes = 5 Then Resume Next
+        If oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Exibição da Tela") = 5 Then Resume Next
         Resume fim
     End Sub
 
@@ -122,19 +120,18 @@ TrataErro:
         Dim sCompet2 As String
         Dim dIni As Object
         Dim nTpFol As Short
-        Dim iRes As Short
 
         On Error GoTo L1
 
         sCompet1 = CRLib80.CRBiblioteca.GetTextBoxValue(txeCompet1)
         sCompet2 = CRLib80.CRBiblioteca.GetTextBoxValue(txeCompet2)
         If oLib.CR_fValidaCompetencia(sCompet1) <> 0 Then
-            iRes = oErr.CR_Msg(535, 16, "Crítica")
+            oErr.CR_Msg(535, 16, "Crítica")
             txeCompet1.SetFocus()
             Exit Sub
         End If
         If oLib.CR_fValidaCompetencia(sCompet2) <> 0 Then
-            iRes = oErr.CR_Msg(535, 16, "Crítica")
+            oErr.CR_Msg(535, 16, "Crítica")
             txeCompet2.SetFocus()
             Exit Sub
         End If

@@ -20,7 +20,7 @@ Partial Class f76FeriasProgMassa
         iPer = If(liNroPer < 1, 1, CInt(liNroPer))
 
         rs = fCmdProg("SELECT prfIdSelecao FROM PROGRAMACAO_FERIAS WHERE prfCodPessoa = ? AND prfInicPerAquisitivo = ? AND prfNroPeriodoGozo = ?", _
-                      CInt(F_REM.F_prfCodPessoa), fDataProg(txDtIniAqs), iPer).Execute()
+                      F_REM.F_prfCodPessoa, fDataProg(txDtIniAqs), iPer).Execute()
         If Not rs.EOF Then
             rs.Close()
             sMens = "Já existe programação para este período aquisitivo! (" & lNroMatric & " - " & sNomeColab & ")"
@@ -34,9 +34,9 @@ Partial Class f76FeriasProgMassa
                  " prfInicUsoFruicao, prfFimUsoFruicao, prfDiasGozados, prfDiasAbono, prfDiasSaldo, prfDiasAntecipacao," & _
                  " prfCompetFerias, prfDataPagamento, prfDataRetorno, prfAbonoPecuniario, prfAdto13Salario, prfIdSelecao, prfStatus)" & _
                  " VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, 1)", _
-                 CInt(F_REM.F_prfCodPessoa), fDataProg(txDtIniAqs), iPer, fDataProg(txDtFimAqs), _
-                 fDataProg(txeDtIniUsu.FormattedText), fDataProg(txeDtFimUsu.FormattedText), CDbl(Val(txDias.Text)), CDbl(Val(txDiasAbono.Text)), _
-                 CDbl(liSaldo), CDbl(txAntec), llCompetFer, fDataProg(txeDtPagto.FormattedText), fDataProg(txeDtRet.FormattedText), _
+                 F_REM.F_prfCodPessoa, fDataProg(txDtIniAqs), iPer, fDataProg(txDtFimAqs), _
+                 fDataProg(txeDtIniUsu.FormattedText), fDataProg(txeDtFimUsu.FormattedText), Val(txDias.Text), Val(txDiasAbono.Text), _
+                 CDbl(liSaldo), txAntec, llCompetFer, fDataProg(txeDtPagto.FormattedText), fDataProg(txeDtRet.FormattedText), _
                  If(chkAbono.Value = VBRUN.CheckBoxConstants.vbChecked, 1, 0), If(chkAd13.Value = VBRUN.CheckBoxConstants.vbChecked, 1, 0), _
                  Trim(txIdProc.Text)).Execute()
         CR77Lib.oAudit.CR_Registra("Program. Férias em Massa/Inclui/Matr.: " & lNroMatric & " Id.: " & Trim(txIdProc.Text))

@@ -16,8 +16,8 @@ Partial Class f76FichaFinancOcorrencia
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
 
         ' Campos em branco ou não numéricos valem zero.
-        If Not IsNumeric6(txRef.Text) Then txRef.Text = CStr(0)
-        If Not IsNumeric6(txVal.Text) Then txVal.Text = CStr(0)
+        If Not IsNumeric6(txRef.Text) Then txRef.Text = "0"
+        If Not IsNumeric6(txVal.Text) Then txVal.Text = "0"
 
         With oFFDet
             .CodPessoa = F_REM.F_finCodPessoa

@@ -10,8 +10,6 @@ Partial Friend Class f76FolhasCadastro
     ''' of the payroll types.
     ''' </summary>
     Private Sub CRTBAR1_Clicado(ByVal Button As VBLibrary.VB6Button)
-        Dim lRet As Short
-
         On Error GoTo L0
 
         Select Case Button.Key
@@ -58,7 +56,7 @@ Partial Friend Class f76FolhasCadastro
         Exit Sub
 
 L0:
-        lRet = CR77Lib.oErr.CR_ExibeErros(Err().Number, Err().Description, 16, "Cadastro de Folhas", 0)
+        CR77Lib.oErr.CR_ExibeErros(Err().Number, Err().Description, 16, "Cadastro de Folhas", 0)
         MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
     End Sub
 
@@ -166,16 +164,16 @@ L0:
                      " tflHabilitado = ?, tflLiqZero = ?, tflTipoRegPrev = ?, tflProcessos = ?, tflTipoFolhaESocial = ?, tflTipoBenPrev = ?," & _
                      " tflCodManad = ?, tflNaoEmiteRecibo = ?, tflPartRescisao = ?, tflFolhaBeneficios = ?, tflFolhaAutonomos = ?" & _
                      " WHERE tflCodEmpresa = ? AND tflCodFolha = ?", _
-                     Trim(txDenom.Text), Trim(txNmRotina.Text), CInt(cbTpFol.ListIndex + 1), fMarcado(chkFolhaConsolidadora), _
-                     fMarcado(chkDesabilitada), fLiqZero(), CInt(Math.Max(cbRegPrev.ListIndex, 0)), sProc, fTpESocial(), Trim(txTipoBenPrev.Text), _
+                     Trim(txDenom.Text), Trim(txNmRotina.Text), cbTpFol.ListIndex + 1, fMarcado(chkFolhaConsolidadora), _
+                     fMarcado(chkDesabilitada), fLiqZero(), Math.Max(cbRegPrev.ListIndex, 0), sProc, fTpESocial(), Trim(txTipoBenPrev.Text), _
                      Trim(txCodManad.Text), fMarcado(chkNaoEmiteRecibo), fMarcado(chkPartResc), fMarcado(chkFolhaBeneficios), fMarcado(chkFolhaAutonomos), _
                      P_EmpTpFolha, sCod).Execute()
         Else
             fComando("INSERT INTO TIPOFOLHA (tflCodEmpresa, tflCodFolha, tflDenominFolha, tflDenominRotina, tflTipoFolha, tflFolhaConsolidadora," & _
                      " tflHabilitado, tflLiqZero, tflTipoRegPrev, tflProcessos, tflTipoFolhaESocial, tflTipoBenPrev, tflCodManad," & _
                      " tflNaoEmiteRecibo, tflPartRescisao, tflFolhaBeneficios, tflFolhaAutonomos) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
-                     P_EmpTpFolha, sCod, Trim(txDenom.Text), Trim(txNmRotina.Text), CInt(cbTpFol.ListIndex + 1), fMarcado(chkFolhaConsolidadora), _
-                     fMarcado(chkDesabilitada), fLiqZero(), CInt(Math.Max(cbRegPrev.ListIndex, 0)), sProc, fTpESocial(), Trim(txTipoBenPrev.Text), _
+                     P_EmpTpFolha, sCod, Trim(txDenom.Text), Trim(txNmRotina.Text), cbTpFol.ListIndex + 1, fMarcado(chkFolhaConsolidadora), _
+                     fMarcado(chkDesabilitada), fLiqZero(), Math.Max(cbRegPrev.ListIndex, 0), sProc, fTpESocial(), Trim(txTipoBenPrev.Text), _
                      Trim(txCodManad.Text), fMarcado(chkNaoEmiteRecibo), fMarcado(chkPartResc), fMarcado(chkFolhaBeneficios), fMarcado(chkFolhaAutonomos)).Execute()
         End If
         lsCodFolha = sCod

@@ -97,15 +97,13 @@ Friend Class f76MovPisImporta
             TD_RegPis.Nome.Value = Mid(sLinha, 60, 40)
             TD_RegPis.Situacao.Value = Mid(sLinha, 123, 1)
             TD_RegPis.TipoBenef.Value = Mid(sLinha, 124, 1)
-            Dim oReg As TD_RegPis
-            oReg.VlrBenef = fValor(Mid(sLinha, 144))
+            dValor = fValor(Mid(sLinha, 144))
 
             sPis = fDigitos(TD_RegPis.PisAtivo.Value)
             If Val(sPis) = 0 Then sPis = fDigitos(TD_RegPis.PisSFG.Value)
-            If Val(sPis) = 0 Or oReg.VlrBenef <= 0 Then Continue Do
+            If Val(sPis) = 0 Or dValor <= 0 Then Continue Do
             lLidos += 1
             sNome = Trim(TD_RegPis.Nome.Value)
-            dValor = oReg.VlrBenef
 
             rs = fBuscaPessoa(sPis)
             If rs.EOF Then

@@ -17,7 +17,7 @@ Partial Class f76SelRescisaoColetivaNew
 
         On Error GoTo TrataErro
 
-        rs = fCmdColet("SELECT rscIdSelecao FROM SELECAO_RESCISAO WHERE rscCodPessoa = ? AND rscCompetRescisao = ?", CInt(DT.lCodPess), llCompetResc).Execute()
+        rs = fCmdColet("SELECT rscIdSelecao FROM SELECAO_RESCISAO WHERE rscCodPessoa = ? AND rscCompetRescisao = ?", DT.lCodPess, llCompetResc).Execute()
         If Not rs.EOF Then
             If Trim("" & rs.Fields("rscIdSelecao").Value) <> Trim(txIdProc.Text) Then
                 rs.Close()
@@ -29,19 +29,19 @@ Partial Class f76SelRescisaoColetivaNew
         End If
         rs.Close()
 
-        fCmdColet("DELETE FROM SELECAO_RESCISAO WHERE rscCodPessoa = ? AND rscCompetRescisao = ?", CInt(DT.lCodPess), llCompetResc).Execute()
+        fCmdColet("DELETE FROM SELECAO_RESCISAO WHERE rscCodPessoa = ? AND rscCompetRescisao = ?", DT.lCodPess, llCompetResc).Execute()
         fCmdColet("INSERT INTO SELECAO_RESCISAO (rscCodPessoa, rscCompetRescisao, rscDataRescisao, rscDataPagamento, rscCausaRescisao," & _
             " rscCausaRscFGTS, rscCausaRscRAIS, rscCausaRscCAGED, rscCausaRscHomologNet, rscTipoContrTRCT, rscCodMotivoSaida, rscCodigoSaque," & _
             " rscAvisoIndenizado, rscInicAvisoPrevio, rscFimAvisoPrevio, rscNroDiasAviso, rscTempoServico, rscAvosFeriasVenc, rscAvosFeriasProp," & _
             " rscAvos13Salario, rscDtInicPerAquisitivo, rscIdRecMesAnt, rscIdRefDissidio, rscDiasAteFimContrato, rscComplementar, rscReposVaga," & _
             " rscESCausaRscESocial, rscESDtReciboAviso, rscSalMesAntPago, rscIdSelecao)" & _
             " VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, 0, ?, ?, ?, 1, ?)", _
-            CInt(DT.lCodPess), llCompetResc, fDataColet(txDtResc.FormattedText), fDataColet(txDtPagto.FormattedText), Trim(txCausaResc.Text), _
+            DT.lCodPess, llCompetResc, fDataColet(txDtResc.FormattedText), fDataColet(txDtPagto.FormattedText), Trim(txCausaResc.Text), _
             Trim(txCausaFGTS.Text), Trim(txCausaRAIS.Text), Trim(txCausaCAGED.Text), Trim(txCausaHomologNet.Text), Trim(txTipoContrTRCT.Text), Trim(txMotSaida.Text), Trim(txCodSaque.Text), _
             If(chkAvisoInd.Value = VBRUN.CheckBoxConstants.vbChecked, 1, 0), _
             If(chkAvisoPrevio.Value = VBRUN.CheckBoxConstants.vbChecked, fDataColet(txDtIniAvi.FormattedText), DBNull.Value), _
             If(chkAvisoPrevio.Value = VBRUN.CheckBoxConstants.vbChecked, fDataColet(txDtFimAvi.FormattedText), DBNull.Value), _
-            CDbl(Val(txDias.Text)), CStr(iTServico), CDbl(iAvosFV), CDbl(iAvosFP), _
+            Val(txDias.Text), CStr(iTServico), iAvosFV, CDbl(iAvosFP), _
             CDbl(iAvos13), fDataColet(ldInIAqs), If(chkIdRecMesAnt.Value = VBRUN.CheckBoxConstants.vbChecked, 1, 0), If(chkIdRefDissidio.Value = VBRUN.CheckBoxConstants.vbChecked, 1, 0), CInt(iDiasFimCtr), _
             If(chkReposVaga.Value = VBRUN.CheckBoxConstants.vbChecked, 1, 0), Trim(txESCausaESocial.Text), fDataColet(txeESDtRecebAviso.FormattedText), Trim(txIdProc.Text)).Execute()
         Exit Sub

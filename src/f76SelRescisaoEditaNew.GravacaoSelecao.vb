@@ -64,7 +64,7 @@ TrataErro:
             lCompet = Year(VB6Methods.CDate6(txDtResc.FormattedText)) * 100 + Month(VB6Methods.CDate6(txDtResc.FormattedText))
         End If
 
-        rs = fCmdResc("SELECT rscCompetRescisao, rscIdSelecao FROM SELECAO_RESCISAO WHERE rscCodPessoa = ?", CInt(DT.lCodPess)).Execute()
+        rs = fCmdResc("SELECT rscCompetRescisao, rscIdSelecao FROM SELECAO_RESCISAO WHERE rscCodPessoa = ?", DT.lCodPess).Execute()
         If Not rs.EOF Then
             If lfModoEdicao = 1 And CInt(Val("" & rs.Fields("rscCompetRescisao").Value)) = lCompet Then
                 rs.Close()
@@ -75,7 +75,7 @@ TrataErro:
         End If
         rs.Close()
         If lfModoEdicao <> 1 Then
-            fCmdResc("DELETE FROM SELECAO_RESCISAO WHERE rscCodPessoa = ?", CInt(DT.lCodPess)).Execute()
+            fCmdResc("DELETE FROM SELECAO_RESCISAO WHERE rscCodPessoa = ?", DT.lCodPess).Execute()
         Else
             sIdSelecao = ""
         End If
@@ -94,7 +94,7 @@ TrataErro:
             " rscESNrInscricaoSucessao, rscConsInsConsig, rscConsNrContr, rscConsInsConsig1, rscConsNrContr1, rscConsInsConsig2," & _
             " rscConsNrContr2, rscConsInsConsig3, rscConsNrContr3, rscPartFolEsp, rscDtIniCalcDesligado, rscDtFimCalcDesligado," & _
             " rscIdSelecao) VALUES (" & Strings.Left(Replace(Space(71), " ", "?,"), 141) & ")", _
-            CInt(DT.lCodPess), lCompet, fDataResc(txDtResc.FormattedText), fDataResc(txDtPagto.FormattedText), _
+            DT.lCodPess, lCompet, fDataResc(txDtResc.FormattedText), fDataResc(txDtPagto.FormattedText), _
             Trim(txCausaResc.Text), Trim(txCausaFGTS.Text), Trim(txCausaRAIS.Text), Trim(txCausaCAGED.Text), Trim(txCausaHomologNet.Text), Trim(txTipoContrTRCT.Text), _
             Trim(txMotSaida.Text), Trim(txCodSaque.Text), fChk(chkAvisoInd), _
             If(chkAvisoPrevio.Value = VBRUN.CheckBoxConstants.vbChecked, fDataResc(txDtIniAvi.FormattedText), DBNull.Value), _

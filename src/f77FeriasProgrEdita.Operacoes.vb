@@ -231,7 +231,7 @@ TrataErro:
                     .TotalSet = False
                     .MontaSet()
                     If .Retorno <> 0 Then
-                        oErr.CR_Msg(45, 16, "Programação de Férias")
+                        oErr.CR_Msg(45, vbCritical, "Programação de Férias")
                         GoTo Sai
                     End If
 
@@ -351,8 +351,8 @@ TrataErro:
     Private Sub txDias_KeyDown(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles txDias.KeyDown
         Dim lsDate As String
 
-        Select Case CInt(eventArgs.KeyCode)
-            Case 13 ' Enter: fim, retorno e pagamento a partir do início e dos dias
+        Select Case eventArgs.KeyCode
+            Case System.Windows.Forms.Keys.Return ' fim, retorno e pagamento a partir do início e dos dias
                 sCalculaFimUsu()
                 If IsDate6(txeDtFimUsu.FormattedText) Then
                     txeDtRet.Text = DateAdd6("d", 1, txeDtFimUsu.FormattedText)
@@ -362,7 +362,7 @@ TrataErro:
                     txeDtPagto.Text = DateAdd6("d", liDiasAntes * -1, txeDtIniUsu.FormattedText)
                     lblDiaSemPag.Caption = oModObj.CR_f76GetDiaSemana(P_EmpHorar, txeDtPagto.FormattedText, PP.lCodPess)
                 End If
-            Case 113 ' F2: o fim escolhido no calendário dá os dias (inclusive o início)
+            Case System.Windows.Forms.Keys.F2 ' o fim escolhido no calendário dá os dias (inclusive o início)
                 lsDate = If(IsDate6(txeDtFimUsu.FormattedText), txeDtFimUsu.FormattedText, "")
                 lsDate = oCalend.CR_GetData(lsDate)
                 If IsDate6(lsDate) And IsDate6(txeDtIniUsu.FormattedText) Then

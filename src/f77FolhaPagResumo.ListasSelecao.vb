@@ -135,7 +135,7 @@ Trata_Erro_Renamed:
             End If
         Next i
         If EmpSel = "" Then
-            t = oErr.CR_Msg(816, 16, "Crítica")
+            t = oErr.CR_Msg(816, vbCritical, "Crítica")
             Me.SSTab1.Tab = 0
             Exit Sub
         End If

@@ -489,7 +489,6 @@ L_fPesqFil_err:
         sSQL = sSQL & " ORDER BY parFilNroFilial"
 
         rsFPG.Close()
-        rsFPG = Nothing
         rsFPG = CR77LibLogin.HSIS.BDConexao.Execute(sSQL)
         iFil = 0
         While rsFPG.EOF = False

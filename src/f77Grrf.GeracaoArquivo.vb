@@ -208,7 +208,7 @@ TrataErro:
 		lsSql = lsSql & " WHERE grtCodEmpresa = ?"
 		If pNroFilial >= 0 Then
 			lsSql = lsSql & " AND grtNroFilial = ?"
-			dsetgro = fGrrfComando(lsSql & " ORDER BY grtNroFilial, pesMatrExterna", llCompetencia, CR77Lib.P_EmpHorar, sCodEmp, CInt(pNroFilial)).Execute()
+			dsetgro = fGrrfComando(lsSql & " ORDER BY grtNroFilial, pesMatrExterna", llCompetencia, CR77Lib.P_EmpHorar, sCodEmp, pNroFilial).Execute()
 		Else
 			dsetgro = fGrrfComando(lsSql & " ORDER BY grtNroFilial, pesMatrExterna", llCompetencia, CR77Lib.P_EmpHorar, sCodEmp).Execute()
 		End If
@@ -290,11 +290,11 @@ TrataErro:
 				loValores.Add(vtCodFolha(w))
 				loValores.Add(CDate(vtDtInicVigencia(w)))
 				loValores.Add(CDate(vtDtFimVigencia(w)))
-				loValores.Add(CInt(vtCaracFolha(w)))
+				loValores.Add(vtCaracFolha(w))
 			Else
 				lsSql = lsSql & "(fihTipoFolhaSecund = ? AND fihCaracFolha = ?)"
 				loValores.Add(vtCodFolha(w))
-				loValores.Add(CInt(vtCaracFolha(w)))
+				loValores.Add(vtCaracFolha(w))
 			End If
 		Next
 		lsSql = lsSql & ")"
@@ -359,7 +359,7 @@ TrataErro:
 				End If
 				fGrrfComando("INSERT INTO GRRF_TRAB (grtCodEmpresa, grtNroFilial, grtCodPessoa, grtTpInscrTom, grtInscrTom) VALUES (?, ?, ?, ?, ?)", _
 				             CStr(rs.Fields("mteCodEmpresa").Value), CInt(rs.Fields("mteNroFilial").Value), CInt(rs.Fields("mteCodPessoa").Value), _
-				             CInt(liTpTom), VB.Right(lsInscrTom, 14)).Execute()
+				             liTpTom, VB.Right(lsInscrTom, 14)).Execute()
 				liTotal = liTotal + 1
 				If Not pEmpresas.Contains(CStr(rs.Fields("mteCodEmpresa").Value)) Then pEmpresas.Add(CStr(rs.Fields("mteCodEmpresa").Value))
 			End If

@@ -2,8 +2,8 @@ Option Strict Off
 Option Explicit On
 
 ''' <summary>
-''' Homologação de rescisões com certificado digital (Resumos › HomologNet). The main window hides
-''' its menu item in Load, so no job reaches this form; it only says so and closes.
+''' Homologação de rescisões com certificado digital (Pagamentos › Rescisão › HomologNet). The main window
+''' hides its menu item in Load, so nothing reaches this form; it only says so and closes.
 ''' </summary>
 Friend Class f77HomologNet
     Inherits VBLibrary.VB6Form

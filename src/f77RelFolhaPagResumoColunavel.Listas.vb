@@ -376,7 +376,7 @@ ErrorHandler:
         ' Drops the trailing comma from the company list.
         If sEmpresa = "" Then
 10066:
-            nsCont = CR77Lib.oErr.CR_Msg(816, 16, "Crítica")
+            nsCont = CR77Lib.oErr.CR_Msg(816, vbCritical, "Crítica")
 10067:
             SSTab1.Tab = 0
 10068:

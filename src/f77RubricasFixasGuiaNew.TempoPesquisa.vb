@@ -16,7 +16,7 @@ Partial Class f77RubricasFixasGuiaNew
     ''' para medir o tempo da pesquisa.
     ''' </summary>
     Private Function GetCurrentTime() As Double
-        Return CDbl(Environment.TickCount And Integer.MaxValue)
+        Return Environment.TickCount And Integer.MaxValue
     End Function
 
     ''' <summary>

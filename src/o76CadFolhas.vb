@@ -236,10 +236,10 @@ ErrorHandler:
             Exit Sub
         End If
         rs = fComando("SELECT COUNT(*) AS C FROM TIPOFOLHA_RUBRICA WHERE ttrCodEmpresa = ? AND ttrTipoFolha = ? AND ttrCodigoRubrica = ?", _
-                      "" & mtflCodEmpresa, "" & mtflCodFolha, CInt(mrubCodigoRubrica)).Execute()
+                      "" & mtflCodEmpresa, "" & mtflCodFolha, mrubCodigoRubrica).Execute()
         If CInt(rs.Fields("C").Value) = 0 Then
             fComando("INSERT INTO TIPOFOLHA_RUBRICA (ttrCodEmpresa, ttrTipoFolha, ttrCodigoRubrica) VALUES (?, ?, ?)", _
-                     "" & mtflCodEmpresa, "" & mtflCodFolha, CInt(mrubCodigoRubrica)).Execute()
+                     "" & mtflCodEmpresa, "" & mtflCodFolha, mrubCodigoRubrica).Execute()
         End If
         rs.Close()
         mRetorno = 0

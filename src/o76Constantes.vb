@@ -84,12 +84,12 @@ Module o76Constantes
     Public Const imTabelaPreDefinida As Integer = 1
     Public Const imLOTACAO As Integer = 3
 
-    ''' <summary>Number of a module for oFAD.CR_fGetOpcaoModulo (F_REM.2: options 20 to 39).</summary>
+    ''' <summary>Number of a module for oFAD.CR_fGetOpcaoModulo (F_REM.F_sCarregaOpcoes: options 20 to 39).</summary>
     Public Enum TP_MODULO As Integer
         REMUNERACAO = 6
     End Enum
 
-    ''' <summary>Style passed to oErr.CR_TrataErros / CR_ExibeErros by F_REM.2.</summary>
+    ''' <summary>Style passed to oErr.CR_TrataErros / CR_ExibeErros by F_REM.F_sBuscaTpPessFol, F_s76DisparaCalculo and F_fDiasVlTransp.</summary>
     Public Enum TP_MATRIZ_ERRO As Integer
         SQL = 0
         SISTEMA = 16

@@ -395,7 +395,7 @@ Friend Class o76Movimento
             vValores.Add(mmovCodPessoa)
             vValores.Add(mmovDataCompetencia)
             vValores.Add(fData(mmovDtInicVigencial))
-            vValores.Add(CInt(mmovCodRubrica))
+            vValores.Add(mmovCodRubrica)
             vValores.Add("" & mmovCodLotacao)
             If mvarBuscaEspecifica Then
                 strSql = strSql & " AND M.movDtLancamento = ?"
@@ -476,7 +476,7 @@ Err_MontaSet:
         vChave.Add("" & mmovTipoFolhaSecund)
         vChave.Add(mmovDataCompetencia)
         vChave.Add(fData(mmovDtInicVigencial))
-        vChave.Add(CInt(mmovCodRubrica))
+        vChave.Add(mmovCodRubrica)
         vChave.Add("" & mmovCodLotacao)
 
         If mvarSomaMovim Then
@@ -527,7 +527,7 @@ Err_MontaSet:
             strSql = strSql & " movValor, movReferencia, movNroRegistro, movIdentProces, movReserva)"
             strSql = strSql & " VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
             fComando(strSql, "" & mmovCodEmpresa, mmovCodPessoa, "" & mmovTipoFolha, "" & mmovTipoFolhaSecund, _
-                     mmovDataCompetencia, fData(mmovDtInicVigencial), fData(mmovDtFimVigencia), CInt(mmovCodRubrica), _
+                     mmovDataCompetencia, fData(mmovDtInicVigencial), fData(mmovDtFimVigencia), mmovCodRubrica, _
                      mmovNroSequencial, fData(mmovDtLancamento), "" & mmovCodLotacao, "" & mmovCodCentroCusto, _
                      mmovNroMatrExterno, mmovNroFilial, mmovValor, mmovReferencia, mmovNroRegistro, _
                      "" & mmovIdentProces, "" & mmovReserva).Execute()
@@ -575,7 +575,7 @@ Err_Salva:
             strSql = strSql & " AND movDataCompetencia = ? AND movDtInicVigencial = ? AND movCodRubrica = ?"
             strSql = strSql & " AND movCodLotacao = ? AND (movDtLancamento = ? OR (movDtLancamento IS NULL AND ? IS NULL))"
             fComando(strSql, "" & mmovCodEmpresa, mmovCodPessoa, "" & mmovTipoFolhaSecund, mmovDataCompetencia, _
-                     fData(mmovDtInicVigencial), CInt(mmovCodRubrica), "" & mmovCodLotacao, _
+                     fData(mmovDtInicVigencial), mmovCodRubrica, "" & mmovCodLotacao, _
                      fData(mmovDtLancamento), fData(mmovDtLancamento)).Execute(vAfetados)
         End If
         mvarRetorno = If(CInt(vAfetados) > 0, 0S, 1S)

@@ -156,11 +156,11 @@ Friend Class oMatrExterna
         strSql = strSql & " AND (COALESCE(mteCodAgrupMatr, '') = ? OR ? = '')"
         strSql = strSql & " AND COALESCE(mteCandidato, 0) = ?"
         sParametro(oCmd, "" & mmteCodEmpresa)
-        sParametro(oCmd, CInt(mmteNroFilial))
-        sParametro(oCmd, CInt(mmteNroFilial))
+        sParametro(oCmd, mmteNroFilial)
+        sParametro(oCmd, mmteNroFilial)
         sParametro(oCmd, Trim("" & mmteCodAgrupMatr))
         sParametro(oCmd, Trim("" & mmteCodAgrupMatr))
-        sParametro(oCmd, CInt(mmteCandidato))
+        sParametro(oCmd, mmteCandidato)
         If Not mvarTotalSet Then
             strSql = strSql & " AND mteNroMatrExterno = ?"
             sParametro(oCmd, mmteNroMatrExterno)

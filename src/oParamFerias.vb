@@ -205,7 +205,7 @@ Err_Exclui:
     Public Sub ExcluiParam16()
         On Error GoTo Err_Exclui
 
-        fComandoBD(mvarCn, "DELETE FROM PARAMETRO_FERIAS WHERE parFerNroParametro = ?", CShort(16)).Execute()
+        fComandoBD(mvarCn, "DELETE FROM PARAMETRO_FERIAS WHERE parFerNroParametro = ?", 16).Execute()
         mvarRetorno = 0
         Exit Sub
 

@@ -177,7 +177,7 @@ Err_Rotina:
         REM_fExistePadraoRFix = ""
         If Not fConectado("REM_fExistePadraoRFix") Then Exit Function
         rs = fComando("SELECT DISTINCT rfxMatrizAcesso FROM RUBRICA_FIXA WHERE rfxCodEmpresa = ? AND rfxCodigoRubrica = ? AND rfxNroRubSequencial = ?", _
-                      "" & pEmpresa, CInt(pCodRubrica), CInt(pOrdem)).Execute()
+                      "" & pEmpresa, pCodRubrica, pOrdem).Execute()
         Do While Not rs.EOF
             iQtde = iQtde + 1
             sMatriz = Trim("" & rs.Fields("rfxMatrizAcesso").Value)
@@ -218,7 +218,7 @@ Err_Rotina:
         oCmd = fComando("", "" & pEmpTpFolha, "" & REM_CodEmpresa, pCodPessoa)
         If pTipo >= 0 Then
             strSql = strSql & " AND T.tflTipoFolha = ?"
-            sParametro(oCmd, CInt(pTipo))
+            sParametro(oCmd, pTipo)
         End If
         Select Case pModo
             Case 0

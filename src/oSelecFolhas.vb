@@ -746,17 +746,17 @@ Err_MontaSet:
         sColunas = sColunas & " pclCaracFolha, pclValidFolha, pclReserva, pclCodFolhaAprop, pclDataCompetComplem"
         sMarcas = "?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?"
         oCmd = fComando("")
-        fAcrescenta(oCmd, sEmpresa)
-        fAcrescenta(oCmd, "" & mpclCodFolha)
-        fAcrescenta(oCmd, mpclDataCompetencia)
-        fAcrescenta(oCmd, fData(mpclDtInicVigencia))
-        fAcrescenta(oCmd, fData(mpclDtFimVigencia))
-        fAcrescenta(oCmd, fData(mpclDataPagto))
-        fAcrescenta(oCmd, mpclCaracFolha)
-        fAcrescenta(oCmd, mpclValidFolha)
-        fAcrescenta(oCmd, sReserva)
-        fAcrescenta(oCmd, "" & mpclCodFolhaAprop)
-        fAcrescenta(oCmd, fData(mpclDataCompetComplem))
+        sAcrescenta(oCmd, sEmpresa)
+        sAcrescenta(oCmd, "" & mpclCodFolha)
+        sAcrescenta(oCmd, mpclDataCompetencia)
+        sAcrescenta(oCmd, fData(mpclDtInicVigencia))
+        sAcrescenta(oCmd, fData(mpclDtFimVigencia))
+        sAcrescenta(oCmd, fData(mpclDataPagto))
+        sAcrescenta(oCmd, mpclCaracFolha)
+        sAcrescenta(oCmd, mpclValidFolha)
+        sAcrescenta(oCmd, sReserva)
+        sAcrescenta(oCmd, "" & mpclCodFolhaAprop)
+        sAcrescenta(oCmd, fData(mpclDataCompetComplem))
 
         For i = 0 To 2
             sSufixo = If(i = 0, "", CStr(i))
@@ -769,21 +769,21 @@ Err_MontaSet:
             sColunas = sColunas & ", pclESNrLei" & sSufixo & ", pclESDtLei" & sSufixo & ", pclESDtEfLei" & sSufixo
             sMarcas = sMarcas & ", ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?"
             With mES(i)
-                fAcrescenta(oCmd, "" & .CodFolhaCons)
-                fAcrescenta(oCmd, .DataCompetenciaCons)
-                fAcrescenta(oCmd, fData(.InicVigenciaCons))
-                fAcrescenta(oCmd, .CaracFolhaCons)
-                fAcrescenta(oCmd, .ValidFolhaCons)
-                fAcrescenta(oCmd, .TpAcordo)
-                fAcrescenta(oCmd, fData(.DtAcordo))
-                fAcrescenta(oCmd, "" & .compAcConv)
-                fAcrescenta(oCmd, fData(.DtEfAcConv))
-                fAcrescenta(oCmd, "" & .DscAcConv)
-                fAcrescenta(oCmd, .remunSuc)
-                fAcrescenta(oCmd, "" & .SindAcordo)
-                fAcrescenta(oCmd, "" & .NrLei)
-                fAcrescenta(oCmd, fData(.DtLei))
-                fAcrescenta(oCmd, fData(.DtEfLei))
+                sAcrescenta(oCmd, "" & .CodFolhaCons)
+                sAcrescenta(oCmd, .DataCompetenciaCons)
+                sAcrescenta(oCmd, fData(.InicVigenciaCons))
+                sAcrescenta(oCmd, .CaracFolhaCons)
+                sAcrescenta(oCmd, .ValidFolhaCons)
+                sAcrescenta(oCmd, .TpAcordo)
+                sAcrescenta(oCmd, fData(.DtAcordo))
+                sAcrescenta(oCmd, "" & .compAcConv)
+                sAcrescenta(oCmd, fData(.DtEfAcConv))
+                sAcrescenta(oCmd, "" & .DscAcConv)
+                sAcrescenta(oCmd, .remunSuc)
+                sAcrescenta(oCmd, "" & .SindAcordo)
+                sAcrescenta(oCmd, "" & .NrLei)
+                sAcrescenta(oCmd, fData(.DtLei))
+                sAcrescenta(oCmd, fData(.DtEfLei))
             End With
         Next
 
@@ -965,12 +965,12 @@ Err_MoveDados:
         oCmd.ActiveConnection = mvarCn
         oCmd.CommandText = pSql
         For Each vValor In pValores
-            fAcrescenta(oCmd, vValor)
+            sAcrescenta(oCmd, vValor)
         Next
         fComando = oCmd
     End Function
 
-    Private Sub fAcrescenta(ByVal pCmd As ADODB.Command, ByVal pValor As Object)
+    Private Sub sAcrescenta(ByVal pCmd As ADODB.Command, ByVal pValor As Object)
         If pValor Is Nothing OrElse IsDBNull(pValor) Then
             pCmd.Parameters.Append(pCmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 1, Nothing))
         ElseIf TypeOf pValor Is Boolean Then
