@@ -352,7 +352,7 @@ TrataErro:
         Dim lsDate As String
 
         Select Case eventArgs.KeyCode
-            Case System.Windows.Forms.Keys.Return ' fim, retorno e pagamento a partir do início e dos dias
+            Case Keys.Return ' fim, retorno e pagamento a partir do início e dos dias
                 sCalculaFimUsu()
                 If IsDate6(txeDtFimUsu.FormattedText) Then
                     txeDtRet.Text = DateAdd6("d", 1, txeDtFimUsu.FormattedText)
@@ -362,7 +362,7 @@ TrataErro:
                     txeDtPagto.Text = DateAdd6("d", liDiasAntes * -1, txeDtIniUsu.FormattedText)
                     lblDiaSemPag.Caption = oModObj.CR_f76GetDiaSemana(P_EmpHorar, txeDtPagto.FormattedText, PP.lCodPess)
                 End If
-            Case System.Windows.Forms.Keys.F2 ' o fim escolhido no calendário dá os dias (inclusive o início)
+            Case Keys.F2 ' o fim escolhido no calendário dá os dias (inclusive o início)
                 lsDate = If(IsDate6(txeDtFimUsu.FormattedText), txeDtFimUsu.FormattedText, "")
                 lsDate = oCalend.CR_GetData(lsDate)
                 If IsDate6(lsDate) And IsDate6(txeDtIniUsu.FormattedText) Then
