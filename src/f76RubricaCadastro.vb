@@ -310,6 +310,7 @@ L1:
                     Exit Sub
                 End If
                 F_rubModoAbre = 1
+                ' The editor is modeless: Form_Activate shows the tree again once it is closed.
                 f76RubricaEditaESocial30.Show(0, Nothing)
                 If P_CodRetorno <> 0 Then
                     Call sMostraRubricas()
@@ -338,10 +339,15 @@ L6:
         Resume L5
     End Sub
     ''' <summary>
-    ''' After the editor opened by EDITA is closed, a name changed there is shown here.
+    ''' After the editor opened by INCLUI is closed with an item saved, the tree is shown again;
+    ''' after the one opened by EDITA is closed, a name changed there is shown here.
     ''' </summary>
     Private Sub Form_Activate() Handles MyBase.Activate
         Dim lsMsg As String = ""
+        If F_rubModoAbre = 1 And P_CodRetorno <> 0 And Not F_EdicaoCadRubrAberto Then
+            P_CodRetorno = 0
+            Call sMostraRubricas()
+        End If
         If F_rubModoAbre <> 0 Or Not F_rubAltNome Or F_EdicaoCadRubrAberto Then Exit Sub
         F_rubAltNome = False
         On Error Resume Next

@@ -436,7 +436,7 @@ Partial Friend Class f76RubricaEdita
 	End Sub
 	
 	''' <summary>
-	''' Builds the filter for the base links of pay item pCodRub within company P_EmpRubrica. pTipo
+	''' Deletes the base links of pay item pCodRub within company P_EmpRubrica. pTipo
 	''' "B" matches on the base code; any other value matches on the incidence code.
 	''' </summary>
 	Private Sub sLimpaVincBases(ByVal pCodRub As Object, ByVal pTipo As Object)
@@ -446,7 +446,7 @@ Partial Friend Class f76RubricaEdita
 		lsSql = ""
 		On Error Resume Next
 		
-		lsSql = " basCodEmpresa ='" & P_EmpRubrica & "'"
+		lsSql = "DELETE FROM BASE WHERE basCodEmpresa ='" & P_EmpRubrica & "'"
 		
 		' The comparison is exact, so only an uppercase "B" selects the base column.
 		If pTipo = "B" Then
@@ -463,7 +463,7 @@ Partial Friend Class f76RubricaEdita
 	End Sub
 	
 	''' <summary>
-	''' Builds the filter for the payroll-type links of pay item pCodRub within company
+	''' Deletes the payroll-type links of pay item pCodRub within company
 	''' P_EmpTpFolha. The company code is quoted, but the pay item code is not, so it must be
 	''' numeric.
 	''' </summary>
@@ -473,7 +473,7 @@ Partial Friend Class f76RubricaEdita
 		lsSql = ""
 		On Error Resume Next
 		
-		lsSql = " ttrCodEmpresa ='" & P_EmpTpFolha & "'"
+		lsSql = "DELETE FROM TIPOFOLHA_RUBRICA WHERE ttrCodEmpresa ='" & P_EmpTpFolha & "'"
 		lsSql = lsSql & " AND ttrCodigoRubrica=" & pCodRub
 		
 		' As in sLimpaVincBases, errors here are ignored.

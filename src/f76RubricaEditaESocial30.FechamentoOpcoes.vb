@@ -422,7 +422,7 @@ Partial Class f76RubricaEditaESocial30
 	End Sub
 	
 	''' <summary>
-	''' Builds a filter on company and item code and runs it on the shared connection. pTipo "B"
+	''' Deletes the item's base links for the company and item code on the shared connection. pTipo "B"
 	''' matches the base-item column. Any other value matches the incidence column.
 	''' </summary>
 	Private Sub sLimpaVincBases(ByVal pCodRub As Object, ByVal pTipo As Object)
@@ -431,7 +431,7 @@ Partial Class f76RubricaEditaESocial30
 		' Errors from building or running the command are passed on to the caller.
 		On Error GoTo 0
 		
-		X$ = " basCodEmpresa ='" & P_EmpRubrica & "'"
+		X$ = "DELETE FROM BASE WHERE basCodEmpresa ='" & P_EmpRubrica & "'"
 		If pTipo = "B" Then
 			' pCodRub is joined in without quotes, so it must be numeric text. The company code is
 			' quoted.
@@ -454,7 +454,7 @@ Partial Class f76RubricaEditaESocial30
 		
 		On Error GoTo 0
 		
-		X$ = " ttrCodEmpresa ='" & P_EmpTpFolha & "'"
+		X$ = "DELETE FROM TIPOFOLHA_RUBRICA WHERE ttrCodEmpresa ='" & P_EmpTpFolha & "'"
 		
 		X$ = X$ & " AND ttrCodigoRubrica=" & pCodRub
 		
