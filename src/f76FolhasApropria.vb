@@ -50,7 +50,7 @@ Erro_cmdDesvincula:
     End Sub
     Private Sub cmdVincula_Click() Handles cmdVincula.Click
         'exibe pickList de Folha de Tipo 0 )
-        If Not CR_f76ChecaUsrPriv(F_REM.F_folUsrPriv, crEnumPrivilegios.crPrivDel, 0) Then Exit Sub
+        If Not CR_f76ChecaUsrPriv(F_REM.F_folUsrPriv, crEnumPrivilegios.crPrivInclui, 0) Then Exit Sub
 
         Me.MousePointer = 11
         PL1.DBClasse = HSIS.BDClasse

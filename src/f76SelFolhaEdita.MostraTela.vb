@@ -154,8 +154,8 @@ Partial Friend Class f76SelFolhaEdita
 
 		Label3.Visible = False
 
-		' Edit permission chooses the mode. Mode 0 loads the run selected in SF with its fields
-		' locked, and mode 1 clears the screen and enables the entry fields.
+		' SF.Edita, set by the caller (EDITA True, INCLUI False), chooses the mode. Mode 0 loads the
+		' run selected in SF with its fields locked, and mode 1 clears the screen for a new one.
 		If SF.Edita Then
 			' Se o cara tiver acesso a edicao, abre a folha
 			Call sMostraTela(0)
