@@ -568,11 +568,8 @@ Trata_Erro:
     sMsgErro = ""
     sMsgErro_2 = ""
 
-    ' The current-company condition is added only when optOpcRel(0) is not selected. Otherwise the
-    ' formula spans every company.
-    If optOpcRel(0).Value = False Then
-      sMsgErro = "{FICHAFINANC_HEADER.fihCodEmpresa} = '" & HSIS.CodEmpresa & "' AND "
-    End If
+    ' The current-company condition is added for both options (general and by worker).
+    sMsgErro = "{FICHAFINANC_HEADER.fihCodEmpresa} = '" & HSIS.CodEmpresa & "' AND "
 
     '----- Para melhorar acesso ao Banco
     sMsgErro = sMsgErro & "{FICHAFINANC_HEADER.fihDataCompet} =" & txeCompet.Text

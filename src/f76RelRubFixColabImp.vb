@@ -295,9 +295,6 @@ Partial Friend Class f76RelRubFixColabImp
                 ' which goes to Erro_Imprime_Click.
                 xWhere = xWhere & " AND {RUBRICA_FIXA.rfxCriNroFilial} = " & cbFilial.ItemData(cbFilial.ListIndex)
             Case 2 ' Lotacao
-                ' Work-unit emission also filters on the branch in cbFilial, so the chosen work
-                ' unit must belong to that branch.
-                xWhere = xWhere & " AND {RUBRICA_FIXA.rfxCriNroFilial} = " & cbFilial.ItemData(cbFilial.ListIndex)
                 ' sCodLotacao already carries its quotes from PL1_Change, for example '0012'. This
                 ' option is only enabled after a work unit has been picked.
                 xWhere = xWhere & " AND {PESSOA_FUNC.pfuCodLotacao} = " & sCodLotacao

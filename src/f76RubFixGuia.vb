@@ -516,7 +516,7 @@ erroMostra:
                     Exit Sub
                 End If
             Case "EDITA"
-                If CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRPrivInclusao, 0) Then
+                If CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.crPrivAlterar, 0) Then
                     RF_fModoAbre = 0
                     f76RubFixEdita.Show(1, Nothing)
                     CRTBAR1.CR_ClicaBotao(7)

@@ -781,7 +781,7 @@ Trata_Erro:
 
             Case "EDITA"
 
-                If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.crInclui, 0) Then
+                If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.crALTERA, 0) Then
                     Exit Sub
                 End If
 
