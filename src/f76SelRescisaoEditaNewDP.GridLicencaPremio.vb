@@ -117,15 +117,16 @@ Partial Friend Class f76SelRescisaoEditaNewDP
                     iAvos = 12
                 Else
                     iAvos = VB6VariantMethods.DateDiff6("m", VB6Methods.CDate6(dIniX), dResc)
-                    ' This compares against today's day of the month, not the termination day.
-                    If DateAndTime.Day(VB6Methods.CDate6(dIniX)) > DateAndTime.Day(Today) Then
+                    ' A last month not yet complete on the termination day is not counted.
+                    If DateAndTime.Day(VB6Methods.CDate6(dIniX)) > DateAndTime.Day(VB6Methods.CDate6(dResc)) Then
                         iAvos = iAvos - 1
                     End If
-                    ' Negative values are cut to zero here, before the absence months are
+                    ' Negative values are cut to zero, before and after the absence months are
                     ' subtracted.
                     If iAvos < 0 Then iAvos = 0
                     If iAvosAfast > 0 Then
                         iAvos = iAvos - iAvosAfast
+                        If iAvos < 0 Then iAvos = 0
                     End If
                     If iAvos > 12 Then iAvos = 12
                 End If
@@ -222,6 +223,7 @@ Partial Friend Class f76SelRescisaoEditaNewDP
                     If iAvos < 0 Then iAvos = 0
                     If iAvosAfast > 0 Then
                         iAvos = iAvos - iAvosAfast
+                        If iAvos < 0 Then iAvos = 0
                     End If
                     If iAvos > 12 Then iAvos = 12
                 Else

@@ -138,6 +138,8 @@ Friend Class o77HistChefias
             '---------------------------------------------------------------------------
 
             Dim sCmdAux As String = ""
+            Dim xRs As ADODB.Recordset
+            Dim xObj As o77HistChefias
 
             ' BDConexao and BDClasse must both be set before any database method runs. Otherwise
             ' error 1002 or 1020 is raised, because mTipoBanco stays -1 until BDClasse is set.
@@ -183,11 +185,24 @@ Friend Class o77HistChefias
                 If .CR_Traduz(sCmdAux, False) Then
 
                     mDset = mCnx.Execute(.CR_SQLGerado, , 0)
+                    xRs = mCnx.Execute(.CR_SQLGerado, , 0)
 
                 Else
                     Err.Raise(1019, ctObj & "Carrega", .CR_MsgErro & vbNewLine & .CR_SQLGerado, ctErr)
                 End If
             End With
+
+            ' Each row also goes into mChefias as its own o77HistChefias, for Item and Contador.
+            ' They are read from xRs, so mDset stays on the first row for LeProximo.
+            Do While Not xRs.EOF
+                xObj = New o77HistChefias
+                xObj.mDset = xRs
+                xObj.sMoveDados()
+                xObj.mDset = Nothing
+                mChefias.Add(xObj)
+                xRs.MoveNext()
+            Loop
+            xRs.Close()
 
             ' With no rows, the properties keep whatever values they held before, because
             ' sMoveDados is not called.
