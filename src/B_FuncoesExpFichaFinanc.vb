@@ -156,14 +156,14 @@ Module B_FuncoesExpFichaFinanc
 				ReDim Preserve vEstruturaCampos(vUltimoIndice)
 				vEstruturaCampos(vUltimoIndice).Indice = vUltimoIndice
 				vEstruturaCampos(vUltimoIndice).NomeColuna = "Cod.Lotacao"
-				vEstruturaCampos(vUltimoIndice).CampoSql = "lotDenominacao"
+				vEstruturaCampos(vUltimoIndice).CampoSql = "fihCodLotacao"
 				vEstruturaCampos(vUltimoIndice).OrdemReal = 8
 				
 				vUltimoIndice = 9
 				ReDim Preserve vEstruturaCampos(vUltimoIndice)
 				vEstruturaCampos(vUltimoIndice).Indice = vUltimoIndice
 				vEstruturaCampos(vUltimoIndice).NomeColuna = "Denominacao Lotacao"
-				vEstruturaCampos(vUltimoIndice).CampoSql = "fihCodLotacao"
+				vEstruturaCampos(vUltimoIndice).CampoSql = "lotDenominacao"
 				vEstruturaCampos(vUltimoIndice).OrdemReal = 9
 				
 				vUltimoIndice = 10
@@ -596,9 +596,9 @@ Sai_Funcao:
         ' pCodPessoa is numeric, so it goes into the statement unquoted.
         vSql = vSql & " WHERE " & "SAU_CIPA_MEMBRO.cipCodPessoa = " & pCodPessoa
         ' Today's date is formatted for the database class of the current connection, so the
-        ' literal matches that engine's date syntax. Only mandates ending on or before today are
-        ' counted.
-        vSql = vSql & " AND " & "SAU_CIPA_MEMBRO.cipDataFimMandato <= " & CR77Lib.oLib.CR_fFormatData(Today, CR77LibLogin.HSIS.BDClasse)
+        ' literal matches that engine's date syntax. Only mandates ending on or after today (still
+        ' running) are counted.
+        vSql = vSql & " AND " & "SAU_CIPA_MEMBRO.cipDataFimMandato >= " & CR77Lib.oLib.CR_fFormatData(Today, CR77LibLogin.HSIS.BDClasse)
         ' Only whether any row exists is used, so the ordering does not change the result.
         vSql = vSql & " ORDER BY " & "SAU_CIPA_MEMBRO.cipDataFimMandato DESC"
 

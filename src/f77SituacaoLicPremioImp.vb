@@ -366,21 +366,22 @@ ImpErro:
                     Else
                         pRetErr = 12
                     End If
-                    ' A row is written only while oHstLG has a current history record (Retorno =
-                    ' 0). Once the history is exhausted, later periods add no row.
-                    If oHstLG.Retorno = 0 Then
+                    ' A row is written for every period unless reading the history failed
+                    ' (Retorno = 2). A person without history, or a period after the history is
+                    ' exhausted (Retorno = 1), gets a row with no history data.
+                    If oHstLG.Retorno <> 2 Then
                         Dim bAchou As Boolean
-                        bAchou = True
-                        ' bAchou stays True only when the current history record's dates overlap
-                        ' this period. Only then are the enjoyment dates, licence type and
-                        ' allowance copied into the row.
-                        If CDate6(oHstLG.InicPerAquisitivo) < CDate6(dIniPer) And CDate6(oHstLG.FimPerAquisitivo) < CDate6(dIniPer) Then
+                        bAchou = (oHstLG.Retorno = 0)
+                        ' bAchou stays True only when there is a current history record and its
+                        ' dates overlap this period. Only then are the enjoyment dates, licence
+                        ' type and allowance copied into the row.
+                        If bAchou AndAlso (CDate6(oHstLG.InicPerAquisitivo) < CDate6(dIniPer) And CDate6(oHstLG.FimPerAquisitivo) < CDate6(dIniPer)) Then
                             bAchou = False
                         End If
-                        If CDate6(oHstLG.InicPerAquisitivo) > CDate6(fim) Then
+                        If bAchou AndAlso CDate6(oHstLG.InicPerAquisitivo) > CDate6(fim) Then
                             bAchou = False
                         End If
-                        If CDate6(oHstLG.FimPerAquisitivo) < CDate6(dIniPer) Then
+                        If bAchou AndAlso CDate6(oHstLG.FimPerAquisitivo) < CDate6(dIniPer) Then
                             bAchou = False
                         End If
 
@@ -399,7 +400,7 @@ ImpErro:
                             'UPGRADE_WARNING: Couldn't resolve default property of object .NroDias. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
                             .NroDias = 0 & pRetErr
                             'MAN-1825
-                            .CompetPagamento = oHstLG.CompetPagamento
+                            .CompetPagamento = If(oHstLG.Retorno = 0, oHstLG.CompetPagamento, 0)
                             .AbonoPecuniario = If(bAchou, oHstLG.AbonoPecuniario, 0)
                             'MAN-0908
                             If bAchou Then
@@ -416,10 +417,10 @@ ImpErro:
                             End If
                             ' Prefixing 0 keeps the value non-empty, because sGravaRegistro writes
                             ' it unquoted. Empty becomes "0", and 3 becomes "03".
-                            .Situacao = 0 & oHstLG.Situacao
+                            .Situacao = 0 & If(oHstLG.Retorno = 0, oHstLG.Situacao, 0)
 
                             'OR-04106: ALTERAÇÃO MANUAL DE LIC PRÊMIO
-                            .AlteracaoManual = "0" & If(oHstLG.AlteracaoManual = 1, "1", "0")
+                            .AlteracaoManual = "0" & If(oHstLG.Retorno = 0 AndAlso oHstLG.AlteracaoManual = 1, "1", "0")
 
                             'MAN-0908
                             If bAchou Then
@@ -581,6 +582,7 @@ TrataErro:
         lsSQL = lsSQL & ",STATUS"
         lsSQL = lsSQL & ",SITUACAO"
         lsSQL = lsSQL & ",OBSERVACAO"
+        lsSQL = lsSQL & ",ALTERACAOMANUAL"
         lsSQL = lsSQL & ") VALUES ("
 
         With oLP
@@ -631,7 +633,8 @@ TrataErro:
             'UPGRADE_WARNING: Couldn't resolve default property of object .Situacao. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             lsSQL = lsSQL & .Situacao & ","
             'UPGRADE_WARNING: Couldn't resolve default property of object .Observacao. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-            lsSQL = lsSQL & "'" & Replace(.Observacao, "'", "''") & "'"
+            lsSQL = lsSQL & "'" & Replace(.Observacao, "'", "''") & "',"
+            lsSQL = lsSQL & .AlteracaoManual
         End With
         lsSQL = lsSQL & ")"
 
