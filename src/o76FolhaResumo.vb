@@ -515,8 +515,9 @@ Friend Class o76FolhaResumo
 		' The lookup matches every column, not just the identifying ones, so any field changed
 		' since the row was read makes it miss. Each value carries a prefix: % for whole numbers,
 		' # for decimals, @ for the date and $[...] around text. For example, NroEstacao 5 becomes
-		' " NroEstacao = %5". The INSERT and the UPDATE filter in Salva use the same prefixes per
-		' column, so change all three texts together.
+		' " NroEstacao = %5", and a blank date is looked up as NULL, as the INSERT in Salva writes
+		' it. The INSERT and the UPDATE in Salva use the same prefixes per column, so change all
+		' three texts together.
 		iSQL = "SELECT * FROM FOLHA_RESUMO"
 		iSQL = iSQL & " WHERE "
 		iSQL = iSQL & " NroEstacao = %" & mNroEstacao
@@ -531,7 +532,11 @@ Friend Class o76FolhaResumo
 		iSQL = iSQL & " AND CodPessoa = %" & mCodPessoa
 		iSQL = iSQL & " AND Matricula = %" & mMatricula
 		iSQL = iSQL & " AND NomeColaborador =$[" & mNomeColaborador & "]"
-		iSQL = iSQL & " AND DataAdmissao = @" & mDataAdmissao
+		If Trim(CStr(mDataAdmissao)) = "" Then
+			iSQL = iSQL & " AND DataAdmissao IS NULL"
+		Else
+			iSQL = iSQL & " AND DataAdmissao = @" & mDataAdmissao
+		End If
 		iSQL = iSQL & " AND DepSalFamilia = %" & mDepSalFamilia
 		iSQL = iSQL & " AND DepIRRF = %" & mDepIRRF
 		iSQL = iSQL & " AND CodCargo =$[" & mCodCargo & "]"
@@ -698,6 +703,30 @@ ErrorHandler:
 			iSQL = iSQL & "$[" & mCampoAux & "])"
 		Else
 			iSQL = "UPDATE FOLHA_RESUMO SET "
+			iSQL = iSQL & " CodPessoa = %" & mCodPessoa
+			iSQL = iSQL & ", Matricula = %" & mMatricula
+			iSQL = iSQL & ", NomeColaborador =$[" & mNomeColaborador & "]"
+			If Trim(CStr(mDataAdmissao)) = "" Then
+				iSQL = iSQL & ", DataAdmissao = NULL"
+			Else
+				iSQL = iSQL & ", DataAdmissao = @" & mDataAdmissao
+			End If
+			iSQL = iSQL & ", DepSalFamilia = %" & mDepSalFamilia
+			iSQL = iSQL & ", DepIRRF = %" & mDepIRRF
+			iSQL = iSQL & ", CodCargo =$[" & mCodCargo & "]"
+			iSQL = iSQL & ", Salario = #" & mSalario
+			iSQL = iSQL & ", UltimaSituacao =$[" & mUltimaSituacao & "]"
+			iSQL = iSQL & ", CodRubrica1 = %" & mCodRubrica1
+			iSQL = iSQL & ", Referencia1 = #" & mReferencia1
+			iSQL = iSQL & ", Valor1 = #" & mValor1
+			iSQL = iSQL & ", CodRubrica2 = %" & mCodRubrica2
+			iSQL = iSQL & ", Referencia2 = #" & mReferencia2
+			iSQL = iSQL & ", Valor2 = #" & mValor2
+			iSQL = iSQL & ", CodRubrica3 = %" & mCodRubrica3
+			iSQL = iSQL & ", Referencia3 = #" & mReferencia3
+			iSQL = iSQL & ", Valor3 = #" & mValor3
+			iSQL = iSQL & ", TotColab = %" & mTotColab
+			iSQL = iSQL & ", CampoAux =$[" & mCampoAux & "]"
 			iSQL = iSQL & " WHERE "
 			iSQL = iSQL & " NroEstacao = %" & mNroEstacao
 			iSQL = iSQL & " AND CodEmpresa =$[" & mCodEmpresa & "]"
@@ -708,26 +737,6 @@ ErrorHandler:
 			iSQL = iSQL & " AND CodLotacao =$[" & mCodLotacao & "]"
 			iSQL = iSQL & " AND TipoSecao = %" & mTipoSecao
 			iSQL = iSQL & " AND NroSequencia = %" & mNroSequencia
-			iSQL = iSQL & " AND CodPessoa = %" & mCodPessoa
-			iSQL = iSQL & " AND Matricula = %" & mMatricula
-			iSQL = iSQL & " AND NomeColaborador =$[" & mNomeColaborador & "]"
-			iSQL = iSQL & " AND DataAdmissao = @" & mDataAdmissao
-			iSQL = iSQL & " AND DepSalFamilia = %" & mDepSalFamilia
-			iSQL = iSQL & " AND DepIRRF = %" & mDepIRRF
-			iSQL = iSQL & " AND CodCargo =$[" & mCodCargo & "]"
-			iSQL = iSQL & " AND Salario = #" & mSalario
-			iSQL = iSQL & " AND UltimaSituacao =$[" & mUltimaSituacao & "]"
-			iSQL = iSQL & " AND CodRubrica1 = %" & mCodRubrica1
-			iSQL = iSQL & " AND Referencia1 = #" & mReferencia1
-			iSQL = iSQL & " AND Valor1 = #" & mValor1
-			iSQL = iSQL & " AND CodRubrica2 = %" & mCodRubrica2
-			iSQL = iSQL & " AND Referencia2 = #" & mReferencia2
-			iSQL = iSQL & " AND Valor2 = #" & mValor2
-			iSQL = iSQL & " AND CodRubrica3 = %" & mCodRubrica3
-			iSQL = iSQL & " AND Referencia3 = #" & mReferencia3
-			iSQL = iSQL & " AND Valor3 = #" & mValor3
-			iSQL = iSQL & " AND TotColab = %" & mTotColab
-			iSQL = iSQL & " AND CampoAux =$[" & mCampoAux & "]"
 		End If
 		
 		With CR77Lib.oSQL
@@ -737,6 +746,7 @@ ErrorHandler:
 			Else
 				Select Case CR77Lib.oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, sdtErro, "Método: Salva", smtNormal)
 				End Select
+				mRetorno = 2
 				Exit Sub
 			End If
 		End With

@@ -196,8 +196,8 @@ Friend Class o76HorasExtras
 		mDset = New ADODB.Recordset
 		vSQL = "SELECT * FROM HORAS_EXTRAS"
 		vSQL = vSQL & " WHERE "
-		' Text values are wrapped in $[...], whole numbers are prefixed with %, and Doubles with
-		' #. CR_Traduz turns this into CR_SQLGerado, which is what gets executed.
+		' Text values are wrapped in $[...] and whole numbers are prefixed with %. CR_Traduz turns
+		' this into CR_SQLGerado, which is what gets executed.
 		vSQL = vSQL & " hexCodEmpresa =$[" & mhexCodEmpresa & "]"
 		vSQL = vSQL & " AND hexCompetencia = %" & mhexCompetencia
 		vSQL = vSQL & " AND hexCodPessoa = %" & mhexCodPessoa
@@ -206,10 +206,7 @@ Friend Class o76HorasExtras
 		vSQL = vSQL & " AND hexCodCargo =$[" & mhexCodCargo & "]"
 		vSQL = vSQL & " AND hexTipoPessoa =$[" & mhexTipoPessoa & "]"
 		vSQL = vSQL & " AND hexNroMatrExterno = %" & mhexNroMatrExterno
-		' Both Doubles are also part of the filter, so a row is found only when its hours and
-		' value match the properties exactly, as well as the eight key columns.
-		vSQL = vSQL & " AND hexQtdHoras = #" & mhexQtdHoras
-		vSQL = vSQL & " AND hexVlrHoras = #" & mhexVlrHoras
+		' Only the eight key columns filter; the hours and value are what the row holds.
 		
 		With CR77Lib.oSQL
 			If Not .CR_Traduz(vSQL, False) Then
@@ -270,8 +267,6 @@ RotErro:
 		vSQL = vSQL & " AND hexCodCargo =$[" & mhexCodCargo & "]"
 		vSQL = vSQL & " AND hexTipoPessoa =$[" & mhexTipoPessoa & "]"
 		vSQL = vSQL & " AND hexNroMatrExterno = %" & mhexNroMatrExterno
-		vSQL = vSQL & " AND hexQtdHoras = #" & mhexQtdHoras
-		vSQL = vSQL & " AND hexVlrHoras = #" & mhexVlrHoras
 		
 		'----------------------------------------------------------------------
 		
