@@ -239,6 +239,10 @@ Public Class MenuArquivoCadastrosTests
         ' EDITA of rubric 10, whose branch 1 has a process row already: INSS process 123 in the
         ' second slot keeps its type 2 from ESO_PROCESSO_ESOCIAL.
         e.CRTBAR1.CR_ClicaBotao(1)                      ' SAI
+        ' Closing the editor activates the list again, as on Windows (Mono does not raise it): the
+        ' new rubric 20 is in the tree.
+        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {EventArgs.Empty})
+        Assert.Contains(Nos(CType(f.TWRub, TreeView).Nodes.Cast(Of TreeNode)()), Function(n) n.Text.StartsWith("20") AndAlso n.Text.EndsWith("- Horas extras"))
         Programa.ClicaNo(CType(f.TWRub, TreeView), "10")
         f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBEdita)
         e = Aberta(Of f76RubricaEditaESocial30)()
@@ -253,7 +257,31 @@ Public Class MenuArquivoCadastrosTests
         Dim linhas = Pessoa.Concat({
             "INSERT INTO RUBRICA (rubCodEmpresa, rubCodigoRubrica, rubDenominacao, rubTipo, rubComposicao) VALUES ('001', 30, 'Vale refeição', 'D', 'F'), ('001', 31, 'Adicional fixo', 'P', 'F')",
             "INSERT INTO RUBRICA_FIXA (rfxCodEmpresa, rfxCodigoRubrica, rfxNroRubSequencial, rfxDtInicioVigencia, rfxCriCodEmpresa, rfxCriNroFilial, rfxCriCodLotacao, rfxCriCodSindicato, rfxCriCodCargo, rfxCriCodPessoa, rfxValor, rfxHabilitado, rfxMatrizAcesso) VALUES ('001', 30, 1, '2024-01-01', '001', 1, '', '', '', 10, 150.00, '1', '010000')",
-            "UPDATE MATRICULA_EXTERNA SET mteCodAgrupMatr = '01' WHERE mteCodPessoa = 10"}).ToArray()
+            "UPDATE MATRICULA_EXTERNA SET mteCodAgrupMatr = '01' WHERE mteCodPessoa = 10",
+            "INSERT INTO LOTACAO (lotCodEmpresa, lotCodlotacao, lotDenominacao, lotHabilitado) VALUES ('001', '001', 'Administração', 0)",
+            "INSERT INTO SIS_USUARIO (CodUsuario, NomeUsuario, Senha, Nivel, NomeNivel, PrivilegioNivel, Habilitado, TempoMaxInatividade, RestricaoHorario) VALUES ('OPER', 'Operador', NULL, 1, 'Operador', '', 1, 0, 0)",
+            "INSERT INTO SIS_USUARIO_PERFIL (CodUsuario, CodPerfil) VALUES ('OPER', 'INCLUI')",
+            "INSERT INTO SIS_PERFIL_EMPRESA (CodPerfil, CodEmpresa) VALUES ('INCLUI', '001')",
+            "INSERT INTO SIS_PERFIL_FILIAL (CodPerfil, CodEmpresa, NroFilial) VALUES ('INCLUI', '001', 1)",
+            "INSERT INTO SIS_PERFIL_RECURSO (CodPerfil, NroModulo, CodRecurso, Privilegio) VALUES ('INCLUI', 6, 'CADASTRO', 'L'), ('INCLUI', 6, 'RUBFIXA', 'LI')"}).ToArray()
+        ' OPER may read and include fixed rubrics but not alter them: edit is refused, include opens the editor.
+        Dim soInclui = Sub(tela As Object)
+                           Dim abriu = False
+                           Programa.QuandoAbrir(Of f76RubFixEdita)(Sub(e)
+                                                                       abriu = True
+                                                                       e.CRTBAR1.CR_ClicaBotao(1) ' SAI
+                                                                   End Sub)
+                           tela.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBEdita)
+                           Assert.Contains(Programa.Mensagens, Function(s) s.Contains("OPER não tem privilégio de alteração"))
+                           tela.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBInclui)
+                           Assert.True(abriu)
+                       End Sub
+        Dim comoOper = Sub()
+                           Programa.FechaTudo()
+                           HConexLoginAtivo.UserID = "OPER"
+                           Assert.True(CR77LibLogin.CR_f77Login(False, False, ""))
+                           Programa.AbreMDIComEmpresa().mnuCadOpc_002.PerformClick()
+                       End Sub
         Programa.Entra(linhas)
         Dim m = Programa.AbreMDIComEmpresa()
         m.mnuCadOpc_002.PerformClick()
@@ -284,6 +312,23 @@ Public Class MenuArquivoCadastrosTests
         Assert.Equal(80.5D, CDec(TestDb.Valor("SELECT rfxValor FROM RUBRICA_FIXA WHERE rfxCodigoRubrica = 31 AND rfxCriCodPessoa = 10 AND rfxDtInicioVigencia = '2024-02-01'")))
         Assert.Equal("010001", TestDb.Valor("SELECT rfxMatrizAcesso FROM RUBRICA_FIXA WHERE rfxCodigoRubrica = 31"))
 
+        ' Printed for one work unit, with branch 1 in the branch box: only the work unit filters.
+        f.cmdImprime.PerformClick()
+        Dim r = Aberta(Of f76RelRubFixColabImp)()
+        r.txtCodRubFix.Text = "30"
+        Escolhe("001")
+        r.cmdPLst(1).PerformClick()
+        Assert.Equal(0, r.cbFilial.ListIndex)
+        r.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
+        Assert.Contains("Fórmula de seleção: {RUBRICA_FIXA.rfxCodigoRubrica} = 30 AND {RUBRICA_FIXA.rfxCriCodEmpresa} = '001' AND {PESSOA_FUNC.pfuCodLotacao} = '001'", Relatorio())
+
+        comoOper()
+        f = Aberta(Of f77RubricasFixasGuiaNew)()
+        f.txCodRub.Text = "30"
+        f.txOrdem.Text = "1"
+        f.txeDtIniVig.Text = "01/03/2024"
+        soInclui(f)
+
         ' The old screen (module option 37 = 2), whose branch box is disabled, lists them too.
         Programa.Entra(linhas.Concat({"INSERT INTO SIS_OPCAO_MODULO (opmNroModulo, opmNroOpcao, opmDenominacao, opmValor) VALUES (6, 37, 'Estrutura das rubricas fixas', '2')",
             "INSERT INTO RUBRICA_FIXA (rfxCodEmpresa, rfxCodigoRubrica, rfxNroRubSequencial, rfxDtInicioVigencia, rfxCriCodEmpresa, rfxCriNroFilial, rfxCriCodLotacao, rfxCriCodSindicato, rfxCriCodCargo, rfxCriCodPessoa, rfxValor, rfxHabilitado, rfxMatrizAcesso) VALUES ('001', 31, 1, '2024-01-01', '001', 0, '0', '0', '0', 10, 80.50, '1', '010001')"}).ToArray())
@@ -310,6 +355,8 @@ Public Class MenuArquivoCadastrosTests
         Programa.ClicaNo(g.TWRFix, "Ocorr")
         g.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBBotaoEXCLUI)
         Assert.Equal(0L, CLng(TestDb.Valor("SELECT COUNT(*) FROM RUBRICA_FIXA WHERE rfxCodigoRubrica = 31")))
+        comoOper()
+        soInclui(Aberta(Of f76RubFixGuia)())
     End Sub
 
     <Fact>
@@ -330,7 +377,16 @@ Public Class MenuArquivoCadastrosTests
 
     <Fact>
     Public Sub Cadastros_FolhasEProcedimentos_IncluiTipoDeFolhaEMostraNaArvore()
-        Programa.Entra(Pessoa)
+        ' By a user who may read and include payroll types but not delete them.
+        Programa.Entra(Pessoa.Concat({
+            "INSERT INTO SIS_USUARIO (CodUsuario, NomeUsuario, Senha, Nivel, NomeNivel, PrivilegioNivel, Habilitado, TempoMaxInatividade, RestricaoHorario) VALUES ('OPER', 'Operador', NULL, 1, 'Operador', '', 1, 0, 0)",
+            "INSERT INTO SIS_USUARIO_PERFIL (CodUsuario, CodPerfil) VALUES ('OPER', 'FOLHAS')",
+            "INSERT INTO SIS_PERFIL_EMPRESA (CodPerfil, CodEmpresa) VALUES ('FOLHAS', '001')",
+            "INSERT INTO SIS_PERFIL_FILIAL (CodPerfil, CodEmpresa, NroFilial) VALUES ('FOLHAS', '001', 1)",
+            "INSERT INTO SIS_PERFIL_RECURSO (CodPerfil, NroModulo, CodRecurso, Privilegio) VALUES ('FOLHAS', 6, 'CADASTRO', 'L'), ('FOLHAS', 6, 'CADFOLHA', 'LI')",
+            "INSERT INTO TIPOFOLHA (tflCodEmpresa, tflCodFolha, tflDenominFolha, tflDenominRotina, tflTipoFolha) VALUES ('001', '0102', 'Processadora', 'Processadora', 0), ('001', '0103', 'Rescisão', 'Rescisão', 3)"}).ToArray())
+        HConexLoginAtivo.UserID = "OPER"
+        Assert.True(CR77LibLogin.CR_f77Login(False, False, ""))
         Dim m = Programa.AbreMDIComEmpresa()
         m.mnuCadOpc_006.PerformClick()
         Dim f = Aberta(Of f76FolhasCadastro)()
@@ -352,6 +408,14 @@ Public Class MenuArquivoCadastrosTests
         v.cmdPlst.PerformClick()
         Todos(v.CRTBAR1).OfType(Of ToolStrip)().First().Items("tbSALVA").PerformClick()
         Assert.Equal("05", TestDb.Valor("SELECT tttTipoSituacao FROM TIPOFOLHA_SITUACAO WHERE tttCodEmpresa = '001' AND tttTipoFolha = '0101'"))
+
+        ' Apropria: linking a processing payroll asks for the include privilege.
+        Programa.ClicaNo(f.TWFolhas, "01.03")
+        f.cmdAprop.PerformClick()
+        Dim a = Aberta(Of f76FolhasApropria)()
+        Escolhe("0102")
+        a.cmdVincula.PerformClick()
+        Assert.Equal("0102", TestDb.Valor("SELECT tpaCodFolhaAprop FROM TIPOFOLHA_APROPR WHERE tpaCodEmpresa = '001' AND tpaCodFolha = '0103'"))
     End Sub
 
     <Fact>

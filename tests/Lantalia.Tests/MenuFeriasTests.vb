@@ -523,9 +523,11 @@ Public Class MenuFeriasTests
 
     <Fact>
     Public Sub LicencaPremio_SituacaoEAvisos_PedemOsRelatorios()
-        Programa.Entra(Linhas(Base, Pessoa(7, 101, "Ana Souza", "2012-03-01"), ComLicencaPremio, {
-            "INSERT INTO HIST_LIC_PREMIO_GOZO (hlgCodPessoa, hlgNroSeq, hlgInicPerAquisitivo, hlgFimPerAquisitivo, hlgInicUsofruicao, hlgFimUsofruicao, hlgTipoLicenca, hlgNroDias, hlgStatus, hlgSituacao)" &
-            " VALUES (7, 1, '2015-03-01', '2016-02-28', '2023-06-05', '2023-06-10', 1, 6, 3, 0)"}))
+        ' Registration 301 accrues since 2020 and has no history.
+        Programa.Entra(Linhas(Base, Pessoa(7, 101, "Ana Souza", "2012-03-01"), ComLicencaPremio, Pessoa(20, 301, "Rui", "2020-01-02"), {
+            "UPDATE PESSOA_FIS_FUNC SET pffPerAquisitivoLP = '2020-01-02' WHERE pffCodPessoa = 20",
+            "INSERT INTO HIST_LIC_PREMIO_GOZO (hlgCodPessoa, hlgNroSeq, hlgInicPerAquisitivo, hlgFimPerAquisitivo, hlgInicUsofruicao, hlgFimUsofruicao, hlgTipoLicenca, hlgNroDias, hlgStatus, hlgSituacao, hlgAlteracaoManual)" &
+            " VALUES (7, 1, '2015-03-01', '2016-02-28', '2023-06-05', '2023-06-10', 1, 6, 3, 0, 1)"}))
         Try
             Dim m = AbreMDIComLicencaPremio()
             Dim f = Abre(Of f77SituacaoLicPremioImp)(Sub() m.mnuPagOpcLicP_002.PerformClick())
@@ -539,6 +541,10 @@ Public Class MenuFeriasTests
             ' The situation is computed into the station's temporary table the report reads.
             Assert.Equal("2023-06-05|3 - Usufruido|12", CStr(TestDb.Valor("SELECT CONCAT(INICUSOFRUICAO, '|', STATUS, '|', NRODIAS) FROM HIST_LIC_PREMIO_GOZO_TEMP" &
                 " WHERE CODPESSOA = 7 AND NroEstacao = 1 AND INICPERAQUISITIVO = '2015-03-01'")))
+            ' The manual-change flag is kept; the period after the history, and a person without any, get rows too.
+            Assert.Equal("7|2015-03-01|3 - Usufruido|1 7|2016-03-01|1 - Apurado|0 20|2020-01-02|1 - Apurado|0", CStr(TestDb.Valor(
+                "SELECT GROUP_CONCAT(CONCAT(CODPESSOA, '|', INICPERAQUISITIVO, '|', STATUS, '|', ALTERACAOMANUAL) ORDER BY CODPESSOA, INICPERAQUISITIVO SEPARATOR ' ') FROM HIST_LIC_PREMIO_GOZO_TEMP" &
+                " WHERE NroEstacao = 1 AND INICPERAQUISITIVO IN ('2015-03-01', '2016-03-01', '2020-01-02')")))
             f.Close()
 
             Dim a = Abre(Of f77LicPremioAviso)(Sub() m.mnuPagOpcLicP_003.PerformClick())

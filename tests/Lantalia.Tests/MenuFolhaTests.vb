@@ -360,6 +360,9 @@ Public Class MenuFolhaTests
         Dim r = Imprime(f)
         Assert.Contains("Relatório: rrrcau", r)
         Assert.Contains("Fórmula de seleção: {FICHAFINANC_HEADER.fihCodEmpresa} = '001' AND {FICHAFINANC_HEADER.fihDataCompet} =202403 and {FICHAFINANC_HEADER.fihCodPessoa} =1001 AND (({FICHAFINANC_HEADER.fihTipoFolhaSecund} = '0101' AND {FICHAFINANC_HEADER.fihDtInicVigencia} = Date(2024,3,1) AND {FICHAFINANC_HEADER.fihDtFimVigencia} = Date(2024,3,31) AND {FICHAFINANC_HEADER.fihCaracFolha} = 0))", r)
+        ' General: every worker, still of the current company only.
+        f.optOpcRel(0).Value = True
+        Assert.Contains("Fórmula de seleção: {FICHAFINANC_HEADER.fihCodEmpresa} = '001' AND {FICHAFINANC_HEADER.fihDataCompet} =202403 AND ((", Imprime(f))
     End Sub
 
     <Fact>

@@ -73,8 +73,8 @@ Public Class MenuRescisaoTests
         Return g
     End Function
 
-    ''' <summary>Fills a termination on 31/05/2024 (30 days' notice from 02/05) for pessoa and verifies it.</summary>
-    Private Shared Sub Preenche(e As f76SelRescisaoEditaNew, pessoa As Integer)
+    ''' <summary>Fills, in either editor, a termination on 31/05/2024 (30 days' notice from 02/05) for pessoa and verifies it.</summary>
+    Private Shared Sub Preenche(e As Object, pessoa As Integer)
         Assert.Equal(0S, e.CRMATR1.CR_SetPessoa(pessoa))
         e.txCausaResc.Text = "SJ2"
         e.txMotSaida.Text = "11"
@@ -86,7 +86,9 @@ Public Class MenuRescisaoTests
 
     <Fact>
     Public Sub Selecao_IncluiRescisaoEGravaSelecao()
-        Programa.Entra(Linhas(Colaborador(101, 1001, "Ana Souza")))
+        Programa.Entra(Linhas(Colaborador(101, 1001, "Ana Souza"), Colaborador(102, 1002, "Bruno Lima"),
+            {"UPDATE PESSOA_FIS_FUNC SET pffPerAquisitivoLP = '2023-12-01' WHERE pffCodPessoa = 102",
+             "INSERT INTO HIST_AFASTAMENTO (hafCodPessoa, hafDataInicioAfast, hafDataRetorno, hafTipoAfastamento) VALUES (102, '2024-02-01', '2024-10-01', '05')"}))
         Try
             Dim g = AbreGuiaEInclui(Sub(e)
                                         Preenche(e, 101)
@@ -116,7 +118,21 @@ Public Class MenuRescisaoTests
             g.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBEdita)
             VerificaModal()
             Assert.Equal({"SJ2", "11", "02/05/2024", "31/05/2024", "10/06/2024", "30"}, lido)
+            ' CST0139 edits in the premium-leave form: 102's period from 01/12/2023 has 5 months up to
+            ' the termination and 8 months of unpaid leave (01/02 to 01/10/2024), so none is left unsettled.
+            HSIS.CustomID = "CST0139"
+            QuandoAbrir(Of f76SelRescisaoEditaNewDP)(
+                Sub(e)
+                    e.SSTab1.Tab = 1
+                    Preenche(e, 102)
+                    lido = New List(Of String) From {e.txAvosApurLP.Text, e.txAvosNaoApurLP.Text}
+                    e.CRTBAR1.CR_ClicaBotao(1)
+                End Sub)
+            g.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBInclui)
+            VerificaModal()
+            Assert.Equal({"0", "0"}, lido)
         Finally
+            HSIS.CustomID = ""
             Programa.FechaTudo()
         End Try
     End Sub
