@@ -610,10 +610,9 @@ MontaSQL:
 
             sSQL = "UPDATE " & mvarBDEsquema & "TERMO_RESC_DETALHE SET "
 
-            ' ElseIf stops at the first match, so a value of 0 is handled by this branch and
-            ' only column 1 is written. 21 also writes column 3, and 22 does the same in the
-            ' next branch. Any other value writes no item column and only the title is
-            ' updated.
+            ' A value of 0 writes all three item columns. 21 also writes column 3, and 22 does
+            ' the same in the next block. Any other value writes no item column and only the
+            ' title is updated.
             If mvarColRubrica = 1 Or mvarColRubrica = 0 Or mvarColRubrica = 21 Then
                 sSQL += "trdCodRubrica1 = " & mtrdCodRubrica1 & ","
                 sSQL += "trdReferencia1 = " & CR_DesformatVlr(mtrdReferencia1) & ","
@@ -630,7 +629,8 @@ MontaSQL:
 
                 End If
 
-            ElseIf mvarColRubrica = 2 Or mvarColRubrica = 0 Or mvarColRubrica = 22 Then
+            End If
+            If mvarColRubrica = 2 Or mvarColRubrica = 0 Or mvarColRubrica = 22 Then
 
                 sSQL += "trdCodRubrica2 = " & mtrdCodRubrica2 & ","
                 sSQL += "trdReferencia2 = " & CR_DesformatVlr(mtrdReferencia2) & ","
@@ -647,7 +647,8 @@ MontaSQL:
 
                 End If
 
-            ElseIf mvarColRubrica = 3 Or mvarColRubrica = 0 Then
+            End If
+            If mvarColRubrica = 3 Or mvarColRubrica = 0 Then
 
                 sSQL += "trdCodRubrica3 = " & mtrdCodRubrica3 & ","
                 sSQL += "trdReferencia3 = " & CR_DesformatVlr(mtrdReferencia3) & ","
