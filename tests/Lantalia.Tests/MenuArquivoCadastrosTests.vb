@@ -25,6 +25,23 @@ Public Class MenuArquivoCadastrosTests
         Programa.FechaTudo()
     End Sub
 
+    ''' <summary>User OPER of profile perfil (company 001, branch 1): reads CADASTRO and has the privileges given, as "'RECURSO', 'LI'".</summary>
+    Private Shared Function Operador(perfil As String, ParamArray recursos As String()) As String()
+        Return {
+            "INSERT INTO SIS_USUARIO (CodUsuario, NomeUsuario, Senha, Nivel, NomeNivel, PrivilegioNivel, Habilitado, TempoMaxInatividade, RestricaoHorario) VALUES ('OPER', 'Operador', NULL, 1, 'Operador', '', 1, 0, 0)",
+            "INSERT INTO SIS_USUARIO_PERFIL (CodUsuario, CodPerfil) VALUES ('OPER', '" & perfil & "')",
+            "INSERT INTO SIS_PERFIL_EMPRESA (CodPerfil, CodEmpresa) VALUES ('" & perfil & "', '001')",
+            "INSERT INTO SIS_PERFIL_FILIAL (CodPerfil, CodEmpresa, NroFilial) VALUES ('" & perfil & "', '001', 1)",
+            "INSERT INTO SIS_PERFIL_RECURSO (CodPerfil, NroModulo, CodRecurso, Privilegio) VALUES " &
+                String.Join(", ", {"'CADASTRO', 'L'"}.Concat(recursos).Select(Function(r) "('" & perfil & "', 6, " & r & ")"))}
+    End Function
+
+    ''' <summary>Logs in as OPER, the user on the command line.</summary>
+    Private Shared Sub EntraComoOperador()
+        HConexLoginAtivo.UserID = "OPER"
+        Assert.True(CR77LibLogin.CR_f77Login(False, False, ""))
+    End Sub
+
     ''' <summary>The open form of type T (shown by the menu or a button).</summary>
     Private Shared Function Aberta(Of T As Form)() As T
         Application.DoEvents()
@@ -258,12 +275,7 @@ Public Class MenuArquivoCadastrosTests
             "INSERT INTO RUBRICA (rubCodEmpresa, rubCodigoRubrica, rubDenominacao, rubTipo, rubComposicao) VALUES ('001', 30, 'Vale refeição', 'D', 'F'), ('001', 31, 'Adicional fixo', 'P', 'F')",
             "INSERT INTO RUBRICA_FIXA (rfxCodEmpresa, rfxCodigoRubrica, rfxNroRubSequencial, rfxDtInicioVigencia, rfxCriCodEmpresa, rfxCriNroFilial, rfxCriCodLotacao, rfxCriCodSindicato, rfxCriCodCargo, rfxCriCodPessoa, rfxValor, rfxHabilitado, rfxMatrizAcesso) VALUES ('001', 30, 1, '2024-01-01', '001', 1, '', '', '', 10, 150.00, '1', '010000')",
             "UPDATE MATRICULA_EXTERNA SET mteCodAgrupMatr = '01' WHERE mteCodPessoa = 10",
-            "INSERT INTO LOTACAO (lotCodEmpresa, lotCodlotacao, lotDenominacao, lotHabilitado) VALUES ('001', '001', 'Administração', 0)",
-            "INSERT INTO SIS_USUARIO (CodUsuario, NomeUsuario, Senha, Nivel, NomeNivel, PrivilegioNivel, Habilitado, TempoMaxInatividade, RestricaoHorario) VALUES ('OPER', 'Operador', NULL, 1, 'Operador', '', 1, 0, 0)",
-            "INSERT INTO SIS_USUARIO_PERFIL (CodUsuario, CodPerfil) VALUES ('OPER', 'INCLUI')",
-            "INSERT INTO SIS_PERFIL_EMPRESA (CodPerfil, CodEmpresa) VALUES ('INCLUI', '001')",
-            "INSERT INTO SIS_PERFIL_FILIAL (CodPerfil, CodEmpresa, NroFilial) VALUES ('INCLUI', '001', 1)",
-            "INSERT INTO SIS_PERFIL_RECURSO (CodPerfil, NroModulo, CodRecurso, Privilegio) VALUES ('INCLUI', 6, 'CADASTRO', 'L'), ('INCLUI', 6, 'RUBFIXA', 'LI')"}).ToArray()
+            "INSERT INTO LOTACAO (lotCodEmpresa, lotCodlotacao, lotDenominacao, lotHabilitado) VALUES ('001', '001', 'Administração', 0)"}).Concat(Operador("INCLUI", "'RUBFIXA', 'LI'")).ToArray()
         ' OPER may read and include fixed rubrics but not alter them: edit is refused, include opens the editor.
         Dim soInclui = Sub(tela As Object)
                            Dim abriu = False
@@ -278,8 +290,7 @@ Public Class MenuArquivoCadastrosTests
                        End Sub
         Dim comoOper = Sub()
                            Programa.FechaTudo()
-                           HConexLoginAtivo.UserID = "OPER"
-                           Assert.True(CR77LibLogin.CR_f77Login(False, False, ""))
+                           EntraComoOperador()
                            Programa.AbreMDIComEmpresa().mnuCadOpc_002.PerformClick()
                        End Sub
         Programa.Entra(linhas)
@@ -378,15 +389,9 @@ Public Class MenuArquivoCadastrosTests
     <Fact>
     Public Sub Cadastros_FolhasEProcedimentos_IncluiTipoDeFolhaEMostraNaArvore()
         ' By a user who may read and include payroll types but not delete them.
-        Programa.Entra(Pessoa.Concat({
-            "INSERT INTO SIS_USUARIO (CodUsuario, NomeUsuario, Senha, Nivel, NomeNivel, PrivilegioNivel, Habilitado, TempoMaxInatividade, RestricaoHorario) VALUES ('OPER', 'Operador', NULL, 1, 'Operador', '', 1, 0, 0)",
-            "INSERT INTO SIS_USUARIO_PERFIL (CodUsuario, CodPerfil) VALUES ('OPER', 'FOLHAS')",
-            "INSERT INTO SIS_PERFIL_EMPRESA (CodPerfil, CodEmpresa) VALUES ('FOLHAS', '001')",
-            "INSERT INTO SIS_PERFIL_FILIAL (CodPerfil, CodEmpresa, NroFilial) VALUES ('FOLHAS', '001', 1)",
-            "INSERT INTO SIS_PERFIL_RECURSO (CodPerfil, NroModulo, CodRecurso, Privilegio) VALUES ('FOLHAS', 6, 'CADASTRO', 'L'), ('FOLHAS', 6, 'CADFOLHA', 'LI')",
+        Programa.Entra(Pessoa.Concat(Operador("FOLHAS", "'CADFOLHA', 'LI'")).Concat({
             "INSERT INTO TIPOFOLHA (tflCodEmpresa, tflCodFolha, tflDenominFolha, tflDenominRotina, tflTipoFolha) VALUES ('001', '0102', 'Processadora', 'Processadora', 0), ('001', '0103', 'Rescisão', 'Rescisão', 3)"}).ToArray())
-        HConexLoginAtivo.UserID = "OPER"
-        Assert.True(CR77LibLogin.CR_f77Login(False, False, ""))
+        EntraComoOperador()
         Dim m = Programa.AbreMDIComEmpresa()
         m.mnuCadOpc_006.PerformClick()
         Dim f = Aberta(Of f76FolhasCadastro)()
@@ -605,14 +610,8 @@ Public Class MenuArquivoCadastrosTests
 
     <Fact>
     Public Sub Regra_UsuarioSemPrivilegio_MenuDesligadoEInclusaoRecusada()
-        Programa.Entra(
-            "INSERT INTO SIS_USUARIO (CodUsuario, NomeUsuario, Senha, Nivel, NomeNivel, PrivilegioNivel, Habilitado, TempoMaxInatividade, RestricaoHorario) VALUES ('OPER', 'Operador', NULL, 1, 'Operador', '', 1, 0, 0)",
-            "INSERT INTO SIS_USUARIO_PERFIL (CodUsuario, CodPerfil) VALUES ('OPER', 'CONSULTA')",
-            "INSERT INTO SIS_PERFIL_EMPRESA (CodPerfil, CodEmpresa) VALUES ('CONSULTA', '001')",
-            "INSERT INTO SIS_PERFIL_FILIAL (CodPerfil, CodEmpresa, NroFilial) VALUES ('CONSULTA', '001', 1)",
-            "INSERT INTO SIS_PERFIL_RECURSO (CodPerfil, NroModulo, CodRecurso, Privilegio) VALUES ('CONSULTA', 6, 'CADASTRO', 'L'), ('CONSULTA', 6, 'GRUPO', 'L')")
-        HConexLoginAtivo.UserID = "OPER"                 ' the user on the command line
-        Assert.True(CR77LibLogin.CR_f77Login(False, False, ""))
+        Programa.Entra(Operador("CONSULTA", "'GRUPO', 'L'"))
+        EntraComoOperador()
         Dim m = Programa.AbreMDIComEmpresa()
         Assert.True(m.mnuCadastros.Enabled)
         Assert.False(m.mnuCadOpc_001.Enabled)           ' no privilege on RUBRICA
