@@ -661,9 +661,7 @@ L1:
                         .Text = oAtivExec.HoraOperacao
                         .Col = 2
                         .CellAlignment = 2
-                        ' Every row shows the logged-in user's name from HSIS, not a value taken
-                        ' from the record.
-                        .Text = CR77LibLogin.HSIS.UsrNome
+                        .Text = oAtivExec.CodUsuario
                         .Col = 3
                         .CellAlignment = 5
                         .Text = oAtivExec.CodAtividade

@@ -581,6 +581,7 @@ Class o77CadAtivExecuta
             mObj.DataRealizacao = "" & mDset.Fields("DataRealizacao").Value
             mObj.DataOperacao = "" & mDset.Fields("DataOperacao").Value
             mObj.HoraOperacao = "" & mDset.Fields("HoraOperacao").Value
+            mObj.CodUsuario = "" & mDset.Fields("CodUsuario").Value
             '
             mAtividade.Add(mObj)
             '

@@ -491,7 +491,8 @@ Public Class MenuArquivoCadastrosTests
 
     <Fact>
     Public Sub Cadastros_Atividades_ControleDeExecucaoGeraAsDaCompetenciaEMarcaRealizada()
-        Programa.Entra("INSERT INTO CAD_ATIV_CTRL (CodAtividade, CodAtivMitadex, DenAtividade, DiaPrevistoAtiv, Habilitado) VALUES ('1', '1', 'Fechar movimento', '5', 0)")
+        Programa.Entra("INSERT INTO CAD_ATIV_CTRL (CodAtividade, CodAtivMitadex, DenAtividade, DiaPrevistoAtiv, Habilitado) VALUES ('1', '1', 'Fechar movimento', '5', 0)",
+                       "INSERT INTO CAD_ATIV_EXEC_LOG (CodEmpresa, Competencia, TipoControle, CodAtividade, DataOperacao, CodUsuario, HoraOperacao, AtivRealizada) VALUES ('001', DATE_FORMAT(CURDATE(), '%Y%m'), 0, '1', CURDATE() - INTERVAL 1 DAY, 'MARIA', '08:00:00', 0)")
         Dim m = Programa.AbreMDIComEmpresa()
         m.mnuativ_001.PerformClick()
         Dim f = Aberta(Of F77AtivExecuta)()
@@ -508,6 +509,8 @@ Public Class MenuArquivoCadastrosTests
         Assert.Equal(1, CInt(TestDb.Valor("SELECT AtivRealizada FROM CAD_ATIV_EXEC WHERE CodAtividade = '1' AND Competencia = " & compet)))
         Assert.Equal(Today, CDate(TestDb.Valor("SELECT DataRealizacao FROM CAD_ATIV_EXEC WHERE CodAtividade = '1'")))
         Assert.Equal("ADMIN", TestDb.Valor("SELECT CodUsuario FROM CAD_ATIV_EXEC_LOG WHERE CodAtividade = '1' AND AtivRealizada = 1"))
+        f.grGrid2.Row = 2 : f.grGrid2.Col = 2                    ' the history shows who did each operation
+        Assert.Equal("MARIA", f.grGrid2.Text)
     End Sub
 
     <Fact>
