@@ -359,7 +359,7 @@ Friend Class o76RubricasBases
 
         ' Cleared first so a failed query leaves no earlier rows behind. LeProximo then
         ' reports 1 rather than moving through a stale set.
-        Call sFechaSet()
+        CR77Lib.CR_ReleaseObject(mvarDset)
 '        Cria o recordset que vai conter as rubricas cadastradas
         If pModo = 0 Then
             vSQl = "SELECT DISTINCT R.rubCodigoRubrica, R.rubDenominacao, B.* "
@@ -426,7 +426,7 @@ erro_Renamed:
             Exit Sub
         End If
 
-        Call sFechaSet()
+        CR77Lib.CR_ReleaseObject(mvarDset)
 
         vSQl = "SELECT R.rubCodigoRubrica, R.rubDenominacao"
         vSQl = vSQl & " FROM RUBRICA R, BASE B "
@@ -666,16 +666,7 @@ erro_Renamed:
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
 
-        Call sFechaSet()
-
-    End Sub
-
-    Private Sub sFechaSet()
-        On Error Resume Next
-
-        If Not mvarDset Is Nothing Then
-            mvarDset.Close()
-        End If
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
 
     End Sub

@@ -335,7 +335,7 @@ Friend Class oRelatAdicion
             Exit Sub
         End If
         ' Each call replaces the recordset, so a LeProximo walk over an earlier result is lost.
-        Call sFechaSet()
+        CR77Lib.CR_ReleaseObject(mvarDset)
         mvarDset = Nothing
         mvarDset = New ADODB.Recordset
         'Monta instrucao SQL básica
@@ -696,12 +696,8 @@ Trata_Erro:
     ''' Closes the recordset only when disposing is True. The rest of the cleanup runs either way.
     ''' </summary>
     Protected Overridable Sub Dispose(ByVal disposing As Boolean)
-        If disposing Then Call sFechaSet()
+        If disposing Then CR77Lib.CR_ReleaseObject(mvarDset)
         Class_Terminate_VB6()
-    End Sub
-    Private Sub sFechaSet()
-        On Error Resume Next
-        CR77Lib.CR_ReleaseObject(mvarDset)
     End Sub
 
 End Class
